@@ -1,0 +1,55 @@
+Partial Class MEN020F010
+    Inherits MEN000F020
+    Private WithEvents lbl379MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl380MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl381MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl382MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl383MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl384MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl385MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl386MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl387MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl388MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl389MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl390MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl391MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl392MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl393MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl394MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl395MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl396MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl397MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl398MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl399MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl400MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl401MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl402MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl403MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl404MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl405MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl406MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl407MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl408MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl409MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl410MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl411MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl412MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl413MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl414MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl415MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl416MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl417MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl418MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl419MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl420MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl421MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl422MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl423MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl424MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents lbl425MEN020F010 As System.Windows.Forms.Label
+    Private WithEvents grp426MEN020F010 As System.Windows.Forms.GroupBox
+    Private WithEvents grp427MEN020F010 As System.Windows.Forms.GroupBox
+    Private WithEvents grp428MEN020F010 As System.Windows.Forms.GroupBox
+    Private WithEvents lbl429MEN020F010 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,64 @@
+Partial Class MEN030F010
+    Inherits MEN000F040
+
+    Private WithEvents mlr125MEN030F010 As XCM.BT_MultiRow
+    Private WithEvents mlr126MEN030F010 As XCM.BT_MultiRow
+    Private WithEvents btn127MEN030F010 As System.Windows.Forms.Button
+    Private WithEvents tpg128MEN030F010 As System.Windows.Forms.TabPage
+    Private WithEvents lbl129MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents cmb130MEN030F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl131MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents btn132MEN030F010 As System.Windows.Forms.Button
+    Private WithEvents grp133MEN030F010 As System.Windows.Forms.GroupBox
+    Private WithEvents btn134MEN030F010 As XCM.BT_Button
+    Private WithEvents cmb135MEN030F010 As XCM.BT_MultiComboBox
+    Private WithEvents txt136MEN030F010 As XCM.BT_TextBox
+    Private WithEvents btn137MEN030F010 As System.Windows.Forms.Button
+    Private WithEvents lbl138MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents txt139MEN030F010 As XCM.BT_TextBox
+    Private WithEvents lbl140MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents txt141MEN030F010 As XCM.BT_TextBox
+    Private WithEvents btn142MEN030F010 As System.Windows.Forms.Button
+    Private WithEvents grp143MEN030F010 As System.Windows.Forms.GroupBox
+    Private WithEvents btn144MEN030F010 As XCM.BT_Button
+    Private WithEvents cmb145MEN030F010 As XCM.BT_MultiComboBox
+    Private WithEvents txt146MEN030F010 As XCM.BT_TextBox
+    Private WithEvents btn147MEN030F010 As System.Windows.Forms.Button
+    Private WithEvents lbl148MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents txt149MEN030F010 As XCM.BT_TextBox
+    Private WithEvents lbl150MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents txt151MEN030F010 As XCM.BT_TextBox
+    Private WithEvents tpg152MEN030F010 As System.Windows.Forms.TabPage
+    Private WithEvents grp153MEN030F010 As System.Windows.Forms.GroupBox
+    Private WithEvents lbl154MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents btn155MEN030F010 As System.Windows.Forms.Button
+    Private WithEvents lbl156MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents cmb157MEN030F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl158MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents lbl159MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents cmb160MEN030F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl161MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents lbl162MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents cmb163MEN030F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl164MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents lbl165MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents cmb166MEN030F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl167MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents lbl168MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents cmb169MEN030F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl170MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents lbl171MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents cmb172MEN030F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl173MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents lbl174MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents txt175MEN030F010 As XCM.BT_TextBox
+    Private WithEvents grp176MEN030F010 As System.Windows.Forms.GroupBox
+    Private WithEvents lbl177MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents btn178MEN030F010 As System.Windows.Forms.Button
+    Private WithEvents lbl179MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents cmb180MEN030F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl181MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents lbl182MEN030F010 As System.Windows.Forms.Label
+    Private WithEvents cmb183MEN030F010 As XCM.BT_MultiComboBox
+
+End Class

@@ -1,0 +1,53 @@
+Partial Class MEN100F010
+    Inherits MEN.MEN000F040
+
+    Private WithEvents cmb052MEN100F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl053MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents lbl054MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents lbl055MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents dte056MEN100F010 As XCM.BT_Date
+    Private WithEvents msk057MEN100F010 As XCM.BT_Mask
+    Private WithEvents lbl058MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents cmb059MEN100F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl060MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents cmb061MEN100F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl062MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents lbl063MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents txt064MEN100F010 As XCM.BT_TextBox
+    Private WithEvents lbl065MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents msk066MEN100F010 As XCM.BT_Mask
+    Private WithEvents lbl067MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents num068MEN100F010 As XCM.BT_Number
+    Private WithEvents lbl069MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents lbl070MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents num071MEN100F010 As XCM.BT_Number
+    Private WithEvents lbl072MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents lbl073MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents cmb074MEN100F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl075MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents lbl076MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents cmb077MEN100F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl078MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents chk079MEN100F010 As XCM.BT_CheckBox
+    Private WithEvents chk080MEN100F010 As XCM.BT_CheckBox
+    Private WithEvents chk081MEN100F010 As XCM.BT_CheckBox
+    Private WithEvents btn082MEN100F010 As System.Windows.Forms.Button
+    Private WithEvents chk083MEN100F010 As XCM.BT_CheckBox
+    Private WithEvents chk084MEN100F010 As XCM.BT_CheckBox
+    Private WithEvents chk085MEN100F010 As XCM.BT_CheckBox
+    Private WithEvents chk086MEN100F010 As XCM.BT_CheckBox
+    Private WithEvents chk087MEN100F010 As XCM.BT_CheckBox
+    Private WithEvents lbl088MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents cmb089MEN100F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl090MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents lbl091MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents cmb092MEN100F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl093MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents lbl094MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents cmb095MEN100F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl096MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents lbl097MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents cmb098MEN100F010 As XCM.BT_MultiComboBox
+    Private WithEvents lbl099MEN100F010 As System.Windows.Forms.Label
+    Private WithEvents lbl100MEN100F010 As System.Windows.Forms.Label
+End Class
