@@ -36,6 +36,10 @@ Namespace XSP
 #End Region
 
 #Region "メンバー変数"
+        ''' <summary>呼出元へ返す戻り値 (閉じるときに渡す)</summary>
+        Private _fret As Enum_FormReturn = Enum_FormReturn.eCancel
+        ''' <summary>呼出元へ返す値</summary>
+        Private _retValue As Object = Nothing
         Private _updMode As Enum_UpdateMode
         Private _execMode As Enum_ExecMode
         Private _patientNo As String
@@ -152,7 +156,7 @@ Namespace XSP
         Private Sub btn002XSP080F010_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn002XSP080F010.Click
             Try
                 If UpdProc() Then
-                    Me.FormReturn = Enum_FormReturn.eOK
+                    _fret = Enum_FormReturn.eOK
                     Me.Close()
                 End If
             Catch ex As Exception
@@ -249,6 +253,16 @@ Namespace XSP
             db.setVal("@CH_NO", _items(i)(3), False)
             Return CInt(db.execNonQuery(False))
         End Function
+#End Region
+
+#Region "画面終了"
+        ''' <summary>
+        ''' 閉じるとき、呼出元の rcvData へ戻り値と (画面ID, 返す値) を渡す
+        ''' </summary>
+        Private Sub XSP080F010_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+            Dim frmOwner As XCM.frmBase = TryCast(Me.Owner, XCM.frmBase)
+            If frmOwner IsNot Nothing Then frmOwner.backForm(False, _fret, New DictionaryEntry(Me.Name, _retValue))
+        End Sub
 #End Region
 
     End Class

@@ -24,6 +24,10 @@ Namespace XSP
 #End Region
 
 #Region "メンバー変数"
+        ''' <summary>呼出元へ返す戻り値 (閉じるときに渡す)</summary>
+        Private _fret As Enum_FormReturn = Enum_FormReturn.eCancel
+        ''' <summary>呼出元へ返す値</summary>
+        Private _retValue As Object = Nothing
         Private _exeMode As Enum_ExeMode = Enum_ExeMode.eEntryEntry
         Private _patientNo As String = Nothing
 #End Region
@@ -141,8 +145,8 @@ Namespace XSP
                 al.Add(XCM.clsConst.Enum_XSP170F010_SetUpMode.eHspCh)
             End If
 
-            Me.ReturnValue = al
-            Me.FormReturn = Enum_FormReturn.eOK
+            _retValue = al
+            _fret = Enum_FormReturn.eOK
             Me.Close()
             Return True
         End Function
@@ -153,6 +157,16 @@ Namespace XSP
             If _exeMode = Enum_ExeMode.eEntryEntry Then Integer.TryParse(num.Text, iVal)
             Return iVal
         End Function
+#End Region
+
+#Region "画面終了"
+        ''' <summary>
+        ''' 閉じるとき、呼出元の rcvData へ戻り値と (画面ID, 返す値) を渡す
+        ''' </summary>
+        Private Sub XSP170F010_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+            Dim frmOwner As XCM.frmBase = TryCast(Me.Owner, XCM.frmBase)
+            If frmOwner IsNot Nothing Then frmOwner.backForm(False, _fret, New DictionaryEntry(Me.Name, _retValue))
+        End Sub
 #End Region
 
     End Class

@@ -13,6 +13,10 @@ Namespace XSP
         Inherits XCM.frmBase
 
 #Region "メンバー変数"
+        ''' <summary>呼出元へ返す戻り値 (閉じるときに渡す)</summary>
+        Private _fret As Enum_FormReturn = Enum_FormReturn.eCancel
+        ''' <summary>呼出元へ返す値</summary>
+        Private _retValue As Object = Nothing
         Private _exeMode As XSP000F030.Enum_XSP000F030_ExeMode
         Private _patientNo As String
         Private _basicInfo As XCM.datXTI_BASICINFO_PLUS_OneRec
@@ -92,7 +96,7 @@ Namespace XSP
         Private Sub btn002XSP180F010_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn002XSP180F010.Click
             Try
                 If UpdProc() Then
-                    Me.FormReturn = Enum_FormReturn.eChange
+                    _fret = Enum_FormReturn.eChange
                     Me.Close()
                 End If
             Catch ex As Exception
@@ -155,6 +159,16 @@ Namespace XSP
             End Using
             Return True
         End Function
+#End Region
+
+#Region "画面終了"
+        ''' <summary>
+        ''' 閉じるとき、呼出元の rcvData へ戻り値と (画面ID, 返す値) を渡す
+        ''' </summary>
+        Private Sub XSP180F010_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+            Dim frmOwner As XCM.frmBase = TryCast(Me.Owner, XCM.frmBase)
+            If frmOwner IsNot Nothing Then frmOwner.backForm(False, _fret, New DictionaryEntry(Me.Name, _retValue))
+        End Sub
 #End Region
 
     End Class
