@@ -1,0 +1,55 @@
+-- マスタデータ (最小限)
+-- 患者番号入力、患者ヘッダ (MEN000F020)、入退院歴・科歴一覧 (MEN010F010) の表示に要るマスタの行。
+-- 患者データは置かない (テストデータは tests/ に置く)。
+
+-- 診療科
+INSERT INTO MTM_DEPT (DEPT_CD, DEPT_NM, DEPT_RNM, DSPORDER) VALUES
+ ('001', '内科', '内科', 1), ('002', '外科', '外科', 2), ('003', '小児科', '小児', 3);
+-- 病棟
+INSERT INTO MTM_WARD (WARD_CD, WARD_NM, WARD_RNM, DSPORDER, SEVERE_DIV) VALUES
+ (1, '東病棟', '東', 1, NULL), (2, '西病棟', '西', 2, NULL);
+-- 入院経路・退院経路・転帰 (転帰の FIXED_CD 3 = 死亡)
+INSERT INTO MTM_HSP_CNL (HSP_CNL_CD, HSP_CNL_NM, HSP_CNL_RNM, FIXED_CD, FIXED_CD2, FIXED_CD3) VALUES
+ ('01', '外来から入院', '外来', '1', NULL, NULL), ('02', '救急外来から入院', '救急', '2', NULL, NULL), ('03', '転科', '転科', '3', NULL, NULL);
+INSERT INTO MTM_OUT_HSP_CNL (OUT_HSP_CNL_CD, OUT_HSP_CNL_NM, OUT_HSP_CNL_RNM, FIXED_CD, FIXED_CD3) VALUES
+ ('01', '自宅へ退院', '自宅', '1', NULL), ('02', '他院へ転院', '転院', '2', NULL), ('03', '転科', '転科', '3', NULL);
+INSERT INTO MTM_OUT_HSP_OUTCOME (OUT_HSP_OUTCOME_CD, OUT_HSP_OUTCOME_NM, OUT_HSP_OUTCOME_RNM, FIXED_CD) VALUES
+ ('01', '治癒', '治癒', '1'), ('02', '軽快', '軽快', '2'), ('03', '死亡', '死亡', '3');
+-- 予定・緊急
+INSERT INTO MTM_PLAN_EMERGENCY (PLAN_EMERGENCY_CD, PLAN_EMERGENCY_NM) VALUES ('1', '予定'), ('2', '緊急');
+INSERT INTO MTM_OPE_PLAN_EMERGENCY (PLAN_EMERGENCY_CD, PLAN_EMERGENCY_NM) VALUES ('1', '予定'), ('2', '緊急');
+-- 入院目的・入院形態
+INSERT INTO MTM_HSP_AIM (HSP_AIM_CD, HSP_AIM_RNM) VALUES ('1', '治療'), ('2', '検査');
+INSERT INTO MTM_HSP_FORM (HSP_FORM_CD, HSP_FORM_RNM) VALUES ('01', '一般'), ('02', '短期');
+-- 性別 (2 = 女性)
+INSERT INTO XTM_GENDER (GENDER_CD, GENDER_NM) VALUES ('1', '男'), ('2', '女');
+INSERT INTO MTM_CB_GENDER (GENDER_CD, GENDER_NM) VALUES ('1', '男'), ('2', '女');
+-- チェック名称
+INSERT INTO XTM_CHK (CHK_CD, CHK_NM) VALUES ('0', '無'), ('1', '有');
+-- 職員・職種
+INSERT INTO XTM_STAFFDIV (STAFFDIV_CD, STAFFDIV_RNM) VALUES ('01', '医師'), ('02', '事務');
+INSERT INTO XTM_STAFF (STAFF_CD, STAFF_NM, STAFF_KNM, STAFFDIV_CD, STAFFOPK_CD, DSPORDER, NONDSP_FLG, NONPRINT_FLG) VALUES
+ ('D001', '山田　太郎', 'ヤマダ　タロウ', '01', NULL, 1, 0, 0),
+ ('D002', '佐藤　花子', 'サトウ　ハナコ', '01', NULL, 2, 0, 0),
+ ('C001', '鈴木　一郎', 'スズキ　イチロウ', '02', NULL, 3, 0, 0);
+-- 貸出物 (001 診療記録、002 サマリー、003 科独自)。単位 UNIT_CD: 000 診療科、001 入院、002 患者
+INSERT INTO MTM_LENDITEM (LENDITEM_CD, LENDITEM_NM, LENDITEM_RNM, UNIT_CD, MNGSTATUS_CD, FIXED_CD1, COLOR_CD_R, COLOR_CD_G, COLOR_CD_B) VALUES
+ ('001', '診療記録', 'カルテ', '001', NULL, NULL, 0, 0, 0),
+ ('002', 'サマリー', 'サマリ', '000', NULL, NULL, 0, 0, 0),
+ ('003', '科独自', '科独自', '002', NULL, NULL, 0, 0, 0);
+-- 貸出物の管理状況 (FIXED_CD1: 1 入院中、2 退院時、3 受領済)
+INSERT INTO MTM_LENDITEM_MNGSTATUS (LENDITEM_CD, MNGSTATUS_CD, MNGSTATUS_NM, MNGSTATUS1_RNM, FIXED_CD1, COLOR_CD_R, COLOR_CD_G, COLOR_CD_B) VALUES
+ ('001', '01', '入院中', '入院中', '1', 0, 0, 0), ('001', '02', '未受領', '未受領', '2', 255, 0, 0), ('001', '03', '受領済', '受領済', '3', 0, 0, 255),
+ ('002', '01', '入院中', '入院中', '1', 0, 0, 0), ('002', '02', '未作成', '未作成', '2', 255, 0, 0), ('002', '03', '受領済', '受領済', '3', 0, 0, 255),
+ ('003', '01', '入院中', '入院中', '1', 0, 0, 0), ('003', '02', '未受領', '未受領', '2', 255, 0, 0), ('003', '03', '受領済', '受領済', '3', 0, 0, 255);
+-- 保管場所・貸出先・貸出目的・整理状況
+INSERT INTO MTM_LENDITEM_KEEPLCT (LENDITEM_CD, KEEPLCT_CD, KEEPLCT_RNM) VALUES
+ ('001', '01', '病歴室'), ('001', '02', '書庫'), ('002', '01', '病歴室'), ('003', '01', '病歴室');
+INSERT INTO MTM_LENDITEM_LCT (LCT_CD, LCT_RNM) VALUES ('01', '外来'), ('02', '病棟');
+INSERT INTO MTM_LENDAIM (LENDAIM_CD, LENDAIM_RNM) VALUES ('01', '診療'), ('02', '研究');
+INSERT INTO MTM_LENDITEM_ARG_STATUS (LENDITEM_CD, ARG_STATUS_CD, ARG_STATUS_RNM) VALUES ('001', '01', '未整理'), ('001', '02', '整理済');
+-- 病歴の登録状態 (FIXED_CD1 9 = 登録完了)
+INSERT INTO MTM_REG_STATUS (REG_STATUS_CD, REG_STATUS_NM, REG_STATUS_RNM, FIXED_CD1) VALUES
+ (1, '未登録', '未登録', '1'), (2, '登録中', '登録中', '2'), (9, '登録完了', '完了', '9');
+-- がん登録状態 (FIXED_CD 1 = 登録予定、2 = 登録済)
+INSERT INTO MTM_CNR_REG_STATUS (REG_STATUS_CD, REG_STATUS_RNM, FIXED_CD) VALUES (1, '登録予定', '1'), (2, '登録済', '2');
