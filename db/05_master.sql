@@ -32,22 +32,22 @@ INSERT INTO XTM_STAFF (STAFF_CD, STAFF_NM, STAFF_KNM, STAFFDIV_CD, STAFFOPK_CD, 
  ('D001', '山田　太郎', 'ヤマダ　タロウ', '01', NULL, 1, 0, 0),
  ('D002', '佐藤　花子', 'サトウ　ハナコ', '01', NULL, 2, 0, 0),
  ('C001', '鈴木　一郎', 'スズキ　イチロウ', '02', NULL, 3, 0, 0);
--- 貸出物 (001 診療記録、002 サマリー、003 科独自)。単位 UNIT_CD: 000 診療科、001 入院、002 患者
+-- 貸出物 (1 診療記録、2 サマリー、3 科独自)。単位 UNIT_CD: 0 診療科、1 入院、2 患者
 INSERT INTO MTM_LENDITEM (LENDITEM_CD, LENDITEM_NM, LENDITEM_RNM, UNIT_CD, MNGSTATUS_CD, FIXED_CD1, COLOR_CD_R, COLOR_CD_G, COLOR_CD_B) VALUES
- ('001', '診療記録', 'カルテ', '001', NULL, NULL, 0, 0, 0),
- ('002', 'サマリー', 'サマリ', '000', NULL, NULL, 0, 0, 0),
- ('003', '科独自', '科独自', '002', NULL, NULL, 0, 0, 0);
+ ('1', '診療記録', 'カルテ', '1', NULL, NULL, 0, 0, 0),
+ ('2', 'サマリー', 'サマリ', '1', NULL, NULL, 0, 0, 0),
+ ('3', '科独自', '科独自', '0', NULL, NULL, 0, 0, 0);
 -- 貸出物の管理状況 (FIXED_CD1: 1 入院中、2 退院時、3 受領済)
 INSERT INTO MTM_LENDITEM_MNGSTATUS (LENDITEM_CD, MNGSTATUS_CD, MNGSTATUS_NM, MNGSTATUS1_RNM, FIXED_CD1, COLOR_CD_R, COLOR_CD_G, COLOR_CD_B) VALUES
- ('001', '01', '入院中', '入院中', '1', 0, 0, 0), ('001', '02', '未受領', '未受領', '2', 255, 0, 0), ('001', '03', '受領済', '受領済', '3', 0, 0, 255),
- ('002', '01', '入院中', '入院中', '1', 0, 0, 0), ('002', '02', '未作成', '未作成', '2', 255, 0, 0), ('002', '03', '受領済', '受領済', '3', 0, 0, 255),
- ('003', '01', '入院中', '入院中', '1', 0, 0, 0), ('003', '02', '未受領', '未受領', '2', 255, 0, 0), ('003', '03', '受領済', '受領済', '3', 0, 0, 255);
+ ('1', '01', '入院中', '入院中', '1', 0, 0, 0), ('1', '02', '未受領', '未受領', '2', 255, 0, 0), ('1', '03', '受領済', '受領済', '3', 0, 0, 255),
+ ('2', '01', '入院中', '入院中', '1', 0, 0, 0), ('2', '02', '未作成', '未作成', '2', 255, 0, 0), ('2', '03', '受領済', '受領済', '3', 0, 0, 255),
+ ('3', '01', '入院中', '入院中', '1', 0, 0, 0), ('3', '02', '未受領', '未受領', '2', 255, 0, 0), ('3', '03', '受領済', '受領済', '3', 0, 0, 255);
 -- 保管場所・貸出先・貸出目的・整理状況
 INSERT INTO MTM_LENDITEM_KEEPLCT (LENDITEM_CD, KEEPLCT_CD, KEEPLCT_RNM) VALUES
- ('001', '01', '病歴室'), ('001', '02', '書庫'), ('002', '01', '病歴室'), ('003', '01', '病歴室');
+ ('1', '01', '病歴室'), ('1', '02', '書庫'), ('2', '01', '病歴室'), ('3', '01', '病歴室');
 INSERT INTO MTM_LENDITEM_LCT (LCT_CD, LCT_RNM) VALUES ('01', '外来'), ('02', '病棟');
 INSERT INTO MTM_LENDAIM (LENDAIM_CD, LENDAIM_RNM) VALUES ('01', '診療'), ('02', '研究');
-INSERT INTO MTM_LENDITEM_ARG_STATUS (LENDITEM_CD, ARG_STATUS_CD, ARG_STATUS_RNM) VALUES ('001', '01', '未整理'), ('001', '02', '整理済');
+INSERT INTO MTM_LENDITEM_ARG_STATUS (LENDITEM_CD, ARG_STATUS_CD, ARG_STATUS_RNM) VALUES ('1', '01', '未整理'), ('1', '02', '整理済');
 -- 病歴の登録状態 (FIXED_CD1 9 = 登録完了)
 INSERT INTO MTM_REG_STATUS (REG_STATUS_CD, REG_STATUS_NM, REG_STATUS_RNM, FIXED_CD1) VALUES
  (1, '未登録', '未登録', '1'), (2, '登録中', '登録中', '2'), (9, '登録完了', '完了', '9');

@@ -2,7 +2,7 @@
 ' SQL Server が解釈する T-SQL の書き方のうち、このプログラムの SQL が使うものを MariaDB の書き方に直す。
 ' 実行の直前に最終の SQL 文へ掛ける。文字列リテラルとコメントの中は変えない。
 '   ISNULL(a,b)                      → IFNULL(a,b)
-'   CONVERT(varchar, e, 111)         → DATE_FORMAT(e, '%Y/%m/%d')
+'   CONVERT(varchar, e, 111)         → DATE_FORMAT(e, '%Y/%m/%d') (e が日付でない文字列なら e のまま)
 '   CONVERT(varchar, e)              → CAST(e AS CHAR)
 '   DATEDIFF(day, a, b)              → DATEDIFF(b, a)
 '   x.dbo.表                          → x.表
@@ -255,7 +255,7 @@ Public NotInheritable Class TSqlRewriter
                     rep = "IFNULL(" & String.Join(", ", args) & ")"
                 ElseIf name = "CONVERT" AndAlso Regex.IsMatch(args(0), "^N?(VAR)?CHAR(\(\s*\d+\s*\))?$", RegexOptions.IgnoreCase) Then
                     If args.Count = 2 Then rep = "CAST(" & args(1) & " AS CHAR)"
-                    If args.Count = 3 AndAlso args(2) = "111" Then rep = "DATE_FORMAT(" & args(1) & ", '%Y/%m/%d')"
+                    If args.Count = 3 AndAlso args(2) = "111" Then rep = "IFNULL(DATE_FORMAT(" & args(1) & ", '%Y/%m/%d'), " & args(1) & ")"
                 ElseIf name = "DATEDIFF" AndAlso args.Count = 3 AndAlso Regex.IsMatch(args(0), "^(day|dd|d)$", RegexOptions.IgnoreCase) Then
                     rep = "DATEDIFF(" & args(2) & ", " & args(1) & ")"
                 End If
