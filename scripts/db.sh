@@ -2,7 +2,7 @@
 # 専用 MariaDB の起動と db/*.sql の読込
 #   ポートは設定ファイル 000_XCM/src/ctlConfigData.xml の接続文字列 (Port=) から読む。
 #   そのポートで応答するサーバーが無いときだけ、作業ツリーの .run/mariadb をデータフォルダにして起動する。
-#   起動後 mrdb / bg2db / btgdb を作り直し、db/*.sql を名前順に読み込む。
+#   mrdb が無いとき、または --reload のとき、mrdb / bg2db / btgdb を作り直して db/*.sql を名前順に読み込む。
 set -e
 ROOT=$(cd "$(dirname "$0")/.." && pwd)
 PORT=$(grep -o 'Port=[0-9]*' "$ROOT/000_XCM/src/ctlConfigData.xml" | cut -d= -f2)
@@ -31,6 +31,7 @@ if ! $CLI -e 'SELECT 1' >/dev/null 2>&1; then
 fi
 
 # データベースを作り直して db/*.sql を読み込む
+if [ "$1" != "--reload" ] && $CLI -e 'USE mrdb' >/dev/null 2>&1; then exit 0; fi
 $CLI -e "DROP DATABASE IF EXISTS mrdb; DROP DATABASE IF EXISTS bg2db; DROP DATABASE IF EXISTS btgdb;
   CREATE DATABASE mrdb CHARACTER SET utf8mb4; CREATE DATABASE bg2db CHARACTER SET utf8mb4; CREATE DATABASE btgdb CHARACTER SET utf8mb4;"
 for f in "$ROOT"/db/*.sql; do
