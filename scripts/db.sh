@@ -21,10 +21,10 @@ if ! $CLI -e 'SELECT 1' >/dev/null 2>&1; then
     --lower-case-table-names=1 --character-set-server=utf8mb4 --collation-server=utf8mb4_general_ci \
     --innodb-strict-mode=0 --skip-log-bin </dev/null >/dev/null 2>&1 &
   for i in $(seq 1 60); do
-    mariadb -S "$SOCK" -uroot -e 'SELECT 1' >/dev/null 2>&1 && break
+    mariadb -S "$SOCK" -u"$(id -un)" -e 'SELECT 1' >/dev/null 2>&1 && break
     sleep 0.5
   done
-  mariadb -S "$SOCK" -uroot -e "CREATE USER IF NOT EXISTS 'mr'@'127.0.0.1' IDENTIFIED BY 'mr';
+  mariadb -S "$SOCK" -u"$(id -un)" -e "CREATE USER IF NOT EXISTS 'mr'@'127.0.0.1' IDENTIFIED BY 'mr';
     CREATE USER IF NOT EXISTS 'mr'@'localhost' IDENTIFIED BY 'mr';
     GRANT ALL ON *.* TO 'mr'@'127.0.0.1' WITH GRANT OPTION; GRANT ALL ON *.* TO 'mr'@'localhost' WITH GRANT OPTION;"
   echo "MariaDB started on 127.0.0.1:$PORT ($RUN)"
