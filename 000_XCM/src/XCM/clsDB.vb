@@ -277,10 +277,12 @@ Namespace XCM
         End Function
 
         ''' <summary>
-        ''' 値を DB に渡す形にする (Nothing → DBNull、列挙型 → Int32、Char → String)
+        ''' 値を DB に渡す形にする (Nothing・日付の初期値 → DBNull、列挙型 → Int32、Char → String)
         ''' </summary>
         Private Shared Function toDbValue(ByVal pValue As Object, ByVal pEmptyIsNull As Boolean) As Object
             If pValue Is Nothing OrElse TypeOf pValue Is DBNull Then Return DBNull.Value
+            ' 日付の未設定 (Nothing を代入した Date) は NULL
+            If TypeOf pValue Is Date AndAlso CDate(pValue) = Date.MinValue Then Return DBNull.Value
             If TypeOf pValue Is [Enum] Then Return Convert.ToInt32(pValue, CultureInfo.InvariantCulture)
             If TypeOf pValue Is Char Then Return pValue.ToString()
             If pEmptyIsNull AndAlso TypeOf pValue Is String AndAlso CStr(pValue).Length = 0 Then Return DBNull.Value

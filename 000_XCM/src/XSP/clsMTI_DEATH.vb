@@ -1,0 +1,39 @@
+Namespace XSP
+
+    ''' <summary>
+    ''' （説明）死亡情報 (MTI_DEATH) のデータアクセス
+    ''' </summary>
+    Public Class clsMTI_DEATH
+        Implements IDisposable
+
+#Region "取得"
+        ''' <summary>
+        ''' 患者の死亡情報 (マスタ名称付き) を取得する
+        ''' </summary>
+        ''' <returns>レコード (無ければ Nothing)</returns>
+        Public Function getDeathPlusOneRec(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As datMTI_DEATH_PLUS_OneRec
+            Return DirectCast(clsCom.getOneRec(db, GetType(datMTI_DEATH_PLUS_OneRec), _
+                "SELECT A.*, B.DEATH_LCT_RNM, B.FIXED_CD AS DEATH_LCT_FIXED_CD" & _
+                " FROM MTI_DEATH AS A LEFT JOIN MTM_DEATH_LCT AS B ON A.DEATH_LCT_CD = B.DEATH_LCT_CD" & _
+                " WHERE A.PATIENT_NO = @PATIENT_NO", _
+                "@PATIENT_NO", pPatientNo), datMTI_DEATH_PLUS_OneRec)
+        End Function
+
+        ''' <summary>
+        ''' 患者の死亡情報 (マスタ名称付き) を取得する (接続はこの中で開く)
+        ''' </summary>
+        Public Function getDeathPlusOneRec(ByVal pPatientNo As String) As datMTI_DEATH_PLUS_OneRec
+            Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
+                Return getDeathPlusOneRec(db, pPatientNo)
+            End Using
+        End Function
+#End Region
+
+#Region "破棄"
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
+#End Region
+
+    End Class
+
+End Namespace

@@ -1,0 +1,91 @@
+Namespace XSP
+
+    ''' <summary>
+    ''' （説明）貸出品目情報 (MTI_LENDITM) のデータアクセス
+    ''' </summary>
+    Public Class clsMTI_LENDITM
+        Implements IDisposable
+
+#Region "削除"
+        ''' <summary>１入退院分 (全科歴) を削除する</summary>
+        ''' <returns>削除件数</returns>
+        Public Function execDelLendItemHsp(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer) As Integer
+            Return clsCom.execDelKey(db, "MTI_LENDITM", pPatientNo, pHspHistoryNo)
+        End Function
+        ''' <summary>１科歴分を削除する</summary>
+        ''' <returns>削除件数</returns>
+        Public Function execDelLendItemOneRec(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer) As Integer
+            Return clsCom.execDelKey(db, "MTI_LENDITM", pPatientNo, pHspHistoryNo, pChNo)
+        End Function
+        ''' <summary>１患者分を削除する</summary>
+        ''' <returns>削除件数</returns>
+        Public Function execDelLendItemPatient(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As Integer
+            Return clsCom.execDelKey(db, "MTI_LENDITM", pPatientNo)
+        End Function
+#End Region
+
+#Region "取得"
+        ''' <summary>貸出物コード (1～5) ごとの MTI_LENDITM の列の接頭辞</summary>
+        Private Shared ReadOnly COL_PREFIX() As String = {Nothing, "RECORD", "SUMMARY", "OTHER1", "OTHER2", "OTHER3"}
+
+        ''' <summary>
+        ''' 貸出物マスタの各貸出物について、その単位 (診療科・入院・患者) の管理状況を取得する (接続はこの中で開く)
+        ''' </summary>
+        ''' <param name="pLendItemMst">貸出物マスタ (datMTM_LENDITEM のリスト)</param>
+        ''' <returns>datLENDITM_INFO のリスト</returns>
+        Public Function getLendItem(ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer, _
+                                    ByVal pLendItemMst As ArrayList) As ArrayList
+            Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
+                Return getLendItem(db, pPatientNo, pHspHistoryNo, pChNo, pLendItemMst)
+            End Using
+        End Function
+
+        ''' <summary>
+        ''' 貸出物マスタの各貸出物について、その単位 (診療科・入院・患者) の管理状況を取得する
+        ''' </summary>
+        ''' <param name="pLendItemMst">貸出物マスタ (datMTM_LENDITEM のリスト)</param>
+        ''' <returns>datLENDITM_INFO のリスト</returns>
+        Public Function getLendItem(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                                    ByVal pChNo As Integer, ByVal pLendItemMst As ArrayList) As ArrayList
+            Dim ret As New ArrayList
+            If pLendItemMst Is Nothing Then Return ret
+            For Each mst As datMTM_LENDITEM In pLendItemMst
+                Dim rec As New datLENDITM_INFO With {.LENDITEM_CD = mst.LENDITEM_CD, .LENDITEM_NM = mst.LENDITEM_NM, _
+                                                     .LENDITEM_RNM = mst.LENDITEM_RNM, .UNIT_CD = mst.UNIT_CD}
+                ret.Add(rec)
+                Dim itemNo As Integer = 0
+                If Not Integer.TryParse(mst.LENDITEM_CD, itemNo) OrElse itemNo < 1 OrElse itemNo >= COL_PREFIX.Length Then Continue For
+                ' 単位ごとのキー (診療科: 入退院・科歴、入院: 入退院・0、患者: 0・0)
+                Dim unitCd As Integer = 0
+                Integer.TryParse(mst.UNIT_CD, unitCd)
+                Dim hspNo As Integer = If(unitCd = 2, 0, pHspHistoryNo)
+                Dim chNo As Integer = If(unitCd = 0, pChNo, 0)
+                Dim p As String = COL_PREFIX(itemNo)
+                Using dt As DataTable = clsCom.getTable(db, _
+                        "SELECT L." & p & "_MNGSTATUS_CD AS MNGSTATUS_CD, L." & p & "_RECEIPT_DT AS RECEIPT_DT" & _
+                        ", S.MNGSTATUS_NM, S.FIXED_CD1" & _
+                        " FROM MTI_LENDITM AS L" & _
+                        " LEFT JOIN MTM_LENDITEM_MNGSTATUS AS S" & _
+                        " ON S.LENDITEM_CD = @LENDITEM_CD AND S.MNGSTATUS_CD = L." & p & "_MNGSTATUS_CD" & _
+                        " WHERE L.PATIENT_NO = @PATIENT_NO AND L.HSP_HISTORY_NO = @HSP_HISTORY_NO AND L.CH_NO = @CH_NO", _
+                        "@LENDITEM_CD", mst.LENDITEM_CD, "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", hspNo, "@CH_NO", chNo)
+                    If dt.Rows.Count = 0 Then Continue For
+                    Dim dr As DataRow = dt.Rows(0)
+                    If Not IsDBNull(dr("MNGSTATUS_CD")) Then rec.MNGSTATUS_CD = dr("MNGSTATUS_CD").ToString()
+                    If Not IsDBNull(dr("MNGSTATUS_NM")) Then rec.MNGSTATUS_NM = dr("MNGSTATUS_NM").ToString()
+                    If Not IsDBNull(dr("FIXED_CD1")) Then rec.FIXED_CD1 = dr("FIXED_CD1").ToString()
+                    If Not IsDBNull(dr("RECEIPT_DT")) Then rec.RECEIPT_DT = CDate(dr("RECEIPT_DT")).ToString("yyyy/MM/dd")
+                End Using
+            Next
+            Return ret
+        End Function
+#End Region
+
+#Region "破棄"
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
+#End Region
+
+    End Class
+
+End Namespace

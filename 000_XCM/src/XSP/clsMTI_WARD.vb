@@ -1,0 +1,48 @@
+Namespace XSP
+
+    ''' <summary>
+    ''' （説明）病棟情報 (MTI_WARD) のデータアクセス
+    ''' </summary>
+    Public Class clsMTI_WARD
+        Implements IDisposable
+
+#Region "削除"
+        ''' <summary>１入退院分 (全科歴) を削除する</summary>
+        ''' <returns>削除件数</returns>
+        Public Function execDelWardHsp(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer) As Integer
+            Return clsCom.execDelKey(db, "MTI_WARD", pPatientNo, pHspHistoryNo)
+        End Function
+        ''' <summary>１科歴分を削除する</summary>
+        ''' <returns>削除件数</returns>
+        Public Function execDelWardCh(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer) As Integer
+            Return clsCom.execDelKey(db, "MTI_WARD", pPatientNo, pHspHistoryNo, pChNo)
+        End Function
+#End Region
+
+#Region "取得"
+        ''' <summary>
+        ''' １入退院分の病棟移動 (病棟グループ付き) を開始日順に取得する
+        ''' </summary>
+        ''' <returns>WARD_GRP_CD, WARD_GRP_NM, WARD_GRP_FIXED_CD, WARD_GRP_DSPORDER と MTI_WARD の列</returns>
+        Public Function getWardPlusHspDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String, _
+                                         ByVal pHspHistoryNo As Integer) As DataTable
+            Return clsCom.getTable(db, _
+                "SELECT A.*, B.WARD_NM, B.WARD_RNM, B.WARD_GRP_CD, C.WARD_GRP_NM" & _
+                ", C.FIXED_CD AS WARD_GRP_FIXED_CD, C.DSPORDER AS WARD_GRP_DSPORDER" & _
+                " FROM MTI_WARD AS A" & _
+                " LEFT JOIN MTM_WARD AS B ON A.WARD_CD = B.WARD_CD" & _
+                " LEFT JOIN MTM_WARD_GRP AS C ON B.WARD_GRP_CD = C.WARD_GRP_CD" & _
+                " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & _
+                " ORDER BY A.WARD_START_DT, A.CH_NO, A.WARD_SERIAL_NO", _
+                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo)
+        End Function
+#End Region
+
+#Region "破棄"
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
+#End Region
+
+    End Class
+
+End Namespace
