@@ -136,28 +136,80 @@ Namespace XSP
         End Function
 
         ''' <summary>
-        ''' レコードを１行追加する (列は pColType の Public フィールド、値は同名のフィールドから取る)
+        ''' レコードを１行追加する (列は pColType の Public フィールド、値は同名のフィールドか DataRow の列から取る)
         ''' </summary>
         ''' <param name="pTable">テーブル名</param>
         ''' <param name="pColType">列の型 (テーブルの列と同名のフィールドを持つ dat*_OneRec)</param>
-        ''' <param name="pRec">値を持つレコード (pColType か、同名のフィールドを持つ *_PLUS_OneRec)</param>
+        ''' <param name="pRec">値を持つレコード (dat*_OneRec、*_PLUS_OneRec) または DataRow</param>
+        ''' <param name="pExclude">列でないフィールド (マスタの名称など)</param>
         ''' <returns>追加件数</returns>
         Friend Shared Function execInsRec(ByVal db As XCM.clsDB, ByVal pTable As String, ByVal pColType As Type, _
-                                          ByVal pRec As Object) As Integer
+                                          ByVal pRec As Object, ByVal ParamArray pExclude() As String) As Integer
             Dim cols As New List(Of String)
             Dim prms As New List(Of Object)
-            Dim recType As Type = pRec.GetType()
+            Dim dr As DataRow = TryCast(pRec, DataRow)
             For Each fi As FieldInfo In pColType.GetFields(BindingFlags.Public Or BindingFlags.Instance)
-                Dim src As FieldInfo = recType.GetField(fi.Name, BindingFlags.Public Or BindingFlags.Instance)
-                If src Is Nothing Then Continue For
+                If Array.IndexOf(pExclude, fi.Name) >= 0 Then Continue For
+                Dim val As Object
+                If dr IsNot Nothing Then
+                    If Not dr.Table.Columns.Contains(fi.Name) Then Continue For
+                    val = dr(fi.Name)
+                Else
+                    Dim src As FieldInfo = pRec.GetType().GetField(fi.Name, BindingFlags.Public Or BindingFlags.Instance)
+                    If src Is Nothing Then Continue For
+                    val = src.GetValue(pRec)
+                End If
                 cols.Add(fi.Name)
                 prms.Add("@" & fi.Name)
-                prms.Add(src.GetValue(pRec))
+                prms.Add(val)
             Next
             Dim sql As String = "INSERT INTO " & pTable & " (" & String.Join(", ", cols.ToArray()) & _
                                 ") VALUES (@" & String.Join(", @", cols.ToArray()) & ")"
             Return execSQL(db, sql, prms.ToArray())
         End Function
+
+        ''' <summary>
+        ''' DataRow の値を同名の Public フィールドに写したレコードを作る (NULL の列は初期値のまま)
+        ''' </summary>
+        ''' <param name="pType">レコードの型</param>
+        ''' <param name="pRow">行 (Nothing なら Nothing を返す)</param>
+        Friend Shared Function getRecFromDataRow(ByVal pType As Type, ByVal pRow As DataRow) As Object
+            If pRow Is Nothing Then Return Nothing
+            Dim rec As Object = Activator.CreateInstance(pType)
+            For Each fi As FieldInfo In pType.GetFields(BindingFlags.Public Or BindingFlags.Instance)
+                If Not pRow.Table.Columns.Contains(fi.Name) OrElse IsDBNull(pRow(fi.Name)) Then Continue For
+                Dim t As Type = If(Nullable.GetUnderlyingType(fi.FieldType), fi.FieldType)
+                fi.SetValue(rec, Convert.ChangeType(pRow(fi.Name), t))
+            Next
+            Return rec
+        End Function
+
+        ''' <summary>
+        ''' 最大値を取得する (SQL は MAX_NO 列を返す。NULL なら 0)
+        ''' </summary>
+        Friend Shared Function getMaxNo(ByVal db As XCM.clsDB, ByVal pSQL As String, _
+                                        ByVal ParamArray pParams() As Object) As Integer
+            Dim dt As DataTable = getTable(db, pSQL, pParams)
+            If dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)("MAX_NO")) Then Return 0
+            Return Convert.ToInt32(dt.Rows(0)("MAX_NO"))
+        End Function
+
+        ''' <summary>
+        ''' レコードまたは DataRow の更新者・更新日時を今の利用者・日時にする
+        ''' </summary>
+        Friend Shared Sub setUpdInfo(ByVal pRec As Object)
+            Dim userCd As String = XCM.clsSysMst.ctlConfigData.LoginUserId
+            Dim dr As DataRow = TryCast(pRec, DataRow)
+            If dr IsNot Nothing Then
+                If dr.Table.Columns.Contains("LASTUPDUSER_CD") Then dr("LASTUPDUSER_CD") = userCd
+                If dr.Table.Columns.Contains("LASTUPD_DT") Then dr("LASTUPD_DT") = Now
+                Return
+            End If
+            Dim fUser As FieldInfo = pRec.GetType().GetField("LASTUPDUSER_CD")
+            Dim fDt As FieldInfo = pRec.GetType().GetField("LASTUPD_DT")
+            If fUser IsNot Nothing Then fUser.SetValue(pRec, userCd)
+            If fDt IsNot Nothing Then fDt.SetValue(pRec, Now)
+        End Sub
 #End Region
 
 #Region "破棄"

@@ -6,16 +6,86 @@ Namespace XSP
     Public Class clsMTI_DISEASE
         Implements IDisposable
 
-#Region "削除"
-        ''' <summary>１入退院分 (全科歴) を削除する</summary>
+#Region "SQL"
+        ''' <summary>病名情報とマスタの名称 (WHERE 句は後に付ける)</summary>
+        Private Const SQL_SEL_PLUS As String = "SELECT A.*, D.DISEASE_DIV_NM, D.DISEASE_DIV_RNM, D.FIXED_CD AS DISEASE_DIV_FIXED_CD FROM MTI_DISEASE AS A LEFT JOIN MTM_DISEASE_DIV AS D ON A.DISEASE_DIV = D.DISEASE_DIV_CD"
+#End Region
+
+#Region "コンストラクタ"
+        ''' <summary>並び順 (0: 番号順、それ以外: 日付順)</summary>
+        Private _sortMode As Integer = 0
+
+        Public Sub New()
+        End Sub
+
+        ''' <param name="pSortMode">並び順 (0: 番号順、それ以外: 日付順)</param>
+        Public Sub New(ByVal pSortMode As Integer)
+            _sortMode = pSortMode
+        End Sub
+
+        ''' <summary>ORDER BY 句</summary>
+        Private Function getOrder() As String
+            If _sortMode <> 0 Then Return " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, A.DIAGNOSIS_DT, A.DISEASE_SERIAL_NO"
+            Return " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, A.DISEASE_SERIAL_NO"
+        End Function
+#End Region
+
+#Region "取得・更新・削除"
+        ''' <summary>１入退院分 (全科歴)を削除する</summary>
         ''' <returns>削除件数</returns>
         Public Function execDelDiseaseHsp(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer) As Integer
             Return clsCom.execDelKey(db, "MTI_DISEASE", pPatientNo, pHspHistoryNo)
         End Function
+
         ''' <summary>１科歴分を削除する</summary>
         ''' <returns>削除件数</returns>
         Public Function execDelDiseaseCh(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer) As Integer
             Return clsCom.execDelKey(db, "MTI_DISEASE", pPatientNo, pHspHistoryNo, pChNo)
+        End Function
+
+        ''' <summary>１科歴分をマスタの名称付きで取得する</summary>
+        ''' <returns>datMTI_DISEASE_PLUS_OneRec のリスト</returns>
+        Public Function getDiseasePlusCh(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer) As ArrayList
+            Return clsCom.getList(db, GetType(datMTI_DISEASE_PLUS_OneRec), SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO" & getOrder(), "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo)
+        End Function
+
+        ''' <summary>１科歴分をマスタの名称付きで DataTable で取得する</summary>
+        Public Function getDiseasePlusChDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer) As DataTable
+            Return clsCom.getTable(db, SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO" & getOrder(), "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo)
+        End Function
+
+        ''' <summary>１科歴分をマスタの名称付きで DataTable で取得する (接続はこの中で開く)</summary>
+        Public Function getDiseasePlusChDa(ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer) As DataTable
+            Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
+                Return getDiseasePlusChDa(db, pPatientNo, pHspHistoryNo, pChNo)
+            End Using
+        End Function
+
+        ''' <summary>１入退院分をマスタの名称付きで DataTable で取得する</summary>
+        Public Function getDiseasePlusHspDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer) As DataTable
+            Return clsCom.getTable(db, SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & getOrder(), "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo)
+        End Function
+
+        ''' <summary>１患者分をマスタの名称付きで DataTable で取得する</summary>
+        Public Function getDiseasePlusPatientDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As DataTable
+            Return clsCom.getTable(db, SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO" & getOrder(), "@PATIENT_NO", pPatientNo)
+        End Function
+
+        ''' <summary>DataRow からレコードを作る</summary>
+        Public Function getDiseasePlusRecFromDataRow(ByVal pRow As DataRow) As datMTI_DISEASE_PLUS_OneRec
+            Return DirectCast(clsCom.getRecFromDataRow(GetType(datMTI_DISEASE_PLUS_OneRec), pRow), datMTI_DISEASE_PLUS_OneRec)
+        End Function
+
+        ''' <summary>
+        ''' １件追加する
+        ''' </summary>
+        ''' <param name="pRec">レコード (dat*_OneRec、*_PLUS_OneRec) または DataRow</param>
+        ''' <param name="pUpdFlg">True: 更新者・更新日時を今の利用者・日時にする</param>
+        ''' <returns>追加件数</returns>
+        Public Function execInsDiseaseOneRec(ByVal db As XCM.clsDB, ByVal pRec As Object, Optional ByVal pUpdFlg As Boolean = False) As Integer
+            If pRec Is Nothing Then Return 0
+            If pUpdFlg Then clsCom.setUpdInfo(pRec)
+            Return clsCom.execInsRec(db, "MTI_DISEASE", GetType(datMTI_DISEASE_PLUS_OneRec), pRec)
         End Function
 #End Region
 

@@ -6,12 +6,13 @@ Namespace XSP
     Public Class clsMTI_INSPECT
         Implements IDisposable
 
-#Region "削除"
-        ''' <summary>１入退院分 (全科歴) を削除する</summary>
+#Region "取得・更新・削除"
+        ''' <summary>１入退院分 (全科歴)を削除する</summary>
         ''' <returns>削除件数</returns>
         Public Function execDelInspectHsp(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer) As Integer
             Return clsCom.execDelKey(db, "MTI_INSPECT", pPatientNo, pHspHistoryNo)
         End Function
+
         ''' <summary>１科歴分を削除する</summary>
         ''' <returns>削除件数</returns>
         Public Function execDelInspectOneRec(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer) As Integer
