@@ -90,6 +90,161 @@ Namespace XSP
         End Function
 #End Region
 
+#Region "追加・件数の更新"
+        ''' <summary>
+        ''' 科歴情報を１件追加する
+        ''' </summary>
+        ''' <param name="pRec">datMTI_CH_OneRec または datMTI_CH_PLUS_OneRec</param>
+        ''' <returns>追加件数</returns>
+        Public Function execInsChOneRec(ByVal db As XCM.clsDB, ByVal pRec As Object) As Integer
+            If pRec Is Nothing Then Return 0
+            Return clsCom.execInsRec(db, "MTI_CH", GetType(datMTI_CH_OneRec), pRec)
+        End Function
+
+        ''' <summary>
+        ''' １科歴の列を更新する (更新者・更新日時も付ける)
+        ''' </summary>
+        ''' <param name="pSet">SET 句 (値は @CNT1, @CNT2, @CNT3)</param>
+        Private Function execUpdCh(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                                   ByVal pChNo As Integer, ByVal pSet As String, ByVal ParamArray pVals() As Object) As Integer
+            Dim prms As New List(Of Object)(New Object() {"@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo, _
+                                                          "@LASTUPDUSER_CD", XCM.clsSysMst.ctlConfigData.LoginUserId, "@LASTUPD_DT", Now})
+            For i As Integer = 0 To pVals.Length - 1
+                prms.Add("@CNT" & (i + 1).ToString())
+                prms.Add(pVals(i))
+            Next
+            Return clsCom.execSQL(db, "UPDATE MTI_CH SET " & pSet & ", LASTUPDUSER_CD = @LASTUPDUSER_CD, LASTUPD_DT = @LASTUPD_DT" & _
+                                      " WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO", _
+                                  prms.ToArray())
+        End Function
+
+        ''' <summary>１科歴の補助項目１の件数を更新する</summary>
+        ''' <returns>更新件数</returns>
+        Public Function execUpdChAsstItm1Count(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                            ByVal pChNo As Integer, ByVal pCount As Integer) As Integer
+            Return execUpdCh(db, pPatientNo, pHspHistoryNo, pChNo, "ASST_ITM1_COUNT = @CNT1", pCount)
+        End Function
+
+        ''' <summary>１科歴の補助項目２の件数を更新する</summary>
+        ''' <returns>更新件数</returns>
+        Public Function execUpdChAsstItm2Count(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                            ByVal pChNo As Integer, ByVal pCount As Integer) As Integer
+            Return execUpdCh(db, pPatientNo, pHspHistoryNo, pChNo, "ASST_ITM2_COUNT = @CNT1", pCount)
+        End Function
+
+        ''' <summary>１科歴の処置の件数を更新する</summary>
+        ''' <returns>更新件数</returns>
+        Public Function execUpdChCareCount(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                            ByVal pChNo As Integer, ByVal pCount As Integer) As Integer
+            Return execUpdCh(db, pPatientNo, pHspHistoryNo, pChNo, "CARE_COUNT = @CNT1", pCount)
+        End Function
+
+        ''' <summary>１科歴の分娩の件数を更新する</summary>
+        ''' <returns>更新件数</returns>
+        Public Function execUpdChCbCount(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                            ByVal pChNo As Integer, ByVal pCount As Integer) As Integer
+            Return execUpdCh(db, pPatientNo, pHspHistoryNo, pChNo, "CB_COUNT = @CNT1", pCount)
+        End Function
+
+        ''' <summary>１科歴の救命救急の件数を更新する</summary>
+        ''' <returns>更新件数</returns>
+        Public Function execUpdChEmergencyCount(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                            ByVal pChNo As Integer, ByVal pCount As Integer) As Integer
+            Return execUpdCh(db, pPatientNo, pHspHistoryNo, pChNo, "EMERGENCY_COUNT = @CNT1", pCount)
+        End Function
+
+        ''' <summary>１科歴の手術の件数を更新する</summary>
+        ''' <returns>更新件数</returns>
+        Public Function execUpdChOpeCount(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                            ByVal pChNo As Integer, ByVal pCount As Integer) As Integer
+            Return execUpdCh(db, pPatientNo, pHspHistoryNo, pChNo, "OPE_COUNT = @CNT1", pCount)
+        End Function
+
+        ''' <summary>１科歴のパスの件数を更新する</summary>
+        ''' <returns>更新件数</returns>
+        Public Function execUpdChPathCount(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                            ByVal pChNo As Integer, ByVal pCount As Integer) As Integer
+            Return execUpdCh(db, pPatientNo, pHspHistoryNo, pChNo, "PATH_COUNT = @CNT1", pCount)
+        End Function
+
+        ''' <summary>１科歴の検査の件数を更新する</summary>
+        ''' <returns>更新件数</returns>
+        Public Function execUpdChTestCount(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                            ByVal pChNo As Integer, ByVal pCount As Integer) As Integer
+            Return execUpdCh(db, pPatientNo, pHspHistoryNo, pChNo, "TEST_COUNT = @CNT1", pCount)
+        End Function
+
+        ''' <summary>１科歴の手術の件数と手術の有無 (件数があれば 1、無ければ 0) を更新する</summary>
+        ''' <returns>更新件数</returns>
+        Public Function execUpdChOpeCountPlus(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                                              ByVal pChNo As Integer, ByVal pCount As Integer) As Integer
+            Return execUpdCh(db, pPatientNo, pHspHistoryNo, pChNo, "OPE_COUNT = @CNT1, OPE_CHK = @CNT2", pCount, If(pCount > 0, "1", "0"))
+        End Function
+
+        ''' <summary>１科歴の病名の件数、がん登録済・がん登録予定の件数を更新する</summary>
+        ''' <param name="pCount">病名の件数</param>
+        ''' <param name="pCnrRegCount">がん登録済の件数</param>
+        ''' <param name="pCnrRegExpectedCount">がん登録予定の件数</param>
+        ''' <returns>更新件数</returns>
+        Public Function execUpdChDiseaseCountPlus(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                                                  ByVal pChNo As Integer, ByVal pCount As Integer, ByVal pCnrRegCount As Integer, _
+                                                  ByVal pCnrRegExpectedCount As Integer) As Integer
+            Return execUpdCh(db, pPatientNo, pHspHistoryNo, pChNo, _
+                             "DISEASE_COUNT = @CNT1, CNR_REG_COUNT = @CNT2, CNR_REG_EXPECTED_COUNT = @CNT3", _
+                             pCount, pCnrRegCount, pCnrRegExpectedCount)
+        End Function
+
+        ''' <summary>
+        ''' 同じ入退院の他の科歴で、登録状況が入院時のコードのものを退院時のコードにする
+        ''' </summary>
+        ''' <param name="pRegStatusHsp">登録状況 入院時のコード</param>
+        ''' <param name="pRegStatusOutHsp">登録状況 退院時のコード</param>
+        ''' <returns>更新件数</returns>
+        Public Function execUpdChOtherRegStatus(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                                                ByVal pChNo As Integer, ByVal pRegStatusHsp As String, _
+                                                ByVal pRegStatusOutHsp As String) As Integer
+            Return clsCom.execSQL(db, _
+                "UPDATE MTI_CH SET REG_STATUS_CD = @REG_STATUS_OUT_HSP, LASTUPDUSER_CD = @LASTUPDUSER_CD, LASTUPD_DT = @LASTUPD_DT" & _
+                " WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO <> @CH_NO" & _
+                " AND REG_STATUS_CD = @REG_STATUS_HSP", _
+                "@REG_STATUS_OUT_HSP", pRegStatusOutHsp, "@LASTUPDUSER_CD", XCM.clsSysMst.ctlConfigData.LoginUserId, _
+                "@LASTUPD_DT", Now, "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo, _
+                "@REG_STATUS_HSP", pRegStatusHsp)
+        End Function
+#End Region
+
+#Region "DataTable での取得"
+        ''' <summary>
+        ''' １科歴分の科歴情報 (マスタ名称付き) を取得する (接続はこの中で開く)
+        ''' </summary>
+        Public Function getChPlusOneRec(ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                                        ByVal pChNo As Integer) As datMTI_CH_PLUS_OneRec
+            Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
+                Return getChPlusOneRec(db, pPatientNo, pHspHistoryNo, pChNo)
+            End Using
+        End Function
+
+        ''' <summary>１入退院分の科歴情報 (マスタ名称付き) を科歴番号順に DataTable で取得する</summary>
+        Public Function getChPlusHspDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer) As DataTable
+            Return clsCom.getTable(db, sqlMTI_CH.sqlSelChPlus & _
+                " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO ORDER BY A.CH_NO", _
+                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo)
+        End Function
+
+        ''' <summary>１入退院分の科歴情報 (マスタ名称付き) を DataTable で取得する (接続はこの中で開く)</summary>
+        Public Function getChPlusHspDa(ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer) As DataTable
+            Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
+                Return getChPlusHspDa(db, pPatientNo, pHspHistoryNo)
+            End Using
+        End Function
+
+        ''' <summary>１患者分の科歴情報 (マスタ名称付き) を入退院歴番号・科歴番号順に DataTable で取得する</summary>
+        Public Function getChPlusPatientDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As DataTable
+            Return clsCom.getTable(db, sqlMTI_CH.sqlSelChPlus & _
+                " WHERE A.PATIENT_NO = @PATIENT_NO ORDER BY A.HSP_HISTORY_NO, A.CH_NO", "@PATIENT_NO", pPatientNo)
+        End Function
+#End Region
+
 #Region "破棄"
         Public Sub Dispose() Implements IDisposable.Dispose
         End Sub

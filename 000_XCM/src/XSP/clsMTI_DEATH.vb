@@ -29,6 +29,21 @@ Namespace XSP
         End Function
 #End Region
 
+#Region "更新"
+        ''' <summary>死亡情報を１件追加する (Nothing なら何もしない)</summary>
+        ''' <returns>追加件数</returns>
+        Public Function execInsDeathOneRec(ByVal db As XCM.clsDB, ByVal pRec As datMTI_DEATH_PLUS_OneRec) As Integer
+            If pRec Is Nothing Then Return 0
+            Return clsCom.execInsRec(db, "MTI_DEATH", GetType(datMTI_DEATH_PLUS_OneRec), pRec, "DEATH_LCT_RNM", "DEATH_LCT_FIXED_CD")
+        End Function
+
+        ''' <summary>患者の死亡情報を削除する</summary>
+        ''' <returns>削除件数</returns>
+        Public Function execDelDeathOneRec(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As Integer
+            Return clsCom.execDelKey(db, "MTI_DEATH", pPatientNo)
+        End Function
+#End Region
+
 #Region "破棄"
         Public Sub Dispose() Implements IDisposable.Dispose
         End Sub

@@ -87,6 +87,28 @@ Namespace XSP
         End Function
 #End Region
 
+#Region "一覧の取得"
+        ''' <summary>１患者分の入退院歴情報 (マスタ名称付き) を入退院歴番号順に取得する</summary>
+        ''' <returns>datMTI_HSP_PLUS_OneRec のリスト</returns>
+        Public Function getHspPlusPatient(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As ArrayList
+            Return clsCom.getList(db, GetType(datMTI_HSP_PLUS_OneRec), _
+                SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO ORDER BY A.HSP_HISTORY_NO", "@PATIENT_NO", pPatientNo)
+        End Function
+
+        ''' <summary>１患者分の入退院歴情報 (マスタ名称付き) を入退院歴番号順に DataTable で取得する</summary>
+        Public Function getHspPlusPatientDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As DataTable
+            Return clsCom.getTable(db, SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO ORDER BY A.HSP_HISTORY_NO", _
+                                   "@PATIENT_NO", pPatientNo)
+        End Function
+
+        ''' <summary>１患者分の入退院歴情報 (マスタ名称付き) を DataTable で取得する (接続はこの中で開く)</summary>
+        Public Function getHspPlusPatientDa(ByVal pPatientNo As String) As DataTable
+            Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
+                Return getHspPlusPatientDa(db, pPatientNo)
+            End Using
+        End Function
+#End Region
+
 #Region "破棄"
         Public Sub Dispose() Implements IDisposable.Dispose
         End Sub

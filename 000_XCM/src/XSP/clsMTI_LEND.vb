@@ -19,6 +19,24 @@ Namespace XSP
         End Function
 #End Region
 
+#Region "貸出の取得・追加"
+        ''' <summary>１科歴 (科歴 0 は入院単位) の貸出を通番順に取得する</summary>
+        ''' <returns>datMTI_LEND のリスト</returns>
+        Public Function getDataFromChKey(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                                         ByVal pChNo As Integer) As ArrayList
+            Return clsCom.getList(db, GetType(datMTI_LEND), _
+                "SELECT * FROM MTI_LEND WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO" & _
+                " ORDER BY LENDSERIAL_NO", "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo)
+        End Function
+
+        ''' <summary>貸出を１件追加する</summary>
+        ''' <returns>追加件数</returns>
+        Public Function addLend(ByVal db As XCM.clsDB, ByVal pRec As datMTI_LEND) As Integer
+            If pRec Is Nothing Then Return 0
+            Return clsCom.execInsRec(db, "MTI_LEND", GetType(datMTI_LEND), pRec)
+        End Function
+#End Region
+
 #Region "破棄"
         Public Sub Dispose() Implements IDisposable.Dispose
         End Sub

@@ -81,6 +81,34 @@ Namespace XSP
         End Function
 #End Region
 
+#Region "貸出品目の取得・追加"
+        ''' <summary>１件 (患者単位は 0・0、入院単位は科歴 0) の貸出品目を取得する</summary>
+        ''' <returns>レコード (無ければ Nothing)</returns>
+        Public Function getLendItemOneRec(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                                          ByVal pChNo As Integer) As datMTI_LENDITM_OneRec
+            Return DirectCast(clsCom.getOneRec(db, GetType(datMTI_LENDITM_OneRec), _
+                "SELECT * FROM MTI_LENDITM WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO", _
+                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo), datMTI_LENDITM_OneRec)
+        End Function
+
+        ''' <summary>１患者分の貸出品目をすべて取得する</summary>
+        ''' <returns>datMTI_LENDITM_OneRec のリスト</returns>
+        Public Function getLendItemPatient(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As ArrayList
+            Return clsCom.getList(db, GetType(datMTI_LENDITM_OneRec), _
+                "SELECT * FROM MTI_LENDITM WHERE PATIENT_NO = @PATIENT_NO ORDER BY HSP_HISTORY_NO, CH_NO", "@PATIENT_NO", pPatientNo)
+        End Function
+
+        ''' <summary>貸出品目を１件追加する</summary>
+        ''' <param name="pUpdFlg">True: 更新者・更新日時を今の利用者・日時にする</param>
+        ''' <returns>追加件数</returns>
+        Public Function execInsLendItemOneRec(ByVal db As XCM.clsDB, ByVal pRec As datMTI_LENDITM_OneRec, _
+                                              Optional ByVal pUpdFlg As Boolean = False) As Integer
+            If pRec Is Nothing Then Return 0
+            If pUpdFlg Then clsCom.setUpdInfo(pRec)
+            Return clsCom.execInsRec(db, "MTI_LENDITM", GetType(datMTI_LENDITM_OneRec), pRec)
+        End Function
+#End Region
+
 #Region "破棄"
         Public Sub Dispose() Implements IDisposable.Dispose
         End Sub

@@ -41,6 +41,17 @@ Namespace XSP
         End Function
 #End Region
 
+#Region "１件の取得"
+        ''' <summary>１科歴 (CH_NO=0 は入院単位) の医療費情報を取得する</summary>
+        ''' <returns>レコード (無ければ Nothing)</returns>
+        Public Function getMedCostOneRec(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                                         ByVal pChNo As Integer) As datMTI_MED_COST_OneRec
+            Return DirectCast(clsCom.getOneRec(db, GetType(datMTI_MED_COST_OneRec), _
+                "SELECT * FROM MTI_MED_COST WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO", _
+                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo), datMTI_MED_COST_OneRec)
+        End Function
+#End Region
+
 #Region "破棄"
         Public Sub Dispose() Implements IDisposable.Dispose
         End Sub

@@ -38,6 +38,36 @@ Namespace XSP
         End Function
 #End Region
 
+#Region "科歴単位の取得・追加"
+        ''' <summary>１科歴分の病棟情報を通番順に取得する</summary>
+        ''' <returns>datMTI_WARD_OneRec のリスト</returns>
+        Public Function getWardCh(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                                  ByVal pChNo As Integer) As ArrayList
+            Return clsCom.getList(db, GetType(datMTI_WARD_OneRec), _
+                "SELECT * FROM MTI_WARD WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO" & _
+                " ORDER BY WARD_SERIAL_NO", "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo)
+        End Function
+
+        ''' <summary>１科歴分の病棟情報を病棟名称・重症度区分付きで DataTable で取得する</summary>
+        Public Function getWardPlusChDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                                        ByVal pChNo As Integer) As DataTable
+            Return clsCom.getTable(db, _
+                "SELECT A.*, B.WARD_NM, B.WARD_RNM, B.SEVERE_DIV FROM MTI_WARD AS A LEFT JOIN MTM_WARD AS B ON A.WARD_CD = B.WARD_CD" & _
+                " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO" & _
+                " ORDER BY A.WARD_SERIAL_NO", "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo)
+        End Function
+
+        ''' <summary>病棟情報を１件追加する</summary>
+        ''' <param name="pRec">datMTI_WARD_OneRec または DataRow</param>
+        ''' <param name="pUpdFlg">True: 更新者・更新日時を今の利用者・日時にする</param>
+        ''' <returns>追加件数</returns>
+        Public Function execInsWardOneRec(ByVal db As XCM.clsDB, ByVal pRec As Object, Optional ByVal pUpdFlg As Boolean = False) As Integer
+            If pRec Is Nothing Then Return 0
+            If pUpdFlg Then clsCom.setUpdInfo(pRec)
+            Return clsCom.execInsRec(db, "MTI_WARD", GetType(datMTI_WARD_OneRec), pRec)
+        End Function
+#End Region
+
 #Region "破棄"
         Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
