@@ -22,3 +22,21 @@ INSERT INTO XTM_USER (USER_ID, USER_NM, STAFF_CD) VALUES ('admin', '管理者', 
 INSERT INTO XTM_USER_AUTHORITY (USER_ID, AUTHORITY_CD) VALUES
  ('admin', 1), ('admin', 2), ('admin', 3), ('admin', 4), ('admin', 5),
  ('admin', 6), ('admin', 7), ('admin', 8), ('admin', 9), ('admin', 10);
+
+-- 製品ライセンス (LICENSE_KEY は製品コードへの署名。キーは配らない)
+CREATE TABLE XTM_PRODUCT (
+  PRODUCT_CD varchar(10) NOT NULL,
+  PRODUCT_NM varchar(200),
+  LICENSE_KEY varchar(1000),
+  EXPIRY_DT datetime,
+  PRIMARY KEY (PRODUCT_CD)
+);
+INSERT INTO XTM_PRODUCT (PRODUCT_CD, PRODUCT_NM, LICENSE_KEY, EXPIRY_DT) VALUES ('DPC', 'ＤＰＣ', NULL, NULL);
+
+-- 補助項目のタブ名 (11, 12: 補助項目１、21～23: 補助項目２)
+CREATE TABLE MTM_ASST_TAB (
+  TAB_CD varchar(10) NOT NULL,
+  TAB_NM varchar(200),
+  PRIMARY KEY (TAB_CD)
+);
+INSERT INTO MTM_ASST_TAB (TAB_CD, TAB_NM) VALUES ('11', '補助項目１－１'), ('12', '補助項目１－２'), ('21', '補助項目２－１'), ('22', '補助項目２－２'), ('23', '補助項目２－３');

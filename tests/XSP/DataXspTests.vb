@@ -143,4 +143,14 @@ Public Class DataXspTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ＤＰＣのライセンスは正しい署名のキーが無ければ無い()
+        TestDb.Reset()
+        Using p As New clsXTM_PRODUCT
+            Assert.False(p.chkDPCLicense())
+            TestDb.Exec("UPDATE XTM_PRODUCT SET LICENSE_KEY = @p0 WHERE PRODUCT_CD = 'DPC'", Convert.ToBase64String(New Byte(255) {}))
+            Assert.False(p.chkDPCLicense())
+        End Using
+    End Sub
+
 End Class

@@ -210,6 +210,19 @@ Namespace XSP
             If fUser IsNot Nothing Then fUser.SetValue(pRec, userCd)
             If fDt IsNot Nothing Then fDt.SetValue(pRec, Now)
         End Sub
+
+        ''' <summary>
+        ''' レコードのリストを、指定のフィールドの値 (整数) をキーにした SortedList にする (整数でない値は除く)
+        ''' </summary>
+        Friend Shared Function getSortedList(ByVal pList As ArrayList, ByVal pKeyField As String) As SortedList
+            Dim ret As New SortedList
+            For Each rec As Object In pList
+                Dim key As Integer
+                Dim val As Object = rec.GetType().GetField(pKeyField).GetValue(rec)
+                If val IsNot Nothing AndAlso Integer.TryParse(val.ToString(), key) AndAlso Not ret.ContainsKey(key) Then ret.Add(key, rec)
+            Next
+            Return ret
+        End Function
 #End Region
 
 #Region "破棄"

@@ -16,6 +16,21 @@ Namespace XSP
                 Return clsCom.getList(db, GetType(datMTM_LENDITEM), "SELECT * FROM MTM_LENDITEM ORDER BY LENDITEM_CD")
             End Using
         End Function
+
+        ''' <summary>
+        ''' 貸出物マスタのリストから、コード (数値) が一致する貸出物を取り出す
+        ''' </summary>
+        ''' <param name="pLendItemMst">datMTM_LENDITEM のリスト</param>
+        ''' <param name="pLendItem">貸出物 (clsConst.Enum_Lenditem の値)</param>
+        ''' <returns>貸出物 (無ければ Nothing)</returns>
+        Public Function getLendItem_Rec(ByVal pLendItemMst As ArrayList, ByVal pLendItem As Integer) As datMTM_LENDITEM
+            If pLendItemMst Is Nothing Then Return Nothing
+            For Each rec As datMTM_LENDITEM In pLendItemMst
+                Dim cd As Integer
+                If Integer.TryParse(rec.LENDITEM_CD, cd) AndAlso cd = pLendItem Then Return rec
+            Next
+            Return Nothing
+        End Function
 #End Region
 
 #Region "破棄"

@@ -1,0 +1,63 @@
+Namespace XSP
+
+    ''' <summary>
+    ''' （説明）病名マスタ (MTM_DISEASE) のデータアクセス
+    ''' </summary>
+    Public Class clsMTM_DISEASE
+        Implements IDisposable
+
+#Region "取得"
+        ''' <summary>管理記号・管理番号の１件を取得する</summary>
+        ''' <returns>レコード (無ければ Nothing)</returns>
+        Public Function getMTM_DISEASE_OneRec(ByVal pMngDiv As String, ByVal pMngNo As Integer) As datMTM_DISEASE_OneRec
+            Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
+                Return DirectCast(clsCom.getOneRec(db, GetType(datMTM_DISEASE_OneRec), _
+                    "SELECT * FROM MTM_DISEASE WHERE MNG_DIV = @MNG_DIV AND MNG_NO = @MNG_NO", _
+                    "@MNG_DIV", pMngDiv, "@MNG_NO", pMngNo), datMTM_DISEASE_OneRec)
+            End Using
+        End Function
+
+        ''' <summary>管理記号・管理番号の１件を取得する (名称付き)</summary>
+        ''' <returns>レコード (無ければ Nothing)</returns>
+        Public Function getMTM_DISEASE_PLUS_OneRec(ByVal pMngDiv As String, ByVal pMngNo As Integer) As datMTM_DISEASE_PLUS_OneRec
+            Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
+                Return DirectCast(clsCom.getOneRec(db, GetType(datMTM_DISEASE_PLUS_OneRec), _
+                    "SELECT * FROM MTM_DISEASE WHERE MNG_DIV = @MNG_DIV AND MNG_NO = @MNG_NO", _
+                    "@MNG_DIV", pMngDiv, "@MNG_NO", pMngNo), datMTM_DISEASE_PLUS_OneRec)
+            End Using
+        End Function
+
+        ''' <summary>管理記号の次の管理番号 (最大値 + 1、無ければ 1) を取得する</summary>
+        Public Function getMTM_DISEASE_MAX_MNG_NO(ByVal pMngDiv As String) As Integer
+            Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
+                Return clsCom.getMaxNo(db, "SELECT MAX(MNG_NO) AS MAX_NO FROM MTM_DISEASE WHERE MNG_DIV = @MNG_DIV", "@MNG_DIV", pMngDiv) + 1
+            End Using
+        End Function
+
+        ''' <summary>ICD10_CD が同じものを管理記号・管理番号順に取得する</summary>
+        ''' <returns>datMTM_DISEASE_OneRec のリスト</returns>
+        Public Function getMTM_DISEASE_SAME_ICD10_CD(ByVal pCd As String) As ArrayList
+            Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
+                Return clsCom.getList(db, GetType(datMTM_DISEASE_OneRec), _
+                    "SELECT * FROM MTM_DISEASE WHERE ICD10_CD = @CD ORDER BY MNG_DIV, MNG_NO", "@CD", pCd)
+            End Using
+        End Function
+#End Region
+
+#Region "追加"
+        ''' <summary>１件追加する</summary>
+        ''' <returns>追加件数</returns>
+        Public Function execInsMTM_DISEASE_OneRec(ByVal db As XCM.clsDB, ByVal pRec As Object) As Integer
+            If pRec Is Nothing Then Return 0
+            Return clsCom.execInsRec(db, "MTM_DISEASE", GetType(datMTM_DISEASE_OneRec), pRec)
+        End Function
+#End Region
+
+#Region "破棄"
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
+#End Region
+
+    End Class
+
+End Namespace
