@@ -53,6 +53,94 @@ Namespace XSP
             pMonthAge = m
             pDayAge = d
         End Sub
+
+        ''' <summary>
+        ''' DataTable.Select の文字列値に使えるようにする (' を重ねる)
+        ''' </summary>
+        Public Function getDtItmValue(ByVal pValue As String) As String
+            If pValue Is Nothing Then Return String.Empty
+            Return pValue.Replace("'", "''")
+        End Function
+
+        ''' <summary>
+        ''' チェックボックスの状態をフラグの値 (-1 / 0) にする
+        ''' </summary>
+        Public Function setCheckBoxValue(ByVal pChecked As Boolean) As Integer
+            Return If(pChecked, -1, 0)
+        End Function
+
+        ''' <summary>
+        ''' フラグの列をチェックの状態 (-1 / 0) にする
+        ''' </summary>
+        ''' <param name="pField">(I/O) 列の値</param>
+        ''' <param name="pChecked">チェックの状態</param>
+        ''' <returns>True: 値が変わった</returns>
+        Public Function setDtTableField_Checked(ByRef pField As Object, ByVal pChecked As Boolean) As Boolean
+            Dim newVal As Integer = If(pChecked, -1, 0)
+            Dim oldVal As Integer = 0
+            If pField IsNot Nothing AndAlso Not IsDBNull(pField) Then Integer.TryParse(pField.ToString(), oldVal)
+            Dim changed As Boolean = (pField Is Nothing OrElse IsDBNull(pField) OrElse oldVal <> newVal)
+            pField = newVal
+            Return changed
+        End Function
+
+        ''' <summary>
+        ''' コンボボックスで値 (ValueMember、無ければ先頭の列) が一致する項目を選ぶ (無ければ未選択)
+        ''' </summary>
+        ''' <param name="pCmb">コンボボックス</param>
+        ''' <param name="pValue">値 (Nothing は未選択)</param>
+        Public Sub setComboValue(ByVal pCmb As ComboBox, ByVal pValue As Object)
+            setComboValues(pCmb, New Object() {pValue})
+        End Sub
+
+        ''' <summary>
+        ''' コンボボックスで先頭から順の列 (ICD9CM コード・管理記号・管理番号など) がすべて一致する項目を選ぶ
+        ''' </summary>
+        Public Sub setManyValueComboValue(ByVal pCmb As ComboBox, ByVal pValue1 As String, ByVal pValue2 As String, _
+                                          ByVal pValue3 As String)
+            setComboValues(pCmb, New Object() {pValue1, pValue2, pValue3})
+        End Sub
+
+        ''' <summary>値の並びが一致する項目を選ぶ (比較は文字列で)</summary>
+        Private Sub setComboValues(ByVal pCmb As ComboBox, ByVal pValues() As Object)
+            Dim idx As Integer = -1
+            If pValues(0) IsNot Nothing AndAlso Not IsDBNull(pValues(0)) Then
+                For i As Integer = 0 To pCmb.Items.Count - 1
+                    Dim item As Object = pCmb.Items(i)
+                    Dim drv As DataRowView = TryCast(item, DataRowView)
+                    Dim hit As Boolean = True
+                    For j As Integer = 0 To pValues.Length - 1
+                        Dim v As Object
+                        If drv Is Nothing Then
+                            v = item
+                        ElseIf j = 0 AndAlso Not String.IsNullOrEmpty(pCmb.ValueMember) AndAlso drv.Row.Table.Columns.Contains(pCmb.ValueMember) Then
+                            v = drv(pCmb.ValueMember)
+                        ElseIf j < drv.Row.Table.Columns.Count Then
+                            v = drv(j)
+                        Else
+                            v = Nothing
+                        End If
+                        If v Is Nothing OrElse Not String.Equals(v.ToString(), Convert.ToString(pValues(j)), StringComparison.Ordinal) Then
+                            hit = False
+                            Exit For
+                        End If
+                    Next
+                    If hit Then
+                        idx = i
+                        Exit For
+                    End If
+                Next
+            End If
+            pCmb.SelectedIndex = idx
+        End Sub
+
+        ''' <summary>
+        ''' 帳票ファイル (MS Access) のフルパスを返す (設定の帳票フォルダの下)
+        ''' </summary>
+        ''' <param name="pFileNm">帳票ファイル名 (XTM_PRINTSETTING_ACCESS.FILE_NM)</param>
+        Public Function setReportPath(ByVal pFileNm As String) As String
+            Return IO.Path.Combine(XCM.clsSysMst.ctlConfigData.ReportDir, If(pFileNm, String.Empty))
+        End Function
 #End Region
 
 #Region "SQL 実行 (データアクセスクラス用)"
