@@ -1,0 +1,64 @@
+' Microsoft.VisualBasic.PowerPacks の代わり (スタブ): 図形を載せるコンテナ。
+' 背景は透明で、Shapes に入った図形を登録順に描く。
+Namespace Microsoft.VisualBasic.PowerPacks
+
+    ''' <summary>
+    ''' 図形コンテナ
+    ''' </summary>
+    Public Class ShapeContainer
+        Inherits UserControl
+
+        Private ReadOnly _shapes As ShapeCollection
+
+        Public Sub New()
+            _shapes = New ShapeCollection(Me)
+            SetStyle(ControlStyles.SupportsTransparentBackColor Or ControlStyles.OptimizedDoubleBuffer Or _
+                     ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint, True)
+            BackColor = Color.Transparent
+        End Sub
+
+        ''' <summary>載っている図形</summary>
+        Public ReadOnly Property Shapes As ShapeCollection
+            Get
+                Return _shapes
+            End Get
+        End Property
+
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            Using p As New Pen(SystemColors.WindowText, 1)
+                For Each s As Shape In _shapes
+                    s.DrawShape(e.Graphics, p)
+                Next
+            End Using
+        End Sub
+
+    End Class
+
+    ''' <summary>
+    ''' コンテナの図形一覧 (追加した図形の親をコンテナにする)
+    ''' </summary>
+    Public Class ShapeCollection
+        Inherits System.Collections.ObjectModel.Collection(Of Shape)
+
+        Private ReadOnly _owner As ShapeContainer
+
+        Friend Sub New(ByVal owner As ShapeContainer)
+            _owner = owner
+        End Sub
+
+        Public Sub AddRange(ByVal shapes() As Shape)
+            For Each s As Shape In shapes
+                Add(s)
+            Next
+        End Sub
+
+        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As Shape)
+            MyBase.InsertItem(index, item)
+            item.Owner = _owner
+            _owner.Invalidate()
+        End Sub
+
+    End Class
+
+End Namespace
