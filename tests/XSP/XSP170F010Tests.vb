@@ -1,0 +1,97 @@
+' XSP170F010 (患者番号入力): 未入力・存在しない番号は断られ、存在する番号は呼出元の rcvData へ渡る
+Imports System.Windows.Forms
+Imports XCM
+Imports XSP
+
+Public Class XSP170F010Tests
+
+    ''' <summary>子画面から受け取った戻り値を残す呼出元</summary>
+    Private Class OwnerForm
+        Inherits frmBase
+        Public Received As New List(Of KeyValuePair(Of frmBase.Enum_FormReturn, DictionaryEntry))
+        Public Overrides Sub rcvData(ByVal ret As Enum_FormReturn, ByVal de As DictionaryEntry)
+            Received.Add(New KeyValuePair(Of Enum_FormReturn, DictionaryEntry)(ret, de))
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' 画面を開いて患者番号などを入れ、実行 (F7) する。表示されたメッセージボックスは閉じて、その見出しを返す
+    ''' </summary>
+    Private Shared Function Execute(patientNo As String, hsp As String, ch As String, chOnly As Boolean,
+                                    ByRef accepted As Boolean, ByRef owner As OwnerForm, ByRef stillOpen As Boolean) As List(Of String)
+        Dim captions As List(Of String) = Nothing
+        Dim ok As Boolean, own As OwnerForm = Nothing, open As Boolean
+        Ui.Run(Sub()
+                   own = New OwnerForm()
+                   own.Show()
+                   Dim frm As New XSP170F010(XSP170F010.Enum_ExeMode.eEntryEntry, Nothing)
+                   own.nextForm(frm)
+                   frm.Controls.Find("txt004XSP170F010", True)(0).Text = patientNo
+                   frm.Controls.Find("num006XSP170F010", True)(0).Text = hsp
+                   frm.Controls.Find("num008XSP170F010", True)(0).Text = ch
+                   DirectCast(frm.Controls.Find("rdo011XSP170F010", True)(0), RadioButton).Checked = chOnly
+                   captions = CloseMessages(Sub() ok = frm.ExecProc())
+                   Application.DoEvents()
+                   open = Not frm.IsDisposed AndAlso frm.Visible
+                   If open Then frm.Close()
+                   Application.DoEvents()
+                   own.Close()
+               End Sub)
+        accepted = ok : owner = own : stillOpen = open
+        Return captions
+    End Function
+
+    ''' <summary>
+    ''' 画面のスレッドで処理を動かし、その間に表示されたメッセージボックスを閉じて見出しを返す
+    ''' </summary>
+    Friend Shared Function CloseMessages(action As Action) As List(Of String)
+        Dim captions As New List(Of String)
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                    If Not TypeOf f Is frmBase Then captions.Add(f.Text) : f.Close()
+                                Next
+                            End Sub
+        tm.Start()
+        Try
+            action()
+        Finally
+            tm.Stop()
+        End Try
+        Return captions
+    End Function
+
+    <Theory>
+    <InlineData("", "[E0001]")>
+    <InlineData("9999999999", "[E0004]")>
+    Public Sub 未入力と存在しない患者番号はメッセージを出して受け付けない(patientNo As String, msg As String)
+        TestDb.Reset("INSERT INTO XTI_BASICINFO (PATIENT_NO, PATIENT_NM, GENDER_CD) VALUES ('0000000001', '患者一', '2')")
+        Dim accepted As Boolean, owner As OwnerForm = Nothing, stillOpen As Boolean
+        Dim captions = Execute(patientNo, "", "", False, accepted, owner, stillOpen)
+        Assert.False(accepted)
+        Assert.True(stillOpen)
+        Assert.Single(captions)
+        Assert.Contains(msg, captions(0))
+        '閉じたときは取消だけが返る
+        Assert.All(owner.Received, Sub(r) Assert.Equal(frmBase.Enum_FormReturn.eCancel, r.Key))
+    End Sub
+
+    <Fact>
+    Public Sub 存在する患者番号は基本情報_番号_表示モードを呼出元へ返す()
+        TestDb.Reset("INSERT INTO XTI_BASICINFO (PATIENT_NO, PATIENT_NM, GENDER_CD) VALUES ('0000000001', '患者一', '2')")
+        Dim accepted As Boolean, owner As OwnerForm = Nothing, stillOpen As Boolean
+        Dim captions = Execute(" 0000000001 ", "2", "1", True, accepted, owner, stillOpen)
+        Assert.True(accepted)
+        Assert.False(stillOpen)
+        Assert.Empty(captions)
+        Dim r = Assert.Single(owner.Received)
+        Assert.Equal(frmBase.Enum_FormReturn.eOK, r.Key)
+        Assert.Equal("XSP170F010", r.Value.Key)
+        Dim al = DirectCast(r.Value.Value, ArrayList)
+        Assert.Equal("患者一", DirectCast(al(0), datXTI_BASICINFO_PLUS_OneRec).PATIENT_NM)
+        Assert.Equal(2, al(1))
+        Assert.Equal(1, al(2))
+        Assert.Equal(clsConst.Enum_XSP170F010_SetUpMode.eChOnly, al(3))
+    End Sub
+
+End Class
