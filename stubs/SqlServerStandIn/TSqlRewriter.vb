@@ -22,7 +22,7 @@ Public NotInheritable Class TSqlRewriter
     Private Shared ReadOnly Keywords As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
         "SELECT", "FROM", "WHERE", "AND", "OR", "NOT", "IN", "ON", "AS", "JOIN", "WHEN", "THEN", "ELSE",
         "CASE", "END", "EXISTS", "IS", "LIKE", "BY", "SET", "VALUES", "UNION", "ALL", "DISTINCT", "INTO",
-        "BETWEEN", "INNER", "LEFT", "RIGHT", "OUTER", "CROSS", "FULL", "WITH", "UPDATE", "DELETE", "INSERT"}
+        "BETWEEN", "INNER", "OUTER", "CROSS", "FULL", "WITH", "UPDATE", "DELETE", "INSERT"}
 
     Private Sub New()
     End Sub
