@@ -1,9 +1,140 @@
+Imports System.IO
+Imports System.Text
+
 Namespace XCM
 
     ''' <summary>
     ''' （説明）システム共通情報 (設定、ログ、環境値)
     ''' </summary>
     Public Class clsSysMst
+
+#Region "列挙型"
+
+        ''' <summary>
+        ''' ログ出力レベル
+        ''' </summary>
+        ''' <remarks>
+        ''' 値が設定ファイルの LogLevel 以下のログだけを出力する。
+        ''' 0:異常 1:運用(操作) 2:詳細(メソッド) 3:デバッグ。同じ意味の別名は同じ値とする。
+        ''' </remarks>
+        Public Enum logLevel
+            ''' <summary>異常</summary>
+            Fatal = 0
+
+            ''' <summary>運用(操作・情報)</summary>
+            Normal = 1
+            NormalLevel = 1
+            Standard = 1
+            eStandard = 1
+            INFO = 1
+            eInfo = 1
+            InfoLvl = 1
+            INFO_ = 1
+            LOG_INFO = 1
+            cllINFO = 1
+            COMINF = 1
+            情報 = 1
+            OPERATION = 1
+            eOperationLog = 1
+            USER_ACTION = 1
+            UI_Process = 1
+            CaptionOnly = 1
+            SYS_LOG_LV_1 = 1
+            START = 1
+            eStart = 1
+
+            ''' <summary>詳細(メソッド開始・トレース)</summary>
+            TRACE = 2
+            eTRACE = 2
+            TRC = 2
+            traceL = 2
+            TRACE_LEVEL = 2
+            logTRACE = 2
+            Tracing = 2
+            トレース = 2
+            Method = 2
+            eMethod = 2
+            LVMETHOD = 2
+            eMethodLog = 2
+            eMethodInfo = 2
+            eMethodParam = 2
+            方法開始 = 2
+            Detail = 2
+            eDetail = 2
+            cDetail = 2
+            COMMENT = 2
+            Lv2 = 2
+            SYS_LOG_LV_2 = 2
+            ROUTINE_HISTORY = 2
+            VERB = 2
+            MTI_D_INF = 2
+            _MiddleCategory = 2
+            eSelect = 2
+            Namespaces = 2
+            CFnc01 = 2
+            CFnc02 = 2
+
+            ''' <summary>デバッグ</summary>
+            DEBUG = 3
+            eDEBUG = 3
+            cDebug = 3
+            DBG = 3
+            DBG_LEVEL = 3
+            debugL = 3
+            DebugLevel = 3
+            DEBUGLOG = 3
+            DebugLvl = 3
+            DEBUG_ = 3
+            DEBUG_HISTORY = 3
+            DEBUG_INFO = 3
+            DEBUG_LEVEL = 3
+            levelDebug = 3
+            cllDEBUG = 3
+            _Debug = 3
+            デバッグ = 3
+            eDebugStart = 3
+            DEVELOP = 3
+            eDevelopment = 3
+            eDIAG = 3
+            FineST = 3
+            All_FineST = 3
+            VB6 = 3
+        End Enum
+
+        ''' <summary>非同期読込の状態 (ICD10・ICD9CM マスタ)</summary>
+        Public Enum Enum_AsyncStatus
+            ''' <summary>未実行</summary>
+            eNone = 0
+            NoAction = 0
+            Notyet = 0
+            ''' <summary>実行中</summary>
+            eRunning = 1
+            ''' <summary>完了</summary>
+            eComplete = 2
+            ''' <summary>異常終了</summary>
+            eError = 9
+        End Enum
+
+        ''' <summary>DataRow の変更確認結果</summary>
+        Public Enum GetDataRowCheckResult
+            ''' <summary>変更なし</summary>
+            eNO_CHANGE = 0
+            ''' <summary>変更あり</summary>
+            eCHANGE = 1
+            ''' <summary>キー重複</summary>
+            ePK_DUPLICATED = 2
+            ''' <summary>エラー</summary>
+            eERROR = 9
+        End Enum
+
+#End Region
+
+#Region "定数"
+        ''' <summary>分娩情報の処理ログのレベル</summary>
+        Public Const BP002 As logLevel = logLevel.DEBUG
+#End Region
+
+#Region "設定"
 
         ''' <summary>設定ファイルの内容 (初回参照時に読み込む)</summary>
         Public Shared Property ctlConfigData As clsConfigData
@@ -16,6 +147,116 @@ Namespace XCM
             End Set
         End Property
         Private Shared _ctlConfigData As clsConfigData
+
+        ''' <summary>環境マスタの値 (初回参照時に XTM_ENV から読み込む)</summary>
+        Public Shared Property ctlEnvData As datEnv
+            Get
+                If _ctlEnvData Is Nothing Then
+                    Dim env As New datEnv
+                    env.Load()
+                    _ctlEnvData = env
+                End If
+                Return _ctlEnvData
+            End Get
+            Set(ByVal value As datEnv)
+                _ctlEnvData = value
+            End Set
+        End Property
+        Private Shared _ctlEnvData As datEnv
+
+        ''' <summary>
+        ''' サインインしている利用者IDを取得する
+        ''' </summary>
+        ''' <returns>利用者ID (XTM_USER.USER_ID)</returns>
+        ''' <remarks>起動時に setLoginId で指定された値、無ければ設定ファイルの LoginUserId。</remarks>
+        Public Shared Function getLoginId() As String
+            If String.IsNullOrEmpty(_loginId) Then Return ctlConfigData.LoginUserId
+            Return _loginId
+        End Function
+
+        ''' <summary>
+        ''' サインインしている利用者IDを設定する (起動引数で指定された場合)
+        ''' </summary>
+        Public Shared Sub setLoginId(ByVal pUserId As String)
+            _loginId = pUserId
+            _loginName = Nothing
+        End Sub
+        Private Shared _loginId As String = Nothing
+
+        ''' <summary>
+        ''' サインインしている利用者名を取得する (XTM_USER.USER_NM)
+        ''' </summary>
+        Public Shared Function getLoginName() As String
+            Return If(_loginName, String.Empty)
+        End Function
+        Private Shared _loginName As String = Nothing
+
+
+#End Region
+
+#Region "マスタ (画面間で共有)"
+        ''' <summary>ICD10 マスタ (MEN010F010 の起動時に非同期で読む)</summary>
+        Public Shared dtICD10 As DataTable = Nothing
+        ''' <summary>ICD9CM マスタ (MEN010F010 の起動時に非同期で読む)</summary>
+        Public Shared dtICD9CM As DataTable = Nothing
+        ''' <summary>ICD10 マスタの読込状態</summary>
+        Public Shared ICD10Status As Enum_AsyncStatus = Enum_AsyncStatus.eNone
+        ''' <summary>ICD9CM マスタの読込状態</summary>
+        Public Shared ICD9CMStatus As Enum_AsyncStatus = Enum_AsyncStatus.eNone
+#End Region
+
+#Region "ログ"
+
+        Private Shared ReadOnly _logLock As New Object
+
+        ''' <summary>
+        ''' ログを出力する
+        ''' </summary>
+        ''' <param name="pLevel">ログ出力レベル</param>
+        ''' <param name="pClassName">クラス名 (画面ID)</param>
+        ''' <param name="pMethodName">メソッド名</param>
+        ''' <param name="pMessage">メッセージ</param>
+        ''' <remarks>設定ファイルの LogDir に日付ごとのファイル (yyyyMMdd.log) を作る。</remarks>
+        Public Shared Sub log(ByVal pLevel As logLevel, ByVal pClassName As String, ByVal pMethodName As String, ByVal pMessage As String)
+            writeLog(pLevel, String.Join(vbTab, New String() {pClassName, pMethodName, pMessage}))
+        End Sub
+
+        ''' <summary>
+        ''' ログを出力する (業務名・機能名つき)
+        ''' </summary>
+        ''' <param name="pLevel">ログ出力レベル</param>
+        ''' <param name="pAssemblyName">アセンブリ名</param>
+        ''' <param name="pClassName">クラス名</param>
+        ''' <param name="pMethodName">メソッド名</param>
+        ''' <param name="pSystemName">業務名</param>
+        ''' <param name="pFunctionName">機能名</param>
+        ''' <param name="pMessage">メッセージ</param>
+        Public Shared Sub logEx(ByVal pLevel As logLevel, ByVal pAssemblyName As String, ByVal pClassName As String, _
+                                ByVal pMethodName As String, ByVal pSystemName As String, ByVal pFunctionName As String, _
+                                ByVal pMessage As String)
+            writeLog(pLevel, String.Join(vbTab, New String() {pAssemblyName & "." & pClassName, pMethodName, pSystemName, pFunctionName, pMessage}))
+        End Sub
+
+        ''' <summary>
+        ''' ログファイルへ1行書き込む
+        ''' </summary>
+        Private Shared Sub writeLog(ByVal pLevel As logLevel, ByVal pText As String)
+            Try
+                Dim conf As clsConfigData = ctlConfigData
+                If CInt(pLevel) > conf.LogLevel Then Exit Sub
+                If String.IsNullOrEmpty(conf.LogDir) Then Exit Sub
+                SyncLock _logLock
+                    Directory.CreateDirectory(conf.LogDir)
+                    Dim path As String = System.IO.Path.Combine(conf.LogDir, Now.ToString("yyyyMMdd") & ".log")
+                    File.AppendAllText(path, String.Join(vbTab, New String() {Now.ToString("yyyy/MM/dd HH:mm:ss.fff"), CInt(pLevel).ToString, getLoginId(), pText}) & vbCrLf, Encoding.UTF8)
+                End SyncLock
+            Catch ex As Exception
+                ' ログが書けないことで業務を止めない
+                Debug.WriteLine(ex.Message)
+            End Try
+        End Sub
+
+#End Region
 
     End Class
 
