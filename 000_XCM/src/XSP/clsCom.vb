@@ -133,14 +133,6 @@ Namespace XSP
             End If
             pCmb.SelectedIndex = idx
         End Sub
-
-        ''' <summary>
-        ''' 帳票ファイル (MS Access) のフルパスを返す (設定の帳票フォルダの下)
-        ''' </summary>
-        ''' <param name="pFileNm">帳票ファイル名 (XTM_PRINTSETTING_ACCESS.FILE_NM)</param>
-        Public Function setReportPath(ByVal pFileNm As String) As String
-            Return IO.Path.Combine(XCM.clsSysMst.ctlConfigData.ReportDir, If(pFileNm, String.Empty))
-        End Function
 #End Region
 
 #Region "SQL 実行 (データアクセスクラス用)"
