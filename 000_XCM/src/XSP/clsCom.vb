@@ -278,7 +278,7 @@ Namespace XSP
         ''' レコードまたは DataRow の更新者・更新日時を今の利用者・日時にする
         ''' </summary>
         Friend Shared Sub setUpdInfo(ByVal pRec As Object)
-            Dim userCd As String = XCM.clsSysMst.ctlConfigData.LoginUserId
+            Dim userCd As String = XCM.clsSysMst.getLoginId()
             Dim dr As DataRow = TryCast(pRec, DataRow)
             If dr IsNot Nothing Then
                 If dr.Table.Columns.Contains("LASTUPDUSER_CD") Then dr("LASTUPDUSER_CD") = userCd

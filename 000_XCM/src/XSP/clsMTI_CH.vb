@@ -108,7 +108,7 @@ Namespace XSP
         Private Function execUpdCh(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
                                    ByVal pChNo As Integer, ByVal pSet As String, ByVal ParamArray pVals() As Object) As Integer
             Dim prms As New List(Of Object)(New Object() {"@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo, _
-                                                          "@LASTUPDUSER_CD", XCM.clsSysMst.ctlConfigData.LoginUserId, "@LASTUPD_DT", Now})
+                                                          "@LASTUPDUSER_CD", XCM.clsSysMst.getLoginId(), "@LASTUPD_DT", Now})
             For i As Integer = 0 To pVals.Length - 1
                 prms.Add("@CNT" & (i + 1).ToString())
                 prms.Add(pVals(i))
@@ -207,7 +207,7 @@ Namespace XSP
                 "UPDATE MTI_CH SET REG_STATUS_CD = @REG_STATUS_OUT_HSP, LASTUPDUSER_CD = @LASTUPDUSER_CD, LASTUPD_DT = @LASTUPD_DT" & _
                 " WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO <> @CH_NO" & _
                 " AND REG_STATUS_CD = @REG_STATUS_HSP", _
-                "@REG_STATUS_OUT_HSP", pRegStatusOutHsp, "@LASTUPDUSER_CD", XCM.clsSysMst.ctlConfigData.LoginUserId, _
+                "@REG_STATUS_OUT_HSP", pRegStatusOutHsp, "@LASTUPDUSER_CD", XCM.clsSysMst.getLoginId(), _
                 "@LASTUPD_DT", Now, "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo, _
                 "@REG_STATUS_HSP", pRegStatusHsp)
         End Function

@@ -16,7 +16,7 @@ Namespace XSP
             Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
                 Return clsCom.getList(db, GetType(datXTI_LASTVALUE), _
                     "SELECT OBJECT_NM, LASTVALUE FROM XTI_LASTVALUE WHERE USER_ID = @USER_ID AND FORM_ID = @FORM_ID ORDER BY OBJECT_NM", _
-                    "@USER_ID", XCM.clsSysMst.ctlConfigData.LoginUserId, "@FORM_ID", pFormId)
+                    "@USER_ID", XCM.clsSysMst.getLoginId(), "@FORM_ID", pFormId)
             End Using
         End Function
 #End Region

@@ -44,7 +44,7 @@ Namespace XSP
                     "SELECT COUNT(*) AS CNT FROM XTM_USER AS A" & _
                     " INNER JOIN XTM_USER_AUTHORITY AS B ON A.USER_ID = B.USER_ID" & _
                     " WHERE A.USER_ID = @USER_ID AND B.AUTHORITY_CD = @AUTHORITY_CD", _
-                    "@USER_ID", XCM.clsSysMst.ctlConfigData.LoginUserId, "@AUTHORITY_CD", pAuthority)
+                    "@USER_ID", XCM.clsSysMst.getLoginId(), "@AUTHORITY_CD", pAuthority)
                 Return Convert.ToInt32(dt.Rows(0)("CNT")) > 0
             End Using
         End Function
