@@ -115,6 +115,8 @@ Public Class DataXspTests
     <Fact>
     Public Sub 貸出物は単位ごとのキーで管理状況を読む()
         ResetPatient()
+        ' 貸出物 2 を診療科単位、3 を患者単位にする
+        TestDb.Exec("UPDATE MTM_LENDITEM SET UNIT_CD = CASE LENDITEM_CD WHEN '2' THEN '0' WHEN '3' THEN '2' ELSE UNIT_CD END")
         Dim mst As ArrayList
         Using m As New clsMTM_LENDITEM
             mst = m.getAll()
@@ -124,14 +126,14 @@ Public Class DataXspTests
             items = l.getLendItem(P, 1, 2, mst)
         End Using
         Dim byCd = items.Cast(Of datLENDITM_INFO).ToDictionary(Function(r) r.LENDITEM_CD)
-        ' 001 (入院単位): (P, 1, 0) の診療記録
-        Assert.Equal("未受領", byCd("001").MNGSTATUS_NM)
-        Assert.Equal("2020/01/25", byCd("001").RECEIPT_DT)
-        ' 002 (診療科単位): (P, 1, 2) のサマリー
-        Assert.Equal("受領済", byCd("002").MNGSTATUS_NM)
-        Assert.Equal("3", byCd("002").FIXED_CD1)
-        ' 003 (患者単位): (P, 0, 0) の科独自
-        Assert.Equal("03", byCd("003").MNGSTATUS_CD)
+        ' 1 (入院単位): (P, 1, 0) の診療記録
+        Assert.Equal("未受領", byCd("1").MNGSTATUS_NM)
+        Assert.Equal("2020/01/25", byCd("1").RECEIPT_DT)
+        ' 2 (診療科単位): (P, 1, 2) のサマリー
+        Assert.Equal("受領済", byCd("2").MNGSTATUS_NM)
+        Assert.Equal("3", byCd("2").FIXED_CD1)
+        ' 3 (患者単位): (P, 0, 0) の科独自
+        Assert.Equal("03", byCd("3").MNGSTATUS_CD)
     End Sub
 
     <Fact>

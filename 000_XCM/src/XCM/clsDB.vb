@@ -238,7 +238,7 @@ Namespace XCM
         ''' <summary>パラメータを宣言する</summary>
         ''' <param name="pName">パラメータ名 (@XXX)</param>
         ''' <param name="pType">型 (列挙型または 0=数値, 2=日付, 3=小数, 5=文字)。値が DBNull のときだけ使う</param>
-        Public Sub setParam(ByVal pName As String, ByVal pType As Object)
+        Public Sub setParam(ByVal pName As String, Optional ByVal pType As Object = Nothing)
             Dim p As clsParam = findParam(pName)
             If p Is Nothing Then
                 p = New clsParam With {.Name = pName}
@@ -247,15 +247,15 @@ Namespace XCM
             p.DeclaredType = pType
         End Sub
         ''' <summary>パラメータを宣言する (DataTable 取得用)</summary>
-        Public Sub setParamDa(ByVal pName As String, ByVal pType As Object)
+        Public Sub setParamDa(ByVal pName As String, Optional ByVal pType As Object = Nothing)
             setParam(pName, pType)
         End Sub
 
         ''' <summary>パラメータに値を設定する</summary>
         ''' <param name="pName">パラメータ名 (@XXX)</param>
-        ''' <param name="pValue">値 (Nothing は NULL)</param>
+        ''' <param name="pValue">値 (Nothing・省略は NULL)</param>
         ''' <param name="pEmptyIsNull">空文字を NULL にするか</param>
-        Public Sub setVal(ByVal pName As String, ByVal pValue As Object, Optional ByVal pEmptyIsNull As Boolean = True)
+        Public Sub setVal(ByVal pName As String, Optional ByVal pValue As Object = Nothing, Optional ByVal pEmptyIsNull As Boolean = True)
             Dim p As clsParam = findParam(pName)
             If p Is Nothing Then
                 ' 宣言なしの設定はここで宣言する
@@ -265,7 +265,7 @@ Namespace XCM
             p.Value = toDbValue(pValue, pEmptyIsNull)
         End Sub
         ''' <summary>パラメータに値を設定する (DataTable 取得用)</summary>
-        Public Sub setValDa(ByVal pName As String, ByVal pValue As Object, Optional ByVal pEmptyIsNull As Boolean = True)
+        Public Sub setValDa(ByVal pName As String, Optional ByVal pValue As Object = Nothing, Optional ByVal pEmptyIsNull As Boolean = True)
             setVal(pName, pValue, pEmptyIsNull)
         End Sub
 

@@ -63,6 +63,21 @@ Namespace XSP
         End Function
 
         ''' <summary>
+        ''' DataTable でキーの列が値に一致する最初の行の、指定の列の値を返す (無ければ空文字)
+        ''' </summary>
+        ''' <param name="pTable">テーブル (マスタの選択肢など)</param>
+        ''' <param name="pKeyColumn">キーの列名</param>
+        ''' <param name="pValueColumn">返す列名</param>
+        ''' <param name="pKeyValue">キーの値</param>
+        Public Function getDtValue(ByVal pTable As DataTable, ByVal pKeyColumn As String, ByVal pValueColumn As String, _
+                                   ByVal pKeyValue As String) As String
+            If pTable Is Nothing OrElse String.IsNullOrEmpty(pKeyValue) Then Return String.Empty
+            Dim rows() As DataRow = pTable.Select(pKeyColumn & " = '" & getDtItmValue(pKeyValue) & "'")
+            If rows.Length = 0 Then Return String.Empty
+            Return rows(0)(pValueColumn).ToString()
+        End Function
+
+        ''' <summary>
         ''' チェックボックスの状態をフラグの値 (-1 / 0) にする
         ''' </summary>
         Public Function setCheckBoxValue(ByVal pChecked As Boolean) As Integer

@@ -39,6 +39,16 @@ Namespace XSP
         End Function
 
         ''' <summary>
+        ''' １入退院の、フラグが立った最後の科歴 (マスタ名称付き) を取得する (接続はこの中で開く)
+        ''' </summary>
+        Public Function getChPlusFlg(ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                                     ByVal pFlg As sqlMTI_CH.Enum_Flg) As datMTI_CH_PLUS_OneRec
+            Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
+                Return getChPlusFlg(db, pPatientNo, pHspHistoryNo, pFlg)
+            End Using
+        End Function
+
+        ''' <summary>
         ''' １入退院分の科歴情報 (マスタ名称付き) を科歴番号順に取得する
         ''' </summary>
         ''' <returns>datMTI_CH_PLUS_OneRec のリスト</returns>

@@ -8,24 +8,25 @@ Namespace XSP
 
 #Region "SQL"
         ''' <summary>病名情報とマスタの名称 (WHERE 句は後に付ける)</summary>
-        Private Const SQL_SEL_PLUS As String = "SELECT A.*, D.DISEASE_DIV_NM, D.DISEASE_DIV_RNM, D.FIXED_CD AS DISEASE_DIV_FIXED_CD FROM MTI_DISEASE AS A LEFT JOIN MTM_DISEASE_DIV AS D ON A.DISEASE_DIV = D.DISEASE_DIV_CD"
+        Private Const SQL_SEL_PLUS As String = "SELECT A.*, D.DISEASE_DIV_NM, D.DISEASE_DIV_RNM, D.FIXED_CD AS DISEASE_DIV_FIXED_CD, D.DSPORDER AS DISEASE_DIV_DSPORDER FROM MTI_DISEASE AS A LEFT JOIN MTM_DISEASE_DIV AS D ON A.DISEASE_DIV = D.DISEASE_DIV_CD"
 #End Region
 
 #Region "コンストラクタ"
-        ''' <summary>並び順 (0: 番号順、それ以外: 日付順)</summary>
-        Private _sortMode As Integer = 0
+        ''' <summary>並び順 (環境設定の病名の表示順)</summary>
+        Private _sortMode As XCM.clsConst.Enum_SortDisease = XCM.clsConst.Enum_SortDisease.eByIdentifyFlg
 
         Public Sub New()
         End Sub
 
-        ''' <param name="pSortMode">並び順 (0: 番号順、それ以外: 日付順)</param>
-        Public Sub New(ByVal pSortMode As Integer)
+        ''' <param name="pSortMode">並び順 (環境設定の病名の表示順)</param>
+        Public Sub New(ByVal pSortMode As XCM.clsConst.Enum_SortDisease)
             _sortMode = pSortMode
         End Sub
 
-        ''' <summary>ORDER BY 句</summary>
+        ''' <summary>ORDER BY 句 (画面の一覧と同じ順: 表示順指定なら病名区分の表示順・病名区分、それ以外は連番)</summary>
         Private Function getOrder() As String
-            If _sortMode <> 0 Then Return " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, A.DIAGNOSIS_DT, A.DISEASE_SERIAL_NO"
+            If _sortMode = XCM.clsConst.Enum_SortDisease.eByDspOrder Then _
+                Return " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, D.DSPORDER, A.DISEASE_DIV, A.DISEASE_SERIAL_NO"
             Return " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, A.DISEASE_SERIAL_NO"
         End Function
 #End Region

@@ -16,6 +16,7 @@ Namespace XSP
             ", F.OUT_HSP_OUTCOME_NM, F.OUT_HSP_OUTCOME_RNM, F.FIXED_CD AS OUT_HSP_OUTCOME_FIXED_CD" & _
             ", H.CHK_NM AS CHANGE_DEPT_CHK_NM, I.CHK_NM AS HOLD_DEPT_CHK_NM, J.CHK_NM AS CLINICAL_TRIAL_CHK_NM" & _
             ", K.CHK_NM AS HSP_INFECTION_CHK_NM, L.CHK_NM AS TAKE_AMBULANCE_CHK_NM, M.PLAN_EMERGENCY_NM" & _
+            ", N.HSP_AIM_RNM AS HSP_AIM_NM, O.HSP_FORM_RNM AS HSP_FORM_NM, P.SELF_OTHER_HSP_DIV AS LAST_SELF_OTHER_HSP_DIV_NM" & _
             " FROM MTI_HSP AS A" & _
             " LEFT JOIN MTM_DEPT AS B ON A.DEPT_CD = B.DEPT_CD" & _
             " LEFT JOIN MTM_WARD AS C ON A.WARD_CD = C.WARD_CD" & _
@@ -28,7 +29,10 @@ Namespace XSP
             " LEFT JOIN XTM_CHK AS J ON A.CLINICAL_TRIAL_CHK = J.CHK_CD" & _
             " LEFT JOIN XTM_CHK AS K ON A.HSP_INFECTION_CHK = K.CHK_CD" & _
             " LEFT JOIN XTM_CHK AS L ON A.TAKE_AMBULANCE_CHK = L.CHK_CD" & _
-            " LEFT JOIN MTM_PLAN_EMERGENCY AS M ON A.PLAN_EMERGENCY_CD = M.PLAN_EMERGENCY_CD"
+            " LEFT JOIN MTM_PLAN_EMERGENCY AS M ON A.PLAN_EMERGENCY_CD = M.PLAN_EMERGENCY_CD" & _
+            " LEFT JOIN MTM_HSP_AIM AS N ON A.HSP_AIM_CD = N.HSP_AIM_CD" & _
+            " LEFT JOIN MTM_HSP_FORM AS O ON A.HSP_FORM_CD = O.HSP_FORM_CD" & _
+            " LEFT JOIN MTM_SELF_OTHER_HSP_DIV AS P ON A.LAST_SELF_OTHER_HSP_DIV = P.SELF_OTHER_HSP_DIV_CD"
 #End Region
 
 #Region "取得"
@@ -64,6 +68,13 @@ Namespace XSP
             If dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)("MAX_NO")) Then Return 0
             Return Convert.ToInt32(dt.Rows(0)("MAX_NO"))
         End Function
+
+        ''' <summary>患者の入退院歴番号の最大値を取得する (接続はこの中で開く)</summary>
+        Public Function getMaxHistoryNoPatient(ByVal pPatientNo As String) As Integer
+            Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
+                Return getMaxHistoryNoPatient(db, pPatientNo)
+            End Using
+        End Function
 #End Region
 
 #Region "更新"
@@ -71,9 +82,11 @@ Namespace XSP
         ''' 入退院歴情報を１件追加する (Nothing なら何もしない)
         ''' </summary>
         ''' <param name="pRec">datMTI_HSP_OneRec または datMTI_HSP_PLUS_OneRec</param>
+        ''' <param name="pUpdFlg">True: 更新者・更新日時を今の利用者・日時にする</param>
         ''' <returns>追加件数</returns>
-        Public Function execInsHspOneRec(ByVal db As XCM.clsDB, ByVal pRec As Object) As Integer
+        Public Function execInsHspOneRec(ByVal db As XCM.clsDB, ByVal pRec As Object, Optional ByVal pUpdFlg As Boolean = False) As Integer
             If pRec Is Nothing Then Return 0
+            If pUpdFlg Then clsCom.setUpdInfo(pRec)
             Return clsCom.execInsRec(db, "MTI_HSP", GetType(datMTI_HSP_OneRec), pRec)
         End Function
 

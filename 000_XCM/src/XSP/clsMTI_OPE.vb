@@ -8,25 +8,33 @@ Namespace XSP
 
 #Region "SQL"
         ''' <summary>手術情報とマスタの名称 (WHERE 句は後に付ける)</summary>
-        Private Const SQL_SEL_PLUS As String = "SELECT A.*, D.OPE_DIV_NM, D.OPE_DIV_RNM, D.FIXED_CD AS OPE_DIV_FIXED_CD, N.ANESTHESIA_NM, P.OPE_PART, C.OPE_COUNT FROM MTI_OPE AS A LEFT JOIN MTM_OPE_DIV AS D ON A.OPE_DIV = D.OPE_DIV_CD LEFT JOIN MTM_ANESTHESIA AS N ON A.ANESTHESIA_DIV1 = N.ANESTHESIA_CD LEFT JOIN MTM_OPE_PART_CNT AS P ON A.OPE_PART_CD = P.OPE_PART_CD LEFT JOIN MTM_OPE_CNT AS C ON A.OPE_COUNT_CD = C.OPE_COUNT_CD"
+        Private Const SQL_SEL_PLUS As String = "SELECT A.*, D.OPE_DIV_NM, D.OPE_DIV_RNM, D.FIXED_CD AS OPE_DIV_FIXED_CD, D.DSPORDER AS OPE_DIV_DSPORDER, N.ANESTHESIA_NM, P.OPE_PART, C.OPE_COUNT FROM MTI_OPE AS A LEFT JOIN MTM_OPE_DIV AS D ON A.OPE_DIV = D.OPE_DIV_CD LEFT JOIN MTM_ANESTHESIA AS N ON A.ANESTHESIA_DIV1 = N.ANESTHESIA_CD LEFT JOIN MTM_OPE_PART_CNT AS P ON A.OPE_PART_CD = P.OPE_PART_CD LEFT JOIN MTM_OPE_CNT AS C ON A.OPE_COUNT_CD = C.OPE_COUNT_CD"
 #End Region
 
 #Region "コンストラクタ"
-        ''' <summary>並び順 (0: 番号順、それ以外: 日付順)</summary>
-        Private _sortMode As Integer = 0
+        ''' <summary>並び順 (環境設定の手術の並び順)</summary>
+        Private _sortMode As XCM.clsConst.Enum_SortOpe = XCM.clsConst.Enum_SortOpe.eNone
 
         Public Sub New()
         End Sub
 
-        ''' <param name="pSortMode">並び順 (0: 番号順、それ以外: 日付順)</param>
-        Public Sub New(ByVal pSortMode As Integer)
+        ''' <param name="pSortMode">並び順 (環境設定の手術の並び順)</param>
+        Public Sub New(ByVal pSortMode As XCM.clsConst.Enum_SortOpe)
             _sortMode = pSortMode
         End Sub
 
-        ''' <summary>ORDER BY 句</summary>
+        ''' <summary>ORDER BY 句 (画面の一覧と同じ順)</summary>
         Private Function getOrder() As String
-            If _sortMode <> 0 Then Return " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, A.OPE_DT, A.OPE_SERIAL_NO"
-            Return " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, A.OPE_SERIAL_NO"
+            Select Case _sortMode
+                Case XCM.clsConst.Enum_SortOpe.eSptDtDecre
+                    ' 手術年月日 降順, 手術区分の表示順, 手術区分
+                    Return " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, A.OPE_DT DESC, D.DSPORDER, A.OPE_DIV, A.OPE_SERIAL_NO"
+                Case XCM.clsConst.Enum_SortOpe.eSptDivAsc
+                    ' 手術区分の表示順, 手術区分, 手術年月日 降順
+                    Return " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, D.DSPORDER, A.OPE_DIV, A.OPE_DT DESC, A.OPE_SERIAL_NO"
+                Case Else
+                    Return " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, A.OPE_SERIAL_NO"
+            End Select
         End Function
 #End Region
 
@@ -46,7 +54,7 @@ Namespace XSP
         ''' <summary>１科歴分を取得する</summary>
         ''' <returns>datMTI_OPE_OneRec のリスト</returns>
         Public Function getOpeCh(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer) As ArrayList
-            Return clsCom.getList(db, GetType(datMTI_OPE_OneRec), "SELECT A.* FROM MTI_OPE AS A" & " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO" & getOrder(), "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo)
+            Return clsCom.getList(db, GetType(datMTI_OPE_OneRec), "SELECT A.* FROM MTI_OPE AS A" & " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO" & " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, A.OPE_SERIAL_NO", "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo)
         End Function
 
         ''' <summary>１科歴分をマスタの名称付きで DataTable で取得する</summary>

@@ -8,7 +8,34 @@ Namespace XSP
 
 #Region "SQL"
         ''' <summary>検査情報とマスタの名称 (WHERE 句は後に付ける)</summary>
-        Private Const SQL_SEL_PLUS As String = "SELECT A.*, D.TEST_DIV_NM, D.TEST_DIV_RNM FROM MTI_TEST AS A LEFT JOIN MTM_TEST_DIV AS D ON A.TEST_DIV = D.TEST_DIV_CD"
+        Private Const SQL_SEL_PLUS As String = "SELECT A.*, D.TEST_DIV_NM, D.TEST_DIV_RNM, D.DSPORDER AS TEST_DIV_DSPORDER, D.FIXED_CD AS TEST_DIV_FIXED_CD FROM MTI_TEST AS A LEFT JOIN MTM_TEST_DIV AS D ON A.TEST_DIV = D.TEST_DIV_CD"
+#End Region
+
+#Region "コンストラクタ"
+        ''' <summary>並び順 (環境設定の並び順)</summary>
+        Private _sortMode As XCM.clsConst.Enum_SortTest = 0
+
+        Public Sub New()
+        End Sub
+
+        ''' <param name="pSortMode">並び順 (環境設定の並び順)</param>
+        Public Sub New(ByVal pSortMode As XCM.clsConst.Enum_SortTest)
+            _sortMode = pSortMode
+        End Sub
+
+        ''' <summary>ORDER BY 句 (画面の一覧と同じ順)</summary>
+        Private Function getOrder() As String
+            Select Case _sortMode
+                Case XCM.clsConst.Enum_SortTest.eTest
+                    ' 実施日, 区分の表示順, 区分
+                    Return " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, A.TEST_DT, D.DSPORDER, A.TEST_DIV, A.TEST_SERIAL_NO"
+                Case XCM.clsConst.Enum_SortTest.eICD9CM
+                    ' 区分の表示順, 区分, 実施日
+                    Return " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, D.DSPORDER, A.TEST_DIV, A.TEST_DT, A.TEST_SERIAL_NO"
+                Case Else
+                    Return " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, A.TEST_SERIAL_NO"
+            End Select
+        End Function
 #End Region
 
 #Region "取得・更新・削除"
@@ -32,12 +59,12 @@ Namespace XSP
 
         ''' <summary>１科歴分をマスタの名称付きで DataTable で取得する</summary>
         Public Function getTestPlusChDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer) As DataTable
-            Return clsCom.getTable(db, SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO" & " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, A.TEST_SERIAL_NO", "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo)
+            Return clsCom.getTable(db, SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO" & getOrder(), "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo)
         End Function
 
         ''' <summary>１患者分をマスタの名称付きで DataTable で取得する</summary>
         Public Function getTestPlusPatientDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As DataTable
-            Return clsCom.getTable(db, SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO" & " ORDER BY A.HSP_HISTORY_NO, A.CH_NO, A.TEST_SERIAL_NO", "@PATIENT_NO", pPatientNo)
+            Return clsCom.getTable(db, SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO" & getOrder(), "@PATIENT_NO", pPatientNo)
         End Function
 
         ''' <summary>DataRow からレコードを作る</summary>

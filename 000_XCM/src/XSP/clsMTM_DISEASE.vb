@@ -17,12 +17,23 @@ Namespace XSP
             End Using
         End Function
 
-        ''' <summary>管理記号・管理番号の１件を取得する (名称付き)</summary>
+        ''' <summary>管理記号・管理番号の１件を取得する (分類の名称付き)</summary>
         ''' <returns>レコード (無ければ Nothing)</returns>
         Public Function getMTM_DISEASE_PLUS_OneRec(ByVal pMngDiv As String, ByVal pMngNo As Integer) As datMTM_DISEASE_PLUS_OneRec
             Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
                 Return DirectCast(clsCom.getOneRec(db, GetType(datMTM_DISEASE_PLUS_OneRec), _
-                    "SELECT * FROM MTM_DISEASE WHERE MNG_DIV = @MNG_DIV AND MNG_NO = @MNG_NO", _
+                    "SELECT A.*, L.GRP_NM AS L_GRP_NM, M.GRP_NM AS M_GRP_NM, S.GRP_NM AS S_GRP_NM, G.GRP_NM AS GRP300_NM" & _
+                    ", GA.GRP_NM AS A_GRP_NM, GB.GRP_NM AS B_GRP_NM, GC.GRP_NM AS C_GRP_NM, D.GRP_NM AS DEATH_GRP_NM" & _
+                    " FROM MTM_DISEASE AS A" & _
+                    " LEFT JOIN MTM_DISEASE_GRP AS L ON L.GRP_KIND = 'L' AND A.L_GRP_CD = L.GRP_CD" & _
+                    " LEFT JOIN MTM_DISEASE_GRP AS M ON M.GRP_KIND = 'M' AND A.M_GRP_CD = M.GRP_CD" & _
+                    " LEFT JOIN MTM_DISEASE_GRP AS S ON S.GRP_KIND = 'S' AND A.S_GRP_CD = S.GRP_CD" & _
+                    " LEFT JOIN MTM_DISEASE_GRP AS G ON G.GRP_KIND = '300' AND A.GRP300_CD = G.GRP_CD" & _
+                    " LEFT JOIN MTM_DISEASE_GRP AS GA ON GA.GRP_KIND = 'A' AND A.A_GRP_CD = GA.GRP_CD" & _
+                    " LEFT JOIN MTM_DISEASE_GRP AS GB ON GB.GRP_KIND = 'B' AND A.B_GRP_CD = GB.GRP_CD" & _
+                    " LEFT JOIN MTM_DISEASE_GRP AS GC ON GC.GRP_KIND = 'C' AND A.C_GRP_CD = GC.GRP_CD" & _
+                    " LEFT JOIN MTM_DISEASE_GRP AS D ON D.GRP_KIND = 'DEATH' AND A.DEATH_GRP_CD = D.GRP_CD" & _
+                    " WHERE A.MNG_DIV = @MNG_DIV AND A.MNG_NO = @MNG_NO", _
                     "@MNG_DIV", pMngDiv, "@MNG_NO", pMngNo), datMTM_DISEASE_PLUS_OneRec)
             End Using
         End Function

@@ -146,6 +146,11 @@ Namespace XSP
         Public LASTUPD_DT As Date = Nothing
 #End Region
 
+        ''' <summary>複製を返す</summary>
+        Public Function Copy() As datMTI_ASST1_OneRec
+            Return DirectCast(Me.MemberwiseClone(), datMTI_ASST1_OneRec)
+        End Function
+
     End Class
 
 End Namespace

@@ -46,18 +46,18 @@ Namespace XSP
         Public COMBO7 As String = Nothing
         Public COMBO8 As String = Nothing
         Public COMBO9 As String = Nothing
-        Public DATE1 As Date = Nothing
-        Public DATE10 As Date = Nothing
-        Public DATE11 As Date = Nothing
-        Public DATE12 As Date = Nothing
-        Public DATE2 As Date = Nothing
-        Public DATE3 As Date = Nothing
-        Public DATE4 As Date = Nothing
-        Public DATE5 As Date = Nothing
-        Public DATE6 As Date = Nothing
-        Public DATE7 As Date = Nothing
-        Public DATE8 As Date = Nothing
-        Public DATE9 As Date = Nothing
+        Public DATE1 As Date? = Nothing
+        Public DATE10 As Date? = Nothing
+        Public DATE11 As Date? = Nothing
+        Public DATE12 As Date? = Nothing
+        Public DATE2 As Date? = Nothing
+        Public DATE3 As Date? = Nothing
+        Public DATE4 As Date? = Nothing
+        Public DATE5 As Date? = Nothing
+        Public DATE6 As Date? = Nothing
+        Public DATE7 As Date? = Nothing
+        Public DATE8 As Date? = Nothing
+        Public DATE9 As Date? = Nothing
         Public LASTUPDUSER_CD As String = Nothing
         Public LASTUPD_DT As Date = Nothing
         Public NUMBER1 As String = Nothing
@@ -121,6 +121,11 @@ Namespace XSP
         Public TEXT8 As String = Nothing
         Public TEXT9 As String = Nothing
 #End Region
+
+        ''' <summary>複製を返す</summary>
+        Public Function Copy() As datMTI_ASST2_OneRec
+            Return DirectCast(Me.MemberwiseClone(), datMTI_ASST2_OneRec)
+        End Function
 
     End Class
 

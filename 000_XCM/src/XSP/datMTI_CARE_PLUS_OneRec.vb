@@ -27,12 +27,12 @@ Namespace XSP
         Public M_GRP_CD As String = Nothing
         Public NEW_REG_DT As Date = Nothing
         Public REMARKS1 As String = Nothing
-        Public REMARKS2 As Double = 0
+        Public REMARKS2 As Double? = Nothing
         Public SCORE_CD As String = Nothing
 #End Region
 
 #Region "マスタ名称など"
-        Public CARE_DIV_DSPORDER As Integer = 0
+        Public CARE_DIV_DSPORDER As Integer? = Nothing
         Public CARE_DIV_FIXED_CD As String = Nothing
         Public CARE_DIV_NM As String = Nothing
         Public CARE_DIV_RNM As String = Nothing

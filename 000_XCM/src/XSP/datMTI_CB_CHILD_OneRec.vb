@@ -34,8 +34,8 @@ Namespace XSP
         Public LASTUPDUSER_CD As String = Nothing
         Public LASTUPD_DT As Date = Nothing
         Public NEWBORN_NO As String = Nothing
-        Public NEWBORN_STATURE As Double = 0
-        Public NEWBORN_WEIGHT As Integer = 0
+        Public NEWBORN_STATURE As Double? = Nothing
+        Public NEWBORN_WEIGHT As Integer? = Nothing
         Public STILLBIRTH As Integer = 0
 #End Region
 

@@ -10,7 +10,7 @@ Namespace XSP
         Public PATIENT_NO As String = Nothing
         Public HSP_HISTORY_NO As Integer = 0
         Public CH_NO As Integer = 0
-        Public BLEEDING_VOLUME As Integer = 0
+        Public BLEEDING_VOLUME As Integer? = Nothing
         Public CAESAREAN_OPE_CD As String = Nothing
         Public CB_AGE As Integer = 0
         Public CB_CHK1 As Integer = 0

@@ -25,6 +25,11 @@ Namespace XSP
         Public WEEK_COUNT As Integer = 0
 #End Region
 
+        ''' <summary>複製を返す</summary>
+        Public Function Copy() As datMTI_CB_SB_OneRec
+            Return DirectCast(Me.MemberwiseClone(), datMTI_CB_SB_OneRec)
+        End Function
+
     End Class
 
 End Namespace

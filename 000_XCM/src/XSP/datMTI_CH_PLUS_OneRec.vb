@@ -90,8 +90,8 @@ Namespace XSP
         Public REFERENCE_REMARKS As String = Nothing
         Public REG_FINISHED_DT As Date = Nothing
         Public REG_PERSON_CD As String = Nothing
-        Public REG_STATUS_CD As Integer = 0
-        Public RELATION_CD As Integer = 0
+        Public REG_STATUS_CD As String = Nothing
+        Public RELATION_CD As String = Nothing
         Public REMARKS As String = Nothing
         Public SAME_DISEASE_LAST_HSP_DT As Date = Nothing
         Public START_AGE As Integer = 0
@@ -120,14 +120,23 @@ Namespace XSP
         Public START_CNL_NM As String = Nothing
         Public START_CNL_RNM As String = Nothing
         Public START_CNL_FIXED_CD As String = Nothing
+        Public START_CNL_FIXED_CD3 As String = Nothing
         Public END_CNL_NM As String = Nothing
         Public END_CNL_RNM As String = Nothing
         Public END_CNL_FIXED_CD As String = Nothing
+        Public END_CNL_FIXED_CD3 As String = Nothing
         Public END_OUTCOME_NM As String = Nothing
         Public END_OUTCOME_RNM As String = Nothing
         Public END_OUTCOME_FIXED_CD As String = Nothing
         Public TAKE_AMBULANCE_CHK_NM As String = Nothing
         Public PLAN_EMERGENCY_NM As String = Nothing
+        Public REG_STATUS_NM As String = Nothing
+        Public REG_STATUS_RNM As String = Nothing
+        Public REG_STATUS_FIXED_CD1 As String = Nothing
+        ''' <summary>入院科・退院科・主科の表示 (画面が設定する)</summary>
+        Public HSP_FLG_DSP As String = Nothing
+        Public OUT_HSP_FLG_DSP As String = Nothing
+        Public MAIN_DPM_FLG_DSP As String = Nothing
 #End Region
 
         ''' <summary>複製を返す</summary>

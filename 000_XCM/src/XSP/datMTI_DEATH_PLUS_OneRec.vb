@@ -10,19 +10,23 @@ Namespace XSP
         Public PATIENT_NO As String = Nothing
         Public AFTER_OPE_DEATH_DIV As String = Nothing
         Public AUTOPSY_CHK As String = Nothing
+        Public AUTOPSY_NO As String = Nothing
         Public DEATH_AGE As Integer = 0
         Public DEATH_DAY_AGE As Integer = 0
         Public DEATH_DIV As String = Nothing
         Public DEATH_DT As Date = Nothing
         Public DEATH_LCT_CD As String = Nothing
         Public DEATH_MONTH_AGE As Integer = 0
+        Public DEATH_REMARKS As String = Nothing
         Public DEATH_TIME As String = Nothing
         Public LASTUPDUSER_CD As String = Nothing
         Public LASTUPD_DT As Date = Nothing
 #End Region
 
 #Region "マスタ名称など"
+        Public DEATH_LCT_NM As String = Nothing
         Public DEATH_LCT_RNM As String = Nothing
+        Public DEATH_DIV_NM As String = Nothing
         Public DEATH_LCT_FIXED_CD As String = Nothing
 #End Region
 

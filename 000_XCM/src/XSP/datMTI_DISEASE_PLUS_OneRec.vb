@@ -69,7 +69,7 @@ Namespace XSP
 #End Region
 
 #Region "マスタ名称など"
-        Public DISEASE_DIV_DSPORDER As Integer = 0
+        Public DISEASE_DIV_DSPORDER As Integer? = Nothing
         Public DISEASE_DIV_FIXED_CD As String = Nothing
         Public DISEASE_DIV_NM As String = Nothing
         Public DISEASE_DIV_RNM As String = Nothing

@@ -9,7 +9,6 @@ Namespace XSP
 #Region "MTI_DPC の列"
         Public PATIENT_NO As String = Nothing
         Public HSP_HISTORY_NO As Integer = 0
-        Public CH_NO As Integer = 0
         Public DEPT_CD As String = Nothing
         Public DPC_001 As String = Nothing
         Public DPC_002 As String = Nothing

@@ -89,6 +89,9 @@ Namespace XSP
         Public HSP_INFECTION_CHK_NM As String = Nothing
         Public TAKE_AMBULANCE_CHK_NM As String = Nothing
         Public PLAN_EMERGENCY_NM As String = Nothing
+        Public HSP_AIM_NM As String = Nothing
+        Public HSP_FORM_NM As String = Nothing
+        Public LAST_SELF_OTHER_HSP_DIV_NM As String = Nothing
 #End Region
 
         ''' <summary>複製を返す</summary>

@@ -73,6 +73,15 @@ Namespace XSP
             Return DirectCast(Me.MemberwiseClone(), datMTI_MED_COST_DETAILS_PLUS_OneRec)
         End Function
 
+        ''' <summary>キー (患者番号・医療費日付・連番) を返す</summary>
+        Public Function KeyCopy() As datMTI_MED_COST_DETAILS_KeyRec
+            Dim ret As New datMTI_MED_COST_DETAILS_KeyRec
+            ret.PATIENT_NO = PATIENT_NO
+            ret.MED_COST_DATE = MED_COST_DATE
+            ret.SERIAL_NO = SERIAL_NO
+            Return ret
+        End Function
+
     End Class
 
 End Namespace

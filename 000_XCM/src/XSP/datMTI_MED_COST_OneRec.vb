@@ -61,6 +61,11 @@ Namespace XSP
         Public NEW_REG_DT As Date = Nothing
 #End Region
 
+        ''' <summary>複製を返す</summary>
+        Public Function Copy() As datMTI_MED_COST_OneRec
+            Return DirectCast(Me.MemberwiseClone(), datMTI_MED_COST_OneRec)
+        End Function
+
     End Class
 
 End Namespace

@@ -18,6 +18,11 @@ Namespace XSP
         Public OPE_DOCTOR_DIV As String = Nothing
 #End Region
 
+        ''' <summary>複製を返す</summary>
+        Public Function Copy() As datMTI_OPE_DOCTOR_OneRec
+            Return DirectCast(Me.MemberwiseClone(), datMTI_OPE_DOCTOR_OneRec)
+        End Function
+
     End Class
 
 End Namespace

@@ -60,8 +60,8 @@ Namespace XSP
 
 #Region "マスタ名称など"
         Public ANESTHESIA_NM As String = Nothing
-        Public OPE_COUNT As Integer = 0
-        Public OPE_DIV_DSPORDER As Integer = 0
+        Public OPE_COUNT As String = Nothing
+        Public OPE_DIV_DSPORDER As Integer? = Nothing
         Public OPE_DIV_FIXED_CD As String = Nothing
         Public OPE_DIV_NM As String = Nothing
         Public OPE_DIV_RNM As String = Nothing

@@ -66,6 +66,11 @@ Namespace XSP
         Public OTHER_DEPT52 As String = Nothing
 #End Region
 
+        ''' <summary>複製を返す</summary>
+        Public Function Copy() As datMTI_OTHER_DEPT_OneRec
+            Return DirectCast(Me.MemberwiseClone(), datMTI_OTHER_DEPT_OneRec)
+        End Function
+
     End Class
 
 End Namespace

@@ -24,7 +24,7 @@ Namespace XSP
         Public M_GRP_CD As String = Nothing
         Public NEW_REG_DT As Date = Nothing
         Public REMARKS1 As String = Nothing
-        Public REMARKS2 As Double = 0
+        Public REMARKS2 As Double? = Nothing
         Public SCORE_CD As String = Nothing
         Public TEST_DIV As String = Nothing
         Public TEST_DT As Date = Nothing
@@ -32,7 +32,7 @@ Namespace XSP
 #End Region
 
 #Region "マスタ名称など"
-        Public TEST_DIV_DSPORDER As Integer = 0
+        Public TEST_DIV_DSPORDER As Integer? = Nothing
         Public TEST_DIV_FIXED_CD As String = Nothing
         Public TEST_DIV_NM As String = Nothing
         Public TEST_DIV_RNM As String = Nothing

@@ -28,6 +28,19 @@ Namespace XSP
         Public M_GRP_CD As String = Nothing
         Public NONDSP_FLG As Integer = 0
         Public S_GRP_CD As String = Nothing
+        Public RECEIPT_CD As String = Nothing
+        Public DISEASE_EXCHANGE_CD As String = Nothing
+#End Region
+
+#Region "分類の名称 (MTM_DISEASE_GRP)"
+        Public L_GRP_NM As String = Nothing
+        Public M_GRP_NM As String = Nothing
+        Public S_GRP_NM As String = Nothing
+        Public GRP300_NM As String = Nothing
+        Public A_GRP_NM As String = Nothing
+        Public B_GRP_NM As String = Nothing
+        Public C_GRP_NM As String = Nothing
+        Public DEATH_GRP_NM As String = Nothing
 #End Region
 
         ''' <summary>複製を返す</summary>

@@ -1,4 +1,4 @@
-Namespace XSP
+Namespace XCM
 
     ''' <summary>
     ''' （説明）XTI_LASTVALUE の１レコード
