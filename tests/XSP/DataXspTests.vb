@@ -1,4 +1,4 @@
-' XSP のデータアクセスクラス: 入退院・科歴の削除の範囲、番号の採番、マスタ名称付きの読込、貸出物の単位、権限
+' XSP のデータアクセスクラス: 入退院・科歴の削除の範囲、番号の採番、マスタ名称付きの読込、貸出物の単位、権限、キーのレコード
 Imports XCM
 Imports XSP
 
@@ -134,6 +134,19 @@ Public Class DataXspTests
         Assert.Equal("3", byCd("2").FIXED_CD1)
         ' 3 (患者単位): (P, 0, 0) の科独自
         Assert.Equal("03", byCd("3").MNGSTATUS_CD)
+    End Sub
+
+    <Fact>
+    Public Sub 医療費明細と貸出品目のキーは値で並び_同じ値のキーで見つかる()
+        Dim sl As New SortedList
+        sl.Add(New datMTI_MED_COST_DETAILS_KeyRec With {.PATIENT_NO = P, .MED_COST_DATE = #2/1/2020#, .SERIAL_NO = 1}, "b")
+        sl.Add(New datMTI_MED_COST_DETAILS_KeyRec With {.PATIENT_NO = P, .MED_COST_DATE = #1/1/2020#, .SERIAL_NO = 2}, "a")
+        Assert.Equal("a", sl.GetByIndex(0))
+        Assert.True(sl.ContainsKey(New datMTI_MED_COST_DETAILS_KeyRec With {.PATIENT_NO = P, .MED_COST_DATE = #2/1/2020#, .SERIAL_NO = 1}))
+        Dim sl2 As New SortedList
+        sl2.Add(New datMTI_LENDITM_KeyRec With {.PATIENT_NO = P, .HSP_HISTORY_NO = 1, .CH_NO = 2}, "x")
+        Assert.True(sl2.ContainsKey(New datMTI_LENDITM_KeyRec With {.PATIENT_NO = P, .HSP_HISTORY_NO = 1, .CH_NO = 2}))
+        Assert.False(sl2.ContainsKey(New datMTI_LENDITM_KeyRec With {.PATIENT_NO = P, .HSP_HISTORY_NO = 1, .CH_NO = 0}))
     End Sub
 
     <Fact>
