@@ -494,6 +494,17 @@ Namespace XCM
         Commit = 1
         Rollback = 2
     End Enum
+
+    ''' <summary>
+    ''' （説明）トランザクションを持つ接続 (clsDB と同じ。開始・確定・取消は ctlTran)
+    ''' </summary>
+    Public Class clsTran
+        Inherits clsDB
+
+        Public Sub New(ByVal pConfig As clsConfigData, Optional ByVal pLogOut As Boolean = False)
+            MyBase.New(pConfig, pLogOut)
+        End Sub
+    End Class
 #End Region
 
 End Namespace
