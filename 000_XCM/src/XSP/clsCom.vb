@@ -290,6 +290,40 @@ Namespace XSP
         End Function
 
         ''' <summary>
+        ''' フラグの列の表示 (列名_DSP) を返す SELECT 句の項目 (値は flgDspParams のパラメータ)
+        ''' </summary>
+        ''' <param name="pAlias">テーブルの別名</param>
+        ''' <param name="pCols">フラグの列名</param>
+        Friend Shared Function sqlFlgDsp(ByVal pAlias As String, ByVal ParamArray pCols() As String) As String
+            Dim sb As New System.Text.StringBuilder
+            For Each col As String In pCols
+                sb.Append(", CASE ISNULL(" & pAlias & "." & col & ", @CheckOff) WHEN @CheckOn THEN @CheckOnDisp ELSE @CheckOffDisp END AS " & col & "_DSP")
+            Next
+            Return sb.ToString()
+        End Function
+
+        ''' <summary>
+        ''' パラメータ (名前, 値 の組) にフラグの表示のパラメータ (チェックの値と表示) を加える
+        ''' </summary>
+        Friend Shared Function flgDspParams(ByVal ParamArray pParams() As Object) As Object()
+            Dim ret As New List(Of Object)(pParams)
+            Using dt As DataTable = XCM.clsConst.getCheckBox()
+                ret.AddRange(New Object() {"@CheckOff", CInt(XCM.clsConst.Enum_CheckBox_Flg.Unchecked), _
+                                           "@CheckOn", CInt(XCM.clsConst.Enum_CheckBox_Flg.Checked), _
+                                           "@CheckOffDisp", getDtValueShared(dt, CInt(XCM.clsConst.Enum_CheckBox_Flg.Unchecked)), _
+                                           "@CheckOnDisp", getDtValueShared(dt, CInt(XCM.clsConst.Enum_CheckBox_Flg.Checked))})
+            End Using
+            Return ret.ToArray()
+        End Function
+
+        ''' <summary>チェックの表示の表 (CHK_CD, CHK_NM) からコードの表示を返す</summary>
+        Private Shared Function getDtValueShared(ByVal pTable As DataTable, ByVal pCd As Integer) As String
+            Dim rows() As DataRow = pTable.Select("CHK_CD = '" & pCd.ToString() & "'")
+            If rows.Length = 0 Then Return String.Empty
+            Return rows(0)("CHK_NM").ToString()
+        End Function
+
+        ''' <summary>
         ''' レコードまたは DataRow の更新者・更新日時を今の利用者・日時にする
         ''' </summary>
         Friend Shared Sub setUpdInfo(ByVal pRec As Object)

@@ -58,6 +58,9 @@ Namespace XSP
             Return clsCom.getTable(db, _
                 "SELECT A.*, G.GENDER_NM, S1.APGARSCORE AS APGARSCORE1, S5.APGARSCORE AS APGARSCORE5" & _
                 ", P1.CNT_RNM AS CB_PTN_NM1, P2.CNT_RNM AS CB_PTN_NM2, P3.CNT_RNM AS CB_PTN_NM3, P4.CNT_RNM AS CB_PTN_NM4" & _
+                ", B.BLOODTYPE_NM AS CHD_BLOODTYPE_NM, R.RH_NM AS CHD_RH_NM" & _
+                clsCom.sqlFlgDsp("A", "CHD_CB_CHK1", "CHD_CB_CHK2", "CHD_CB_CHK3", "CHD_CB_CHK4", "CHD_CB_CHK5", _
+                                 "DEFORMITY", "IMMATURE", "STILLBIRTH") & _
                 " FROM MTI_CB_CHILD AS A" & _
                 " LEFT JOIN MTM_CB_GENDER AS G ON A.GENDER_CD = G.GENDER_CD" & _
                 " LEFT JOIN MTM_CB_APGARSCORE AS S1 ON A.APGARSCORE_1MIN = S1.APGARSCORE_CD" & _
@@ -66,10 +69,12 @@ Namespace XSP
                 " LEFT JOIN MTM_CB_DIV_CNT AS P2 ON P2.ITEM_CD = @ITEM_CD2 AND A.CB_PTN2 = P2.CNT_CD" & _
                 " LEFT JOIN MTM_CB_DIV_CNT AS P3 ON P3.ITEM_CD = @ITEM_CD3 AND A.CB_PTN3 = P3.CNT_CD" & _
                 " LEFT JOIN MTM_CB_DIV_CNT AS P4 ON P4.ITEM_CD = @ITEM_CD4 AND A.CB_PTN4 = P4.CNT_CD" & _
+                " LEFT JOIN MTM_CB_BLOODTYPE AS B ON A.CHD_BLOODTYPE_CD = B.BLOODTYPE_CD" & _
+                " LEFT JOIN MTM_CB_RH AS R ON A.CHD_RH_CD = R.RH_CD" & _
                 " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO" & _
                 " ORDER BY A.CB_SERIAL_NO", _
-                "@ITEM_CD1", pPtnItemCd1, "@ITEM_CD2", pPtnItemCd2, "@ITEM_CD3", pPtnItemCd3, "@ITEM_CD4", pPtnItemCd4, _
-                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo)
+                clsCom.flgDspParams("@ITEM_CD1", pPtnItemCd1, "@ITEM_CD2", pPtnItemCd2, "@ITEM_CD3", pPtnItemCd3, "@ITEM_CD4", pPtnItemCd4, _
+                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo))
         End Function
 #End Region
 

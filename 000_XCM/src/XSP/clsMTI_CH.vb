@@ -15,8 +15,8 @@ Namespace XSP
                                         ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer) As datMTI_CH_PLUS_OneRec
             Return DirectCast(clsCom.getOneRec(db, GetType(datMTI_CH_PLUS_OneRec), _
                 sqlMTI_CH.sqlSelChPlus & _
-                " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO", _
-                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo), datMTI_CH_PLUS_OneRec)
+                " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO", clsCom.flgDspParams( _
+                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo)), datMTI_CH_PLUS_OneRec)
         End Function
 
         ''' <summary>
@@ -34,8 +34,8 @@ Namespace XSP
             Return DirectCast(clsCom.getOneRec(db, GetType(datMTI_CH_PLUS_OneRec), _
                 sqlMTI_CH.sqlSelChPlus & _
                 " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND " & col & " <> 0" & _
-                " ORDER BY A.CH_NO DESC", _
-                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo), datMTI_CH_PLUS_OneRec)
+                " ORDER BY A.CH_NO DESC", clsCom.flgDspParams( _
+                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo)), datMTI_CH_PLUS_OneRec)
         End Function
 
         ''' <summary>
@@ -56,8 +56,8 @@ Namespace XSP
                                      ByVal pHspHistoryNo As Integer) As ArrayList
             Return clsCom.getList(db, GetType(datMTI_CH_PLUS_OneRec), _
                 sqlMTI_CH.sqlSelChPlus & _
-                " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO ORDER BY A.CH_NO", _
-                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo)
+                " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO ORDER BY A.CH_NO", clsCom.flgDspParams( _
+                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo))
         End Function
 
         ''' <summary>
@@ -66,8 +66,8 @@ Namespace XSP
         ''' <returns>datMTI_CH_PLUS_OneRec のリスト</returns>
         Public Function getChPlusPatient(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As ArrayList
             Return clsCom.getList(db, GetType(datMTI_CH_PLUS_OneRec), _
-                sqlMTI_CH.sqlSelChPlus & " WHERE A.PATIENT_NO = @PATIENT_NO ORDER BY A.HSP_HISTORY_NO, A.CH_NO", _
-                "@PATIENT_NO", pPatientNo)
+                sqlMTI_CH.sqlSelChPlus & " WHERE A.PATIENT_NO = @PATIENT_NO ORDER BY A.HSP_HISTORY_NO, A.CH_NO", clsCom.flgDspParams( _
+                "@PATIENT_NO", pPatientNo))
         End Function
 
         ''' <summary>
@@ -237,8 +237,8 @@ Namespace XSP
         ''' <summary>１入退院分の科歴情報 (マスタ名称付き) を科歴番号順に DataTable で取得する</summary>
         Public Function getChPlusHspDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer) As DataTable
             Return clsCom.getTable(db, sqlMTI_CH.sqlSelChPlus & _
-                " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO ORDER BY A.CH_NO", _
-                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo)
+                " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO ORDER BY A.CH_NO", clsCom.flgDspParams( _
+                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo))
         End Function
 
         ''' <summary>１入退院分の科歴情報 (マスタ名称付き) を DataTable で取得する (接続はこの中で開く)</summary>
@@ -251,7 +251,7 @@ Namespace XSP
         ''' <summary>１患者分の科歴情報 (マスタ名称付き) を入退院歴番号・科歴番号順に DataTable で取得する</summary>
         Public Function getChPlusPatientDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As DataTable
             Return clsCom.getTable(db, sqlMTI_CH.sqlSelChPlus & _
-                " WHERE A.PATIENT_NO = @PATIENT_NO ORDER BY A.HSP_HISTORY_NO, A.CH_NO", "@PATIENT_NO", pPatientNo)
+                " WHERE A.PATIENT_NO = @PATIENT_NO ORDER BY A.HSP_HISTORY_NO, A.CH_NO", clsCom.flgDspParams("@PATIENT_NO", pPatientNo))
         End Function
 #End Region
 

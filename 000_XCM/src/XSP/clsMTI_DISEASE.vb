@@ -8,7 +8,19 @@ Namespace XSP
 
 #Region "SQL"
         ''' <summary>病名情報とマスタの名称 (WHERE 句は後に付ける)</summary>
-        Private Const SQL_SEL_PLUS As String = "SELECT A.*, D.DISEASE_DIV_NM, D.DISEASE_DIV_RNM, D.FIXED_CD AS DISEASE_DIV_FIXED_CD, D.DSPORDER AS DISEASE_DIV_DSPORDER FROM MTI_DISEASE AS A LEFT JOIN MTM_DISEASE_DIV AS D ON A.DISEASE_DIV = D.DISEASE_DIV_CD"
+        ''' <remarks>パラメータは clsCom.flgDspParams (フラグの表示)</remarks>
+        Private Shared ReadOnly SQL_SEL_PLUS As String = _
+            "SELECT A.*, D.DISEASE_DIV_NM, D.DISEASE_DIV_RNM, D.FIXED_CD AS DISEASE_DIV_FIXED_CD, D.DSPORDER AS DISEASE_DIV_DSPORDER" & _
+            ", O.DISEASE_OUTCOME_NM, O.DISEASE_OUTCOME_RNM, O.FIXED_CD AS DISEASE_OUTCOME_FIXED_CD" & _
+            ", R.REG_STATUS_RNM AS CNR_REG_STATUS_NM, R.REG_STATUS_RNM AS CNR_REG_STATUS_RNM, R.FIXED_CD AS CNR_REG_STATUS_FIXED_CD" & _
+            ", L.CAUSE_L_GRP_NM" & _
+            clsCom.sqlFlgDsp("A", "AFTER_HSP_DISEASE_FLG", "DEATH_CAUSE_FLG", "DEATH_DISEASE_FLG", "DIRECT_DEATH_CAUSE_FLG_V3", _
+                             "DIRECT_DEATH_DISEASE_FLG", "DISEASE_MED_RES_FLG1", "DISEASE_MED_RES_FLG2", "HSP_CHANCE_DISEASE_FLG", _
+                             "HSP_DISEASE_FLG") & _
+            " FROM MTI_DISEASE AS A LEFT JOIN MTM_DISEASE_DIV AS D ON A.DISEASE_DIV = D.DISEASE_DIV_CD" & _
+            " LEFT JOIN MTM_DISEASE_OUTCOME AS O ON A.DISEASE_OUTCOME_CD = O.DISEASE_OUTCOME_CD" & _
+            " LEFT JOIN MTM_CNR_REG_STATUS AS R ON A.CNR_REG_STATUS_CD = R.REG_STATUS_CD" & _
+            " LEFT JOIN MTM_CAUSE_LGRP AS L ON A.CAUSE_L_GRP_CD = L.CAUSE_L_GRP_CD"
 #End Region
 
 #Region "コンストラクタ"
@@ -47,12 +59,12 @@ Namespace XSP
         ''' <summary>１科歴分をマスタの名称付きで取得する</summary>
         ''' <returns>datMTI_DISEASE_PLUS_OneRec のリスト</returns>
         Public Function getDiseasePlusCh(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer) As ArrayList
-            Return clsCom.getList(db, GetType(datMTI_DISEASE_PLUS_OneRec), SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO" & getOrder(), "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo)
+            Return clsCom.getList(db, GetType(datMTI_DISEASE_PLUS_OneRec), SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO" & getOrder(), clsCom.flgDspParams("@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo))
         End Function
 
         ''' <summary>１科歴分をマスタの名称付きで DataTable で取得する</summary>
         Public Function getDiseasePlusChDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer) As DataTable
-            Return clsCom.getTable(db, SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO" & getOrder(), "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo)
+            Return clsCom.getTable(db, SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO" & getOrder(), clsCom.flgDspParams("@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo))
         End Function
 
         ''' <summary>１科歴分をマスタの名称付きで DataTable で取得する (接続はこの中で開く)</summary>
@@ -64,12 +76,12 @@ Namespace XSP
 
         ''' <summary>１入退院分をマスタの名称付きで DataTable で取得する</summary>
         Public Function getDiseasePlusHspDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer) As DataTable
-            Return clsCom.getTable(db, SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & getOrder(), "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo)
+            Return clsCom.getTable(db, SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO" & getOrder(), clsCom.flgDspParams("@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo))
         End Function
 
         ''' <summary>１患者分をマスタの名称付きで DataTable で取得する</summary>
         Public Function getDiseasePlusPatientDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As DataTable
-            Return clsCom.getTable(db, SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO" & getOrder(), "@PATIENT_NO", pPatientNo)
+            Return clsCom.getTable(db, SQL_SEL_PLUS & " WHERE A.PATIENT_NO = @PATIENT_NO" & getOrder(), clsCom.flgDspParams("@PATIENT_NO", pPatientNo))
         End Function
 
         ''' <summary>DataRow からレコードを作る</summary>

@@ -8,7 +8,11 @@ Namespace XSP
 
 #Region "SQL"
         ''' <summary>救命救急情報とマスタの名称 (WHERE 句は後に付ける)</summary>
-        Private Const SQL_SEL_PLUS As String = "SELECT A.*, V.SEVERE_DIV_NM FROM MTI_EMERGENCY AS A LEFT JOIN MTM_EMERGENCY_SEVERE_DIV AS V ON A.SEVERE_CD = V.SEVERE_DIV_CD"
+        Private Const SQL_SEL_PLUS As String = _
+            "SELECT A.*, V.SEVERE_DIV_NM, I.IN_METHOD_NM, O.OUT_METHOD_NM" & _
+            " FROM MTI_EMERGENCY AS A LEFT JOIN MTM_EMERGENCY_SEVERE_DIV AS V ON A.SEVERE_CD = V.SEVERE_DIV_CD" & _
+            " LEFT JOIN MTM_EMERGENCY_IN_METHOD AS I ON A.IN_METHOD_CD = I.IN_METHOD_CD" & _
+            " LEFT JOIN MTM_EMERGENCY_OUT_METHOD AS O ON A.OUT_METHOD_CD = O.OUT_METHOD_CD"
 #End Region
 
 #Region "取得・更新・削除"

@@ -27,8 +27,8 @@ Namespace XSP
             eDpcFlg = MainDpm
         End Enum
 
-        ''' <summary>科歴とマスタの名称 (WHERE 句は呼出側で付ける)</summary>
-        Public Const sqlSelChPlus As String = _
+        ''' <summary>科歴とマスタの名称、入院科・退院科・主科の表示 (WHERE 句は呼出側で付ける。パラメータは clsCom.flgDspParams)</summary>
+        Public Shared ReadOnly sqlSelChPlus As String = _
             "SELECT A.*" & _
             ", B.DEPT_NM, B.DEPT_RNM, C.WARD_NM, C.WARD_RNM, G.STAFF_NM AS DOCTOR_NM" & _
             ", D.HSP_CNL_NM AS START_CNL_NM, D.HSP_CNL_RNM AS START_CNL_RNM, D.FIXED_CD AS START_CNL_FIXED_CD, D.FIXED_CD3 AS START_CNL_FIXED_CD3" & _
@@ -37,6 +37,7 @@ Namespace XSP
             ", F.FIXED_CD AS END_OUTCOME_FIXED_CD" & _
             ", L.CHK_NM AS TAKE_AMBULANCE_CHK_NM, M.PLAN_EMERGENCY_NM" & _
             ", R.REG_STATUS_NM, R.REG_STATUS_RNM, R.FIXED_CD1 AS REG_STATUS_FIXED_CD1" & _
+            clsCom.sqlFlgDsp("A", "HSP_FLG", "OUT_HSP_FLG", "MAIN_DPM_FLG") & _
             " FROM MTI_CH AS A" & _
             " LEFT JOIN MTM_DEPT AS B ON A.DEPT_CD = B.DEPT_CD" & _
             " LEFT JOIN MTM_WARD AS C ON A.WARD_CD = C.WARD_CD" & _
