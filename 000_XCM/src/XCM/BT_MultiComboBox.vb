@@ -97,6 +97,17 @@ Namespace XCM
             End Get
         End Property
 
+        ''' <summary>選択行の位置 (-1 で未選択。データ連結中も一度で外れるようにする)</summary>
+        Public Overrides Property SelectedIndex As Integer
+            Get
+                Return MyBase.SelectedIndex
+            End Get
+            Set(ByVal value As Integer)
+                MyBase.SelectedIndex = value
+                If value = -1 AndAlso MyBase.SelectedIndex <> -1 Then MyBase.SelectedIndex = -1
+            End Set
+        End Property
+
         ''' <summary>入力欄の文字。設定するとコードが一致する行を選ぶ</summary>
         Public Overrides Property Text As String
             Get

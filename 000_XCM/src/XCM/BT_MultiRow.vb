@@ -13,7 +13,7 @@ Namespace XCM
     ''' イベントの Index は DataSource.Rows の添字、DetailIndex は表示上の行位置 (Rows の添字)。
     ''' </remarks>
     Public Class BT_MultiRow
-        Inherits UserControl
+        Inherits Panel
 
 #Region "内部クラス"
         ''' <summary>
@@ -116,10 +116,10 @@ Namespace XCM
         Private _allowUserToAddRows As Boolean = False
         ''' <summary>行の表示中 (入力の書き戻しとイベントを止める)</summary>
         Private _binding As Boolean = False
-        ''' <summary>テンプレートの文字色・フォント・背景色 (コントロール名ごと)</summary>
+        ''' <summary>テンプレートの背景色、文字色・フォント (コントロール名ごと)</summary>
         Private ReadOnly dicOrgForeColor As New Dictionary(Of String, Color)
         Private ReadOnly dicOrgFont As New Dictionary(Of String, Font)
-        Private ReadOnly dicOrgBackColor As New Dictionary(Of String, Color)
+        Private _orgDetailBackColor As Color = Color.Empty
         ''' <summary>DetailVisible/DetailForeColor/DetailFontStyle の設定 (後から作る行にも使う)</summary>
         Private ReadOnly dicDetailVisible As New Dictionary(Of String, Boolean)
         Private ReadOnly dicDetailForeColor As New Dictionary(Of String, Color)
@@ -128,6 +128,8 @@ Namespace XCM
 
 #Region "コンストラクタ"
         Public Sub New()
+            '一覧そのものがフォーカスを受けて行のキー操作を受ける
+            SetStyle(ControlStyles.Selectable, True)
             pnlBody = New Panel With {.Dock = DockStyle.Fill, .AutoScroll = True}
             pnlHeader = New Panel With {.Dock = DockStyle.Top, .Height = 0}
             Controls.Add(pnlBody)
@@ -377,7 +379,13 @@ Namespace XCM
             End If
             If tp Is Nothing Then
                 For Each asm As Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies()
-                    tp = Array.Find(asm.GetTypes(), Function(t) t.Name = pName AndAlso GetType(Control).IsAssignableFrom(t))
+                    Dim types As Type()
+                    Try
+                        types = asm.GetTypes()
+                    Catch ex As Reflection.ReflectionTypeLoadException
+                        types = ex.Types
+                    End Try
+                    tp = Array.Find(types, Function(t) t IsNot Nothing AndAlso t.Name = pName AndAlso GetType(Control).IsAssignableFrom(t))
                     If tp IsNot Nothing Then Exit For
                 Next
             End If
@@ -400,15 +408,6 @@ Namespace XCM
             Dim d As BT_MultiRowDetail = DirectCast(createTemplate(DetailControlName), BT_MultiRowDetail)
             d.OrgSize = d.Size
             d.BorderStyle = DetailBorderStyle
-            '最初の行でテンプレートの色・フォントを控える
-            If dicOrgBackColor.Count = 0 Then
-                dicOrgBackColor(d.Name) = d.BackColor
-                For Each ctl As Control In getAllControls(d)
-                    dicOrgForeColor(ctl.Name) = ctl.ForeColor
-                    dicOrgFont(ctl.Name) = ctl.Font
-                    dicOrgBackColor(ctl.Name) = ctl.BackColor
-                Next
-            End If
             For Each it As clsItem In Items
                 If Not it.Visible Then
                     Dim ctl As Control = d.Control(it.ControlName)
@@ -427,6 +426,14 @@ Namespace XCM
             hookControls(d, True)
             AddHandler d.Validated, AddressOf detail_Validated
             pnlBody.Controls.Add(d)
+            '最初の行でテンプレートの色・フォントを控える (一覧に置いて引き継ぐ値が決まってから)
+            If _orgDetailBackColor.IsEmpty Then
+                _orgDetailBackColor = d.BackColor
+                For Each ctl As Control In getAllControls(d)
+                    dicOrgForeColor(ctl.Name) = ctl.ForeColor
+                    dicOrgFont(ctl.Name) = ctl.Font
+                Next
+            End If
             lstDetail.Add(d)
             d.ViewIndex = lstDetail.Count - 1
             RaiseEvent DetailInit(d, New MultiRowEventArgs(-1, d.ViewIndex, d))
@@ -682,23 +689,28 @@ Namespace XCM
             Next
         End Sub
 
-        ''' <summary>行の背景色 (選択 → 交互 → 明細 → テンプレート)</summary>
+        ''' <summary>
+        ''' 行の背景色 (交互 → 明細 → テンプレート)。選択行は SpecialSelectedControl (なければ行) を選択色にする
+        ''' </summary>
         Private Sub setRowBackColor(ByVal d As BT_MultiRowDetail)
-            Dim target As Control = d
-            If Not String.IsNullOrEmpty(SpecialSelectedControl) Then target = If(d.Control(SpecialSelectedControl), d)
+            Dim target As Control = Nothing
+            If Not String.IsNullOrEmpty(SpecialSelectedControl) Then target = d.Control(SpecialSelectedControl)
             Dim bc As Color
             Select Case True
-                Case d.ViewIndex = _selectedView AndAlso Not SelectionDetailBackColor.IsEmpty
-                    bc = SelectionDetailBackColor
                 Case d.ViewIndex < lstAlternate.Count AndAlso lstAlternate(d.ViewIndex) AndAlso Not AlternateDetailBackColor.IsEmpty
                     bc = AlternateDetailBackColor
                 Case Not DetailBackColor.IsEmpty
                     bc = DetailBackColor
-                Case dicOrgBackColor.TryGetValue(target.Name, bc)
                 Case Else
-                    Return
+                    bc = _orgDetailBackColor
             End Select
-            If target.BackColor <> bc Then target.BackColor = bc
+            Dim selected As Boolean = d.ViewIndex = _selectedView AndAlso Not SelectionDetailBackColor.IsEmpty
+            setBackColor(d, If(selected AndAlso target Is Nothing, SelectionDetailBackColor, bc))
+            If target IsNot Nothing Then setBackColor(target, If(selected, SelectionDetailBackColor, bc))
+        End Sub
+
+        Private Shared Sub setBackColor(ByVal ctl As Control, ByVal pColor As Color)
+            If Not pColor.IsEmpty AndAlso ctl.BackColor <> pColor Then ctl.BackColor = pColor
         End Sub
 
         ''' <summary>
@@ -726,9 +738,9 @@ Namespace XCM
             syncHeaderScroll()
         End Sub
 
-        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        Protected Overrides Sub OnCreateControl()
             ensureHeader()
-            MyBase.OnLoad(e)
+            MyBase.OnCreateControl()
         End Sub
 #End Region
 
