@@ -220,7 +220,11 @@ Namespace XCM
                 Dim x As Integer = e.Bounds.Left
                 For i As Integer = 0 To cols.Count - 1
                     Dim w As Integer = getColPixel(i)
-                    If w = 0 OrElse i = cols.Count - 1 Then w = e.Bounds.Right - x
+                    If i = cols.Count - 1 Then
+                        w = e.Bounds.Right - x
+                    ElseIf w = 0 Then
+                        w = TextRenderer.MeasureText(cols(i), e.Font).Width + 8
+                    End If
                     TextRenderer.DrawText(e.Graphics, cols(i), e.Font, New Rectangle(x, e.Bounds.Top, w, e.Bounds.Height), _
                                           e.ForeColor, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.NoPrefix)
                     x += w

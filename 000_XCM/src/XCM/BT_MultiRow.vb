@@ -194,10 +194,12 @@ Namespace XCM
                 Return _dataSource
             End Get
             Set(ByVal value As Object)
+                '空のまま (デザイナの初期化) は何もしない
+                If value Is Nothing AndAlso _dataSource Is Nothing Then Return
                 _dataSource = value
                 _selectedView = -1
                 lstAlternate.Clear()
-                If Not DesignMode AndAlso (value IsNot Nothing OrElse lstDetail.Count > 0) Then bindAll()
+                bindAll()
                 RaiseEvent DataSourceChanged(Me, EventArgs.Empty)
                 RaiseEvent DataBindingComplete(Me, EventArgs.Empty)
             End Set
