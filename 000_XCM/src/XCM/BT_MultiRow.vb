@@ -484,7 +484,7 @@ Namespace XCM
 
 #Region "表示"
         ''' <summary>DataSource の行 (DefaultView)</summary>
-        Private ReadOnly Property dataView As DataView
+        Private ReadOnly Property currentView As DataView
             Get
                 If TypeOf _dataSource Is DataView Then Return DirectCast(_dataSource, DataView)
                 If TypeOf _dataSource Is DataTable Then Return DirectCast(_dataSource, DataTable).DefaultView
@@ -497,7 +497,7 @@ Namespace XCM
         ''' </summary>
         Private Sub bindAll()
             ensureHeader()
-            Dim dv As DataView = dataView
+            Dim dv As DataView = currentView
             Dim selRow As DataRow = Nothing
             If _selectedView >= 0 AndAlso _selectedView < lstDetail.Count AndAlso lstDetail(_selectedView).Index >= 0 Then
                 Dim tbl As DataTable = dv?.Table
@@ -753,7 +753,7 @@ Namespace XCM
         Private Sub writeBack(ByVal d As BT_MultiRowDetail, ByVal ctl As Control)
             If Not AllowUpdate Then Return
             Dim it As clsItem = DetailProperty(ctl.Name)
-            Dim dv As DataView = dataView
+            Dim dv As DataView = currentView
             If it Is Nothing OrElse String.IsNullOrEmpty(it.DataPropertyName) OrElse dv Is Nothing Then Return
             Dim tbl As DataTable = dv.Table
             If Not tbl.Columns.Contains(it.DataPropertyName) Then Return
