@@ -904,10 +904,19 @@ Namespace XCM
 #Region "キー操作"
         Protected Overrides Function IsInputKey(ByVal keyData As Keys) As Boolean
             Select Case keyData And Keys.KeyCode
-                Case Keys.Up, Keys.Down, Keys.Enter, Keys.Space
+                Case Keys.Up, Keys.Down, Keys.Space
                     Return True
             End Select
             Return MyBase.IsInputKey(keyData)
+        End Function
+
+        ''' <summary>一覧にフォーカスがあるときの Enter は画面の項目移動より先に行の操作 (Row_KeyDown) にする</summary>
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+            If Focused AndAlso keyData = Keys.Enter Then
+                OnKeyDown(New KeyEventArgs(keyData))
+                Return True
+            End If
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End Function
 
         ''' <summary>一覧にフォーカスがあるとき: Row_KeyDown の後、↑↓で選択行を移す</summary>
