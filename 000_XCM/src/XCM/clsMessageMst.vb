@@ -118,6 +118,14 @@ Namespace XCM
         ''' </summary>
         Private Shared Function loadMessages() As Dictionary(Of String, datMessage)
             Dim ret As New Dictionary(Of String, datMessage)(StringComparer.OrdinalIgnoreCase)
+            Dim list As New ArrayList
+            Using db As New clsDB(clsSysMst.ctlConfigData, False)
+                db.setSQL("SELECT MSG_CD, MSG_TEXT FROM XTM_MESSAGE")
+                db.execQuery(GetType(datMessage), list)
+            End Using
+            For Each rec As datMessage In list
+                ret(rec.MSG_CD.Trim) = rec
+            Next
             Return ret
         End Function
 

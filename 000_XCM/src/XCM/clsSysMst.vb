@@ -187,7 +187,21 @@ Namespace XCM
         ''' サインインしている利用者名を取得する (XTM_USER.USER_NM)
         ''' </summary>
         Public Shared Function getLoginName() As String
-            Return If(_loginName, String.Empty)
+            If _loginName Is Nothing Then
+                Dim dt As New DataTable
+                Using db As New clsDB(ctlConfigData, False)
+                    db.setSQLDa("SELECT USER_NM FROM XTM_USER WHERE USER_ID = @USER_ID")
+                    db.setParamDa("@USER_ID", 5)
+                    db.setValDa("@USER_ID", getLoginId())
+                    db.execQueryDa(dt)
+                End Using
+                If dt.Rows.Count > 0 AndAlso Not IsDBNull(dt.Rows(0)("USER_NM")) Then
+                    _loginName = CStr(dt.Rows(0)("USER_NM"))
+                Else
+                    _loginName = String.Empty
+                End If
+            End If
+            Return _loginName
         End Function
         Private Shared _loginName As String = Nothing
 

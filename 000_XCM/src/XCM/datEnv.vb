@@ -248,6 +248,14 @@ Namespace XCM
         ''' </summary>
         Public Sub Load()
             _values.Clear()
+            Dim dt As New DataTable
+            Using db As New clsDB(clsSysMst.ctlConfigData, False)
+                db.setSQLDa("SELECT ENV_NO, ENV_VALUE FROM XTM_ENV")
+                db.execQueryDa(dt)
+            End Using
+            For Each dr As DataRow In dt.Rows
+                _values(CInt(dr("ENV_NO"))) = If(IsDBNull(dr("ENV_VALUE")), String.Empty, CStr(dr("ENV_VALUE")))
+            Next
         End Sub
 
 #End Region
