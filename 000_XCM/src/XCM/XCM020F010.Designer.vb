@@ -141,14 +141,14 @@ Partial Public Class XCM020F010
 
 #End Region
 
-    Friend WithEvents pnl001XCM020F010 As System.Windows.Forms.Panel
-    Friend WithEvents lbl002XCM020F010 As System.Windows.Forms.Label
-    Friend WithEvents btn003XCM020F010 As System.Windows.Forms.Button
-    Friend WithEvents dgv004XCM020F010 As System.Windows.Forms.DataGridView
-    Friend WithEvents c01001XCM020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents c01002XCM020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents c01003XCM020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents c01004XCM020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Public WithEvents pnl001XCM020F010 As System.Windows.Forms.Panel
+    Public WithEvents lbl002XCM020F010 As System.Windows.Forms.Label
+    Public WithEvents btn003XCM020F010 As System.Windows.Forms.Button
+    Public WithEvents dgv004XCM020F010 As System.Windows.Forms.DataGridView
+    Public WithEvents c01001XCM020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Public WithEvents c01002XCM020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Public WithEvents c01003XCM020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Public WithEvents c01004XCM020F010 As System.Windows.Forms.DataGridViewTextBoxColumn
 
 End Class
 
