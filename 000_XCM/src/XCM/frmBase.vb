@@ -236,7 +236,7 @@ Namespace XCM
         ''' <param name="msgCd">メッセージコード (メッセージマスタ)</param>
         ''' <param name="args">埋め込み文字列 (Nothing で終わる)</param>
         Public Function showMsg(ByVal msgCd As String, ByVal ParamArray args() As String) As MsgBoxResult
-            Dim rec As clsMessageMst.datMessage = clsMessageMst.getMessage(msgCd)
+            Dim rec As clsMsg.datMessage = clsMsg.getMessageRec(msgCd)
             Return dspMsg(msgCd, rec.Buttons, MessageBoxDefaultButton.Button1, args)
         End Function
 
@@ -245,7 +245,7 @@ Namespace XCM
         ''' </summary>
         Private Function dspMsg(ByVal msgCd As String, ByVal buttons As MessageBoxButtons, ByVal defaultButton As MessageBoxDefaultButton, _
                                 ByVal args() As String) As MsgBoxResult
-            Dim rec As clsMessageMst.datMessage = clsMessageMst.getMessage(msgCd)
+            Dim rec As clsMsg.datMessage = clsMsg.getMessageRec(msgCd)
             Dim text As String = rec.Format(args)
             log(clsSysMst.logLevel.Normal, "dspMsg", msgCd & " " & text)
             Dim ret As DialogResult = MessageBox.Show(Me, text, rec.Caption(Me.Text), buttons, rec.Icon, defaultButton)
@@ -380,7 +380,7 @@ Namespace XCM
             rec.MSG_CD = msgCd
             rec.CONTROL_NM = ctlName
             rec.ITEM_NM = itemName
-            rec.MSG_TEXT = clsMessageMst.getMessage(msgCd).Format(args)
+            rec.MSG_TEXT = clsMsg.getMessageRec(msgCd).Format(args)
             _errList.Add(rec)
             log(clsSysMst.logLevel.Detail, GetCurrentMethod.Name, msgCd & " " & itemName & " " & rec.MSG_TEXT)
         End Sub

@@ -1,10 +1,10 @@
 Namespace XCM
 
     ''' <summary>
-    ''' （説明）メッセージマスタ (XTM_MESSAGE)
+    ''' （説明）メッセージマスタ (XTM_MESSAGE) のメッセージ
     ''' </summary>
     ''' <remarks>frmBase.confMsg / showMsg が使う。初回参照時に全件を読み込んで保持する。</remarks>
-    Public Class clsMessageMst
+    Public Class clsMsg
 
 #Region "データクラス"
 
@@ -97,13 +97,22 @@ Namespace XCM
         ''' </summary>
         ''' <param name="pMsgCd">メッセージコード</param>
         ''' <returns>メッセージ (マスタに無いときは本文が空)</returns>
-        Public Shared Function getMessage(ByVal pMsgCd As String) As datMessage
+        Public Shared Function getMessageRec(ByVal pMsgCd As String) As datMessage
             SyncLock _lock
                 If _messages Is Nothing Then _messages = loadMessages()
                 Dim rec As datMessage = Nothing
                 If pMsgCd IsNot Nothing AndAlso _messages.TryGetValue(pMsgCd, rec) Then Return rec
             End SyncLock
             Return New datMessage With {.MSG_CD = If(pMsgCd, "")}
+        End Function
+
+        ''' <summary>
+        ''' メッセージ本文を取得する (埋め込み文字列を入れる)
+        ''' </summary>
+        ''' <param name="pMsgCd">メッセージコード</param>
+        ''' <param name="args">埋め込み文字列 (Nothing で終わる)</param>
+        Public Function getMessage(ByVal pMsgCd As String, ByVal ParamArray args() As String) As String
+            Return getMessageRec(pMsgCd).Format(args)
         End Function
 
         ''' <summary>保持しているメッセージを捨てる (次の参照で読み直す)</summary>
