@@ -824,21 +824,22 @@ Namespace XCM
             Return ctrl
         End Function
 
-        ''' <summary>Enter で次の項目へ移動してよいか (改行入力・ドロップダウン中は移動しない)</summary>
+        ''' <summary>Enter で次の項目へ移動してよいか (ドロップダウン中や、Enter を入力とするコントロールでは移動しない)</summary>
         Private Function chkMoveByEnter(ByVal ctrl As Control) As Boolean
-            Select Case True
-                Case ctrl Is Nothing
-                    Return False
-                Case TypeOf ctrl Is TextBoxBase AndAlso DirectCast(ctrl, TextBoxBase).Multiline AndAlso _
-                     TypeOf ctrl Is TextBox AndAlso DirectCast(ctrl, TextBox).AcceptsReturn
-                    Return False
-                Case TypeOf ctrl Is ComboBox AndAlso DirectCast(ctrl, ComboBox).DroppedDown
-                    Return False
-                Case TypeOf ctrl Is DataGridView AndAlso DirectCast(ctrl, DataGridView).IsCurrentCellInEditMode
-                    Return False
-            End Select
+            If ctrl Is Nothing Then Return False
+            If TypeOf ctrl Is ComboBox AndAlso DirectCast(ctrl, ComboBox).DroppedDown Then Return False
+            ' Enter を入力として受け取るコントロール (複数行の入力、一覧など) とその内側では移動しない
+            Dim c As Control = ctrl
+            Do While c IsNot Nothing AndAlso c IsNot Me
+                If CBool(_isInputKey.Invoke(c, New Object() {Keys.Enter})) Then Return False
+                c = c.Parent
+            Loop
             Return True
         End Function
+
+        ''' <summary>Control.IsInputKey (コントロールがそのキーを入力として受け取るか)</summary>
+        Private Shared ReadOnly _isInputKey As Reflection.MethodInfo = _
+            GetType(Control).GetMethod("IsInputKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
 
 #End Region
 
