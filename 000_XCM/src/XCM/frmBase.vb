@@ -90,7 +90,13 @@ Namespace XCM
             ' InitializeComponent() 呼び出しの後で初期化を追加します。
             If Not IsInDesigner() Then
                 _userID = clsSysMst.getLoginId()
-                _userName = clsSysMst.getLoginName()
+                Try
+                    _userName = clsSysMst.getLoginName()
+                Catch ex As Exception
+                    ' 利用者名が読めなくても画面は開く
+                    clsSysMst.log(clsSysMst.logLevel.Fatal, Me.Name, "New", ex.Message)
+                    _userName = String.Empty
+                End Try
             End If
         End Sub
 
@@ -230,7 +236,7 @@ Namespace XCM
         ''' <param name="msgCd">メッセージコード (メッセージマスタ)</param>
         ''' <param name="args">埋め込み文字列 (Nothing で終わる)</param>
         Public Function showMsg(ByVal msgCd As String, ByVal ParamArray args() As String) As MsgBoxResult
-            Dim rec As clsMessageMst.datMessage = clsMessageMst.getMessage(msgCd)
+            Dim rec As clsMsg.datMessage = clsMsg.getMessageRec(msgCd)
             Return dspMsg(msgCd, rec.Buttons, MessageBoxDefaultButton.Button1, args)
         End Function
 
@@ -239,7 +245,7 @@ Namespace XCM
         ''' </summary>
         Private Function dspMsg(ByVal msgCd As String, ByVal buttons As MessageBoxButtons, ByVal defaultButton As MessageBoxDefaultButton, _
                                 ByVal args() As String) As MsgBoxResult
-            Dim rec As clsMessageMst.datMessage = clsMessageMst.getMessage(msgCd)
+            Dim rec As clsMsg.datMessage = clsMsg.getMessageRec(msgCd)
             Dim text As String = rec.Format(args)
             log(clsSysMst.logLevel.Normal, "dspMsg", msgCd & " " & text)
             Dim ret As DialogResult = MessageBox.Show(Me, text, rec.Caption(Me.Text), buttons, rec.Icon, defaultButton)
@@ -374,7 +380,7 @@ Namespace XCM
             rec.MSG_CD = msgCd
             rec.CONTROL_NM = ctlName
             rec.ITEM_NM = itemName
-            rec.MSG_TEXT = clsMessageMst.getMessage(msgCd).Format(args)
+            rec.MSG_TEXT = clsMsg.getMessageRec(msgCd).Format(args)
             _errList.Add(rec)
             log(clsSysMst.logLevel.Detail, GetCurrentMethod.Name, msgCd & " " & itemName & " " & rec.MSG_TEXT)
         End Sub
@@ -818,21 +824,22 @@ Namespace XCM
             Return ctrl
         End Function
 
-        ''' <summary>Enter で次の項目へ移動してよいか (改行入力・ドロップダウン中は移動しない)</summary>
+        ''' <summary>Enter で次の項目へ移動してよいか (ドロップダウン中や、Enter を入力とするコントロールでは移動しない)</summary>
         Private Function chkMoveByEnter(ByVal ctrl As Control) As Boolean
-            Select Case True
-                Case ctrl Is Nothing
-                    Return False
-                Case TypeOf ctrl Is TextBoxBase AndAlso DirectCast(ctrl, TextBoxBase).Multiline AndAlso _
-                     TypeOf ctrl Is TextBox AndAlso DirectCast(ctrl, TextBox).AcceptsReturn
-                    Return False
-                Case TypeOf ctrl Is ComboBox AndAlso DirectCast(ctrl, ComboBox).DroppedDown
-                    Return False
-                Case TypeOf ctrl Is DataGridView AndAlso DirectCast(ctrl, DataGridView).IsCurrentCellInEditMode
-                    Return False
-            End Select
+            If ctrl Is Nothing Then Return False
+            If TypeOf ctrl Is ComboBox AndAlso DirectCast(ctrl, ComboBox).DroppedDown Then Return False
+            ' Enter を入力として受け取るコントロール (複数行の入力、一覧など) とその内側では移動しない
+            Dim c As Control = ctrl
+            Do While c IsNot Nothing AndAlso c IsNot Me
+                If CBool(_isInputKey.Invoke(c, New Object() {Keys.Enter})) Then Return False
+                c = c.Parent
+            Loop
             Return True
         End Function
+
+        ''' <summary>Control.IsInputKey (コントロールがそのキーを入力として受け取るか)</summary>
+        Private Shared ReadOnly _isInputKey As Reflection.MethodInfo = _
+            GetType(Control).GetMethod("IsInputKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
 
 #End Region
 
