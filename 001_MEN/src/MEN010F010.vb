@@ -71,15 +71,6 @@ Partial Public Class MEN010F010
     '**************************************************************************
     '     列挙子定義
     '**************************************************************************
-    Private Enum Enum_RunMode
-        ''' <summary>
-        ''' The values are fixed explicitly, so adding a member does not shift the numbers of the
-        ''' others.
-        ''' </summary>
-        CST_RUNMODE_WARI_BUP = 0
-        CST_RUNMODE_WARI_KOR = 1
-        CST_RUNMODE_WARI_ALL = 2
-    End Enum
 
     ''' <summary>
     ''' The tables stay Nothing until loaded, so callers must check before reading rows.
