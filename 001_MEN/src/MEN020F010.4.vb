@@ -13,16 +13,6 @@ Partial Public Class MEN020F010
 #End Region
 
 #Region "プロパティ"
-    Private Property HspRecOld() As XSP.datMTI_HSP_PLUS_OneRec
-    Private Property HspRecPrevious() As XSP.datMTI_HSP_PLUS_OneRec
-    Private Property ChRecHsp() As XSP.datMTI_CH_PLUS_OneRec
-    Private Property ChRecOutHsp() As XSP.datMTI_CH_PLUS_OneRec
-    Private Property ChRecMainDpm() As XSP.datMTI_CH_PLUS_OneRec
-    Private Property MedCostRec() As XSP.datMTI_MED_COST_OneRec
-    Private Property MedCostRecOld() As XSP.datMTI_MED_COST_OneRec
-    Private Property MedCostDetails() As ArrayList
-    Private Property MedCostDetailsOld() As ArrayList
-    Private Property Asst2ItemMst() As ArrayList
 #End Region
 
 #Region "イベント"

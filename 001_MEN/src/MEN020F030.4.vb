@@ -18,10 +18,6 @@ Partial Public Class MEN020F030
 
     '画面オブジェクト
 
-    ''' <summary>
-    ''' Holds the last detail list received with OK. It is replaced on each OK.
-    ''' </summary>
-    Private Property MedCostDetails As ArrayList '該当月明細情報
 #End Region
 
 #Region "画面イベント処理"

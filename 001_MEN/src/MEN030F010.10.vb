@@ -18,11 +18,6 @@ Partial Public Class MEN030F010
 
 #Region "グローバル変数"
 
-    ''' <summary>変更前入院科情報</summary>
-    Private Property ChRecOld As XSP.datMTI_CH_PLUS_OneRec
-
-    ''' <summary>対診情報</summary>
-    Private Property OtherDeptRec As XSP.datMTI_OTHER_DEPT_OneRec
 #End Region
 
 #Region "コントロール"

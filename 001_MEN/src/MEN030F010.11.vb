@@ -14,8 +14,6 @@ Partial Public Class MEN030F010
     Inherits MEN000F040
 
 #Region " メンバー変数 "
-    '更新前科歴Rec
-    Private ChRecOld As datMTI_CH_PLUS_OneRec
 #End Region
 
 #Region " メソッド "

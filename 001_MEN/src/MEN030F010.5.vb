@@ -18,8 +18,6 @@ Partial Public Class MEN030F010
 #End Region
 
 #Region "プロパティ"
-    Private Property ChRecHsp As datMTI_CH_PLUS_OneRec
-    Private Property ChRecOutHsp As datMTI_CH_PLUS_OneRec
 #End Region
 
 #Region "マルチロウ(医師情報)イベント"

@@ -10,8 +10,6 @@ Partial Public Class MEN030F010
 #End Region
 
 #Region "変数"
-    ''' <summary>直近の科歴クラス</summary>
-    Private WithEvents ChRecPrevious As datMTI_CH_PLUS_OneRec
 #End Region
 
 #Region "コントロールイベント"

@@ -19,13 +19,6 @@ Partial Public Class MEN030F010
     Private Const CST_CHREC_SORT_ASC As String = "HSP_HISTORY_NO, CH_NO"
     Private Const CST_CHREC_SORT_DESC As String = "HSP_HISTORY_NO DESC, CH_NO DESC"
 
-    Private Property ChRecOld As XSP.datMTI_CH_PLUS_OneRec
-    Private Property ChRecPrevious As XSP.datMTI_CH_PLUS_OneRec
-    Private Property ChRecNext As XSP.datMTI_CH_PLUS_OneRec
-    Private Property ChRecLastOutHsp As XSP.datMTI_CH_PLUS_OneRec
-    Private Property ChRecHsp As XSP.datMTI_CH_PLUS_OneRec
-    Private Property ChRecOutHsp As XSP.datMTI_CH_PLUS_OneRec
-    Private Property MedCostRec As XSP.datMTI_MED_COST_OneRec
 
 #End Region
 

@@ -49,13 +49,6 @@ Partial Public Class MEN040F010
 
     Private pCause_4Grp_Ptn As String
 
-    Private pMdfrkey2 As String
-    Private pMdfrkey3 As String
-    Private pMdfrkey4 As String
-    Private pMdfrkey5 As String
-    Private pMdfrkey6 As String
-    Private pMdfrkey7 As String
-    Private pMdfrkey8 As String
     Private pCHECKBOX_TRUE As String
     Private pCHECKBOX_FALSE As String
     Private pNowICD10_Text As String

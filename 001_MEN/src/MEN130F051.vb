@@ -121,12 +121,6 @@ Partial Public Class MEN130F051
 
 #Region "定数(配列)"
 
-    ''' <summary>
-    ''' This is a jagged array: each inner array is a separate object and may have its own length,
-    ''' so loops over a row must use that row's own bounds. ReadOnly protects only the outer
-    ''' reference, not the inner arrays or their strings.
-    ''' </summary>
-    Private ReadOnly C_CTL_OPE()() As String
 
 #End Region
 

@@ -58,11 +58,6 @@ Partial Public NotInheritable Class clsMEN010F060
 #Region "エラー項目としてコントロール名を扱う変数定義"
     Private _slErrControls As New SortedList(Of Enum_Control_ID, String)
 
-    Public Enum Enum_Control_ID
-        dtpStart
-        dtpEnd
-    End Enum
-
     Default Public Property ControlName(ByVal key As Enum_Control_ID) As String
         Get
             If _slErrControls.ContainsKey(key) Then
