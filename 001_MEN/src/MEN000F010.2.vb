@@ -1,5 +1,23 @@
 Partial Public Class MEN000F010
 
+#Region "操作モード"
+
+    ''' <summary>
+    ''' 医療費の入力方式（環境マスタ MEN_EDIT_HOSP_FLAG の値）
+    ''' </summary>
+    Public Enum Enum_EditHspFlag
+        ''' <summary>入院：医療費合計を直接入力</summary>
+        eExamine = 1
+        ''' <summary>入院：明細から入力</summary>
+        eHspDetail = 2
+        ''' <summary>科歴：医療費合計を直接入力</summary>
+        eChArgeDetail = 3
+        ''' <summary>科歴：明細から入力</summary>
+        eMedCostDetail = 4
+    End Enum
+
+#End Region
+
 #Region "プロパティ項目_貸出物"
 
     ''' <summary>

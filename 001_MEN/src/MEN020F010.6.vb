@@ -402,9 +402,9 @@ Partial Public Class MEN020F010
 
         Try
             com = New clsMENCOMMON
-            ' The field definition is looked up through the default property. With no definition
+            ' The field definition is looked up through Asst2ItemMst. With no definition
             ' for the field nothing is shown.
-            asst = Me(strFieldNm)
+            asst = Asst2ItemMst(strFieldNm)
             If asst Is Nothing Then Return Nothing
 
             ' A non-numeric ITEM_TYPE is treated as type 0.

@@ -74,9 +74,9 @@ Partial Public Class MEN020F030
             ' total of 0). With an update it is 2, or 3 in month/030 mode. Any other savFlg gives
             ' an empty list. Callers must check Count before reading elements 1 and 2.
             Select Case savFlg
-                Case clsMENCOMMON.Enum_UpdFlg.eNoUpd
+                Case clsMENCOMMON.Enum_UpdFlg.eInit
                     ArrRet.Add(totMedCost)
-                Case clsMENCOMMON.Enum_UpdFlg.eUpd
+                Case clsMENCOMMON.Enum_UpdFlg.eUpdate
                     '合計値を取得
                     cls.getTotalMedCostFromMedCostRec(pMedCostOneRecSav, pMedCostItm, totMedCost)
                     ArrRet.Add(totMedCost)
@@ -84,7 +84,7 @@ Partial Public Class MEN020F030
                     ArrRet.Add(pMedCostOneRecSav)
 
                     Select Case pMedCostScrMode
-                        Case clsMENCOMMON.Enum_MedCostScrMode.eMedCostMonth, clsMENCOMMON.Enum_MedCostScrMode.eMedCostScr030
+                        Case clsMENCOMMON.Enum_MedCostScrMode.eHspDetailMode, clsMENCOMMON.Enum_MedCostScrMode.eChDetailMode
                             '【3】MEN020F030で登録したXX年XX月明細情報(ArrayList)
                             ArrRet.Add(pMedCostDetailsSav)
                     End Select

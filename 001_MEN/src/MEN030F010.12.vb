@@ -190,8 +190,8 @@ Partial Public Class MEN030F010
 
             ' If no status info is found, the status is treated as unset. That still passes the
             ' test below, so the unit rules decide.
-            If Not Me(key) Is Nothing Then
-                Dim c As XSP.datLENDITM_INFO = Me(key)
+            If Not LendItemRec(key) Is Nothing Then
+                Dim c As XSP.datLENDITM_INFO = LendItemRec(key)
                 mngstatus_cd = c.MNGSTATUS_CD
                 If Integer.TryParse(c.FIXED_CD1, mngstatus_fixedcd1) = False Then
                     mngstatus_fixedcd1 = 0

@@ -356,7 +356,7 @@ Partial Public Class MEN030F010
             End If
 
             Select Case eTransit
-                Case MEN000F040.Enum_Transit.eMedic
+                Case MEN000F040.Enum_Transit.eDisease
                     ' The previous instance is disposed in rcvData when it returns; the reference
                     ' is replaced here.
                     Me.frmMEN040F010 = Nothing
@@ -364,7 +364,7 @@ Partial Public Class MEN030F010
                     Me.frmMEN040F010 = New MEN040F010(Me.ExeMode, Me.PatientNo, Me.HspHistoryNo, Me.ChNo, pSerialNo)
                     Return nextForm(Me.frmMEN040F010)
 
-                Case MEN000F040.Enum_Transit.eSurgery
+                Case MEN000F040.Enum_Transit.eOperation
                     Me.frmMEN050F010 = Nothing
 
                     Me.frmMEN050F010 = New MEN050F010(Me.ExeMode, Me.PatientNo, Me.HspHistoryNo, Me.ChNo, pSerialNo)
@@ -382,20 +382,20 @@ Partial Public Class MEN030F010
                     Me.frmMEN070F010 = New MEN070F010(Me.ExeMode, Me.PatientNo, Me.HspHistoryNo, Me.ChNo, pSerialNo)
                     Return nextForm(Me.frmMEN070F010)
 
-                Case MEN000F040.Enum_Transit.eAsstItm1
+                Case MEN000F040.Enum_Transit.eAssist1
                     Me.frmMEN080F010 = Nothing
 
                     ' The screens for eAsstItm1, eAsstItm2 and eCb are built without pSerialNo.
                     Me.frmMEN080F010 = New MEN080F010(Me.ExeMode, Me.PatientNo, Me.HspHistoryNo, Me.ChNo)
                     Return nextForm(Me.frmMEN080F010)
 
-                Case MEN000F040.Enum_Transit.eAsstItm2
+                Case MEN000F040.Enum_Transit.eAssist2
                     Me.frmMEN090F010 = Nothing
 
                     Me.frmMEN090F010 = New MEN090F010(Me.ExeMode, Me.PatientNo, Me.HspHistoryNo, Me.ChNo)
                     Return nextForm(Me.frmMEN090F010)
 
-                Case MEN000F040.Enum_Transit.eCb
+                Case MEN000F040.Enum_Transit.eChildbirth
                     Me.frmMEN100F010 = Nothing
 
                     Me.frmMEN100F010 = New MEN100F010(Me.ExeMode, Me.PatientNo, Me.HspHistoryNo, Me.ChNo)
@@ -407,15 +407,15 @@ Partial Public Class MEN030F010
                     Me.frmMEN110F010 = New MEN110F010(Me.ExeMode, Me.PatientNo, Me.HspHistoryNo, Me.ChNo, pSerialNo)
                     Return nextForm(Me.frmMEN110F010)
 
-                Case MEN000F040.Enum_Transit.eBack
-                    ' eBack closes with eOK and eExit with eCNL, so the caller can tell a return
+                Case MEN000F040.Enum_Transit.ePatient
+                    ' ePatient closes with eOK and eHistory with eCNL, so the caller can tell a return
                     ' from a cancel.
                     Me.FormReturn = XCM.frmBase.Enum_FormReturn.eOK
 
                     Me.EndProc()
                     Return True
 
-                Case MEN000F040.Enum_Transit.eExit
+                Case MEN000F040.Enum_Transit.eHistory
                     Me.FormReturn = XCM.frmBase.Enum_FormReturn.eCNL
                     Me.EndProc()
                     Return True

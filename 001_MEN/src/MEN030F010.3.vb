@@ -62,7 +62,7 @@ Partial Public Class MEN030F010
                         btn137MEN030F010.Visible = False
                         btn147MEN030F010.Visible = False
                     End If
-                Case MEN000F010.Enum_ExeMode.eBrowse
+                Case MEN000F010.Enum_ExeMode.eReference
                     btn001MEN030F010.Visible = False
                     btn085MEN030F010.Visible = False
 

@@ -673,10 +673,10 @@ Partial Public Class MEN050F010
             With cmb057MEN050F010
                 ' The outcome code, management division and number of the chosen disease are kept
                 ' for the record being edited.
-                pNowSptDiseaseOutcomeCd = .SelectedRowValue(DISEASE_OUTCOME_CD).ToString            '帰結コード
-                pNowSptDiseaseMngDiv = .SelectedRowValue(DISEASE_MNG_DIV).ToString
+                pNowSptDiseaseOutcomeCd = .SelectedRowValue("DISEASE_OUTCOME_CD").ToString            '帰結コード
+                pNowSptDiseaseMngDiv = .SelectedRowValue("DISEASE_MNG_DIV").ToString
                 ' A missing or non-numeric management number becomes 0.
-                If Not Integer.TryParse(.SelectedRowValue(DISEASE_MNG_NO).ToString, pNowSptDiseaseMngNo) Then
+                If Not Integer.TryParse(.SelectedRowValue("DISEASE_MNG_NO").ToString, pNowSptDiseaseMngNo) Then
                     pNowSptDiseaseMngNo = 0     '取得できない場合に 0を設定
                 End If
             End With

@@ -233,7 +233,7 @@ Partial Public Class MEN050F010
                     ' without setting the update flag. If no other field changed, the CancelEdit
                     ' below discards this 0 as well.
                     If cmb057MEN050F010.SelectedRowValue Is Nothing = False Then
-                        If cliMENCOMMON.setDtTableField_Integer(dr("SPT_DISEASE_SERIAL_NO"), CType(cmb057MEN050F010.SelectedRowValue("DISEASE_SERIAL_NO"), Integer?)) Then
+                        If cliMENCOMMON.setDtTableField_TextInt(dr("SPT_DISEASE_SERIAL_NO"), CType(cmb057MEN050F010.SelectedRowValue("DISEASE_SERIAL_NO"), Integer?)) Then
                             bolDataUpdateFlg = True
                         End If
                     Else

@@ -350,7 +350,7 @@ Partial Public Class MEN050F010
             Else
                 ' The start is taken from dte017 and msk018 and the end from dte020 and msk021.
                 ' Times are passed as HH:mm text.
-                calcRequiredTime = cliMENCOMMON.calcDateTime(clsMENCOMMON.Enum_Mode.TimeMinus, _
+                calcRequiredTime = cliMENCOMMON.calcDateTime(clsMENCOMMON.Enum_Mode.eTime4, _
                                                              IIf(String.IsNullOrEmpty(dte017MEN050F010.Text), nullDate, dte017MEN050F010.DateValue), _
                                                              IIf(String.IsNullOrEmpty(dte020MEN050F010.Text), nullDate, dte020MEN050F010.DateValue), _
                                                              IIf(msk018MEN050F010.IsNullOrEmpty, Nothing, String.Format("{0:HH:mm}", (CType(msk018MEN050F010, Windows.Forms.MaskedTextBox)).ValidateText)), _

@@ -34,6 +34,11 @@ Partial Public Class MEN050F010
     Private Const CONTROL_C02001MEN050F010 As String = "c02001MEN050F010"     '診療科
     Private Const CONTROL_CMB010MEN050F010 As String = "cmb010MEN050F010"     '医師名１
     Private Const CONTROL_BTN012MEN050F010 As String = "btn012MEN050F010"     '他の入院データをコピーボタン
+    Private Const CONTROL_CHK003MEN050C010 As String = MEN050C010.CST_OPE_DOCTOR_DETAIL_CHK_BOX
+    Private Const CONTROL_CMB002MEN050C011 As String = MEN050C011.CST_OPE_DOCTOR_DETAIL_OPE_DOCTOR_DIV
+    Private Const CONTROL_CMB004MEN050C011 As String = MEN050C011.CST_OPE_DOCTOR_DETAIL_DOCTOR_CD
+    Private Const CONTROL_BTN006MEN050C011 As String = MEN050C011.CST_OPE_DOCTOR_DETAIL_BUTTON_SEARCH
+    Private Const CONTROL_BTN007MEN050C011 As String = MEN050C011.CST_OPE_DOCTOR_DETAIL_BUTTON_DELETE
     ''' <summary>
     ''' The name carries the MEN000F010 suffix, not this form's own, so no field in this file has
     ''' it. It must keep matching that control's Name wherever that control is defined.

@@ -264,15 +264,15 @@ Partial Public Class MEN100F010
             'データ更新が無い場合、編集前データを表示する
             intChkFlg = chkDataRow()
             Select Case intChkFlg
-                Case eErrCount       ' 入力エラーがあった場合
+                Case MsgBoxResult.No       ' 入力エラーがあった場合
 
                     Return True
                 ' An unchanged row falls through to the final Return True without touching the
                 ' DataRow.
-                Case eSame           ' データ更新が無い場合
+                Case MsgBoxResult.Cancel           ' データ更新が無い場合
 
 
-                Case eInsert, eUpdate ' データ更新がある場合
+                Case MsgBoxResult.Yes ' データ更新がある場合
 
                     ' On an insert or update with input errors, focus moves to the first error and
                     ' the caller is held on this row.

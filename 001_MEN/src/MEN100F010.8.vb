@@ -159,9 +159,9 @@ Partial Public Class MEN100F010
                 .APGARSCORE1 = lbl075MEN100F010.Text
                 .APGARSCORE_5MIN = cmb077MEN100F010.Text
                 .APGARSCORE5 = lbl078MEN100F010.Text
-                .IMMATURE = setCheckBoxValue(chk079MEN100F010.Checked)
-                .DEFORMITY = setCheckBoxValue(chk080MEN100F010.Checked)
-                .STILLBIRTH = setCheckBoxValue(chk081MEN100F010.Checked)
+                .IMMATURE = cliMENCOMMON.setCheckBoxValue(chk079MEN100F010.Checked)
+                .DEFORMITY = cliMENCOMMON.setCheckBoxValue(chk080MEN100F010.Checked)
+                .STILLBIRTH = cliMENCOMMON.setCheckBoxValue(chk081MEN100F010.Checked)
                 .CB_PTN1 = cmb089MEN100F010.Text
                 .CB_PTN_NM1 = lbl090MEN100F010.Text
                 .CB_PTN2 = cmb092MEN100F010.Text
@@ -170,11 +170,11 @@ Partial Public Class MEN100F010
                 .CB_PTN_NM3 = lbl096MEN100F010.Text
                 .CB_PTN4 = cmb098MEN100F010.Text
                 .CB_PTN_NM4 = lbl099MEN100F010.Text
-                .CHD_CB_CHK1 = setCheckBoxValue(chk083MEN100F010.Checked)
-                .CHD_CB_CHK2 = setCheckBoxValue(chk084MEN100F010.Checked)
-                .CHD_CB_CHK3 = setCheckBoxValue(chk085MEN100F010.Checked)
-                .CHD_CB_CHK4 = setCheckBoxValue(chk086MEN100F010.Checked)
-                .CHD_CB_CHK5 = setCheckBoxValue(chk087MEN100F010.Checked)
+                .CHD_CB_CHK1 = cliMENCOMMON.setCheckBoxValue(chk083MEN100F010.Checked)
+                .CHD_CB_CHK2 = cliMENCOMMON.setCheckBoxValue(chk084MEN100F010.Checked)
+                .CHD_CB_CHK3 = cliMENCOMMON.setCheckBoxValue(chk085MEN100F010.Checked)
+                .CHD_CB_CHK4 = cliMENCOMMON.setCheckBoxValue(chk086MEN100F010.Checked)
+                .CHD_CB_CHK5 = cliMENCOMMON.setCheckBoxValue(chk087MEN100F010.Checked)
                 .CHD_REMARKS = txt101MEN100F010.Text
 
             End With

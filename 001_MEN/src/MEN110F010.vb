@@ -537,7 +537,7 @@ Public Class MEN110F010
 
             ' Times are formatted as HH:mm from ValidateText, which the masks validate as Date.
             ' Empty boxes pass Nothing.
-            Return cliMENCOMMON.calcDateTime(clsMENCOMMON.Enum_Mode.eDateTime, _
+            Return cliMENCOMMON.calcDateTime(clsMENCOMMON.Enum_Mode.eTime6, _
                                              IIf(String.IsNullOrEmpty(dte008MEN110F010.Text), Nothing, dte008MEN110F010.DateValue), _
                                              IIf(String.IsNullOrEmpty(dte024MEN110F010.Text), Nothing, dte024MEN110F010.DateValue), _
                                              IIf(msk009MEN110F010.IsNullOrEmpty, Nothing, String.Format("{0:HH:mm}", msk009MEN110F010.ValidateText)), _

@@ -71,10 +71,10 @@ Public Class MEN130F021
 
         ' Kinds other than these two keep the designer values: Text "ADL" and the admission title.
         Select Case Me.pADLScoreKind
-            Case clsMENCOMMON.Enum_AdlScoreKind.eHosp
+            Case clsMENCOMMON.Enum_AdlScoreKind.eHsp
                 Me.Text = HSP_TITLE
                 Me.Title = HSP_TITLE
-            Case clsMENCOMMON.Enum_AdlScoreKind.eOutHosp
+            Case clsMENCOMMON.Enum_AdlScoreKind.eOutHsp
                 Me.Text = OUTHSP_TITLE
                 Me.Title = OUTHSP_TITLE
         End Select

@@ -59,7 +59,7 @@ Partial Public NotInheritable Class clsMEN010F060
                     ' The group's running total is carried across rows through the result list. It
                     ' is copied into cnt here, passed to AddErrMsgTable2 and written back
                     ' afterwards, so the group's count is whatever that call leaves in cnt.
-                    cnt = chkPathInfo(0)
+                    cnt = chkPathInfo.Item(0)
 
                     ' IsNullOrEmpty treats a code made only of blanks as entered, so such a code
                     ' passes this required check.
@@ -81,13 +81,13 @@ Partial Public NotInheritable Class clsMEN010F060
 
                     ' Writing the count back must follow every call in the group, otherwise the
                     ' next row starts again from the old value.
-                    chkPathInfo(0) = cnt
+                    chkPathInfo.Item(0) = cnt
 
                 Else
                     ' A group that is not checked has its slot set to Nothing on every row. With
                     ' at least one row, a caller can then tell a group that did not run apart from
                     ' one that found zero errors.
-                    chkPathInfo(0) = Nothing
+                    chkPathInfo.Item(0) = Nothing
                 End If
 
                 'パスコード／パス名称
@@ -97,7 +97,7 @@ Partial Public NotInheritable Class clsMEN010F060
                     ' Each lookup below reports only a code that is entered while its name is
                     ' empty. A row with no code is not reported here; a missing pathway code is
                     ' handled by group 0.
-                    cnt = chkPathInfo(1)
+                    cnt = chkPathInfo.Item(1)
 
                     '----------------------
                     'パスコード／パス名称
@@ -285,12 +285,12 @@ Partial Public NotInheritable Class clsMEN010F060
 
                     ' All eight lookups share one cnt, so the group's total is the sum over every
                     ' code on every row.
-                    chkPathInfo(1) = cnt
+                    chkPathInfo.Item(1) = cnt
 
                 Else
                     ' As with group 0, skipping this group leaves Nothing in its slot instead of a
                     ' count.
-                    chkPathInfo(1) = Nothing
+                    chkPathInfo.Item(1) = Nothing
                 End If
 
                 '期間確認
@@ -298,7 +298,7 @@ Partial Public NotInheritable Class clsMEN010F060
                         rChkBOX(2).Checked = True Then
 
                     ' Every period check and the variance check below add to this one counter.
-                    cnt = chkPathInfo(2)
+                    cnt = chkPathInfo.Item(2)
 
                     '環境設定取得
                     setting = clsSysMst.ctlEnvData.getEnv(CType(84, datEnv.Enum_ENV))
@@ -596,11 +596,11 @@ Partial Public NotInheritable Class clsMEN010F060
                     End If
 
                     ' The period errors and the variance errors for this row all end up in slot 2.
-                    chkPathInfo(2) = cnt
+                    chkPathInfo.Item(2) = cnt
 
                 Else
                     ' Skipping the period group leaves Nothing in slot 2 instead of a count.
-                    chkPathInfo(2) = Nothing
+                    chkPathInfo.Item(2) = Nothing
                 End If
 
                 '理由重複チェック
@@ -610,7 +610,7 @@ Partial Public NotInheritable Class clsMEN010F060
                     ' The four reason codes are compared in all six pairs. Each error is reported
                     ' on the later field of the pair, so it points at the field that repeats an
                     ' earlier one.
-                    cnt = chkPathInfo(3)
+                    cnt = chkPathInfo.Item(3)
 
                     ' Empty reasons are never compared, so two blank reason fields do not count as
                     ' a repeat.
@@ -745,11 +745,11 @@ Partial Public NotInheritable Class clsMEN010F060
                     End If
 
                     ' Duplicate-reason errors across all rows are summed into slot 3.
-                    chkPathInfo(3) = cnt
+                    chkPathInfo.Item(3) = cnt
 
                 Else
                     ' Skipping the duplicate group leaves Nothing in slot 3 instead of a count.
-                    chkPathInfo(3) = Nothing
+                    chkPathInfo.Item(3) = Nothing
                 End If
 
             Next

@@ -480,7 +480,7 @@ Partial Public NotInheritable Class clsMEN010F060
                     ' three flagged rows, one of them the given diagnosis, gives a count of 2 and
                     ' True. Only the given diagnosis flagged gives 0 and False. If the given
                     ' diagnosis is not flagged, every flagged row in the stay is counted.
-                    Case Enum_Disease_Chk_Select_Mode.ChanceDisease
+                    Case Enum_Disease_Chk_Select_Mode.Hsp_Chance_Disease_Flg
                         '傷病病名検索
                         '病院departの疑い病名のチェックフラグ
                         db.setSQLDa("SELECT COUNT(*) AS CNT FROM" & _
@@ -504,7 +504,7 @@ Partial Public NotInheritable Class clsMEN010F060
                                     " AND DISEASE.DISEASE_SERIAL_NO = DISEASE_SERIAL_NO)", False)
                     ' This query and the one below differ from the one above only in the flag
                     ' column. Keep all three in step when changing the structure.
-                    Case Enum_Disease_Chk_Select_Mode.DiseaseMedRes1
+                    Case Enum_Disease_Chk_Select_Mode.Disease_Med_Res_Flg1
                         '入院診療'病名（生活習慣病が疑われる場合（ＣＨ指定なし））
                         db.setSQLDa("SELECT COUNT(*) AS CNT FROM" & _
                                     " (SELECT PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_MED_RES_FLG1" & _
@@ -525,7 +525,7 @@ Partial Public NotInheritable Class clsMEN010F060
                                     " AND DISEASE.HSP_HISTORY_NO = HSP_HISTORY_NO" & _
                                     " AND DISEASE.CH_NO = CH_NO" & _
                                     " AND DISEASE.DISEASE_SERIAL_NO = DISEASE_SERIAL_NO)", False)
-                    Case Enum_Disease_Chk_Select_Mode.DiseaseMedRes2
+                    Case Enum_Disease_Chk_Select_Mode.Disease_Med_Res_Flg2
                         '入院診療'病名（健診で認識した場合（ＣＨ指定なし））
                         db.setSQLDa("SELECT COUNT(*) AS CNT FROM" & _
                                     " (SELECT PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_MED_RES_FLG2" & _

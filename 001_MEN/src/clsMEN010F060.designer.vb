@@ -467,6 +467,15 @@ Partial Public NotInheritable Class clsMEN010F060
         REASON3_NM
         REASON4_NM
         CH_START_DT
+        IN_METHOD = IN_METHOD_CD
+        OUT_METHOD = OUT_METHOD_CD
+        GENDER = GENDER_CD
+        ICD9 = ICD9_CD
+        ICD9CM = ICD9CM_CD
+        DEATH_DISEASE = DEATH_DISEASE_FLG
+        DOCTOR_INFO = MAIN_DOCTOR_FLG
+        WARD_INFO = MAIN_WARD_FLG
+        OPE_DOCTOR_INFO = OPE_DOCTOR_DIV
 
     End Enum
 

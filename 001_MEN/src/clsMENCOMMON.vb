@@ -271,11 +271,21 @@ Public Class clsMENCOMMON
         eOpe = 1
         eCare = 2
         eTest = 3
+        OPE = eOpe
+        CARE = eCare
+        TEST = eTest
     End Enum
 
     Public Enum Enum_StyleMode As Integer
         eParent = 1
         eChild = 2
+        eStyleNew
+        eStyleEdit
+        eComp
+        eReComp
+        eTrans
+        eHospitalization
+        eOuthospital
     End Enum
 
     Public Enum Enum_UpdFlg As Integer
@@ -283,6 +293,7 @@ Public Class clsMENCOMMON
         eEmpty = 1
         eUpdate = 2
         eDelete = 3
+        eInsert = eEmpty
     End Enum
 
 #End Region

@@ -26,4 +26,12 @@ Public NotInheritable Class datMTM_EXTRACT_ITM
     Public FIELD_NM As String = Nothing
     ''' <summary>抽出対象フラグ</summary>
     Public EXTRACT_OBJECT As Integer = 0
+
+    ''' <summary>抽出対象（EXTRACT_OBJECT の値）</summary>
+    Public Enum Enum_EXTRACT_POINT_OBJECT
+        ''' <summary>入院（主科）</summary>
+        Hsp = 1
+        ''' <summary>科歴</summary>
+        Dpm = 2
+    End Enum
 End Class
