@@ -165,7 +165,7 @@ Partial Public Class MEN040F010 : Inherits MEN000F040
             End Select
             ' For eByDspOrder this gives
             ' "AddCol4NewRow,AddCol4RowSeq,DISEASE_DIV_DSPORDER,DISEASE_DIV,DISEASE_SERIAL_NO".
-            pGridSortString = Join(dly.ToArray(GetType(String)), ",")
+            pGridSortString = Join(CType(dly.ToArray(GetType(String)), String()), ",")
 
             '// 初期表示時のチェックボックス
             pCHECKBOX_TRUE = cliMENCOMMON.getCheckFlgDisp(Enum_CheckBox_Flg.eChecked)

@@ -243,7 +243,7 @@ Partial Public Class MEN050F010
             ' With eSptDivAsc this gives
             ' "AddCol4NewRow,AddCol4RowSeq,OPE_DIV_DSPORDER,OPE_DIV,OPE_DT,OPE_SERIAL_NO". With
             ' eNone the list is empty and the string is "".
-            pGridSortString = Join(aryStrText.ToArray(GetType(System.String)), ",")
+            pGridSortString = Join(CType(aryStrText.ToArray(GetType(System.String)), String()), ",")
 
             '■当画面マスタデータ取得
 
