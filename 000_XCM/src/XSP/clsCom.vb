@@ -307,20 +307,14 @@ Namespace XSP
         ''' </summary>
         Friend Shared Function flgDspParams(ByVal ParamArray pParams() As Object) As Object()
             Dim ret As New List(Of Object)(pParams)
-            Using dt As DataTable = XCM.clsConst.getCheckBox()
-                ret.AddRange(New Object() {"@CheckOff", CInt(XCM.clsConst.Enum_CheckBox_Flg.Unchecked), _
-                                           "@CheckOn", CInt(XCM.clsConst.Enum_CheckBox_Flg.Checked), _
-                                           "@CheckOffDisp", getDtValueShared(dt, CInt(XCM.clsConst.Enum_CheckBox_Flg.Unchecked)), _
-                                           "@CheckOnDisp", getDtValueShared(dt, CInt(XCM.clsConst.Enum_CheckBox_Flg.Checked))})
+            Dim offCd As Integer = XCM.clsConst.Enum_CheckBox_Flg.Unchecked
+            Dim onCd As Integer = XCM.clsConst.Enum_CheckBox_Flg.Checked
+            Using dt As DataTable = XCM.clsConst.getCheckBox(), com As New clsCom
+                ret.AddRange(New Object() {"@CheckOff", offCd, "@CheckOn", onCd, _
+                                           "@CheckOffDisp", com.getDtValue(dt, "CHK_CD", "CHK_NM", offCd.ToString()), _
+                                           "@CheckOnDisp", com.getDtValue(dt, "CHK_CD", "CHK_NM", onCd.ToString())})
             End Using
             Return ret.ToArray()
-        End Function
-
-        ''' <summary>チェックの表示の表 (CHK_CD, CHK_NM) からコードの表示を返す</summary>
-        Private Shared Function getDtValueShared(ByVal pTable As DataTable, ByVal pCd As Integer) As String
-            Dim rows() As DataRow = pTable.Select("CHK_CD = '" & pCd.ToString() & "'")
-            If rows.Length = 0 Then Return String.Empty
-            Return rows(0)("CHK_NM").ToString()
         End Function
 
         ''' <summary>
