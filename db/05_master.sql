@@ -37,7 +37,7 @@ INSERT INTO MTM_LENDITEM (LENDITEM_CD, LENDITEM_NM, LENDITEM_RNM, UNIT_CD, MNGST
  ('1', '診療記録', 'カルテ', '1', NULL, NULL, 0, 0, 0),
  ('2', 'サマリー', 'サマリ', '1', NULL, NULL, 0, 0, 0),
  ('3', '科独自', '科独自', '0', NULL, NULL, 0, 0, 0);
--- 貸出物の管理状況 (FIXED_CD1: 1 入院中、2 退院時、3 受領済)
+-- 貸出物の管理状況 (FIXED_CD1: 1 入院中 (clsConst.Enum_LendStat_Fix1.INHSP)、2 退院時の待機中 (OUTHSP)、3 受領済 (受領日が要る、clsMEN010F060))
 INSERT INTO MTM_LENDITEM_MNGSTATUS (LENDITEM_CD, MNGSTATUS_CD, MNGSTATUS_NM, MNGSTATUS1_RNM, FIXED_CD1, COLOR_CD_R, COLOR_CD_G, COLOR_CD_B) VALUES
  ('1', '01', '入院中', '入院中', '1', 0, 0, 0), ('1', '02', '未受領', '未受領', '2', 255, 0, 0), ('1', '03', '受領済', '受領済', '3', 0, 0, 255),
  ('2', '01', '入院中', '入院中', '1', 0, 0, 0), ('2', '02', '未作成', '未作成', '2', 255, 0, 0), ('2', '03', '受領済', '受領済', '3', 0, 0, 255),
@@ -53,3 +53,11 @@ INSERT INTO MTM_REG_STATUS (REG_STATUS_CD, REG_STATUS_NM, REG_STATUS_RNM, FIXED_
  (1, '未登録', '未登録', '1'), (2, '登録中', '登録中', '2'), (9, '登録完了', '完了', '9');
 -- がん登録状態 (FIXED_CD 1 = 登録予定、2 = 登録済)
 INSERT INTO MTM_CNR_REG_STATUS (REG_STATUS_CD, REG_STATUS_RNM, FIXED_CD) VALUES (1, '登録予定', '1'), (2, '登録済', '2');
+-- 死亡区分 (FIXED_CD: 1 対象外、2 入院から24時間以内、3 48時間以内。MEN030F020 が死亡日時から提案する)
+INSERT INTO MTM_DEATH_DIV (DEATH_DIV_CD, DEATH_DIV_NM, DEATH_DIV_RNM, FIXED_CD) VALUES
+ ('1', '48時間超', '48時間超', '1'), ('2', '24時間以内', '24時間以内', '2'), ('3', '48時間以内', '48時間以内', '3');
+-- 死亡場所 (FIXED_CD 1 = 死亡の新規登録で既定とする場所)
+INSERT INTO MTM_DEATH_LCT (DEATH_LCT_CD, DEATH_LCT_RNM, FIXED_CD) VALUES ('1', '院内', '1');
+-- 手術医師区分 (FIXED_CD 1 = 既定の区分、clsComboCom.Enum_FixedCdOpeDoc.eDefRow)
+INSERT INTO MTM_OPE_DOCTOR_DIV (OPE_DOCTOR_DIV_CD, OPE_DOCTOR_DIV_NM, OPE_DOCTOR_DIV_RNM, FIXED_CD) VALUES
+ ('1', '術者', '術者', '1'), ('2', '助手', '助手', NULL);

@@ -52,14 +52,14 @@ Namespace XCM
             End Get
         End Property
 
-        ''' <summary>入力文字 (何も入力されていない間は空文字)</summary>
+        ''' <summary>入力文字 (何も入力されていない間は空文字。Nothing を入れると空にする)</summary>
         Public Overrides Property Text As String
             Get
                 If IsNullOrEmpty Then Return ""
                 Return MyBase.Text
             End Get
             Set(ByVal value As String)
-                MyBase.Text = value
+                MyBase.Text = If(value, "")
             End Set
         End Property
 #End Region
