@@ -11,6 +11,7 @@ dotnet build 001_MEN/src/MEN.vbproj -nologo -v q -clp:ErrorsOnly || exit 1
 scripts/db.sh || exit 1
 cd 001_MEN/src/bin/Debug
 export MONO_IOMAP=all
+export FONTCONFIG_FILE="$ROOT/scripts/fonts.conf"
 if [ -n "$DISPLAY" ]; then
   exec mono MEN.exe "$@"
 else

@@ -21,6 +21,7 @@ fi
 trap '[ -n "$XVFB_PID" ] && kill $XVFB_PID' EXIT
 
 export MONO_IOMAP=all
+export FONTCONFIG_FILE="$ROOT/scripts/fonts.conf"
 OUT=$(mktemp)
 timeout 1800 dotnet test tests/Tests.vbproj --no-build -nologo 2>&1 | tee "$OUT"
 SUMMARY=$(grep -E "^(Passed|Failed)!" "$OUT" | tail -1)
