@@ -9,6 +9,11 @@ Namespace XCM
 
 #Region "定数"
 
+        ''' <summary>0</summary>
+        Public Const CST_ZERO As Integer = 0
+        ''' <summary>1</summary>
+        Public Const CST_ONE As Integer = 1
+
         ''' <summary>真 (フラグ列は VB の True と同じ -1)</summary>
         Public Const CST_TRUE As Integer = -1
         ''' <summary>偽</summary>
@@ -282,6 +287,31 @@ Namespace XCM
         ''' <summary>サマリの保存復元日付の基準 (Enum_ENV.MEN_SUMMARY_SAVE_RESTORE_DT の値)</summary>
         Public Enum Enum_SummaryMakeRetDt
             MainDpmEnd = 4
+        End Enum
+
+        ''' <summary>一覧の行の入力チェックの結果 (チェック関数の MsgBoxResult: Cancel は入力なし、No はエラーあり)</summary>
+        Public Enum chkDataRowMst
+            NoChange = MsgBoxResult.Cancel
+            Err = MsgBoxResult.No
+        End Enum
+
+        ''' <summary>死亡区分の固定コード1</summary>
+        Public Enum Enum_Decease_Div_Fix1
+            眼科対象外 = 1
+            眼科 = 2
+            眼科日帰り手術 = 3
+        End Enum
+
+        ''' <summary>手術者死亡フラグの入力 (Enum_ENV.SPT_SOULD_PSN_DEATH_FLG の値)</summary>
+        Public Enum Enum_SptSouldPsnDeathFlg
+            eNone = 0
+            eRegistration = 1
+        End Enum
+
+        ''' <summary>指導者死亡フラグの入力 (Enum_ENV.SPT_GRD_PSN_DEATH_FLG の値)</summary>
+        Public Enum Enum_SptGrdPsnDeathFlg
+            eNone = 0
+            eRegistration = 1
         End Enum
 
         ''' <summary>ICD9 入力方式</summary>
