@@ -97,6 +97,17 @@ Namespace XCM
             End Get
         End Property
 
+        ''' <summary>選択行の位置 (-1 で未選択。データ連結中も一度で外れるようにする)</summary>
+        Public Overrides Property SelectedIndex As Integer
+            Get
+                Return MyBase.SelectedIndex
+            End Get
+            Set(ByVal value As Integer)
+                MyBase.SelectedIndex = value
+                If value = -1 AndAlso MyBase.SelectedIndex <> -1 Then MyBase.SelectedIndex = -1
+            End Set
+        End Property
+
         ''' <summary>入力欄の文字。設定するとコードが一致する行を選ぶ</summary>
         Public Overrides Property Text As String
             Get
@@ -209,7 +220,11 @@ Namespace XCM
                 Dim x As Integer = e.Bounds.Left
                 For i As Integer = 0 To cols.Count - 1
                     Dim w As Integer = getColPixel(i)
-                    If w = 0 OrElse i = cols.Count - 1 Then w = e.Bounds.Right - x
+                    If i = cols.Count - 1 Then
+                        w = e.Bounds.Right - x
+                    ElseIf w = 0 Then
+                        w = TextRenderer.MeasureText(cols(i), e.Font).Width + 8
+                    End If
                     TextRenderer.DrawText(e.Graphics, cols(i), e.Font, New Rectangle(x, e.Bounds.Top, w, e.Bounds.Height), _
                                           e.ForeColor, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.NoPrefix)
                     x += w

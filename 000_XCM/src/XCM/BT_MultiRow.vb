@@ -13,7 +13,7 @@ Namespace XCM
     ''' イベントの Index は DataSource.Rows の添字、DetailIndex は表示上の行位置 (Rows の添字)。
     ''' </remarks>
     Public Class BT_MultiRow
-        Inherits UserControl
+        Inherits Panel
 
 #Region "内部クラス"
         ''' <summary>
@@ -116,10 +116,10 @@ Namespace XCM
         Private _allowUserToAddRows As Boolean = False
         ''' <summary>行の表示中 (入力の書き戻しとイベントを止める)</summary>
         Private _binding As Boolean = False
-        ''' <summary>テンプレートの文字色・フォント・背景色 (コントロール名ごと)</summary>
+        ''' <summary>テンプレートの背景色、文字色・フォント (コントロール名ごと)</summary>
         Private ReadOnly dicOrgForeColor As New Dictionary(Of String, Color)
         Private ReadOnly dicOrgFont As New Dictionary(Of String, Font)
-        Private ReadOnly dicOrgBackColor As New Dictionary(Of String, Color)
+        Private _orgDetailBackColor As Color = Color.Empty
         ''' <summary>DetailVisible/DetailForeColor/DetailFontStyle の設定 (後から作る行にも使う)</summary>
         Private ReadOnly dicDetailVisible As New Dictionary(Of String, Boolean)
         Private ReadOnly dicDetailForeColor As New Dictionary(Of String, Color)
@@ -128,6 +128,8 @@ Namespace XCM
 
 #Region "コンストラクタ"
         Public Sub New()
+            '一覧そのものがフォーカスを受けて行のキー操作を受ける
+            SetStyle(ControlStyles.Selectable, True)
             pnlBody = New Panel With {.Dock = DockStyle.Fill, .AutoScroll = True}
             pnlHeader = New Panel With {.Dock = DockStyle.Top, .Height = 0}
             Controls.Add(pnlBody)
@@ -192,10 +194,12 @@ Namespace XCM
                 Return _dataSource
             End Get
             Set(ByVal value As Object)
+                '空のまま (デザイナの初期化) は何もしない
+                If value Is Nothing AndAlso _dataSource Is Nothing Then Return
                 _dataSource = value
                 _selectedView = -1
                 lstAlternate.Clear()
-                If Not DesignMode AndAlso (value IsNot Nothing OrElse lstDetail.Count > 0) Then bindAll()
+                bindAll()
                 RaiseEvent DataSourceChanged(Me, EventArgs.Empty)
                 RaiseEvent DataBindingComplete(Me, EventArgs.Empty)
             End Set
@@ -377,7 +381,13 @@ Namespace XCM
             End If
             If tp Is Nothing Then
                 For Each asm As Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies()
-                    tp = Array.Find(asm.GetTypes(), Function(t) t.Name = pName AndAlso GetType(Control).IsAssignableFrom(t))
+                    Dim types As Type()
+                    Try
+                        types = asm.GetTypes()
+                    Catch ex As Reflection.ReflectionTypeLoadException
+                        types = ex.Types
+                    End Try
+                    tp = Array.Find(types, Function(t) t IsNot Nothing AndAlso t.Name = pName AndAlso GetType(Control).IsAssignableFrom(t))
                     If tp IsNot Nothing Then Exit For
                 Next
             End If
@@ -400,15 +410,6 @@ Namespace XCM
             Dim d As BT_MultiRowDetail = DirectCast(createTemplate(DetailControlName), BT_MultiRowDetail)
             d.OrgSize = d.Size
             d.BorderStyle = DetailBorderStyle
-            '最初の行でテンプレートの色・フォントを控える
-            If dicOrgBackColor.Count = 0 Then
-                dicOrgBackColor(d.Name) = d.BackColor
-                For Each ctl As Control In getAllControls(d)
-                    dicOrgForeColor(ctl.Name) = ctl.ForeColor
-                    dicOrgFont(ctl.Name) = ctl.Font
-                    dicOrgBackColor(ctl.Name) = ctl.BackColor
-                Next
-            End If
             For Each it As clsItem In Items
                 If Not it.Visible Then
                     Dim ctl As Control = d.Control(it.ControlName)
@@ -427,6 +428,14 @@ Namespace XCM
             hookControls(d, True)
             AddHandler d.Validated, AddressOf detail_Validated
             pnlBody.Controls.Add(d)
+            '最初の行でテンプレートの色・フォントを控える (一覧に置いて引き継ぐ値が決まってから)
+            If _orgDetailBackColor.IsEmpty Then
+                _orgDetailBackColor = d.BackColor
+                For Each ctl As Control In getAllControls(d)
+                    dicOrgForeColor(ctl.Name) = ctl.ForeColor
+                    dicOrgFont(ctl.Name) = ctl.Font
+                Next
+            End If
             lstDetail.Add(d)
             d.ViewIndex = lstDetail.Count - 1
             RaiseEvent DetailInit(d, New MultiRowEventArgs(-1, d.ViewIndex, d))
@@ -475,7 +484,7 @@ Namespace XCM
 
 #Region "表示"
         ''' <summary>DataSource の行 (DefaultView)</summary>
-        Private ReadOnly Property dataView As DataView
+        Private ReadOnly Property currentView As DataView
             Get
                 If TypeOf _dataSource Is DataView Then Return DirectCast(_dataSource, DataView)
                 If TypeOf _dataSource Is DataTable Then Return DirectCast(_dataSource, DataTable).DefaultView
@@ -488,7 +497,7 @@ Namespace XCM
         ''' </summary>
         Private Sub bindAll()
             ensureHeader()
-            Dim dv As DataView = dataView
+            Dim dv As DataView = currentView
             Dim selRow As DataRow = Nothing
             If _selectedView >= 0 AndAlso _selectedView < lstDetail.Count AndAlso lstDetail(_selectedView).Index >= 0 Then
                 Dim tbl As DataTable = dv?.Table
@@ -682,23 +691,28 @@ Namespace XCM
             Next
         End Sub
 
-        ''' <summary>行の背景色 (選択 → 交互 → 明細 → テンプレート)</summary>
+        ''' <summary>
+        ''' 行の背景色 (交互 → 明細 → テンプレート)。選択行は SpecialSelectedControl (なければ行) を選択色にする
+        ''' </summary>
         Private Sub setRowBackColor(ByVal d As BT_MultiRowDetail)
-            Dim target As Control = d
-            If Not String.IsNullOrEmpty(SpecialSelectedControl) Then target = If(d.Control(SpecialSelectedControl), d)
+            Dim target As Control = Nothing
+            If Not String.IsNullOrEmpty(SpecialSelectedControl) Then target = d.Control(SpecialSelectedControl)
             Dim bc As Color
             Select Case True
-                Case d.ViewIndex = _selectedView AndAlso Not SelectionDetailBackColor.IsEmpty
-                    bc = SelectionDetailBackColor
                 Case d.ViewIndex < lstAlternate.Count AndAlso lstAlternate(d.ViewIndex) AndAlso Not AlternateDetailBackColor.IsEmpty
                     bc = AlternateDetailBackColor
                 Case Not DetailBackColor.IsEmpty
                     bc = DetailBackColor
-                Case dicOrgBackColor.TryGetValue(target.Name, bc)
                 Case Else
-                    Return
+                    bc = _orgDetailBackColor
             End Select
-            If target.BackColor <> bc Then target.BackColor = bc
+            Dim selected As Boolean = d.ViewIndex = _selectedView AndAlso Not SelectionDetailBackColor.IsEmpty
+            setBackColor(d, If(selected AndAlso target Is Nothing, SelectionDetailBackColor, bc))
+            If target IsNot Nothing Then setBackColor(target, If(selected, SelectionDetailBackColor, bc))
+        End Sub
+
+        Private Shared Sub setBackColor(ByVal ctl As Control, ByVal pColor As Color)
+            If Not pColor.IsEmpty AndAlso ctl.BackColor <> pColor Then ctl.BackColor = pColor
         End Sub
 
         ''' <summary>
@@ -726,9 +740,9 @@ Namespace XCM
             syncHeaderScroll()
         End Sub
 
-        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        Protected Overrides Sub OnCreateControl()
             ensureHeader()
-            MyBase.OnLoad(e)
+            MyBase.OnCreateControl()
         End Sub
 #End Region
 
@@ -739,7 +753,7 @@ Namespace XCM
         Private Sub writeBack(ByVal d As BT_MultiRowDetail, ByVal ctl As Control)
             If Not AllowUpdate Then Return
             Dim it As clsItem = DetailProperty(ctl.Name)
-            Dim dv As DataView = dataView
+            Dim dv As DataView = currentView
             If it Is Nothing OrElse String.IsNullOrEmpty(it.DataPropertyName) OrElse dv Is Nothing Then Return
             Dim tbl As DataTable = dv.Table
             If Not tbl.Columns.Contains(it.DataPropertyName) Then Return
@@ -890,10 +904,19 @@ Namespace XCM
 #Region "キー操作"
         Protected Overrides Function IsInputKey(ByVal keyData As Keys) As Boolean
             Select Case keyData And Keys.KeyCode
-                Case Keys.Up, Keys.Down, Keys.Enter, Keys.Space
+                Case Keys.Up, Keys.Down, Keys.Space
                     Return True
             End Select
             Return MyBase.IsInputKey(keyData)
+        End Function
+
+        ''' <summary>一覧にフォーカスがあるときの Enter は画面の項目移動より先に行の操作 (Row_KeyDown) にする</summary>
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+            If Focused AndAlso keyData = Keys.Enter Then
+                OnKeyDown(New KeyEventArgs(keyData))
+                Return True
+            End If
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End Function
 
         ''' <summary>一覧にフォーカスがあるとき: Row_KeyDown の後、↑↓で選択行を移す</summary>

@@ -63,6 +63,21 @@ Namespace XSP
         End Function
 
         ''' <summary>
+        ''' DataTable でキーの列が値に一致する最初の行の、指定の列の値を返す (無ければ空文字)
+        ''' </summary>
+        ''' <param name="pTable">テーブル (マスタの選択肢など)</param>
+        ''' <param name="pKeyColumn">キーの列名</param>
+        ''' <param name="pValueColumn">返す列名</param>
+        ''' <param name="pKeyValue">キーの値</param>
+        Public Function getDtValue(ByVal pTable As DataTable, ByVal pKeyColumn As String, ByVal pValueColumn As String, _
+                                   ByVal pKeyValue As String) As String
+            If pTable Is Nothing OrElse String.IsNullOrEmpty(pKeyValue) Then Return String.Empty
+            Dim rows() As DataRow = pTable.Select(pKeyColumn & " = '" & getDtItmValue(pKeyValue) & "'")
+            If rows.Length = 0 Then Return String.Empty
+            Return rows(0)(pValueColumn).ToString()
+        End Function
+
+        ''' <summary>
         ''' チェックボックスの状態をフラグの値 (-1 / 0) にする
         ''' </summary>
         Public Function setCheckBoxValue(ByVal pChecked As Boolean) As Integer
@@ -133,14 +148,6 @@ Namespace XSP
             End If
             pCmb.SelectedIndex = idx
         End Sub
-
-        ''' <summary>
-        ''' 帳票ファイル (MS Access) のフルパスを返す (設定の帳票フォルダの下)
-        ''' </summary>
-        ''' <param name="pFileNm">帳票ファイル名 (XTM_PRINTSETTING_ACCESS.FILE_NM)</param>
-        Public Function setReportPath(ByVal pFileNm As String) As String
-            Return IO.Path.Combine(XCM.clsSysMst.ctlConfigData.ReportDir, If(pFileNm, String.Empty))
-        End Function
 #End Region
 
 #Region "SQL 実行 (データアクセスクラス用)"
@@ -283,10 +290,38 @@ Namespace XSP
         End Function
 
         ''' <summary>
+        ''' フラグの列の表示 (列名_DSP) を返す SELECT 句の項目 (値は flgDspParams のパラメータ)
+        ''' </summary>
+        ''' <param name="pAlias">テーブルの別名</param>
+        ''' <param name="pCols">フラグの列名</param>
+        Friend Shared Function sqlFlgDsp(ByVal pAlias As String, ByVal ParamArray pCols() As String) As String
+            Dim sb As New System.Text.StringBuilder
+            For Each col As String In pCols
+                sb.Append(", CASE ISNULL(" & pAlias & "." & col & ", @CheckOff) WHEN @CheckOn THEN @CheckOnDisp ELSE @CheckOffDisp END AS " & col & "_DSP")
+            Next
+            Return sb.ToString()
+        End Function
+
+        ''' <summary>
+        ''' パラメータ (名前, 値 の組) にフラグの表示のパラメータ (チェックの値と表示) を加える
+        ''' </summary>
+        Friend Shared Function flgDspParams(ByVal ParamArray pParams() As Object) As Object()
+            Dim ret As New List(Of Object)(pParams)
+            Dim offCd As Integer = XCM.clsConst.Enum_CheckBox_Flg.Unchecked
+            Dim onCd As Integer = XCM.clsConst.Enum_CheckBox_Flg.Checked
+            Using dt As DataTable = XCM.clsConst.getCheckBox(), com As New clsCom
+                ret.AddRange(New Object() {"@CheckOff", offCd, "@CheckOn", onCd, _
+                                           "@CheckOffDisp", com.getDtValue(dt, "CHK_CD", "CHK_NM", offCd.ToString()), _
+                                           "@CheckOnDisp", com.getDtValue(dt, "CHK_CD", "CHK_NM", onCd.ToString())})
+            End Using
+            Return ret.ToArray()
+        End Function
+
+        ''' <summary>
         ''' レコードまたは DataRow の更新者・更新日時を今の利用者・日時にする
         ''' </summary>
         Friend Shared Sub setUpdInfo(ByVal pRec As Object)
-            Dim userCd As String = XCM.clsSysMst.ctlConfigData.LoginUserId
+            Dim userCd As String = XCM.clsSysMst.getLoginId()
             Dim dr As DataRow = TryCast(pRec, DataRow)
             If dr IsNot Nothing Then
                 If dr.Table.Columns.Contains("LASTUPDUSER_CD") Then dr("LASTUPDUSER_CD") = userCd

@@ -15,8 +15,8 @@ Namespace XSP
                                         ByVal pHspHistoryNo As Integer, ByVal pChNo As Integer) As datMTI_CH_PLUS_OneRec
             Return DirectCast(clsCom.getOneRec(db, GetType(datMTI_CH_PLUS_OneRec), _
                 sqlMTI_CH.sqlSelChPlus & _
-                " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO", _
-                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo), datMTI_CH_PLUS_OneRec)
+                " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND A.CH_NO = @CH_NO", clsCom.flgDspParams( _
+                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo)), datMTI_CH_PLUS_OneRec)
         End Function
 
         ''' <summary>
@@ -34,8 +34,18 @@ Namespace XSP
             Return DirectCast(clsCom.getOneRec(db, GetType(datMTI_CH_PLUS_OneRec), _
                 sqlMTI_CH.sqlSelChPlus & _
                 " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO AND " & col & " <> 0" & _
-                " ORDER BY A.CH_NO DESC", _
-                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo), datMTI_CH_PLUS_OneRec)
+                " ORDER BY A.CH_NO DESC", clsCom.flgDspParams( _
+                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo)), datMTI_CH_PLUS_OneRec)
+        End Function
+
+        ''' <summary>
+        ''' １入退院の、フラグが立った最後の科歴 (マスタ名称付き) を取得する (接続はこの中で開く)
+        ''' </summary>
+        Public Function getChPlusFlg(ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
+                                     ByVal pFlg As sqlMTI_CH.Enum_Flg) As datMTI_CH_PLUS_OneRec
+            Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
+                Return getChPlusFlg(db, pPatientNo, pHspHistoryNo, pFlg)
+            End Using
         End Function
 
         ''' <summary>
@@ -46,8 +56,8 @@ Namespace XSP
                                      ByVal pHspHistoryNo As Integer) As ArrayList
             Return clsCom.getList(db, GetType(datMTI_CH_PLUS_OneRec), _
                 sqlMTI_CH.sqlSelChPlus & _
-                " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO ORDER BY A.CH_NO", _
-                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo)
+                " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO ORDER BY A.CH_NO", clsCom.flgDspParams( _
+                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo))
         End Function
 
         ''' <summary>
@@ -56,8 +66,8 @@ Namespace XSP
         ''' <returns>datMTI_CH_PLUS_OneRec のリスト</returns>
         Public Function getChPlusPatient(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As ArrayList
             Return clsCom.getList(db, GetType(datMTI_CH_PLUS_OneRec), _
-                sqlMTI_CH.sqlSelChPlus & " WHERE A.PATIENT_NO = @PATIENT_NO ORDER BY A.HSP_HISTORY_NO, A.CH_NO", _
-                "@PATIENT_NO", pPatientNo)
+                sqlMTI_CH.sqlSelChPlus & " WHERE A.PATIENT_NO = @PATIENT_NO ORDER BY A.HSP_HISTORY_NO, A.CH_NO", clsCom.flgDspParams( _
+                "@PATIENT_NO", pPatientNo))
         End Function
 
         ''' <summary>
@@ -108,7 +118,7 @@ Namespace XSP
         Private Function execUpdCh(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer, _
                                    ByVal pChNo As Integer, ByVal pSet As String, ByVal ParamArray pVals() As Object) As Integer
             Dim prms As New List(Of Object)(New Object() {"@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo, _
-                                                          "@LASTUPDUSER_CD", XCM.clsSysMst.ctlConfigData.LoginUserId, "@LASTUPD_DT", Now})
+                                                          "@LASTUPDUSER_CD", XCM.clsSysMst.getLoginId(), "@LASTUPD_DT", Now})
             For i As Integer = 0 To pVals.Length - 1
                 prms.Add("@CNT" & (i + 1).ToString())
                 prms.Add(pVals(i))
@@ -207,7 +217,7 @@ Namespace XSP
                 "UPDATE MTI_CH SET REG_STATUS_CD = @REG_STATUS_OUT_HSP, LASTUPDUSER_CD = @LASTUPDUSER_CD, LASTUPD_DT = @LASTUPD_DT" & _
                 " WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO <> @CH_NO" & _
                 " AND REG_STATUS_CD = @REG_STATUS_HSP", _
-                "@REG_STATUS_OUT_HSP", pRegStatusOutHsp, "@LASTUPDUSER_CD", XCM.clsSysMst.ctlConfigData.LoginUserId, _
+                "@REG_STATUS_OUT_HSP", pRegStatusOutHsp, "@LASTUPDUSER_CD", XCM.clsSysMst.getLoginId(), _
                 "@LASTUPD_DT", Now, "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo, "@CH_NO", pChNo, _
                 "@REG_STATUS_HSP", pRegStatusHsp)
         End Function
@@ -227,8 +237,8 @@ Namespace XSP
         ''' <summary>１入退院分の科歴情報 (マスタ名称付き) を科歴番号順に DataTable で取得する</summary>
         Public Function getChPlusHspDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String, ByVal pHspHistoryNo As Integer) As DataTable
             Return clsCom.getTable(db, sqlMTI_CH.sqlSelChPlus & _
-                " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO ORDER BY A.CH_NO", _
-                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo)
+                " WHERE A.PATIENT_NO = @PATIENT_NO AND A.HSP_HISTORY_NO = @HSP_HISTORY_NO ORDER BY A.CH_NO", clsCom.flgDspParams( _
+                "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo))
         End Function
 
         ''' <summary>１入退院分の科歴情報 (マスタ名称付き) を DataTable で取得する (接続はこの中で開く)</summary>
@@ -241,7 +251,7 @@ Namespace XSP
         ''' <summary>１患者分の科歴情報 (マスタ名称付き) を入退院歴番号・科歴番号順に DataTable で取得する</summary>
         Public Function getChPlusPatientDa(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As DataTable
             Return clsCom.getTable(db, sqlMTI_CH.sqlSelChPlus & _
-                " WHERE A.PATIENT_NO = @PATIENT_NO ORDER BY A.HSP_HISTORY_NO, A.CH_NO", "@PATIENT_NO", pPatientNo)
+                " WHERE A.PATIENT_NO = @PATIENT_NO ORDER BY A.HSP_HISTORY_NO, A.CH_NO", clsCom.flgDspParams("@PATIENT_NO", pPatientNo))
         End Function
 #End Region
 
