@@ -15,11 +15,11 @@ Public Class XSP170F010Tests
     End Class
 
     ''' <summary>
-    ''' 画面を開いて患者番号などを入れ、実行 (F7) する。表示されたメッセージボックスは閉じて、その見出しを返す
+    ''' 画面を開いて患者番号などを入れ、実行 (F7) する。表示されたメッセージボックスは閉じて、その「タイトル|本文」を返す
     ''' </summary>
     Private Shared Function Execute(patientNo As String, hsp As String, ch As String, chOnly As Boolean,
-                                    ByRef accepted As Boolean, ByRef owner As OwnerForm, ByRef stillOpen As Boolean) As List(Of String)
-        Dim captions As List(Of String) = Nothing
+                                    ByRef accepted As Boolean, ByRef owner As OwnerForm, ByRef stillOpen As Boolean) As String
+        Dim shown As String = Nothing
         Dim ok As Boolean, own As OwnerForm = Nothing, open As Boolean
         Ui.Run(Sub()
                    own = New OwnerForm()
@@ -30,35 +30,17 @@ Public Class XSP170F010Tests
                    frm.Controls.Find("num006XSP170F010", True)(0).Text = hsp
                    frm.Controls.Find("num008XSP170F010", True)(0).Text = ch
                    DirectCast(frm.Controls.Find("rdo011XSP170F010", True)(0), RadioButton).Checked = chOnly
-                   captions = CloseMessages(Sub() ok = frm.ExecProc())
-                   Application.DoEvents()
+                   Dim msg = Dialogs.Answer(DialogResult.OK)
+                   ok = frm.ExecProc()
+                   shown = msg()
+                   Dialogs.Pump()
                    open = Not frm.IsDisposed AndAlso frm.Visible
                    If open Then frm.Close()
-                   Application.DoEvents()
+                   Dialogs.Pump()
                    own.Close()
                End Sub)
         accepted = ok : owner = own : stillOpen = open
-        Return captions
-    End Function
-
-    ''' <summary>
-    ''' 画面のスレッドで処理を動かし、その間に表示されたメッセージボックスを閉じて見出しを返す
-    ''' </summary>
-    Friend Shared Function CloseMessages(action As Action) As List(Of String)
-        Dim captions As New List(Of String)
-        Dim tm As New Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                    If Not TypeOf f Is frmBase Then captions.Add(f.Text) : f.Close()
-                                Next
-                            End Sub
-        tm.Start()
-        Try
-            action()
-        Finally
-            tm.Stop()
-        End Try
-        Return captions
+        Return shown
     End Function
 
     <Theory>
@@ -67,11 +49,10 @@ Public Class XSP170F010Tests
     Public Sub 未入力と存在しない患者番号はメッセージを出して受け付けない(patientNo As String, msg As String)
         TestDb.Reset("INSERT INTO XTI_BASICINFO (PATIENT_NO, PATIENT_NM, GENDER_CD) VALUES ('0000000001', '患者一', '2')")
         Dim accepted As Boolean, owner As OwnerForm = Nothing, stillOpen As Boolean
-        Dim captions = Execute(patientNo, "", "", False, accepted, owner, stillOpen)
+        Dim shown = Execute(patientNo, "", "", False, accepted, owner, stillOpen)
         Assert.False(accepted)
         Assert.True(stillOpen)
-        Assert.Single(captions)
-        Assert.Contains(msg, captions(0))
+        Assert.Contains(msg, shown)
         '閉じたときは取消だけが返る
         Assert.All(owner.Received, Sub(r) Assert.Equal(frmBase.Enum_FormReturn.eCancel, r.Key))
     End Sub
@@ -80,10 +61,10 @@ Public Class XSP170F010Tests
     Public Sub 存在する患者番号は基本情報_番号_表示モードを呼出元へ返す()
         TestDb.Reset("INSERT INTO XTI_BASICINFO (PATIENT_NO, PATIENT_NM, GENDER_CD) VALUES ('0000000001', '患者一', '2')")
         Dim accepted As Boolean, owner As OwnerForm = Nothing, stillOpen As Boolean
-        Dim captions = Execute(" 0000000001 ", "2", "1", True, accepted, owner, stillOpen)
+        Dim shown = Execute(" 0000000001 ", "2", "1", True, accepted, owner, stillOpen)
         Assert.True(accepted)
         Assert.False(stillOpen)
-        Assert.Empty(captions)
+        Assert.Null(shown)
         Dim r = Assert.Single(owner.Received)
         Assert.Equal(frmBase.Enum_FormReturn.eOK, r.Key)
         Assert.Equal("XSP170F010", r.Value.Key)

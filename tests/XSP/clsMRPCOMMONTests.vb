@@ -21,19 +21,20 @@ Public Class clsMRPCOMMONTests
     End Sub
 
     ''' <summary>帳票を呼出元画面 MEN010F010 から動かし、Access の代役の記録を返す</summary>
-    Private Shared Function RunReport(make As Func(Of Form, Object), ByRef result As Boolean, Optional captions As List(Of String) = Nothing) As String()
+    Private Shared Function RunReport(make As Func(Of Form, Object), ByRef result As Boolean, Optional ByRef shown As String = Nothing) As String()
         Dim logPath = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AccessStandIn.log")
         File.Delete(logPath)
-        Dim ret As Boolean
+        Dim ret As Boolean, msg As String = Nothing
         Ui.Run(Sub()
                    Using frm As New frmBase With {.Name = "MEN010F010"}
                        Dim rpt = make(frm)
-                       Dim msgs = XSP170F010Tests.CloseMessages(Sub() ret = CallByName(rpt, "exeReport", CallType.Method))
-                       If captions IsNot Nothing Then captions.AddRange(msgs)
+                       Dim got = Dialogs.Answer(DialogResult.OK)
+                       ret = CallByName(rpt, "exeReport", CallType.Method)
+                       msg = got()
                        DirectCast(rpt, IDisposable).Dispose()
                    End Using
                End Sub)
-        result = ret
+        result = ret : shown = msg
         If Not File.Exists(logPath) Then Return New String() {}
         Return File.ReadAllLines(logPath).Select(Function(l) l.Substring(l.IndexOf(vbTab) + 1)).ToArray()
     End Function
@@ -92,11 +93,11 @@ Public Class clsMRPCOMMONTests
         Assert.Equal({"1,2,B01,外科"}, Work("MTW_CH_LIST", "HSP_HISTORY_NO, CH_NO, BYOREKI_NO, DEPT_NM", "CH_NO"))
         Assert.Equal("MRP050R110,科歴,0000000001,患者一,1,2", Header())
 
-        Dim captions As New List(Of String)
-        Dim rec = RunReport(Function(f) New MRP.MRP050R110(f, False, Nothing, True, P, 1, 9), ok, captions)
+        Dim shown As String = Nothing
+        Dim rec = RunReport(Function(f) New MRP.MRP050R110(f, False, Nothing, True, P, 1, 9), ok, shown)
         Assert.False(ok)
         Assert.Empty(rec)
-        Assert.Contains("[I0001]", Assert.Single(captions))
+        Assert.Contains("[I0001]", shown)
     End Sub
 
     <Fact>
