@@ -61,6 +61,7 @@ Namespace XSP
             '
             'btn002XSP050F010
             '
+            Me.btn002XSP050F010.BackColor = System.Drawing.SystemColors.Control
             Me.btn002XSP050F010.CausesValidation = False
             Me.btn002XSP050F010.Location = New System.Drawing.Point(376, 7)
             Me.btn002XSP050F010.Name = "btn002XSP050F010"
@@ -72,6 +73,7 @@ Namespace XSP
             '
             'btn003XSP050F010
             '
+            Me.btn003XSP050F010.BackColor = System.Drawing.SystemColors.Control
             Me.btn003XSP050F010.CausesValidation = False
             Me.btn003XSP050F010.Location = New System.Drawing.Point(467, 7)
             Me.btn003XSP050F010.Name = "btn003XSP050F010"

@@ -64,6 +64,7 @@ Namespace XSP
             '
             'btn002XSP080F010
             '
+            Me.btn002XSP080F010.BackColor = System.Drawing.SystemColors.Control
             Me.btn002XSP080F010.CausesValidation = False
             Me.btn002XSP080F010.Location = New System.Drawing.Point(516, 7)
             Me.btn002XSP080F010.Name = "btn002XSP080F010"
@@ -75,6 +76,7 @@ Namespace XSP
             '
             'btn003XSP080F010
             '
+            Me.btn003XSP080F010.BackColor = System.Drawing.SystemColors.Control
             Me.btn003XSP080F010.CausesValidation = False
             Me.btn003XSP080F010.Location = New System.Drawing.Point(607, 7)
             Me.btn003XSP080F010.Name = "btn003XSP080F010"

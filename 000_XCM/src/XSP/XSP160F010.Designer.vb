@@ -73,6 +73,7 @@ Namespace XSP
             '
             'btn002XSP160F010
             '
+            Me.btn002XSP160F010.BackColor = System.Drawing.SystemColors.Control
             Me.btn002XSP160F010.CausesValidation = False
             Me.btn002XSP160F010.Location = New System.Drawing.Point(436, 7)
             Me.btn002XSP160F010.Name = "btn002XSP160F010"
@@ -84,6 +85,7 @@ Namespace XSP
             '
             'btn003XSP160F010
             '
+            Me.btn003XSP160F010.BackColor = System.Drawing.SystemColors.Control
             Me.btn003XSP160F010.CausesValidation = False
             Me.btn003XSP160F010.Location = New System.Drawing.Point(527, 7)
             Me.btn003XSP160F010.Name = "btn003XSP160F010"

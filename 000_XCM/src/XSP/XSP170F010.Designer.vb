@@ -66,6 +66,7 @@ Namespace XSP
             '
             'btn012XSP170F010
             '
+            Me.btn012XSP170F010.BackColor = System.Drawing.SystemColors.Control
             Me.btn012XSP170F010.CausesValidation = False
             Me.btn012XSP170F010.Location = New System.Drawing.Point(296, 7)
             Me.btn012XSP170F010.Name = "btn012XSP170F010"
@@ -77,6 +78,7 @@ Namespace XSP
             '
             'btn013XSP170F010
             '
+            Me.btn013XSP170F010.BackColor = System.Drawing.SystemColors.Control
             Me.btn013XSP170F010.CausesValidation = False
             Me.btn013XSP170F010.Location = New System.Drawing.Point(387, 7)
             Me.btn013XSP170F010.Name = "btn013XSP170F010"

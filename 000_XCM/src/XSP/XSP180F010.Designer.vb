@@ -66,6 +66,7 @@ Namespace XSP
             '
             'btn002XSP180F010
             '
+            Me.btn002XSP180F010.BackColor = System.Drawing.SystemColors.Control
             Me.btn002XSP180F010.CausesValidation = False
             Me.btn002XSP180F010.Location = New System.Drawing.Point(336, 7)
             Me.btn002XSP180F010.Name = "btn002XSP180F010"
@@ -77,6 +78,7 @@ Namespace XSP
             '
             'btn003XSP180F010
             '
+            Me.btn003XSP180F010.BackColor = System.Drawing.SystemColors.Control
             Me.btn003XSP180F010.CausesValidation = False
             Me.btn003XSP180F010.Location = New System.Drawing.Point(427, 7)
             Me.btn003XSP180F010.Name = "btn003XSP180F010"
