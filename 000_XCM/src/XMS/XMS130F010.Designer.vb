@@ -1,0 +1,188 @@
+Namespace XMS
+
+    <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+    Partial Class XMS130F010
+        Inherits XCM.frmBase
+
+        'Form は dispose をオーバーライドして、コンポーネントの一覧をクリーンアップします。
+        <System.Diagnostics.DebuggerNonUserCode()> _
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            Try
+                If disposing AndAlso components IsNot Nothing Then
+                    components.Dispose()
+                End If
+            Finally
+                MyBase.Dispose(disposing)
+            End Try
+        End Sub
+
+        'Windows フォーム デザイナーで必要です。
+        Private components As System.ComponentModel.IContainer
+
+        'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+        'Windows フォーム デザイナーを使用して変更できます。  
+        'コード エディターを使って変更しないでください。
+        <System.Diagnostics.DebuggerStepThrough()> _
+        Private Sub InitializeComponent()
+            Me.pnl001XMS130F010 = New System.Windows.Forms.Panel()
+            Me.lbl010XMS130F010 = New System.Windows.Forms.Label()
+            Me.btn002XMS130F010 = New System.Windows.Forms.Button()
+            Me.btn003XMS130F010 = New System.Windows.Forms.Button()
+            Me.lbl004XMS130F010 = New System.Windows.Forms.Label()
+            Me.txt005XMS130F010 = New XCM.BT_TextBox()
+            Me.lbl011XMS130F010 = New System.Windows.Forms.Label()
+            Me.txt006XMS130F010 = New XCM.BT_TextBox()
+            Me.dgv008XMS130F010 = New System.Windows.Forms.DataGridView()
+            Me.c01008XMS130F010 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+            Me.c02008XMS130F010 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+            Me.pnl001XMS130F010.SuspendLayout()
+            CType(Me.dgv008XMS130F010, System.ComponentModel.ISupportInitialize).BeginInit()
+            Me.SuspendLayout()
+            '
+            'pnl001XMS130F010
+            '
+            Me.pnl001XMS130F010.BackColor = System.Drawing.Color.DarkRed
+            Me.pnl001XMS130F010.Controls.Add(Me.lbl010XMS130F010)
+            Me.pnl001XMS130F010.Controls.Add(Me.btn002XMS130F010)
+            Me.pnl001XMS130F010.Controls.Add(Me.btn003XMS130F010)
+            Me.pnl001XMS130F010.Dock = System.Windows.Forms.DockStyle.Top
+            Me.pnl001XMS130F010.Location = New System.Drawing.Point(0, 0)
+            Me.pnl001XMS130F010.Name = "pnl001XMS130F010"
+            Me.pnl001XMS130F010.Size = New System.Drawing.Size(640, 55)
+            Me.pnl001XMS130F010.TabIndex = 0
+            '
+            'lbl010XMS130F010
+            '
+            Me.lbl010XMS130F010.AutoSize = True
+            Me.lbl010XMS130F010.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+            Me.lbl010XMS130F010.Font = New System.Drawing.Font("ＭＳ ゴシック", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+            Me.lbl010XMS130F010.ForeColor = System.Drawing.Color.White
+            Me.lbl010XMS130F010.Location = New System.Drawing.Point(11, 8)
+            Me.lbl010XMS130F010.Name = "lbl010XMS130F010"
+            Me.lbl010XMS130F010.TabIndex = 0
+            Me.lbl010XMS130F010.Text = "医療機関マスタ登録"
+            '
+            'btn002XMS130F010
+            '
+            Me.btn002XMS130F010.BackColor = System.Drawing.SystemColors.Control
+            Me.btn002XMS130F010.CausesValidation = False
+            Me.btn002XMS130F010.Location = New System.Drawing.Point(456, 7)
+            Me.btn002XMS130F010.Name = "btn002XMS130F010"
+            Me.btn002XMS130F010.Size = New System.Drawing.Size(85, 40)
+            Me.btn002XMS130F010.TabIndex = 0
+            Me.btn002XMS130F010.TabStop = False
+            Me.btn002XMS130F010.Text = "登録" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(F7)"
+            Me.btn002XMS130F010.UseVisualStyleBackColor = True
+            '
+            'btn003XMS130F010
+            '
+            Me.btn003XMS130F010.BackColor = System.Drawing.SystemColors.Control
+            Me.btn003XMS130F010.CausesValidation = False
+            Me.btn003XMS130F010.Location = New System.Drawing.Point(547, 7)
+            Me.btn003XMS130F010.Name = "btn003XMS130F010"
+            Me.btn003XMS130F010.Size = New System.Drawing.Size(85, 40)
+            Me.btn003XMS130F010.TabIndex = 0
+            Me.btn003XMS130F010.TabStop = False
+            Me.btn003XMS130F010.Text = "閉じる" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(F12)"
+            Me.btn003XMS130F010.UseVisualStyleBackColor = True
+            '
+            'lbl004XMS130F010
+            '
+            Me.lbl004XMS130F010.AutoSize = True
+            Me.lbl004XMS130F010.Location = New System.Drawing.Point(12, 69)
+            Me.lbl004XMS130F010.Name = "lbl004XMS130F010"
+            Me.lbl004XMS130F010.TabIndex = 1
+            Me.lbl004XMS130F010.Text = "コード"
+            '
+            'txt005XMS130F010
+            '
+            Me.txt005XMS130F010.ImeMode = System.Windows.Forms.ImeMode.Disable
+            Me.txt005XMS130F010.Location = New System.Drawing.Point(92, 66)
+            Me.txt005XMS130F010.MaxLength = 10
+            Me.txt005XMS130F010.Name = "txt005XMS130F010"
+            Me.txt005XMS130F010.Size = New System.Drawing.Size(70, 22)
+            Me.txt005XMS130F010.TabIndex = 2
+            '
+            'lbl011XMS130F010
+            '
+            Me.lbl011XMS130F010.AutoSize = True
+            Me.lbl011XMS130F010.Location = New System.Drawing.Point(180, 69)
+            Me.lbl011XMS130F010.Name = "lbl011XMS130F010"
+            Me.lbl011XMS130F010.TabIndex = 3
+            Me.lbl011XMS130F010.Text = "名称"
+            '
+            'txt006XMS130F010
+            '
+            Me.txt006XMS130F010.ImeMode = System.Windows.Forms.ImeMode.[On]
+            Me.txt006XMS130F010.Location = New System.Drawing.Point(222, 66)
+            Me.txt006XMS130F010.MaxLength = 100
+            Me.txt006XMS130F010.Name = "txt006XMS130F010"
+            Me.txt006XMS130F010.Size = New System.Drawing.Size(370, 22)
+            Me.txt006XMS130F010.TabIndex = 4
+            '
+            'dgv008XMS130F010
+            '
+            Me.dgv008XMS130F010.AllowUserToAddRows = False
+            Me.dgv008XMS130F010.AllowUserToDeleteRows = False
+            Me.dgv008XMS130F010.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.c01008XMS130F010, Me.c02008XMS130F010})
+            Me.dgv008XMS130F010.Location = New System.Drawing.Point(12, 100)
+            Me.dgv008XMS130F010.MultiSelect = False
+            Me.dgv008XMS130F010.Name = "dgv008XMS130F010"
+            Me.dgv008XMS130F010.ReadOnly = True
+            Me.dgv008XMS130F010.RowHeadersVisible = False
+            Me.dgv008XMS130F010.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+            Me.dgv008XMS130F010.Size = New System.Drawing.Size(616, 280)
+            Me.dgv008XMS130F010.TabIndex = 5
+            '
+            'c01008XMS130F010
+            '
+            Me.c01008XMS130F010.DataPropertyName = "MED_AGENCY_CD"
+            Me.c01008XMS130F010.HeaderText = "コード"
+            Me.c01008XMS130F010.Name = "c01008XMS130F010"
+            Me.c01008XMS130F010.Width = 100
+            '
+            'c02008XMS130F010
+            '
+            Me.c02008XMS130F010.DataPropertyName = "MED_AGENCY_NM"
+            Me.c02008XMS130F010.HeaderText = "医療機関名"
+            Me.c02008XMS130F010.Name = "c02008XMS130F010"
+            Me.c02008XMS130F010.Width = 490
+            '
+            'XMS130F010
+            '
+            Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 15.0!)
+            Me.ClientSize = New System.Drawing.Size(640, 395)
+            Me.Controls.Add(Me.pnl001XMS130F010)
+            Me.Controls.Add(Me.lbl004XMS130F010)
+            Me.Controls.Add(Me.txt005XMS130F010)
+            Me.Controls.Add(Me.lbl011XMS130F010)
+            Me.Controls.Add(Me.txt006XMS130F010)
+            Me.Controls.Add(Me.dgv008XMS130F010)
+            Me.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+            Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+            Me.MaximizeBox = False
+            Me.MinimizeBox = False
+            Me.Name = "XMS130F010"
+            Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+            Me.Text = "医療機関マスタ登録"
+            Me.pnl001XMS130F010.ResumeLayout(False)
+            Me.pnl001XMS130F010.PerformLayout()
+            CType(Me.dgv008XMS130F010, System.ComponentModel.ISupportInitialize).EndInit()
+            Me.ResumeLayout(False)
+            Me.PerformLayout()
+
+        End Sub
+        Friend WithEvents pnl001XMS130F010 As System.Windows.Forms.Panel
+        Friend WithEvents lbl010XMS130F010 As System.Windows.Forms.Label
+        Friend WithEvents btn002XMS130F010 As System.Windows.Forms.Button
+        Friend WithEvents btn003XMS130F010 As System.Windows.Forms.Button
+        Friend WithEvents lbl004XMS130F010 As System.Windows.Forms.Label
+        Friend WithEvents txt005XMS130F010 As XCM.BT_TextBox
+        Friend WithEvents lbl011XMS130F010 As System.Windows.Forms.Label
+        Friend WithEvents txt006XMS130F010 As XCM.BT_TextBox
+        Friend WithEvents dgv008XMS130F010 As System.Windows.Forms.DataGridView
+        Friend WithEvents c01008XMS130F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+        Friend WithEvents c02008XMS130F010 As System.Windows.Forms.DataGridViewTextBoxColumn
+    End Class
+
+End Namespace
