@@ -1,40 +1,7 @@
 ' XSP090F010 (住所検索): 呼出元の郵便番号で検索し、選んだ住所と上書きの指定を呼出元のコントロール名で返す
-' LookupOwner: 検索・登録の子画面を開いて操作し、呼出元の rcvData が受け取ったものを返す (XSP090/100/140/200/220F010、XMS130F010 のテスト)
 Imports System.Windows.Forms
 Imports XCM
 Imports XSP
-
-Friend Class LookupOwner
-    Inherits frmBase
-    Public Received As New List(Of KeyValuePair(Of frmBase.Enum_FormReturn, DictionaryEntry))
-    Public Overrides Sub rcvData(ByVal ret As Enum_FormReturn, ByVal de As DictionaryEntry)
-        Received.Add(New KeyValuePair(Of Enum_FormReturn, DictionaryEntry)(ret, de))
-    End Sub
-
-    ''' <summary>呼出元から子画面を開き、操作して閉じる。呼出元の受け取った (戻り値, キーと値) を返す</summary>
-    Public Shared Function Run(create As Func(Of frmBase), act As Action(Of frmBase), Optional setup As Action(Of LookupOwner) = Nothing) As List(Of KeyValuePair(Of frmBase.Enum_FormReturn, DictionaryEntry))
-        Dim got As List(Of KeyValuePair(Of frmBase.Enum_FormReturn, DictionaryEntry)) = Nothing
-        Ui.Run(Sub()
-                   Dim own As New LookupOwner()
-                   If setup IsNot Nothing Then setup(own)
-                   own.Show()
-                   Dim child = create()
-                   own.nextForm(child)
-                   act(child)
-                   Dialogs.Pump()
-                   If Not child.IsDisposed Then child.Close()
-                   Dialogs.Pump()
-                   got = own.Received
-                   own.Close()
-               End Sub)
-        Return got
-    End Function
-
-    ''' <summary>画面のコントロール</summary>
-    Public Shared Function Ctl(Of T As Control)(frm As Form, name As String) As T
-        Return DirectCast(frm.Controls.Find(name, True)(0), T)
-    End Function
-End Class
 
 Public Class XSP090F010Tests
 

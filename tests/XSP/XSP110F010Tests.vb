@@ -1,38 +1,7 @@
-' XSP110F010 (病名マスタ検索): 条件と性別で絞った病名を選ぶと、呼出元の rcvData が読む形 (上書き方法, 病名レコード …) で呼出時のキーへ返る
+' XSP110F010 (病名マスタ検索): 条件で絞った病名を選ぶと、呼出元の rcvData が読む形 (上書き方法, 病名レコード …) で呼出時のキーへ返る
 Imports System.Windows.Forms
 Imports XCM
 Imports XSP
-
-''' <summary>マスタ検索の子画面から受け取った戻り値を残す呼出元 (XSP のマスタ検索のテストで使う)</summary>
-Friend Class LookupOwner
-    Inherits frmBase
-    Public Received As New List(Of KeyValuePair(Of frmBase.Enum_FormReturn, DictionaryEntry))
-    Public Overrides Sub rcvData(ByVal ret As Enum_FormReturn, ByVal de As DictionaryEntry)
-        Received.Add(New KeyValuePair(Of Enum_FormReturn, DictionaryEntry)(ret, de))
-    End Sub
-
-    ''' <summary>子画面を開き、操作 (act) の後で閉じ、受け取った戻り値を一つ返す</summary>
-    Public Shared Function Open(frm As frmBase, act As Action(Of frmBase)) As KeyValuePair(Of frmBase.Enum_FormReturn, DictionaryEntry)
-        Dim own As LookupOwner = Nothing
-        Ui.Run(Sub()
-                   own = New LookupOwner()
-                   own.Show()
-                   own.nextForm(frm)
-                   act(frm)
-                   Dialogs.Pump()
-                   If Not frm.IsDisposed Then frm.Close()
-                   Dialogs.Pump()
-                   own.Close()
-               End Sub)
-        Return Assert.Single(own.Received)
-    End Function
-
-    ''' <summary>画面の一覧 (DataGridView) の列の値</summary>
-    Public Shared Function Column(frm As Form, grid As String, col As String) As String()
-        Dim dgv = DirectCast(frm.Controls.Find(grid, True)(0), DataGridView)
-        Return dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) Convert.ToString(DirectCast(r.DataBoundItem, DataRowView)(col))).ToArray()
-    End Function
-End Class
 
 Public Class XSP110F010Tests
 
@@ -43,19 +12,19 @@ Public Class XSP110F010Tests
     End Sub
 
     <Fact>
-    Public Sub 一件選択は性別と条件で絞った病名を上書き方法と共に呼出時のキーで返す()
+    Public Sub 一件選択は条件で絞った病名を上書き方法と共に呼出時のキーで返す()
         ResetMaster()
         Dim shownAll As String() = Nothing, shownC16 As String() = Nothing
         Dim r = LookupOwner.Open(New XSP110F010("cmb013MEN040F010", clsConst.Enum_OverWrite.Complementary, "2", ""),
                                  Sub(f)
-                                     '女性には男性だけの病名、非表示の病名を出さない
+                                     '非表示の病名を出さない
                                      shownAll = LookupOwner.Column(f, "dgv012XSP110F010", "ICD10_CD")
                                      f.Controls.Find("txt006XSP110F010", True)(0).Text = "C16"
                                      DirectCast(f, XSP110F010).SearchProc()
                                      shownC16 = LookupOwner.Column(f, "dgv012XSP110F010", "ICD10_CD")
                                      Assert.True(DirectCast(f, XSP110F010).SelectProc())
                                  End Sub)
-        Assert.Equal({"C169", "C187"}, shownAll)
+        Assert.Equal({"C169", "C187", "N40"}, shownAll)
         Assert.Equal({"C169"}, shownC16)
         Assert.Equal(frmBase.Enum_FormReturn.eOK, r.Key)
         Assert.Equal("cmb013MEN040F010", r.Value.Key)

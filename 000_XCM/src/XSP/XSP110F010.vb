@@ -7,24 +7,13 @@ Namespace XSP
     ''' </summary>
     ''' <remarks>
     ''' 病名マスタ(MTM_DISEASE)を ICD10コード(前方一致)と病名・病名カナ(部分一致)で検索し、選ばれた病名を呼出元へ返す。
-    ''' 非表示フラグの病名と、患者の性別に当たらない病名 (ICD10 で性別の限られた分類) は一覧に出さない。
+    ''' 非表示フラグの病名は一覧に出さない。
     ''' 呼出元の rcvData には (呼出時のキー, ArrayList {上書き方法, 病名 datMTM_DISEASE_OneRec …}) を eOK で返す。
     ''' 複数選択 (キーと性別だけで開いたとき) は上書き方法を聞かず (要素 0 は Nothing)、選ばれた行を一覧の順にすべて返す。
     ''' 選ばずに閉じたときは eCancel。
     ''' </remarks>
     Partial Public Class XSP110F010
         Inherits XCM.frmBase
-
-#Region "定数"
-        ''' <summary>性別コード: 男</summary>
-        Private Const CST_GENDER_MALE As String = "1"
-        ''' <summary>性別コード: 女</summary>
-        Private Const CST_GENDER_FEMALE As String = "2"
-        ''' <summary>女性だけの ICD10 の分類 (先頭３桁の範囲: 女性生殖器の新生物、女性骨盤臓器の疾患、妊娠・分娩)</summary>
-        Private Shared ReadOnly CST_FEMALE_ONLY(,) As String = {{"C51", "C58"}, {"N70", "N98"}, {"O00", "O99"}}
-        ''' <summary>男性だけの ICD10 の分類 (先頭３桁の範囲: 男性生殖器の新生物・疾患)</summary>
-        Private Shared ReadOnly CST_MALE_ONLY(,) As String = {{"C60", "C63"}, {"N40", "N51"}}
-#End Region
 
 #Region "メンバー変数"
         ''' <summary>呼出元へ返す戻り値 (閉じるときに渡す)</summary>
@@ -177,30 +166,9 @@ Namespace XSP
                 dt = clsCom.getTable(db, sql, "@ICD10_CD", strIcd10 & "%", "@KEYWORD", "%" & strName & "%")
             End Using
 
-            '患者の性別に当たらない病名を除く
-            For Each dr As DataRow In dt.Select()
-                If Not chkGender(Convert.ToString(dr("ICD10_CD"))) Then dt.Rows.Remove(dr)
-            Next
             dgv012XSP110F010.DataSource = dt
         End Sub
 
-        ''' <summary>ICD10コードの病名が患者の性別に当たるか</summary>
-        Private Function chkGender(ByVal pIcd10Cd As String) As Boolean
-            Dim ranges(,) As String
-            Select Case _genderCd
-                Case CST_GENDER_MALE
-                    ranges = CST_FEMALE_ONLY
-                Case CST_GENDER_FEMALE
-                    ranges = CST_MALE_ONLY
-                Case Else
-                    Return True
-            End Select
-            Dim head As String = Strings.Left(pIcd10Cd.ToUpper(), 3)
-            For i As Integer = 0 To ranges.GetUpperBound(0)
-                If String.CompareOrdinal(head, ranges(i, 0)) >= 0 AndAlso String.CompareOrdinal(head, ranges(i, 1)) <= 0 Then Return False
-            Next
-            Return True
-        End Function
 #End Region
 
 #Region "選択処理"
