@@ -134,7 +134,6 @@ INSERT INTO XTM_ENV (ENV_NO, ENV_KEY, ENV_NM, ENV_VALUE) VALUES
  (83, '計上方式', '医療費の計上方式 (0:入退院単位)', '1'),
  (84, 'PATH_DATE_BASE', 'クリニカルパスの期間の基準 (0:科歴 1:入退院)', '0');
 
-DROP TABLE IF EXISTS XTI_LASTVALUE;
 CREATE TABLE XTI_LASTVALUE (
   USER_ID varchar(10) NOT NULL,
   FORM_ID varchar(50) NOT NULL,

@@ -108,6 +108,7 @@ Namespace XCM
             Flg_On = -1
             eOn = -1
             [True] = -1
+            オン = -1
             Unchecked = 0
             eNormal = 0
             [OFF] = 0
@@ -192,12 +193,12 @@ Namespace XCM
             eHsp = 1
         End Enum
 
-        ''' <summary>貸出物管理状況の固定コード1</summary>
+        ''' <summary>貸出物管理状況の固定コード1 (1 入院中、2 退院時の待機中。不足・過剰の管理状況もこの値で探す)</summary>
         Public Enum Enum_LendStat_Fix1
             INHSP = 1
+            UnderStaffing = 1
             OUTHSP = 2
-            UnderStaffing = 3
-            OverStaffing = 4
+            OverStaffing = 2
         End Enum
 
         ''' <summary>貸出のタイミング</summary>

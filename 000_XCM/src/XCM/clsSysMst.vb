@@ -132,6 +132,10 @@ Namespace XCM
 #Region "定数"
         ''' <summary>分娩情報の処理ログのレベル</summary>
         Public Const BP002 As logLevel = logLevel.DEBUG
+        ''' <summary>デバッグ (LEVEL_INFO と足して使う箇所もある。デバッグより大きい値はデバッグとして出す)</summary>
+        Public Const LEVEL_DEBUG As logLevel = logLevel.DEBUG
+        ''' <summary>情報</summary>
+        Public Const LEVEL_INFO As logLevel = logLevel.INFO
 #End Region
 
 #Region "設定"
@@ -257,12 +261,13 @@ Namespace XCM
         Private Shared Sub writeLog(ByVal pLevel As logLevel, ByVal pText As String)
             Try
                 Dim conf As clsConfigData = ctlConfigData
-                If CInt(pLevel) > conf.LogLevel Then Exit Sub
+                Dim lv As Integer = Math.Min(CInt(pLevel), CInt(logLevel.DEBUG))
+                If lv > conf.LogLevel Then Exit Sub
                 If String.IsNullOrEmpty(conf.LogDir) Then Exit Sub
                 SyncLock _logLock
                     Directory.CreateDirectory(conf.LogDir)
                     Dim path As String = System.IO.Path.Combine(conf.LogDir, Now.ToString("yyyyMMdd") & ".log")
-                    File.AppendAllText(path, String.Join(vbTab, New String() {Now.ToString("yyyy/MM/dd HH:mm:ss.fff"), CInt(pLevel).ToString, getLoginId(), pText}) & vbCrLf, Encoding.UTF8)
+                    File.AppendAllText(path, String.Join(vbTab, New String() {Now.ToString("yyyy/MM/dd HH:mm:ss.fff"), lv.ToString, getLoginId(), pText}) & vbCrLf, Encoding.UTF8)
                 End SyncLock
             Catch ex As Exception
                 ' ログが書けないことで業務を止めない
