@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class MEN010C011
     Inherits XCM.BT_MultiRowDetail
 
