@@ -290,6 +290,34 @@ Namespace XSP
         End Function
 
         ''' <summary>
+        ''' フラグの列の表示 (列名_DSP) を返す SELECT 句の項目 (値は flgDspParams のパラメータ)
+        ''' </summary>
+        ''' <param name="pAlias">テーブルの別名</param>
+        ''' <param name="pCols">フラグの列名</param>
+        Friend Shared Function sqlFlgDsp(ByVal pAlias As String, ByVal ParamArray pCols() As String) As String
+            Dim sb As New System.Text.StringBuilder
+            For Each col As String In pCols
+                sb.Append(", CASE ISNULL(" & pAlias & "." & col & ", @CheckOff) WHEN @CheckOn THEN @CheckOnDisp ELSE @CheckOffDisp END AS " & col & "_DSP")
+            Next
+            Return sb.ToString()
+        End Function
+
+        ''' <summary>
+        ''' パラメータ (名前, 値 の組) にフラグの表示のパラメータ (チェックの値と表示) を加える
+        ''' </summary>
+        Friend Shared Function flgDspParams(ByVal ParamArray pParams() As Object) As Object()
+            Dim ret As New List(Of Object)(pParams)
+            Dim offCd As Integer = XCM.clsConst.Enum_CheckBox_Flg.Unchecked
+            Dim onCd As Integer = XCM.clsConst.Enum_CheckBox_Flg.Checked
+            Using dt As DataTable = XCM.clsConst.getCheckBox(), com As New clsCom
+                ret.AddRange(New Object() {"@CheckOff", offCd, "@CheckOn", onCd, _
+                                           "@CheckOffDisp", com.getDtValue(dt, "CHK_CD", "CHK_NM", offCd.ToString()), _
+                                           "@CheckOnDisp", com.getDtValue(dt, "CHK_CD", "CHK_NM", onCd.ToString())})
+            End Using
+            Return ret.ToArray()
+        End Function
+
+        ''' <summary>
         ''' レコードまたは DataRow の更新者・更新日時を今の利用者・日時にする
         ''' </summary>
         Friend Shared Sub setUpdInfo(ByVal pRec As Object)
