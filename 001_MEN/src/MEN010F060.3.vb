@@ -142,7 +142,6 @@ Partial Public Class MEN010F060
     'ボタン切り替え用
 
     '引数変数
-    Private PatientNo As String
 
     'クラス変数定義
 
