@@ -83,7 +83,7 @@ Namespace XCM
                 For Each sItem As String In sItems
                     db.setVal("@" & sItem, GetType(datHeader).GetField(sItem).GetValue(pHeader), False)
                 Next
-                db.setVal("@LASTUPDUSER_CD", clsSysMst.ctlConfigData.LoginUserId, False)
+                db.setVal("@LASTUPDUSER_CD", clsSysMst.getLoginId(), False)
                 db.setVal("@LASTUPD_DT", DateTime.Now, False)
                 db.execNonQuery(False)
                 If pTran Then db.ctlTran(1, False)

@@ -246,7 +246,7 @@ Namespace XSP
             db.setVal("@KEEPLCT_CD", row.Cells(c03005XSP080F010.Index).Value, True)
             db.setVal("@RECEIPT_DT", If(String.IsNullOrEmpty(strDt), Nothing, CObj(CDate(strDt))), True)
             db.setVal("@ITEM_COUNT", If(String.IsNullOrEmpty(strCnt), Nothing, CObj(CInt(strCnt))), True)
-            db.setVal("@LASTUPDUSER_CD", XCM.clsSysMst.ctlConfigData.LoginUserId, False)
+            db.setVal("@LASTUPDUSER_CD", XCM.clsSysMst.getLoginId(), False)
             db.setVal("@LASTUPD_DT", DateTime.Now, False)
             db.setVal("@PATIENT_NO", _patientNo, False)
             db.setVal("@HSP_HISTORY_NO", _items(i)(2), False)

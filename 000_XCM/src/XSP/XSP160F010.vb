@@ -183,7 +183,7 @@ Namespace XSP
                     cols.Add(getDoctorCol(i)) : vals.Add(getStr(.Cells(4).Value).Trim())
                 End With
             Next
-            cols.Add("LASTUPDUSER_CD") : vals.Add(XCM.clsSysMst.ctlConfigData.LoginUserId)
+            cols.Add("LASTUPDUSER_CD") : vals.Add(XCM.clsSysMst.getLoginId())
             cols.Add("LASTUPD_DT") : vals.Add(DateTime.Now)
 
             Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)

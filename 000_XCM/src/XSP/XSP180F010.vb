@@ -152,7 +152,7 @@ Namespace XSP
                 db.setVal("@PATIENT_KNM", txt008XSP180F010.Text.Trim(), True)
                 db.setVal("@GENDER_CD", cmb009XSP180F010.SelectedValue, True)
                 db.setVal("@BIRTH_DT", If(txt011XSP180F010.Text.Trim().Length = 0, Nothing, CObj(CDate(txt011XSP180F010.Text))), True)
-                db.setVal("@LASTUPDUSER_CD", XCM.clsSysMst.ctlConfigData.LoginUserId, False)
+                db.setVal("@LASTUPDUSER_CD", XCM.clsSysMst.getLoginId(), False)
                 db.setVal("@LASTUPD_DT", DateTime.Now, False)
                 db.setVal("@PATIENT_NO", _patientNo, False)
                 db.execNonQuery(False)
