@@ -76,11 +76,9 @@ Namespace XSP
         ''' <returns>最大値 (科歴が無ければ 0)</returns>
         Public Function getMaxChNoHsp(ByVal db As XCM.clsDB, ByVal pPatientNo As String, _
                                       ByVal pHspHistoryNo As Integer) As Integer
-            Dim dt As DataTable = clsCom.getTable(db, _
+            Return clsCom.getMaxNo(db, _
                 "SELECT MAX(CH_NO) AS MAX_NO FROM MTI_CH WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO", _
                 "@PATIENT_NO", pPatientNo, "@HSP_HISTORY_NO", pHspHistoryNo)
-            If dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)("MAX_NO")) Then Return 0
-            Return Convert.ToInt32(dt.Rows(0)("MAX_NO"))
         End Function
 #End Region
 

@@ -62,11 +62,9 @@ Namespace XSP
         ''' </summary>
         ''' <returns>最大値 (入退院歴が無ければ 0)</returns>
         Public Function getMaxHistoryNoPatient(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As Integer
-            Dim dt As DataTable = clsCom.getTable(db, _
+            Return clsCom.getMaxNo(db, _
                 "SELECT MAX(HSP_HISTORY_NO) AS MAX_NO FROM MTI_HSP WHERE PATIENT_NO = @PATIENT_NO", _
                 "@PATIENT_NO", pPatientNo)
-            If dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)("MAX_NO")) Then Return 0
-            Return Convert.ToInt32(dt.Rows(0)("MAX_NO"))
         End Function
 
         ''' <summary>患者の入退院歴番号の最大値を取得する (接続はこの中で開く)</summary>
