@@ -7,7 +7,7 @@ Namespace XSP
     ''' </summary>
     ''' <remarks>
     ''' 病名マスタ(MTM_DISEASE)を ICD10コード(前方一致)と病名・病名カナ(部分一致)で検索し、選ばれた病名を呼出元へ返す。
-    ''' 非表示フラグの病名は一覧に出さない。
+    ''' 非表示フラグの病名は一覧に出さない。患者の性別は受け取るが、病名マスタに性別の列が無いので検索の条件にはしない。
     ''' 呼出元の rcvData には (呼出時のキー, ArrayList {上書き方法, 病名 datMTM_DISEASE_OneRec …}) を eOK で返す。
     ''' 複数選択 (キーと性別だけで開いたとき) は上書き方法を聞かず (要素 0 は Nothing)、選ばれた行を一覧の順にすべて返す。
     ''' 選ばずに閉じたときは eCancel。
@@ -22,8 +22,6 @@ Namespace XSP
         Private _retValue As Object = Nothing
         ''' <summary>呼出元の rcvData へ返すキー</summary>
         Private _key As String
-        ''' <summary>患者の性別コード</summary>
-        Private _genderCd As String
         ''' <summary>True: 複数選択</summary>
         Private _multiSelect As Boolean
         ''' <summary>上書き方法の初期値</summary>
@@ -42,7 +40,6 @@ Namespace XSP
             dgv012XSP110F010.AutoGenerateColumns = False
 
             _key = pKey
-            _genderCd = pGenderCd
             _multiSelect = True
         End Sub
 
@@ -62,7 +59,6 @@ Namespace XSP
 
             _key = pKey
             _overWrite = pOverWrite
-            _genderCd = pGenderCd
             txt006XSP110F010.Text = pIcd10Cd
             txt008XSP110F010.Text = pDiseaseNm
         End Sub
