@@ -15,23 +15,11 @@ Namespace XSP
         ''' <returns>印刷設定 (無い場合 Nothing)</returns>
         Public Function getAccessSettingOneRec(ByVal pPgId As String, ByVal pLedgerSheetCd As String) As datXTM_PRINTSETTING_ACCESS_OneRec
             Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
-                Return getAccessSettingOneRec(db, pPgId, pLedgerSheetCd)
+                Return DirectCast(clsCom.getOneRec(db, GetType(datXTM_PRINTSETTING_ACCESS_OneRec), _
+                    "SELECT LEDGERSHEET_CD, REPORT_NM, FILE_NM, NUMBERPRINTED FROM XTM_PRINTSETTING_ACCESS" & _
+                    " WHERE PG_ID = @PG_ID AND LEDGERSHEET_CD = @LEDGERSHEET_CD", _
+                    "@PG_ID", pPgId, "@LEDGERSHEET_CD", pLedgerSheetCd), datXTM_PRINTSETTING_ACCESS_OneRec)
             End Using
-        End Function
-
-        ''' <summary>
-        ''' 印刷設定を 1 件取得する
-        ''' </summary>
-        Public Function getAccessSettingOneRec(ByVal db As XCM.clsDB, ByVal pPgId As String, ByVal pLedgerSheetCd As String) As datXTM_PRINTSETTING_ACCESS_OneRec
-            Dim al As New ArrayList
-            db.setSQL("SELECT PG_ID, LEDGERSHEET_CD, REPORT_NM, FILE_NM, NUMBERPRINTED FROM XTM_PRINTSETTING_ACCESS" &
-                      " WHERE PG_ID = @PG_ID AND LEDGERSHEET_CD = @LEDGERSHEET_CD", False)
-            db.setParam("@PG_ID", 5)
-            db.setParam("@LEDGERSHEET_CD", 5)
-            db.setVal("@PG_ID", pPgId, False)
-            db.setVal("@LEDGERSHEET_CD", pLedgerSheetCd, False)
-            If db.execQuery(GetType(datXTM_PRINTSETTING_ACCESS_OneRec), al, True) = 0 Then Return Nothing
-            Return DirectCast(al(0), datXTM_PRINTSETTING_ACCESS_OneRec)
         End Function
 
         Public Sub Dispose() Implements IDisposable.Dispose
@@ -44,8 +32,6 @@ Namespace XSP
     ''' （説明）Access 帳票の印刷設定 1 件
     ''' </summary>
     Public Class datXTM_PRINTSETTING_ACCESS_OneRec
-        ''' <summary>画面ID</summary>
-        Public PG_ID As String
         ''' <summary>帳票コード</summary>
         Public LEDGERSHEET_CD As String
         ''' <summary>レポート名</summary>
