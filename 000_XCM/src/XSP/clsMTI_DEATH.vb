@@ -13,7 +13,7 @@ Namespace XSP
         ''' <returns>レコード (無ければ Nothing)</returns>
         Public Function getDeathPlusOneRec(ByVal db As XCM.clsDB, ByVal pPatientNo As String) As datMTI_DEATH_PLUS_OneRec
             Return DirectCast(clsCom.getOneRec(db, GetType(datMTI_DEATH_PLUS_OneRec), _
-                "SELECT A.*, B.DEATH_LCT_RNM AS DEATH_LCT_NM, B.DEATH_LCT_RNM, B.FIXED_CD AS DEATH_LCT_FIXED_CD, C.DEATH_DIV_NM" & _
+                "SELECT A.*, B.DEATH_LCT_RNM AS DEATH_LCT_NM, B.FIXED_CD AS DEATH_LCT_FIXED_CD, C.DEATH_DIV_NM" & _
                 " FROM MTI_DEATH AS A LEFT JOIN MTM_DEATH_LCT AS B ON A.DEATH_LCT_CD = B.DEATH_LCT_CD" & _
                 " LEFT JOIN MTM_DEATH_DIV AS C ON A.DEATH_DIV = C.DEATH_DIV_CD" & _
                 " WHERE A.PATIENT_NO = @PATIENT_NO", _
@@ -36,7 +36,7 @@ Namespace XSP
         Public Function execInsDeathOneRec(ByVal db As XCM.clsDB, ByVal pRec As datMTI_DEATH_PLUS_OneRec) As Integer
             If pRec Is Nothing Then Return 0
             Return clsCom.execInsRec(db, "MTI_DEATH", GetType(datMTI_DEATH_PLUS_OneRec), pRec, _
-                                     "DEATH_LCT_NM", "DEATH_LCT_RNM", "DEATH_LCT_FIXED_CD", "DEATH_DIV_NM")
+                                     "DEATH_LCT_NM", "DEATH_LCT_FIXED_CD", "DEATH_DIV_NM")
         End Function
 
         ''' <summary>患者の死亡情報を削除する</summary>

@@ -25,7 +25,6 @@ Namespace XSP
 
 #Region "マスタ名称など"
         Public DEATH_LCT_NM As String = Nothing
-        Public DEATH_LCT_RNM As String = Nothing
         Public DEATH_DIV_NM As String = Nothing
         Public DEATH_LCT_FIXED_CD As String = Nothing
 #End Region
