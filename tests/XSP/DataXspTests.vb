@@ -83,6 +83,20 @@ Public Class DataXspTests
     End Sub
 
     <Fact>
+    Public Sub 病名はマスタの名称付きで読んだレコードからも行からも書き直せる()
+        ResetPatient()
+        Using db As New clsDB(clsSysMst.ctlConfigData, False), d As New clsMTI_DISEASE
+            Dim rec = d.getDiseasePlusCh(db, P, 2, 1)(0)
+            Dim dr = d.getDiseasePlusChDa(db, P, 2, 1).Rows(0)
+            d.execDelDiseaseCh(db, P, 2, 1)
+            Assert.Equal(1, d.execInsDiseaseOneRec(db, rec))
+            d.execDelDiseaseCh(db, P, 2, 1)
+            Assert.Equal(1, d.execInsDiseaseOneRec(db, dr))
+        End Using
+        Assert.Equal("b", TestDb.Scalar("SELECT DISEASE FROM MTI_DISEASE WHERE PATIENT_NO = '0000000001' AND HSP_HISTORY_NO = 2 AND CH_NO = 1"))
+    End Sub
+
+    <Fact>
     Public Sub 新しい番号は患者または入退院ごとの最大値の次_無ければ1()
         ResetPatient()
         Using db As New clsDB(clsSysMst.ctlConfigData, False), h As New clsMTI_HSP, c As New clsMTI_CH

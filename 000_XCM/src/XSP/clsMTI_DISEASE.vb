@@ -98,7 +98,8 @@ Namespace XSP
         Public Function execInsDiseaseOneRec(ByVal db As XCM.clsDB, ByVal pRec As Object, Optional ByVal pUpdFlg As Boolean = False) As Integer
             If pRec Is Nothing Then Return 0
             If pUpdFlg Then clsCom.setUpdInfo(pRec)
-            Return clsCom.execInsRec(db, "MTI_DISEASE", GetType(datMTI_DISEASE_PLUS_OneRec), pRec)
+            Return clsCom.execInsRec(db, "MTI_DISEASE", GetType(datMTI_DISEASE_PLUS_OneRec), pRec, _
+                                     "DISEASE_DIV_DSPORDER", "DISEASE_DIV_FIXED_CD", "DISEASE_DIV_NM", "DISEASE_DIV_RNM")
         End Function
 #End Region
 
