@@ -23,11 +23,13 @@ Namespace XSP
         Public CB_DT As Date = Nothing
         Public CB_MONTH_AGE As Integer = 0
         Public CHD_COUNT As Integer = 0
+        Public DATA_CAPTURE_DT As Date = Nothing
         Public GESTATIONAL_DAY_COUNT As Integer = 0
         Public GESTATIONAL_WEEK_COUNT As Integer = 0
         Public LASTUPDUSER_CD As String = Nothing
         Public LASTUPD_DT As Date = Nothing
         Public MISCARRIAGE As Integer = 0
+        Public NEW_REG_DT As Date = Nothing
         Public PREMATURE_BIRTH As Integer = 0
         Public REMARKS As String = Nothing
 #End Region
