@@ -90,8 +90,8 @@ Namespace XSP
         Public REFERENCE_REMARKS As String = Nothing
         Public REG_FINISHED_DT As Date = Nothing
         Public REG_PERSON_CD As String = Nothing
-        Public REG_STATUS_CD As Integer = 0
-        Public RELATION_CD As Integer = 0
+        Public REG_STATUS_CD As String = Nothing
+        Public RELATION_CD As String = Nothing
         Public REMARKS As String = Nothing
         Public SAME_DISEASE_LAST_HSP_DT As Date = Nothing
         Public START_AGE As Integer = 0

@@ -75,11 +75,6 @@ Namespace XSP
         Public DISEASE_DIV_RNM As String = Nothing
 #End Region
 
-        ''' <summary>複製を返す</summary>
-        Public Function Copy() As datMTI_DISEASE_PLUS_OneRec
-            Return DirectCast(Me.MemberwiseClone(), datMTI_DISEASE_PLUS_OneRec)
-        End Function
-
     End Class
 
 End Namespace

@@ -24,7 +24,7 @@ Namespace XSP
         Public M_GRP_CD As String = Nothing
         Public NEW_REG_DT As Date = Nothing
         Public REMARKS1 As String = Nothing
-        Public REMARKS2 As Double = 0
+        Public REMARKS2 As Double? = Nothing
         Public SCORE_CD As String = Nothing
         Public TEST_DIV As String = Nothing
         Public TEST_DT As Date = Nothing

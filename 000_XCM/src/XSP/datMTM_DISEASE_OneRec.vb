@@ -28,6 +28,8 @@ Namespace XSP
         Public M_GRP_CD As String = Nothing
         Public NONDSP_FLG As Integer = 0
         Public S_GRP_CD As String = Nothing
+        Public RECEIPT_CD As String = Nothing
+        Public DISEASE_EXCHANGE_CD As String = Nothing
 #End Region
 
     End Class

@@ -3,34 +3,9 @@ Namespace XSP
     ''' <summary>
     ''' （説明）MTM_DISEASE の１レコードとマスタの名称
     ''' </summary>
-    ''' <remarks>列と同名の Public フィールド。NULL は既定値 (文字列 Nothing、数値 0、日付 Date.MinValue) のまま</remarks>
+    ''' <remarks>MTM_DISEASE の列は datMTM_DISEASE_OneRec から。名称も同名の Public フィールドで、NULL は既定値のまま</remarks>
     Public Class datMTM_DISEASE_PLUS_OneRec
-
-#Region "MTM_DISEASE の列"
-        Public ICD10_CD As String = Nothing
-        Public MNG_DIV As String = Nothing
-        Public MNG_NO As Integer = 0
-        Public A_GRP_CD As String = Nothing
-        Public B_GRP_CD As String = Nothing
-        Public C_GRP_CD As String = Nothing
-        Public DEATH_GRP_CD As String = Nothing
-        Public DISEASE_KNM As String = Nothing
-        Public DISEASE_NM As String = Nothing
-        Public DSP_GRP1_FLG As Integer = 0
-        Public DSP_GRP2_FLG As Integer = 0
-        Public DSP_GRP3_FLG As Integer = 0
-        Public DSP_GRP4_FLG As Integer = 0
-        Public DSP_GRP5_FLG As Integer = 0
-        Public GRP300_CD As String = Nothing
-        Public HSP_DISEASE_CD As String = Nothing
-        Public ICD10_PLURAL_GRP_CD As String = Nothing
-        Public L_GRP_CD As String = Nothing
-        Public M_GRP_CD As String = Nothing
-        Public NONDSP_FLG As Integer = 0
-        Public S_GRP_CD As String = Nothing
-        Public RECEIPT_CD As String = Nothing
-        Public DISEASE_EXCHANGE_CD As String = Nothing
-#End Region
+        Inherits datMTM_DISEASE_OneRec
 
 #Region "分類の名称 (MTM_DISEASE_GRP)"
         Public L_GRP_NM As String = Nothing
@@ -42,11 +17,6 @@ Namespace XSP
         Public C_GRP_NM As String = Nothing
         Public DEATH_GRP_NM As String = Nothing
 #End Region
-
-        ''' <summary>複製を返す</summary>
-        Public Function Copy() As datMTM_DISEASE_PLUS_OneRec
-            Return DirectCast(Me.MemberwiseClone(), datMTM_DISEASE_PLUS_OneRec)
-        End Function
 
     End Class
 
