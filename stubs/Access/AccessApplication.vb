@@ -1,7 +1,7 @@
 ' MS Access (Access.Application) の代役。
 ' ここには COM が無いので、CreateObject("Access.Application") は ProgId 属性の合うこのクラスを作る。
 ' 帳票や画面を実際には表示・印刷せず、頼まれた操作 (データベースを開く、レポート・フォームを開く、終了) を
-' Records に記録し、プログラムの横の AccessStandIn.log に 1 行ずつ書き出す。
+' プログラムの横の AccessStandIn.log に 1 行ずつ書き出す。
 Imports System.IO
 Imports System.Runtime.InteropServices
 
@@ -12,9 +12,6 @@ Namespace AccessStandIn
     ''' </summary>
     <ProgId("Access.Application")>
     Public Class AccessApplication
-
-        ''' <summary>このプロセスで頼まれた操作の記録 (古い順)</summary>
-        Public Shared ReadOnly Records As New List(Of String)
 
         ''' <summary>記録ファイル名 (プログラムの横)</summary>
         Public Const CST_LOG_NM As String = "AccessStandIn.log"
@@ -35,7 +32,7 @@ Namespace AccessStandIn
         Public Property UserControl As Boolean
 
         ''' <summary>開いているデータベース</summary>
-        Public ReadOnly Property CurrentDb As String
+        Friend ReadOnly Property CurrentDb As String
             Get
                 Return _db
             End Get
@@ -60,15 +57,12 @@ Namespace AccessStandIn
         ''' <summary>操作を 1 件記録する</summary>
         Friend Sub Record(ByVal ParamArray items() As Object)
             Dim line As String = String.Join(vbTab, Array.ConvertAll(items, Function(o) If(o Is Nothing, "", o.ToString())))
-            SyncLock Records
-                Records.Add(line)
-                Try
-                    File.AppendAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, CST_LOG_NM),
-                                       DateTime.Now.ToString("yyyy/MM/dd HH:mm:ss") & vbTab & line & Environment.NewLine)
-                Catch ex As IOException
-                    ' 記録ファイルに書けなくても Records には残る
-                End Try
-            End SyncLock
+            Try
+                File.AppendAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, CST_LOG_NM),
+                                   DateTime.Now.ToString("yyyy/MM/dd HH:mm:ss") & vbTab & line & Environment.NewLine)
+            Catch ex As IOException
+                ' 記録ファイルに書けなくても頼まれた操作は済んだものとする
+            End Try
         End Sub
 
     End Class

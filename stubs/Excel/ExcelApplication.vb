@@ -1,7 +1,7 @@
 ' MS Excel (Excel.Application) の代役。
 ' ここには COM が無いので、CreateObject("Excel.Application") は ProgId 属性の合うこのクラスを作る。
-' ブックとシートのセルに書かれた値を保持し、表示 (Visible=True) または保存 (SaveAs) を頼まれたとき、
-' シートの内容を Records に記録してプログラムの横の ExcelStandIn.log に書き出す (SaveAs はタブ区切りテキストで保存する)。
+' ブックとシートのセルに書かれた値を保持し、表示 (Visible=True) を頼まれたとき、
+' シートの内容をプログラムの横の ExcelStandIn.log に書き出す (1 行 = シートの 1 行、セルはタブ区切り)。
 Imports System.IO
 Imports System.Runtime.InteropServices
 Imports System.Text
@@ -14,16 +14,13 @@ Namespace ExcelStandIn
     <ProgId("Excel.Application")>
     Public Class ExcelApplication
 
-        ''' <summary>このプロセスで受け取ったシートの記録 (1 行 = シートの 1 行、セルはタブ区切り)</summary>
-        Public Shared ReadOnly Records As New List(Of String)
-
         ''' <summary>記録ファイル名 (プログラムの横)</summary>
         Public Const CST_LOG_NM As String = "ExcelStandIn.log"
 
         Private _visible As Boolean = False
 
         Public Sub New()
-            Workbooks = New Workbooks(Me)
+            Workbooks = New Workbooks()
         End Sub
 
         Public ReadOnly Property Workbooks As Workbooks
@@ -43,79 +40,43 @@ Namespace ExcelStandIn
             End Set
         End Property
 
-        Public Property DisplayAlerts As Boolean = True
-
-        Public Sub Quit()
-        End Sub
-
         ''' <summary>ブックの全シートを記録する</summary>
         Friend Sub Record(ByVal action As String, ByVal wb As Workbook)
             Dim sb As New StringBuilder
-            SyncLock Records
-                Records.Add(action)
-                sb.AppendLine(DateTime.Now.ToString("yyyy/MM/dd HH:mm:ss") & vbTab & action)
-                For Each ws As Worksheet In wb.Worksheets.Items
-                    For Each line As String In ws.ToLines()
-                        Records.Add(line)
-                        sb.AppendLine(line)
-                    Next
+            sb.AppendLine(DateTime.Now.ToString("yyyy/MM/dd HH:mm:ss") & vbTab & action)
+            For Each ws As Worksheet In wb.Worksheets.Items
+                For Each line As String In ws.ToLines()
+                    sb.AppendLine(line)
                 Next
-                Try
-                    File.AppendAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, CST_LOG_NM), sb.ToString())
-                Catch ex As IOException
-                    ' 記録ファイルに書けなくても Records には残る
-                End Try
-            End SyncLock
+            Next
+            Try
+                File.AppendAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, CST_LOG_NM), sb.ToString())
+            Catch ex As IOException
+                ' 記録ファイルに書けなくても表示は済んだものとする
+            End Try
         End Sub
 
     End Class
 
     ''' <summary>（説明）ブックの集まり</summary>
     Public Class Workbooks
-        Private ReadOnly _app As ExcelApplication
         Friend ReadOnly Items As New List(Of Workbook)
 
-        Friend Sub New(ByVal app As ExcelApplication)
-            _app = app
-        End Sub
-
         Public Function Add() As Workbook
-            Dim wb As New Workbook(_app)
+            Dim wb As New Workbook()
             Items.Add(wb)
             Return wb
         End Function
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Items.Count
-            End Get
-        End Property
     End Class
 
     ''' <summary>（説明）ブック</summary>
     Public Class Workbook
-        Private ReadOnly _app As ExcelApplication
-
-        Friend Sub New(ByVal app As ExcelApplication)
-            _app = app
+        Friend Sub New()
             Worksheets = New Worksheets()
-            Worksheets.Items.Add(New Worksheet With {.Name = "Sheet1"})
+            Worksheets.Items.Add(New Worksheet)
         End Sub
 
         Public ReadOnly Property Worksheets As Worksheets
-
-        ''' <summary>タブ区切りテキストで保存し、内容を記録する</summary>
-        Public Sub SaveAs(ByVal Filename As String)
-            Dim lines As New List(Of String)
-            For Each ws As Worksheet In Worksheets.Items
-                lines.AddRange(ws.ToLines())
-            Next
-            File.WriteAllLines(Filename, lines)
-            _app.Record("SaveAs" & vbTab & Filename, Me)
-        End Sub
-
-        Public Sub Close(Optional ByVal SaveChanges As Boolean = False)
-        End Sub
     End Class
 
     ''' <summary>（説明）シートの集まり (1 始まり)</summary>
@@ -132,8 +93,6 @@ Namespace ExcelStandIn
     ''' <summary>（説明）シート: セルの値を (行, 列) で保持する</summary>
     Public Class Worksheet
         Private ReadOnly _cells As New SortedDictionary(Of Integer, SortedDictionary(Of Integer, Object))
-
-        Public Property Name As String
 
         Public ReadOnly Property Cells As Worksheet
             Get
