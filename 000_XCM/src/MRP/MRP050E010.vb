@@ -40,12 +40,7 @@ Namespace MRP
             Dim dt As New DataTable
             Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
                 db.setSQLDa("SELECT" & sqlChItems & sqlChFrom & " ORDER BY A.HSP_HISTORY_NO, A.CH_NO", False)
-                db.setParamDa("@PATIENT_NO", 5)
-                db.setParamDa("@HSP_HISTORY_NO", 0)
-                db.setParamDa("@CH_NO", 0)
-                db.setValDa("@PATIENT_NO", _patientNo, False)
-                db.setValDa("@HSP_HISTORY_NO", _hspHistoryNo, False)
-                db.setValDa("@CH_NO", _chNo, False)
+                setKeyParam(db, _hspHistoryNo, _chNo)
                 db.execQueryDa(dt)
             End Using
             If dt.Rows.Count = 0 Then
