@@ -65,16 +65,10 @@ Namespace XSP
                     dgv013XSP160F010.Rows.Add(i.ToString("000"), False, False, False, Nothing)
                 Next
 
-                Dim dt As New DataTable
+                Dim dt As DataTable
                 Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
-                    db.setSQLDa("SELECT * FROM MTI_INSPECT WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO", False)
-                    db.setParamDa("@PATIENT_NO", 5)
-                    db.setParamDa("@HSP_HISTORY_NO", 0)
-                    db.setParamDa("@CH_NO", 0)
-                    db.setValDa("@PATIENT_NO", tgt.PatientNo, False)
-                    db.setValDa("@HSP_HISTORY_NO", tgt.HspHistoryNo, False)
-                    db.setValDa("@CH_NO", tgt.ChNo, False)
-                    db.execQueryDa(dt)
+                    dt = clsCom.getTable(db, "SELECT * FROM MTI_INSPECT WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO", _
+                                         "@PATIENT_NO", tgt.PatientNo, "@HSP_HISTORY_NO", tgt.HspHistoryNo, "@CH_NO", tgt.ChNo)
                 End Using
                 If dt.Rows.Count = 0 Then Return
 
@@ -186,13 +180,11 @@ Namespace XSP
             cols.Add("LASTUPDUSER_CD") : vals.Add(XCM.clsSysMst.getLoginId())
             cols.Add("LASTUPD_DT") : vals.Add(DateTime.Now)
 
-            Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
+            Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False), ins As New clsMTI_INSPECT
                 Try
                     db.ctlTran(0, False)
                     For Each tgt As clsIN_Inspect In _targets
-                        db.setSQL("DELETE FROM MTI_INSPECT WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO", False)
-                        setKeyParam(db, tgt)
-                        db.execNonQuery(False)
+                        ins.execDelInspectOneRec(db, tgt.PatientNo, tgt.HspHistoryNo, tgt.ChNo)
 
                         db.setSQL("INSERT INTO MTI_INSPECT (PATIENT_NO, HSP_HISTORY_NO, CH_NO, " & String.Join(", ", cols) & ")" &
                                   " VALUES (@PATIENT_NO, @HSP_HISTORY_NO, @CH_NO, @" & String.Join(", @", cols) & ")", False)
