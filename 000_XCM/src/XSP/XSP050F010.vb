@@ -79,23 +79,17 @@ Namespace XSP
         ''' <summary>表示する職員を検索する (非表示フラグの職員は除く)</summary>
         Private Sub search()
             log(XCM.clsSysMst.logLevel.Debug, GetCurrentMethod.Name, "職員検索 Start")
-            Dim dt As New DataTable
             Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
-                db.setSQLDa("SELECT A.STAFF_CD, A.STAFF_NM, A.STAFF_KNM, B.STAFFDIV_RNM FROM XTM_STAFF AS A" &
-                            " LEFT JOIN XTM_STAFFDIV AS B ON A.STAFFDIV_CD = B.STAFFDIV_CD" &
-                            " WHERE (A.NONDSP_FLG IS NULL OR A.NONDSP_FLG = 0)" &
-                            " AND (@DOCTOR_ONLY = 0 OR A.STAFFDIV_CD = @STAFFDIV_DOCTOR)" &
-                            " AND (A.STAFF_NM LIKE @KEYWORD OR A.STAFF_KNM LIKE @KEYWORD)" &
-                            " ORDER BY A.DSPORDER, A.STAFF_CD", False)
-                db.setParamDa("@DOCTOR_ONLY", 0)
-                db.setParamDa("@STAFFDIV_DOCTOR", 5)
-                db.setParamDa("@KEYWORD", 5)
-                db.setValDa("@DOCTOR_ONLY", If(_doctorFlg, 1, 0), False)
-                db.setValDa("@STAFFDIV_DOCTOR", CST_STAFFDIV_DOCTOR, False)
-                db.setValDa("@KEYWORD", "%" & txt005XSP050F010.Text.Trim() & "%", False)
-                db.execQueryDa(dt)
+                dgv007XSP050F010.DataSource = clsCom.getTable(db, _
+                    "SELECT A.STAFF_CD, A.STAFF_NM, A.STAFF_KNM, B.STAFFDIV_RNM FROM XTM_STAFF AS A" &
+                    " LEFT JOIN XTM_STAFFDIV AS B ON A.STAFFDIV_CD = B.STAFFDIV_CD" &
+                    " WHERE (A.NONDSP_FLG IS NULL OR A.NONDSP_FLG = 0)" &
+                    " AND (@DOCTOR_ONLY = 0 OR A.STAFFDIV_CD = @STAFFDIV_DOCTOR)" &
+                    " AND (A.STAFF_NM LIKE @KEYWORD OR A.STAFF_KNM LIKE @KEYWORD)" &
+                    " ORDER BY A.DSPORDER, A.STAFF_CD", _
+                    "@DOCTOR_ONLY", If(_doctorFlg, 1, 0), "@STAFFDIV_DOCTOR", CST_STAFFDIV_DOCTOR, _
+                    "@KEYWORD", "%" & txt005XSP050F010.Text.Trim() & "%")
             End Using
-            dgv007XSP050F010.DataSource = dt
         End Sub
 #End Region
 

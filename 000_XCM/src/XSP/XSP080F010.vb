@@ -85,9 +85,7 @@ Namespace XSP
 
         ''' <summary>貸出物ごとに管理情報を読んで一覧にする</summary>
         Private Sub setItems(ByVal db As XCM.clsDB)
-            Dim dtItem As New DataTable
-            db.setSQLDa("SELECT LENDITEM_CD, LENDITEM_NM, UNIT_CD FROM MTM_LENDITEM ORDER BY LENDITEM_CD", False)
-            db.execQueryDa(dtItem)
+            Dim dtItem As DataTable = clsCom.getTable(db, "SELECT LENDITEM_CD, LENDITEM_NM, UNIT_CD FROM MTM_LENDITEM ORDER BY LENDITEM_CD")
 
             For i As Integer = 0 To Math.Min(dtItem.Rows.Count, CST_ITEM_PREFIX.Length) - 1
                 Dim strCd As String = dtItem.Rows(i)("LENDITEM_CD").ToString
@@ -98,12 +96,11 @@ Namespace XSP
                 Dim iCh As Integer = If(iUnit = XCM.clsConst.Enum_LendUnit.DEPT, _chNo, 0)
                 _items.Add(New Object() {strCd, strPrefix, iHsp, iCh})
 
-                Dim dtCur As New DataTable
-                db.setSQLDa("SELECT " & strPrefix & "_MNGSTATUS_CD AS MNGSTATUS_CD, " & strPrefix & "_KEEPLCT_CD AS KEEPLCT_CD" &
-                            ", " & strPrefix & "_RECEIPT_DT AS RECEIPT_DT, " & strPrefix & "_COUNT AS ITEM_COUNT" &
-                            " FROM MTI_LENDITM WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO", False)
-                setKeyParamDa(db, iHsp, iCh)
-                db.execQueryDa(dtCur)
+                Dim dtCur As DataTable = clsCom.getTable(db, _
+                    "SELECT " & strPrefix & "_MNGSTATUS_CD AS MNGSTATUS_CD, " & strPrefix & "_KEEPLCT_CD AS KEEPLCT_CD" &
+                    ", " & strPrefix & "_RECEIPT_DT AS RECEIPT_DT, " & strPrefix & "_COUNT AS ITEM_COUNT" &
+                    " FROM MTI_LENDITM WHERE PATIENT_NO = @PATIENT_NO AND HSP_HISTORY_NO = @HSP_HISTORY_NO AND CH_NO = @CH_NO", _
+                    "@PATIENT_NO", _patientNo, "@HSP_HISTORY_NO", iHsp, "@CH_NO", iCh)
 
                 Dim iRow As Integer = dgv005XSP080F010.Rows.Add()
                 With dgv005XSP080F010.Rows(iRow)
@@ -123,11 +120,7 @@ Namespace XSP
 
         ''' <summary>コンボのセルに貸出物ごとの選択肢を設定する (先頭は空白)</summary>
         Private Sub setComboCell(ByVal db As XCM.clsDB, ByVal cell As DataGridViewCell, ByVal pSql As String, ByVal pLendItemCd As String)
-            Dim dt As New DataTable
-            db.setSQLDa(pSql, False)
-            db.setParamDa("@LENDITEM_CD", 5)
-            db.setValDa("@LENDITEM_CD", pLendItemCd, False)
-            db.execQueryDa(dt)
+            Dim dt As DataTable = clsCom.getTable(db, pSql, "@LENDITEM_CD", pLendItemCd)
             Dim dr As DataRow = dt.NewRow()
             dt.Rows.InsertAt(dr, 0)
             For Each r As DataRow In dt.Rows
@@ -139,15 +132,6 @@ Namespace XSP
                 .ValueMember = "CD"
                 .DisplayMember = "NM"
             End With
-        End Sub
-
-        Private Sub setKeyParamDa(ByVal db As XCM.clsDB, ByVal pHsp As Integer, ByVal pCh As Integer)
-            db.setParamDa("@PATIENT_NO", 5)
-            db.setParamDa("@HSP_HISTORY_NO", 0)
-            db.setParamDa("@CH_NO", 0)
-            db.setValDa("@PATIENT_NO", _patientNo, False)
-            db.setValDa("@HSP_HISTORY_NO", pHsp, False)
-            db.setValDa("@CH_NO", pCh, False)
         End Sub
 #End Region
 

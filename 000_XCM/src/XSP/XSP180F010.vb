@@ -58,12 +58,9 @@ Namespace XSP
                 End If
 
                 '性別の選択肢
-                Dim dt As New DataTable
                 Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
-                    db.setSQLDa("SELECT GENDER_CD, GENDER_NM FROM XTM_GENDER ORDER BY GENDER_CD", False)
-                    db.execQueryDa(dt)
+                    cmb009XSP180F010.DataSource = clsCom.getTable(db, "SELECT GENDER_CD, GENDER_NM FROM XTM_GENDER ORDER BY GENDER_CD")
                 End Using
-                cmb009XSP180F010.DataSource = dt
                 cmb009XSP180F010.ValueMember = "GENDER_CD"
                 cmb009XSP180F010.DisplayMember = "GENDER_NM"
 
