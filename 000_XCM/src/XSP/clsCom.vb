@@ -148,6 +148,14 @@ Namespace XSP
             End If
             pCmb.SelectedIndex = idx
         End Sub
+
+        ''' <summary>
+        ''' 帳票ファイル名を帳票フォルダ (設定 ReportDir) のフルパスにする
+        ''' </summary>
+        ''' <param name="pFileNm">帳票ファイル名</param>
+        Public Function setReportPath(ByVal pFileNm As String) As String
+            Return System.IO.Path.Combine(XCM.clsSysMst.ctlConfigData.ReportDir, pFileNm)
+        End Function
 #End Region
 
 #Region "SQL 実行 (データアクセスクラス用)"
