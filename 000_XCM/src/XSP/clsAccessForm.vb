@@ -11,9 +11,9 @@ Namespace XSP
         ''' <summary>Access の ProgId</summary>
         Private Const CST_ACCESS_PROGID As String = "Access.Application"
         ''' <summary>地域がん登録(V1) のプログラム (設定 BtgDir のフォルダ)</summary>
-        Public Const CST_GAN_V1_PG As String = "BTGTOUROK.MDE"
+        Private Const CST_GAN_V1_PG As String = "BTGTOUROK.MDE"
         ''' <summary>地域がん登録(V1) の登録画面</summary>
-        Public Const CST_GAN_V1_FORM As String = "F_TOUROKU"
+        Private Const CST_GAN_V1_FORM As String = "F_TOUROKU"
         ''' <summary>OpenForm: 通常表示</summary>
         Private Const acNormal As Integer = 0
         ''' <summary>OpenForm: ダイアログ (閉じられるまで戻らない)</summary>
