@@ -58,8 +58,8 @@ Namespace XSP
                 ' 単位ごとのキー (診療科: 入退院・科歴、入院: 入退院・0、患者: 0・0)
                 Dim unitCd As Integer = 0
                 Integer.TryParse(mst.UNIT_CD, unitCd)
-                Dim hspNo As Integer = If(unitCd = 2, 0, pHspHistoryNo)
-                Dim chNo As Integer = If(unitCd = 0, pChNo, 0)
+                Dim hspNo As Integer = If(unitCd = XCM.clsConst.Enum_LendUnit.PATIENT, 0, pHspHistoryNo)
+                Dim chNo As Integer = If(unitCd = XCM.clsConst.Enum_LendUnit.DEPT, pChNo, 0)
                 Dim p As String = COL_PREFIX(itemNo)
                 Using dt As DataTable = clsCom.getTable(db, _
                         "SELECT L." & p & "_MNGSTATUS_CD AS MNGSTATUS_CD, L." & p & "_RECEIPT_DT AS RECEIPT_DT" & _
