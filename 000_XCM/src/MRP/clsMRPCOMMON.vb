@@ -186,11 +186,8 @@ Namespace MRP
 
         ''' <summary>この端末の帳票ワークの行数</summary>
         Protected Function getWorkCount(ByVal db As XCM.clsDB, ByVal pTable As String) As Integer
-            Dim dt As New DataTable
-            db.setSQLDa("SELECT COUNT(*) AS CNT FROM " & pTable & " WHERE HOST_NM = @HOST_NM", False)
-            db.setParamDa("@HOST_NM", 5)
-            db.setValDa("@HOST_NM", XCM.clsConst.CST_HOST_NM, False)
-            db.execQueryDa(dt)
+            Dim dt As DataTable = XSP.clsCom.getTable(db, "SELECT COUNT(*) AS CNT FROM " & pTable & " WHERE HOST_NM = @HOST_NM", _
+                                                      "@HOST_NM", XCM.clsConst.CST_HOST_NM)
             Return CInt(dt.Rows(0)("CNT"))
         End Function
 
