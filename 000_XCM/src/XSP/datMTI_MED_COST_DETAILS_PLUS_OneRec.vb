@@ -10,12 +10,8 @@ Namespace XSP
         Public PATIENT_NO As String = Nothing
         Public SERIAL_NO As Integer = 0
         Public MED_COST_DATE As Date = Nothing
-#End Region
-
-#Region "マスタ名称など"
         Public DATA_CAPTURE_DT As Date = Nothing
         Public DEPT_CD As String = Nothing
-        Public DEPT_NM As String = Nothing
         Public LASTUPDUSER_CD As String = Nothing
         Public LASTUPD_DT As Date = Nothing
         Public MED_COST01 As Integer = 0
@@ -66,6 +62,10 @@ Namespace XSP
         Public MNG_NO As Integer = 0
         Public NEW_REG_DT As Date = Nothing
         Public OTHER_DEPT_INFO As String = Nothing
+#End Region
+
+#Region "マスタ名称など"
+        Public DEPT_NM As String = Nothing
 #End Region
 
         ''' <summary>複製を返す</summary>
