@@ -1,6 +1,8 @@
 -- 帳票 (Access レポート) の印刷設定と帳票ワーク。
 -- XCM.clsReportFunc / XSP.clsXTM_PRINTSETTING_ACCESS / MRP・BCP の帳票クラスが使う。
 -- 帳票ワークは端末名 (HOST_NM) ごとの作業行で、Access のレポートが読む。
+-- MTW_HSP_LIST・MTW_CH_LIST・MTW_BARCODE の列と印刷設定の行は、レポートの定義がここに無いので
+-- 呼出元 (MEN010F010 の印刷ボタンと帳票の名前) から決めたもの。
 
 -- Access 帳票の印刷設定: 呼出元画面ID と帳票コード (帳票クラス名) ごと
 DROP TABLE IF EXISTS XTM_PRINTSETTING_ACCESS;

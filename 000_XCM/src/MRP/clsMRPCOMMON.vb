@@ -9,6 +9,8 @@ Namespace MRP
     ''' 派生クラスは帳票ワーク(端末名 HOST_NM がキー)に行を書き (setWork)、
     ''' exeReport がヘッダーワークを書いて Access レポートを印刷・プレビューする。
     ''' 印刷設定は呼出元画面ID と帳票クラス名で XTM_PRINTSETTING_ACCESS から読む。
+    ''' Access のレポートの定義はここに無いので、帳票ワークの列・既定のタイトル・ヘッダーの STR1～4 は
+    ''' 呼出元 (MEN010F010) の渡す値と帳票の名前から決めたもの。
     ''' </remarks>
     Public MustInherit Class clsMRPCOMMON
         Implements IDisposable

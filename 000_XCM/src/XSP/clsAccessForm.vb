@@ -39,6 +39,7 @@ Namespace XSP
                 app.Visible = True
                 app.OpenCurrentDatabase(Path.Combine(XCM.clsSysMst.ctlConfigData.BtgDir, CST_GAN_V1_PG))
                 '登録画面へは OpenArgs で 利用者ID;利用者名;患者番号;入退院歴番号;科歴番号;起動モード を渡す
+                '(登録画面はここに無いので、並びと区切りは引数の順から決めたもの)
                 app.DoCmd.OpenForm(CST_GAN_V1_FORM, acNormal, Nothing, Nothing, -1, acDialog,
                                    String.Join(";", New String() {pUserId, pUserName, pPatientNo, pHspHistoryNo.ToString, pChNo.ToString, pMode.ToString}))
                 app.CloseCurrentDatabase()
