@@ -10,7 +10,6 @@ Namespace XSP
         Public ITEM_CD As String = Nothing
         Public GRP_CD As String = Nothing
         Public ITEM_NM As String = Nothing
-        Public ITEM_RNM As String = Nothing
 #End Region
 
     End Class

@@ -10,7 +10,6 @@ Namespace XSP
         Public ITEM_CD As String = Nothing
         Public DSPORDER As Integer = 0
         Public ITEM_NM As String = Nothing
-        Public ITEM_RNM As String = Nothing
         Public ITEM_TYPE As String = Nothing
         Public SPT_FIELD_NM As String = Nothing
 #End Region
