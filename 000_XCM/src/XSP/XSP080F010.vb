@@ -8,7 +8,7 @@ Namespace XSP
     ''' <remarks>
     ''' 貸出物マスタ(MTM_LENDITEM)の貸出物ごとに、患者・入退院歴・科歴のうち貸出物の単位にあたる
     ''' 管理情報(MTI_LENDITM)の 管理状況・保管場所・受領日・数量 を表示し、更新モードでは登録する。
-    ''' 貸出物は表示順に カルテ(RECORD)、サマリ(SUMMARY)、その他１～３(OTHER1～3) の列にあたる。
+    ''' 貸出物コード 1～5 が カルテ(RECORD)、サマリ(SUMMARY)、その他１～３(OTHER1～3) の列にあたる。
     ''' 登録すると呼出元へ eOK を返す。
     ''' </remarks>
     Partial Public Class XSP080F010
@@ -28,11 +28,6 @@ Namespace XSP
             ''' <summary>入力画面から起動</summary>
             Mode_Entry = 1
         End Enum
-#End Region
-
-#Region "定数"
-        ''' <summary>貸出物の表示順にあたる MTI_LENDITM の列名の頭</summary>
-        Private Shared ReadOnly CST_ITEM_PREFIX() As String = {"RECORD", "SUMMARY", "OTHER1", "OTHER2", "OTHER3"}
 #End Region
 
 #Region "メンバー変数"
@@ -87,11 +82,12 @@ Namespace XSP
         Private Sub setItems(ByVal db As XCM.clsDB)
             Dim dtItem As DataTable = clsCom.getTable(db, "SELECT LENDITEM_CD, LENDITEM_NM, UNIT_CD FROM MTM_LENDITEM ORDER BY LENDITEM_CD")
 
-            For i As Integer = 0 To Math.Min(dtItem.Rows.Count, CST_ITEM_PREFIX.Length) - 1
-                Dim strCd As String = dtItem.Rows(i)("LENDITEM_CD").ToString
-                Dim strPrefix As String = CST_ITEM_PREFIX(i)
+            For Each drItem As DataRow In dtItem.Rows
+                Dim strCd As String = drItem("LENDITEM_CD").ToString
+                Dim strPrefix As String = clsMTI_LENDITM.getColPrefix(strCd)
+                If strPrefix Is Nothing Then Continue For
                 '単位: 患者は (患者, 0, 0)、科歴は (患者, 入退院歴, 科歴)、入退院は (患者, 入退院歴, 0)
-                Dim iUnit As Integer = CInt(Val(dtItem.Rows(i)("UNIT_CD").ToString))
+                Dim iUnit As Integer = CInt(Val(drItem("UNIT_CD").ToString))
                 Dim iHsp As Integer = If(iUnit = XCM.clsConst.Enum_LendUnit.PATIENT, 0, _hspHistoryNo)
                 Dim iCh As Integer = If(iUnit = XCM.clsConst.Enum_LendUnit.DEPT, _chNo, 0)
                 _items.Add(New Object() {strCd, strPrefix, iHsp, iCh})
@@ -104,7 +100,7 @@ Namespace XSP
 
                 Dim iRow As Integer = dgv005XSP080F010.Rows.Add()
                 With dgv005XSP080F010.Rows(iRow)
-                    .Cells(c01005XSP080F010.Index).Value = dtItem.Rows(i)("LENDITEM_NM")
+                    .Cells(c01005XSP080F010.Index).Value = drItem("LENDITEM_NM")
                     setComboCell(db, .Cells(c02005XSP080F010.Index), "SELECT MNGSTATUS_CD AS CD, MNGSTATUS_NM AS NM FROM MTM_LENDITEM_MNGSTATUS WHERE LENDITEM_CD = @LENDITEM_CD ORDER BY MNGSTATUS_CD", strCd)
                     setComboCell(db, .Cells(c03005XSP080F010.Index), "SELECT KEEPLCT_CD AS CD, KEEPLCT_RNM AS NM FROM MTM_LENDITEM_KEEPLCT WHERE LENDITEM_CD = @LENDITEM_CD ORDER BY KEEPLCT_CD", strCd)
                     If dtCur.Rows.Count > 0 Then

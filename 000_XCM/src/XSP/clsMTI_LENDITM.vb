@@ -28,6 +28,13 @@ Namespace XSP
         ''' <summary>貸出物コード (1～5) ごとの MTI_LENDITM の列の接頭辞</summary>
         Private Shared ReadOnly COL_PREFIX() As String = {Nothing, "RECORD", "SUMMARY", "OTHER1", "OTHER2", "OTHER3"}
 
+        ''' <summary>貸出物コードにあたる MTI_LENDITM の列の接頭辞 (1～5 でなければ Nothing。管理状況の画面 XSP080F010 も使う)</summary>
+        Friend Shared Function getColPrefix(ByVal pLendItemCd As String) As String
+            Dim itemNo As Integer = 0
+            If Not Integer.TryParse(pLendItemCd, itemNo) OrElse itemNo < 1 OrElse itemNo >= COL_PREFIX.Length Then Return Nothing
+            Return COL_PREFIX(itemNo)
+        End Function
+
         ''' <summary>
         ''' 貸出物マスタの各貸出物について、その単位 (診療科・入院・患者) の管理状況を取得する (接続はこの中で開く)
         ''' </summary>
@@ -53,14 +60,13 @@ Namespace XSP
                 Dim rec As New datLENDITM_INFO With {.LENDITEM_CD = mst.LENDITEM_CD, .LENDITEM_NM = mst.LENDITEM_NM, _
                                                      .LENDITEM_RNM = mst.LENDITEM_RNM, .UNIT_CD = mst.UNIT_CD}
                 ret.Add(rec)
-                Dim itemNo As Integer = 0
-                If Not Integer.TryParse(mst.LENDITEM_CD, itemNo) OrElse itemNo < 1 OrElse itemNo >= COL_PREFIX.Length Then Continue For
+                Dim p As String = getColPrefix(mst.LENDITEM_CD)
+                If p Is Nothing Then Continue For
                 ' 単位ごとのキー (診療科: 入退院・科歴、入院: 入退院・0、患者: 0・0)
                 Dim unitCd As Integer = 0
                 Integer.TryParse(mst.UNIT_CD, unitCd)
                 Dim hspNo As Integer = If(unitCd = XCM.clsConst.Enum_LendUnit.PATIENT, 0, pHspHistoryNo)
                 Dim chNo As Integer = If(unitCd = XCM.clsConst.Enum_LendUnit.DEPT, pChNo, 0)
-                Dim p As String = COL_PREFIX(itemNo)
                 Using dt As DataTable = clsCom.getTable(db, _
                         "SELECT L." & p & "_MNGSTATUS_CD AS MNGSTATUS_CD, L." & p & "_RECEIPT_DT AS RECEIPT_DT" & _
                         ", S.MNGSTATUS_NM, S.FIXED_CD1" & _
