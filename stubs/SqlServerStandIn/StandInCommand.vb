@@ -1,6 +1,6 @@
 ' SQL Server の代役 (コマンド)。
 ' SQL Server のコマンドに代わり、実行の時点で SQL 文を MariaDB 向けに書き換えて (TSqlRewriter) MariaDB で実行する。
-' パラメータは値の実行時の型で渡す (列挙値は Int32)。宣言された型は使わない。
+' パラメータは MariaDB のもの (MySqlParameter) をそのまま渡す。
 
 ''' <summary>SQL Server の代役: コマンド</summary>
 Public NotInheritable Class StandInCommand
@@ -71,18 +71,9 @@ Public NotInheritable Class StandInCommand
         Return Ready().ExecuteReader(behavior)
     End Function
 
-    ''' <summary>値を実行時の型で渡せる形にし、SQL 文を書き換えて MariaDB のコマンドを返す</summary>
+    ''' <summary>SQL 文を書き換えて MariaDB のコマンドを返す</summary>
     Private Function Ready() As MySqlCommand
-        Dim strParams As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
-        For Each p As MySqlParameter In mInner.Parameters
-            Dim v = p.Value
-            If v IsNot Nothing AndAlso v.GetType().IsEnum Then v = Convert.ToInt32(v)
-            p.ResetDbType()
-            p.Value = v
-            If TypeOf v Is String OrElse TypeOf v Is Char Then strParams.Add("@" & p.ParameterName.TrimStart("@"c))
-        Next
-        mInner.CommandType = CommandType
-        mInner.CommandText = If(CommandType = CommandType.Text, TSqlRewriter.Rewrite(CommandText, strParams), CommandText)
+        mInner.CommandText = TSqlRewriter.Rewrite(CommandText)
         Return mInner
     End Function
 

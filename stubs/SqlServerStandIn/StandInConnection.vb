@@ -1,7 +1,6 @@
 ' SQL Server の代役 (接続)。
 ' SQL Server への接続に代わり、接続文字列のまま MariaDB へ接続する (MySqlConnector)。
-' 開くたびにセッションの sql_mode へ PIPES_AS_CONCAT (|| を文字列連結に) と
-' SIMULTANEOUS_ASSIGNMENT (UPDATE の SET を SQL Server と同じく更新前の値で評価) を加える。
+' 開くたびにセッションの sql_mode へ PIPES_AS_CONCAT (|| を文字列連結に) を加える。
 
 ''' <summary>SQL Server の代役: 接続</summary>
 Public NotInheritable Class StandInConnection
@@ -49,7 +48,7 @@ Public NotInheritable Class StandInConnection
 
     Public Overrides Sub Open()
         Inner.Open()
-        Using cmd As New MySqlCommand("SET SESSION sql_mode = CONCAT(@@SESSION.sql_mode, ',PIPES_AS_CONCAT,SIMULTANEOUS_ASSIGNMENT')", Inner)
+        Using cmd As New MySqlCommand("SET SESSION sql_mode = CONCAT(@@SESSION.sql_mode, ',PIPES_AS_CONCAT')", Inner)
             cmd.ExecuteNonQuery()
         End Using
     End Sub

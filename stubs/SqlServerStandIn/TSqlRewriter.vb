@@ -1,16 +1,16 @@
 ' SQL Server の代役 (T-SQL の書き換え)。
 ' SQL Server が解釈する T-SQL の書き方のうち、このプログラムの SQL が使うものを MariaDB の書き方に直す。
-' 実行の直前に最終の SQL 文へ掛ける。文字列リテラルとコメントの中は変えない。
+' 実行の直前に最終の SQL 文へ掛ける。文字列リテラルの中は変えない。
 '   ISNULL(a,b)                      → IFNULL(a,b)
 '   CONVERT(varchar, e, 111)         → DATE_FORMAT(e, '%Y/%m/%d') (e が日付でない文字列なら e のまま)
 '   CONVERT(varchar, e)              → CAST(e AS CHAR)
 '   DATEDIFF(day, a, b)              → DATEDIFF(b, a)
 '   x.dbo.表                          → x.表
 '   WITH(UPDLOCK,ROWLOCK,NOWAIT)     → 文末に FOR UPDATE NOWAIT
-'   SELECT TOP n …                   → 囲む副問合せ (または文) の末尾に LIMIT n
+'   (SELECT TOP n … )                → 囲む副問合せの末尾に LIMIT n
 '   UPDATE T SET … FROM X JOIN T …   → UPDATE X JOIN T … SET T.… (複数表の UPDATE)
 '   文字列の +                        → || (接続時に PIPES_AS_CONCAT)。隣の項が文字列リテラル、文字列への変換、
-'                                      文字列を返す関数、文字列の分岐を持つ CASE、文字列のパラメータのとき
+'                                      文字列の引数を持つ ISNULL、文字列の分岐を持つ CASE のとき
 Imports System.Linq
 Imports System.Text
 Imports System.Text.RegularExpressions
@@ -29,19 +29,17 @@ Public NotInheritable Class TSqlRewriter
 
     ''' <summary>T-SQL の文を MariaDB の文に書き換える</summary>
     ''' <param name="sql">最終の SQL 文</param>
-    ''' <param name="strParams">文字列の値を持つパラメータ名 (@付き)</param>
-    Public Shared Function Rewrite(sql As String, Optional strParams As ICollection(Of String) = Nothing) As String
+    Public Shared Function Rewrite(sql As String) As String
         If String.IsNullOrEmpty(sql) Then Return sql
-        If strParams Is Nothing Then strParams = New HashSet(Of String)()
         sql = String.Concat(Tokenize(sql).Select(Function(s) If(IsWord(s), Regex.Replace(s, "\.dbo\.", ".", RegexOptions.IgnoreCase), s)))
         sql = FuncPass(sql)
         sql = HintAndTopPass(sql)
         sql = UpdateFromPass(sql)
-        Return ConcatPass(sql, strParams)
+        Return ConcatPass(sql)
     End Function
 
 #Region "字句"
-    Friend Shared Function Tokenize(sql As String) As List(Of String)
+    Private Shared Function Tokenize(sql As String) As List(Of String)
         Dim t As New List(Of String)
         Dim i = 0
         While i < sql.Length
@@ -59,10 +57,6 @@ Public NotInheritable Class TSqlRewriter
                     End If
                     j += 1
                 End While
-            ElseIf c = "-"c AndAlso j < sql.Length AndAlso sql(j) = "-"c Then
-                While j < sql.Length AndAlso sql(j) <> ControlChars.Lf
-                    j += 1
-                End While
             ElseIf Char.IsWhiteSpace(c) Then
                 While j < sql.Length AndAlso Char.IsWhiteSpace(sql(j))
                     j += 1
@@ -71,8 +65,6 @@ Public NotInheritable Class TSqlRewriter
                 While j < sql.Length AndAlso IsWordChar(sql(j))
                     j += 1
                 End While
-            ElseIf "|!<>".IndexOf(c) >= 0 AndAlso j < sql.Length AndAlso "|=>".IndexOf(sql(j)) >= 0 Then
-                j += 1
             End If
             t.Add(sql.Substring(i, j - i))
             i = j
@@ -89,7 +81,7 @@ Public NotInheritable Class TSqlRewriter
     End Function
 
     Private Shared Function IsSpace(s As String) As Boolean
-        Return s.Length = 0 OrElse Char.IsWhiteSpace(s(0)) OrElse s.StartsWith("--")
+        Return s.Length = 0 OrElse Char.IsWhiteSpace(s(0))
     End Function
 
     Private Shared Function Kw(s As String, word As String) As Boolean
@@ -181,59 +173,36 @@ Public NotInheritable Class TSqlRewriter
     End Function
 
     ''' <summary>項が文字列か (分からないものは文字列としない)</summary>
-    Private Shared Function TermIsString(t As List(Of String), s As Integer, e As Integer, strParams As ICollection(Of String)) As Boolean
+    Private Shared Function TermIsString(t As List(Of String), s As Integer, e As Integer) As Boolean
         If s < 0 OrElse s >= t.Count Then Return False
         Dim first = t(s)
-        If s = e Then Return first.StartsWith("'") OrElse (first.StartsWith("@") AndAlso strParams.Contains(first))
-        If first = "(" Then Return IsStringExpr(Join(t, s + 1, e - 1), strParams)
+        If s = e Then Return first.StartsWith("'")
         If Kw(first, "CASE") Then
-            ' THEN / ELSE の後の式のどれかが文字列なら文字列
+            ' THEN / ELSE の後の項のどれかが文字列なら文字列
             Dim k = s + 1
-            Dim branch = -1
             While k <= e
                 If t(k) = "(" OrElse (Kw(t(k), "CASE") AndAlso k < e) Then
                     k = Match(t, k, 1) + 1
                     Continue While
                 End If
-                If Kw(t(k), "WHEN") OrElse Kw(t(k), "ELSE") OrElse Kw(t(k), "END") OrElse Kw(t(k), "THEN") Then
-                    If branch >= 0 AndAlso IsStringExpr(Join(t, branch, k - 1), strParams) Then Return True
-                    branch = If(Kw(t(k), "THEN") OrElse Kw(t(k), "ELSE"), k + 1, -1)
+                If Kw(t(k), "THEN") OrElse Kw(t(k), "ELSE") Then
+                    Dim b = NextTok(t, k)
+                    If TermIsString(t, b, TermEnd(t, b)) Then Return True
                 End If
                 k += 1
             End While
             Return False
         End If
-        If IsFunc(t, s) Then
-            Select Case first.ToUpperInvariant()
-                Case "DATE_FORMAT", "CONCAT", "LEFT", "RIGHT", "SUBSTRING", "UPPER", "LOWER", "LTRIM", "RTRIM", "REPLACE", "TRIM"
-                    Return True
-                Case "CAST"
-                    Return Regex.IsMatch(Join(t, s, e), "\bAS\s+N?(VAR)?CHAR\b[^()]*\)$", RegexOptions.IgnoreCase)
-                Case "IFNULL", "COALESCE"
-                    Return Split(t, NextTok(t, s) + 1, e - 1, ",").Any(Function(a) IsStringExpr(a, strParams))
-            End Select
+        ' CAST は CONVERT(varchar, e) を書き換えたもの (CAST(e AS CHAR))
+        If Kw(first, "CAST") Then Return True
+        If Kw(first, "IFNULL") Then
+            Return Split(t, NextTok(t, s) + 1, e - 1, ",").Any(
+                Function(a)
+                    Dim at = Tokenize(a)
+                    Dim k = NextTok(at, -1)
+                    Return k < at.Count AndAlso TermIsString(at, k, TermEnd(at, k))
+                End Function)
         End If
-        Return False
-    End Function
-
-    ''' <summary>式が文字列か</summary>
-    Private Shared Function IsStringExpr(text As String, strParams As ICollection(Of String)) As Boolean
-        Dim t = Tokenize(text)
-        Dim s = NextTok(t, -1)
-        If s >= t.Count Then Return False
-        Dim e = TermEnd(t, s)
-        If NextTok(t, e) >= t.Count Then Return TermIsString(t, s, e, strParams)
-        Dim depth = 0
-        For k = 0 To t.Count - 1
-            If t(k) = "(" Then depth += 1
-            If t(k) = ")" Then depth -= 1
-            If depth = 0 AndAlso t(k) = "||" Then Return True
-            If depth = 0 AndAlso t(k) = "+" AndAlso PrevTok(t, k) >= 0 Then
-                Dim l = PrevTok(t, k)
-                Dim r = NextTok(t, k)
-                If TermIsString(t, TermStart(t, l), l, strParams) OrElse TermIsString(t, r, TermEnd(t, r), strParams) Then Return True
-            End If
-        Next
         Return False
     End Function
 #End Region
@@ -253,10 +222,10 @@ Public NotInheritable Class TSqlRewriter
                 Dim rep As String = Nothing
                 If name = "ISNULL" Then
                     rep = "IFNULL(" & String.Join(", ", args) & ")"
-                ElseIf name = "CONVERT" AndAlso Regex.IsMatch(args(0), "^N?(VAR)?CHAR(\(\s*\d+\s*\))?$", RegexOptions.IgnoreCase) Then
+                ElseIf name = "CONVERT" AndAlso Regex.IsMatch(args(0), "^N?VARCHAR$", RegexOptions.IgnoreCase) Then
                     If args.Count = 2 Then rep = "CAST(" & args(1) & " AS CHAR)"
                     If args.Count = 3 AndAlso args(2) = "111" Then rep = "IFNULL(DATE_FORMAT(" & args(1) & ", '%Y/%m/%d'), " & args(1) & ")"
-                ElseIf name = "DATEDIFF" AndAlso args.Count = 3 AndAlso Regex.IsMatch(args(0), "^(day|dd|d)$", RegexOptions.IgnoreCase) Then
+                ElseIf name = "DATEDIFF" AndAlso args.Count = 3 AndAlso Kw(args(0), "day") Then
                     rep = "DATEDIFF(" & args(2) & ", " & args(1) & ")"
                 End If
                 If rep IsNot Nothing Then
@@ -271,50 +240,41 @@ Public NotInheritable Class TSqlRewriter
         Return sb.ToString()
     End Function
 
-    ''' <summary>テーブルヒント WITH(…) と TOP n</summary>
+    ''' <summary>テーブルヒント WITH(UPDLOCK,…) と副問合せの TOP n</summary>
     Private Shared Function HintAndTopPass(sql As String) As String
         Dim t = Tokenize(sql)
         Dim suffix = ""
         For k = 0 To t.Count - 1
             If Kw(t(k), "WITH") AndAlso NextTok(t, k) < t.Count AndAlso t(NextTok(t, k)) = "(" Then
-                Dim o = NextTok(t, k)
-                Dim c = Match(t, o, 1)
-                Dim hints = Join(t, o + 1, c - 1).ToUpperInvariant()
-                If Regex.IsMatch(hints, "\b(UPDLOCK|ROWLOCK|NOWAIT|NOLOCK|HOLDLOCK|READPAST)\b") Then
-                    If hints.Contains("UPDLOCK") Then suffix = " FOR UPDATE" & If(hints.Contains("NOWAIT"), " NOWAIT", "")
+                Dim c = Match(t, NextTok(t, k), 1)
+                Dim hints = Join(t, k, c).ToUpperInvariant()
+                If hints.Contains("UPDLOCK") Then
+                    suffix = " FOR UPDATE" & If(hints.Contains("NOWAIT"), " NOWAIT", "")
                     For j = k To c
                         t(j) = ""
                     Next
                 End If
-            ElseIf Kw(t(k), "TOP") AndAlso PrevTok(t, k) >= 0 AndAlso (Kw(t(PrevTok(t, k)), "SELECT") OrElse Kw(t(PrevTok(t, k)), "DISTINCT")) Then
+            ElseIf Kw(t(k), "TOP") AndAlso PrevTok(t, k) >= 0 AndAlso Kw(t(PrevTok(t, k)), "SELECT") Then
                 Dim n = NextTok(t, k)
-                Dim last = If(t(n) = "(", Match(t, n, 1), n)
-                Dim count = Join(t, n, last).Trim("("c, ")"c, " "c)
-                For j = k To last
+                Dim count = t(n)
+                For j = k To n
                     t(j) = ""
                 Next
-                ' 囲む ( を探し、その ) の前に LIMIT を置く。無ければ文末
+                ' 囲む ( を探し、その ) の前に LIMIT を置く
                 Dim depth = 0
-                Dim j2 = k - 1
-                While j2 >= 0
-                    If t(j2) = ")" Then depth += 1
-                    If t(j2) = "(" Then
-                        If depth = 0 Then Exit While
-                        depth -= 1
-                    End If
-                    j2 -= 1
+                Dim o = k - 1
+                While t(o) <> "(" OrElse depth > 0
+                    If t(o) = ")" Then depth += 1
+                    If t(o) = "(" Then depth -= 1
+                    o -= 1
                 End While
-                If j2 >= 0 Then
-                    Dim c = Match(t, j2, 1)
-                    t(c) = " LIMIT " & count & ")"
-                Else
-                    suffix &= " LIMIT " & count
-                End If
+                Dim c = Match(t, o, 1)
+                t(c) = " LIMIT " & count & ")"
             End If
         Next
         Dim ret = String.Concat(t)
         If suffix = "" Then Return ret
-        Return ret.TrimEnd().TrimEnd(";"c) & suffix
+        Return ret.TrimEnd() & suffix
     End Function
 
     ''' <summary>UPDATE T SET … FROM … WHERE … を MariaDB の複数表 UPDATE に</summary>
@@ -357,7 +317,7 @@ Public NotInheritable Class TSqlRewriter
     End Function
 
     ''' <summary>文字列の + を || に。+ でつながる項の一つでも文字列なら、その連なりの + をすべて || にする</summary>
-    Private Shared Function ConcatPass(sql As String, strParams As ICollection(Of String)) As String
+    Private Shared Function ConcatPass(sql As String) As String
         Dim t = Tokenize(sql)
         Dim chainOfEnd As New Dictionary(Of Integer, List(Of Integer))
         Dim chainIsString As New Dictionary(Of List(Of Integer), Boolean)
@@ -376,7 +336,7 @@ Public NotInheritable Class TSqlRewriter
             chain.Add(k)
             chainOfEnd(re) = chain
             If Not chainIsString(chain) Then
-                chainIsString(chain) = TermIsString(t, ls, le, strParams) OrElse TermIsString(t, rs, re, strParams)
+                chainIsString(chain) = TermIsString(t, ls, le) OrElse TermIsString(t, rs, re)
             End If
         Next
         For Each kv In chainIsString

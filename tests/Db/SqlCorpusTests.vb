@@ -99,8 +99,7 @@ Public Class SqlCorpusTests
             For Each kv In stmts
                 Try
                     RunRolledBack(cn, kv.Value)
-                    Dim strParams = Regex.Matches(kv.Value, "@\w+").Cast(Of Match)().Select(Function(m) m.Value).Where(Function(p) TypeOf ParamValue(p) Is String).ToList()
-                    Dim bare = Regex.Replace(TSqlRewriter.Rewrite(kv.Value, strParams), "'([^']|'')*'", "''")
+                    Dim bare = Regex.Replace(TSqlRewriter.Rewrite(kv.Value), "'([^']|'')*'", "''")
                     bare = Regex.Replace(bare, "DATEDIFF\([^()]*\)\s*\+", "")
                     If bare.Contains("+") Then failures.Add(kv.Key & ": + left after rewrite")
                 Catch ex As Exception
