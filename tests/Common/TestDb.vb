@@ -1,5 +1,5 @@
 ' テスト共通: データベースを db/ の状態に戻す、テストの行を入れる、文を実行する。
-' 文はプログラムと同じ経路 (設定ファイルの接続文字列、SQL Server の代役) で実行する。
+' 文はプログラムと同じ経路 (XCM.clsDB: 設定ファイルの接続文字列、SQL Server の代役) で実行する。
 Imports System.IO
 Imports System.Text.RegularExpressions
 Imports MySqlConnector
@@ -23,7 +23,7 @@ Public NotInheritable Class TestDb
     End Property
 
     ''' <summary>接続文字列 (プログラムと同じ設定ファイルから)</summary>
-    Public Shared ReadOnly Property ConnectionString As String
+    Private Shared ReadOnly Property ConnectionString As String
         Get
             Return XCM.clsSysMst.ctlConfigData.ConnectionString
         End Get
@@ -59,29 +59,26 @@ Public NotInheritable Class TestDb
         Next
     End Sub
 
-    ''' <summary>文を SQL Server の代役経由で実行する。値は @p0, @p1 … に順に入る</summary>
+    ''' <summary>文をプログラムと同じ clsDB (SQL Server の代役) で実行する。値は @p0, @p1 … に順に入る</summary>
     Public Shared Function Exec(sql As String, ParamArray values() As Object) As Integer
-        Using cn = Open(), cmd = Command(cn, sql, values)
-            Return cmd.ExecuteNonQuery()
+        Using db = Command(sql, values)
+            Return db.execNonQuery()
         End Using
     End Function
 
-    ''' <summary>問合せを SQL Server の代役経由で実行し、結果を返す。値は @p0, @p1 … に順に入る</summary>
+    ''' <summary>問合せを clsDB で実行し、結果を返す。値は @p0, @p1 … に順に入る</summary>
     Public Shared Function Query(sql As String, ParamArray values() As Object) As DataTable
-        Using cn = Open(), cmd = Command(cn, sql, values)
+        Using db = Command(sql, values)
             Dim dt As New DataTable()
-            Using rd = cmd.ExecuteReader()
-                dt.Load(rd)
-            End Using
+            db.execQueryDa(dt)
             Return dt
         End Using
     End Function
 
     ''' <summary>問合せの最初の値</summary>
     Public Shared Function Scalar(sql As String, ParamArray values() As Object) As Object
-        Using cn = Open(), cmd = Command(cn, sql, values)
-            Return cmd.ExecuteScalar()
-        End Using
+        Dim dt = Query(sql, values)
+        Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
     End Function
 
     ''' <summary>書き換えずに MariaDB で直接実行する問合せ</summary>
@@ -96,25 +93,13 @@ Public NotInheritable Class TestDb
         End Using
     End Function
 
-    ''' <summary>SQL Server の代役の接続を開く (設定の DbProviderFactory から)</summary>
-    Public Shared Function Open() As Common.DbConnection
-        Dim factory = CType(Type.GetType(XCM.clsSysMst.ctlConfigData.DbProviderFactory, True).GetField("Instance").GetValue(Nothing), Common.DbProviderFactory)
-        Dim cn = factory.CreateConnection()
-        cn.ConnectionString = ConnectionString
-        cn.Open()
-        Return cn
-    End Function
-
-    Private Shared Function Command(cn As Common.DbConnection, sql As String, values() As Object) As Common.DbCommand
-        Dim cmd = cn.CreateCommand()
-        cmd.CommandText = sql
+    Private Shared Function Command(sql As String, values() As Object) As XCM.clsDB
+        Dim db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData)
+        db.setSQL(sql)
         For i = 0 To values.Length - 1
-            Dim p = cmd.CreateParameter()
-            p.ParameterName = "@p" & i
-            p.Value = If(values(i), DBNull.Value)
-            cmd.Parameters.Add(p)
+            db.setVal("@p" & i, values(i), False)
         Next
-        Return cmd
+        Return db
     End Function
 
 End Class

@@ -65,24 +65,19 @@ Public Class SqlCorpusTests
     End Function
 
     ''' <summary>文を一つ実行して結果を返す (取消して何も残さない)</summary>
-    Private Shared Function RunRolledBack(cn As Common.DbConnection, sql As String) As DataTable
-        Using tr = cn.BeginTransaction(), cmd = cn.CreateCommand()
-            cmd.Transaction = tr
-            cmd.CommandText = sql
+    Private Shared Function RunRolledBack(db As XCM.clsDB, sql As String) As DataTable
+        db.ctlTran(0)
+        Try
+            db.setSQLDa(sql)
             For Each m As Match In Regex.Matches(Regex.Replace(sql, "'([^']|'')*'", "''"), "(?<!@)@\w+")
-                If cmd.Parameters.Contains(m.Value) Then Continue For
-                Dim p = cmd.CreateParameter()
-                p.ParameterName = m.Value
-                p.Value = ParamValue(m.Value)
-                cmd.Parameters.Add(p)
+                db.setValDa(m.Value, ParamValue(m.Value), False)
             Next
             Dim dt As New DataTable()
-            Using rd = cmd.ExecuteReader()
-                dt.Load(rd)
-            End Using
-            tr.Rollback()
+            db.execQueryDa(dt)
             Return dt
-        End Using
+        Finally
+            db.ctlTran(2)
+        End Try
     End Function
 
     ''' <summary>
@@ -95,10 +90,10 @@ Public Class SqlCorpusTests
         Dim stmts = Corpus()
         Assert.True(stmts.Count >= 250, "statements: " & stmts.Count)
         Dim failures As New List(Of String)
-        Using cn = TestDb.Open()
+        Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData)
             For Each kv In stmts
                 Try
-                    RunRolledBack(cn, kv.Value)
+                    RunRolledBack(db, kv.Value)
                     Dim bare = Regex.Replace(TSqlRewriter.Rewrite(kv.Value), "'([^']|'')*'", "''")
                     bare = Regex.Replace(bare, "DATEDIFF\([^()]*\)\s*\+", "")
                     If bare.Contains("+") Then failures.Add(kv.Key & ": + left after rewrite")
@@ -114,25 +109,25 @@ Public Class SqlCorpusTests
     <Fact>
     Public Sub StatementsGiveTheValuesSqlServerGives()
         TestDb.Reset(PatientRows)
-        Using cn = TestDb.Open()
+        Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData)
             ' MEN010F010 の入退院歴一覧: 日付は yyyy/mm/dd、空の日付は ''、名称はマスタから
-            Dim hsp = RunRolledBack(cn, MEN.sqlMEN010F010.sqlSelHsp_Patient)
+            Dim hsp = RunRolledBack(db, MEN.sqlMEN010F010.sqlSelHsp_Patient)
             Assert.Equal(2, hsp.Rows.Count)
             Assert.Equal("2024/04/01", hsp.Rows(1)("HSP_DT"))
             Assert.Equal("", hsp.Rows(0)("OUT_HSP_DT"))
             Assert.Equal("内科", hsp.Rows(1)("DEPT_RNM"))
             ' 科歴一覧: 主科フラグの表示は @CheckOnDisp
-            Dim ch = RunRolledBack(cn, MEN.sqlMEN010F010.sqlSelCh_Patient)
+            Dim ch = RunRolledBack(db, MEN.sqlMEN010F010.sqlSelCh_Patient)
             Assert.Equal("2024/04/10", ch.Rows(2)("END_DT"))
             Assert.Equal("名", ch.Rows(2)("MAIN_DPM_FLG_DSP"))
             ' MEN010F070 / MEN040F010 / MEN050F010 の画面内の文
-            Assert.Equal("1 - 1", RunRolledBack(cn, "SELECT CONVERT(varchar, LI.HSP_HISTORY_NO) + ' - ' + CONVERT(varchar, LI.CH_NO) AS HISTORY_NO FROM MTI_CH AS LI WHERE LI.PATIENT_NO = @PATIENT_NO ORDER BY LI.HSP_HISTORY_NO").Rows(0)(0))
-            Assert.Equal("C16000", RunRolledBack(cn, "SELECT LEFT(START_ICD10_CD+'000000', 6) AS START_ICD10_CD FROM MTM_IMP_DISEASE WHERE ISNULL(START_ICD10_CD, '') <> ''").Rows(0)(0))
-            Assert.Equal(PNO & ":1:1:1", RunRolledBack(cn, "SELECT PATIENT_NO+':'+CONVERT(NVARCHAR, HSP_HISTORY_NO)+':'+CONVERT(NVARCHAR, CH_NO)+':'+CONVERT(NVARCHAR, DISEASE_SERIAL_NO) AS KEY_ICD10 FROM MTI_DISEASE").Rows(0)(0))
+            Assert.Equal("1 - 1", RunRolledBack(db, "SELECT CONVERT(varchar, LI.HSP_HISTORY_NO) + ' - ' + CONVERT(varchar, LI.CH_NO) AS HISTORY_NO FROM MTI_CH AS LI WHERE LI.PATIENT_NO = @PATIENT_NO ORDER BY LI.HSP_HISTORY_NO").Rows(0)(0))
+            Assert.Equal("C16000", RunRolledBack(db, "SELECT LEFT(START_ICD10_CD+'000000', 6) AS START_ICD10_CD FROM MTM_IMP_DISEASE WHERE ISNULL(START_ICD10_CD, '') <> ''").Rows(0)(0))
+            Assert.Equal(PNO & ":1:1:1", RunRolledBack(db, "SELECT PATIENT_NO+':'+CONVERT(NVARCHAR, HSP_HISTORY_NO)+':'+CONVERT(NVARCHAR, CH_NO)+':'+CONVERT(NVARCHAR, DISEASE_SERIAL_NO) AS KEY_ICD10 FROM MTI_DISEASE").Rows(0)(0))
             ' MSR の一覧: TOP 1 の副問合せは最新の科歴の地域
-            Assert.Equal("13", RunRolledBack(cn, "SELECT (SELECT TOP 1 AREA_CD FROM MTI_CH WHERE PATIENT_NO = s.PATIENT_NO ORDER BY HSP_HISTORY_NO DESC,CH_NO DESC) AS A FROM XTI_BASICINFO AS s").Rows(0)(0))
+            Assert.Equal("13", RunRolledBack(db, "SELECT (SELECT TOP 1 AREA_CD FROM MTI_CH WHERE PATIENT_NO = s.PATIENT_NO ORDER BY HSP_HISTORY_NO DESC,CH_NO DESC) AS A FROM XTI_BASICINFO AS s").Rows(0)(0))
             ' 外部システムの排他情報
-            Assert.Equal(0, RunRolledBack(cn, "SELECT コンピュータ名,起動日時,起動ＰＧ,ログインユーザ,患者番号 FROM BG2DB.dbo.TH_排他情報 WHERE 起動ＰＧ = 'BTGTOUROK.MDE' AND コンピュータ名 = @ComputerName").Rows.Count)
+            Assert.Equal(0, RunRolledBack(db, "SELECT コンピュータ名,起動日時,起動ＰＧ,ログインユーザ,患者番号 FROM BG2DB.dbo.TH_排他情報 WHERE 起動ＰＧ = 'BTGTOUROK.MDE' AND コンピュータ名 = @ComputerName").Rows.Count)
         End Using
     End Sub
 
