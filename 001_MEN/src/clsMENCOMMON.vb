@@ -279,13 +279,13 @@ Public Class clsMENCOMMON
     Public Enum Enum_StyleMode As Integer
         eParent = 1
         eChild = 2
-        eStyleNew
-        eStyleEdit
-        eComp
-        eReComp
-        eTrans
-        eHospitalization
-        eOuthospital
+        eStyleNew = eParent         'MEN130F020
+        eStyleEdit = eChild         'MEN130F020
+        eComp = eParent             'MEN130F030
+        eReComp = eChild            'MEN130F030
+        eTrans = eParent            'MEN130F040（転棟）
+        eHospitalization = eParent  'MEN130F050（入院）
+        eOuthospital = eChild       'MEN130F050（退院）
     End Enum
 
     Public Enum Enum_UpdFlg As Integer
