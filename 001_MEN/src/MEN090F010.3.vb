@@ -7,7 +7,7 @@ Partial Public Class MEN090F010
     ''' <summary>
     ''' アイテムプロパティ
     ''' </summary>
-    Private Property ASST_ITM(ByVal ITEM_CD As String) As String
+    Default Public Overloads Property Item(ByVal ITEM_CD As String) As String
         Get
             ' Item codes are three-digit strings and must match exactly, leading zeros included:
             ' "1" or "01" falls through to Case Else. The codes are not grouped by field type from
