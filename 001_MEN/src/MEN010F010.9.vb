@@ -25,72 +25,47 @@ Partial Public Class MEN010F010
     ''' <summary>
     ''' ICD10マスタ（病名マスタ）を非同期で取得します。（スレッド１）
     ''' </summary>
-    ''' <remarks>
-    ''' 取得結果は clsSysMst.dtICD10 に保持し、ICD10Status で取得状態を示す。
-    ''' 取得済み・取得中の場合は何もしない。ClosedProc で破棄し未取得に戻す。
-    ''' </remarks>
+    ''' <remarks>取得結果は clsSysMst.dtICD10 に保持する。ClosedProc で破棄し未取得に戻す。</remarks>
     Private Sub threadProc1_GetItems()
-        log(logLevel.Detail, "threadProc1_GetItems", "ICD10マスタ非同期取得 Start")
-
-        Dim dt As DataTable = Nothing
-        Try
-            SyncLock GetType(clsSysMst)
-                If clsSysMst.ICD10Status <> clsSysMst.Enum_AsyncStatus.eNone Then Exit Sub
-                clsSysMst.ICD10Status = clsSysMst.Enum_AsyncStatus.eRunning
-            End SyncLock
-
-            dt = New DataTable
-            Using db As New XCM.clsDB(ctlConfigData, False)
-                db.setSQLDa("SELECT * FROM MTM_DISEASE ORDER BY ICD10_CD, MNG_DIV, MNG_NO", False)
-                db.execQueryDa(dt)
-            End Using
-
-            clsSysMst.dtICD10 = dt
-            clsSysMst.ICD10Status = clsSysMst.Enum_AsyncStatus.eComplete
-
-        Catch ex As Exception
-            'スレッドのため画面には表示せず、ログのみ出力して未取得に戻す
-            log(logLevel.Fatal, "threadProc1_GetItems", ex.ToString)
-            clsSysMst.ICD10Status = clsSysMst.Enum_AsyncStatus.eNone
-        Finally
-            dt = Nothing
-        End Try
+        clsSysMst.dtICD10 = getMasterTable("threadProc1_GetItems", "SELECT * FROM MTM_DISEASE ORDER BY ICD10_CD, MNG_DIV, MNG_NO", _
+                                           clsSysMst.ICD10Status)
     End Sub
 
     ''' <summary>
     ''' ICD9CMマスタ（手術名マスタ）を非同期で取得します。（スレッド２）
     ''' </summary>
-    ''' <remarks>
-    ''' 取得結果は clsSysMst.dtICD9CM に保持し、ICD9CMStatus で取得状態を示す。
-    ''' 取得済み・取得中の場合は何もしない。ClosedProc で破棄し未取得に戻す。
-    ''' </remarks>
+    ''' <remarks>取得結果は clsSysMst.dtICD9CM に保持する。ClosedProc で破棄し未取得に戻す。</remarks>
     Private Sub threadProc2_GetRel()
-        log(logLevel.Detail, "threadProc2_GetRel", "ICD9CMマスタ非同期取得 Start")
+        clsSysMst.dtICD9CM = getMasterTable("threadProc2_GetRel", "SELECT * FROM MTM_OPE_NM ORDER BY ICD9CM1_CD, MNG_DIV, MNG_NO", _
+                                            clsSysMst.ICD9CMStatus)
+    End Sub
 
-        Dim dt As DataTable = Nothing
+    ''' <summary>
+    ''' マスタを取得し、取得状態を完了にします。
+    ''' </summary>
+    ''' <param name="pMethodName">呼出元（ログ用）</param>
+    ''' <param name="pSQL">取得SQL</param>
+    ''' <param name="pStatus">取得状態</param>
+    ''' <returns>マスタ（取得できない場合はNothing）</returns>
+    ''' <remarks>スレッドのため画面には表示せず、エラーはログのみ出力する。</remarks>
+    Private Function getMasterTable(ByVal pMethodName As String, ByVal pSQL As String, _
+                                    ByRef pStatus As clsSysMst.Enum_AsyncStatus) As DataTable
+        log(logLevel.Detail, pMethodName, "マスタ非同期取得 Start")
+
         Try
-            SyncLock GetType(clsSysMst)
-                If clsSysMst.ICD9CMStatus <> clsSysMst.Enum_AsyncStatus.eNone Then Exit Sub
-                clsSysMst.ICD9CMStatus = clsSysMst.Enum_AsyncStatus.eRunning
-            End SyncLock
-
-            dt = New DataTable
+            Dim dt As New DataTable
             Using db As New XCM.clsDB(ctlConfigData, False)
-                db.setSQLDa("SELECT * FROM MTM_OPE_NM ORDER BY ICD9CM1_CD, MNG_DIV, MNG_NO", False)
+                db.setSQLDa(pSQL, False)
                 db.execQueryDa(dt)
             End Using
-
-            clsSysMst.dtICD9CM = dt
-            clsSysMst.ICD9CMStatus = clsSysMst.Enum_AsyncStatus.eComplete
+            pStatus = clsSysMst.Enum_AsyncStatus.eComplete
+            Return dt
 
         Catch ex As Exception
-            'スレッドのため画面には表示せず、ログのみ出力して未取得に戻す
-            log(logLevel.Fatal, "threadProc2_GetRel", ex.ToString)
-            clsSysMst.ICD9CMStatus = clsSysMst.Enum_AsyncStatus.eNone
-        Finally
-            dt = Nothing
+            log(logLevel.Fatal, pMethodName, ex.ToString)
+            Return Nothing
         End Try
-    End Sub
+    End Function
 
 #End Region
 
