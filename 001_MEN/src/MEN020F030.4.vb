@@ -71,7 +71,7 @@ Partial Public Class MEN020F030
             ArrRet = New ArrayList
 
             ' The list's length depends on savFlg and the screen mode. With no update it is 1 (a
-            ' total of 0). With an update it is 2, or 3 in month/030 mode. Any other savFlg gives
+            ' total of 0). With an update it is 2, or 3 in the detail modes. Any other savFlg gives
             ' an empty list. Callers must check Count before reading elements 1 and 2.
             Select Case savFlg
                 Case clsMENCOMMON.Enum_UpdFlg.eInit

@@ -385,7 +385,7 @@ Partial Public Class MEN030F010
                 Case MEN000F040.Enum_Transit.eAssist1
                     Me.frmMEN080F010 = Nothing
 
-                    ' The screens for eAsstItm1, eAsstItm2 and eCb are built without pSerialNo.
+                    ' The screens for eAssist1, eAssist2 and eChildbirth are built without pSerialNo.
                     Me.frmMEN080F010 = New MEN080F010(Me.ExeMode, Me.PatientNo, Me.HspHistoryNo, Me.ChNo)
                     Return nextForm(Me.frmMEN080F010)
 

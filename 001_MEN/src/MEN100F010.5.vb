@@ -475,7 +475,7 @@ Partial Public Class MEN100F010
         End Try
 
 
-        ' Reached after eSame, after a successful write, and for any unlisted chkDataRow result.
+        ' Reached after Cancel, after a successful write, and for any unlisted chkDataRow result.
         Return True
     End Function
 
