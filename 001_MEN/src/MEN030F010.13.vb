@@ -408,8 +408,8 @@ Partial Public Class MEN030F010
                     Return nextForm(Me.frmMEN110F010)
 
                 Case MEN000F040.Enum_Transit.ePatient
-                    ' ePatient closes with eOK and eHistory with eCNL, so the caller can tell a return
-                    ' from a cancel.
+                    ' ePatient closes with eOK and eHistory with eCNL. On eOK the owner MEN010F010 ends
+                    ' the patient; on any other return it redraws the history lists.
                     Me.FormReturn = XCM.frmBase.Enum_FormReturn.eOK
 
                     Me.EndProc()
