@@ -187,4 +187,24 @@ Public Class MenStartTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 科歴をF4で開くと科歴の画面がその科歴と一つ前の科歴を読む()
+        ResetData()
+        TestDb.Exec("INSERT INTO MTI_HSP (PATIENT_NO, HSP_HISTORY_NO, DEPT_CD, WARD_CD, HSP_DT) VALUES ('" & P & "', 2, '002', 2, '2024-06-01')")
+        TestDb.Exec("INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DEPT_CD, WARD_CD, START_DT, HSP_FLG, MAIN_DPM_FLG, REG_STATUS_CD) VALUES ('" & P & "', 2, 1, '002', 2, '2024-06-01', -1, -1, 1)")
+        Dim th = Start("MEN010F010", P)
+        Dim men = WaitForm(Of MEN.MEN010F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount = 2)
+        Try
+            Press(men, Keys.F4)
+            Dim ch = WaitForm(Of MEN.MEN030F010)()
+            Assert.Equal({2, 1, "002"}, OnUi(ch, Function() New Object() {ch.ChRec.HSP_HISTORY_NO, ch.ChRec.CH_NO, ch.ChRec.DEPT_CD}))
+            '一つ前の科歴 (DataRow から写したレコード)
+            Dim prev = OnUi(ch, Function() DirectCast(GetType(MEN.MEN030F010).GetProperty("ChRecPrevious", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ch), XSP.datMTI_CH_PLUS_OneRec))
+            Assert.Equal({"1", "1", "001", "1", "内科"}, {CStr(prev.HSP_HISTORY_NO), CStr(prev.CH_NO), prev.DEPT_CD, prev.WARD_CD, prev.DEPT_NM})
+            Assert.Equal(#4/10/2024#, prev.END_DT)
+        Finally
+            EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
