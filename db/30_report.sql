@@ -5,7 +5,6 @@
 -- 呼出元 (MEN010F010 の印刷ボタンと帳票の名前) から決めたもの。
 
 -- Access 帳票の印刷設定: 呼出元画面ID と帳票コード (帳票クラス名) ごと
-DROP TABLE IF EXISTS XTM_PRINTSETTING_ACCESS;
 CREATE TABLE XTM_PRINTSETTING_ACCESS (
   PG_ID varchar(10) NOT NULL,
   LEDGERSHEET_CD varchar(10) NOT NULL,
@@ -18,7 +17,6 @@ CREATE TABLE XTM_PRINTSETTING_ACCESS (
 );
 
 -- 帳票ヘッダーワーク: 端末ごとに 1 行
-DROP TABLE IF EXISTS XTW_HEADER_WORK;
 CREATE TABLE XTW_HEADER_WORK (
   HOST_NM nvarchar(200) NOT NULL,
   PRT_ID varchar(20),

@@ -1,4 +1,4 @@
-' XSP170F010 (患者番号入力): 未入力・存在しない番号は断られ、存在する番号は呼出元の rcvData へ渡る
+' XSP170F010 (患者番号入力): 存在する番号は入退院歴番号・科歴番号・一覧表示と共に呼出元の rcvData へ渡る (断る場合は tests/MEN の起動のテスト)
 Imports System.Windows.Forms
 Imports XCM
 Imports XSP
@@ -28,20 +28,6 @@ Public Class XSP170F010Tests
         accepted = ok : stillOpen = open
         Return shown
     End Function
-
-    <Theory>
-    <InlineData("", "[E0001]")>
-    <InlineData("9999999999", "[E0004]")>
-    Public Sub 未入力と存在しない患者番号はメッセージを出して受け付けない(patientNo As String, msg As String)
-        TestDb.Reset("INSERT INTO XTI_BASICINFO (PATIENT_NO, PATIENT_NM, GENDER_CD) VALUES ('0000000001', '患者一', '2')")
-        Dim accepted As Boolean, received As List(Of KeyValuePair(Of frmBase.Enum_FormReturn, DictionaryEntry)) = Nothing, stillOpen As Boolean
-        Dim shown = Execute(patientNo, "", "", False, accepted, received, stillOpen)
-        Assert.False(accepted)
-        Assert.True(stillOpen)
-        Assert.Contains(msg, shown)
-        '閉じたときは取消だけが返る
-        Assert.All(received, Sub(r) Assert.Equal(frmBase.Enum_FormReturn.eCancel, r.Key))
-    End Sub
 
     <Fact>
     Public Sub 存在する患者番号は基本情報_番号_表示モードを呼出元へ返す()
