@@ -109,20 +109,6 @@ Namespace XCM
 
 #Region "プロパティ"
 
-        ''' <summary>設定ファイルの内容</summary>
-        Public ReadOnly Property ctlConfigData() As clsConfigData
-            Get
-                Return clsSysMst.ctlConfigData
-            End Get
-        End Property
-
-        ''' <summary>環境マスタの値</summary>
-        Public ReadOnly Property ctlEnvData() As datEnv
-            Get
-                Return clsSysMst.ctlEnvData
-            End Get
-        End Property
-
         ''' <summary>
         ''' 親画面へ返す戻り値 (閉じるときに親画面の rcvData へ渡す)
         ''' </summary>
