@@ -109,31 +109,6 @@ Namespace XCM
 
 #Region "プロパティ"
 
-        ''' <summary>
-        ''' 親画面へ返す戻り値 (閉じるときに親画面の rcvData へ渡す)
-        ''' </summary>
-        ''' <remarks>設定しないまま閉じると eClosing を返す。</remarks>
-        Public Property FormReturn() As Enum_FormReturn
-            Get
-                Return _formReturn
-            End Get
-            Set(ByVal value As Enum_FormReturn)
-                _formReturn = value
-            End Set
-        End Property
-        Private _formReturn As Enum_FormReturn = Enum_FormReturn.eCancel
-
-        ''' <summary>親画面へ返す値 (rcvData の DictionaryEntry.Value、Key はこの画面の Name)</summary>
-        Public Property ReturnValue() As Object
-            Get
-                Return _returnValue
-            End Get
-            Set(ByVal value As Object)
-                _returnValue = value
-            End Set
-        End Property
-        Private _returnValue As Object = Nothing
-
         ''' <summary>この画面が閉じる処理に入ったか</summary>
         Public ReadOnly Property CloseFlg() As Boolean
             Get
@@ -315,16 +290,7 @@ Namespace XCM
         ''' </summary>
         Private Sub childForm_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
             RemoveHandler DirectCast(sender, Form).FormClosed, AddressOf childForm_FormClosed
-            If _childForm IsNot sender Then Exit Sub
-            If TypeOf sender Is frmBase Then
-                ' 子画面の FormReturn / ReturnValue を渡す (設定の無い取消は eClosing)
-                Dim child As frmBase = DirectCast(sender, frmBase)
-                Dim ret As Enum_FormReturn = child.FormReturn
-                If ret = Enum_FormReturn.eCancel Then ret = Enum_FormReturn.eClosing
-                backForm(False, ret, New DictionaryEntry(child.Name, child.ReturnValue))
-            Else
-                backForm(False)
-            End If
+            If _childForm Is sender Then backForm(False)
         End Sub
 
         ''' <summary>子画面がロード中に取消されたことを設定する</summary>
