@@ -68,8 +68,6 @@ Namespace XCM
 
         ''' <summary>子画面がロード中に取消されたか (nextForm の戻り値)</summary>
         Private _cancelFlg As Boolean = False
-        ''' <summary>この画面が閉じる処理に入ったか</summary>
-        Private _closeFlg As Boolean = False
         ''' <summary>表示中の子画面 (閉じるまで親画面は操作不可)</summary>
         Private _childForm As Form = Nothing
 
@@ -104,17 +102,6 @@ Namespace XCM
         Private Function IsInDesigner() As Boolean
             Return System.ComponentModel.LicenseManager.UsageMode = System.ComponentModel.LicenseUsageMode.Designtime
         End Function
-
-#End Region
-
-#Region "プロパティ"
-
-        ''' <summary>この画面が閉じる処理に入ったか</summary>
-        Public ReadOnly Property CloseFlg() As Boolean
-            Get
-                Return _closeFlg
-            End Get
-        End Property
 
 #End Region
 
@@ -298,9 +285,8 @@ Namespace XCM
             _cancelFlg = bCancel
         End Sub
 
-        ''' <summary>この画面が閉じる処理に入ったことを設定する</summary>
+        ''' <summary>この画面が閉じる処理に入ったことを知らせる (基底で控える状態はない)</summary>
         Public Sub setCloseFlg()
-            _closeFlg = True
         End Sub
 
         ''' <summary>
@@ -341,11 +327,6 @@ Namespace XCM
         Public Function getErrCount() As Integer
             Return _errList.Count
         End Function
-
-        ''' <summary>溜めた入力エラーを捨てる</summary>
-        Public Sub clearErrList()
-            _errList.Clear()
-        End Sub
 
         ''' <summary>
         ''' 溜めた入力エラーをエラー一覧 (XCM020F010) に表示する
@@ -580,7 +561,6 @@ Namespace XCM
                     Dim bDone As Boolean = False
                     Select Case keyData
                         Case Keys.F1 : bDone = F1KeyProc()
-                        Case Keys.F2 : bDone = F2KeyProc()
                         Case Keys.F3 : bDone = F3KeyProc()
                         Case Keys.F4 : bDone = F4KeyProc()
                         Case Keys.F5 : bDone = F5KeyProc()
@@ -589,7 +569,6 @@ Namespace XCM
                         Case Keys.F8 : bDone = F8KeyProc()
                         Case Keys.F9 : bDone = F9KeyProc()
                         Case Keys.F10 : bDone = F10KeyProc()
-                        Case Keys.F11 : bDone = F11KeyProc()
                         Case Keys.F12 : bDone = F12KeyProc()
                         Case Keys.Shift Or Keys.F1 : bDone = ShiftF1KeyProc()
                         Case Keys.Shift Or Keys.F2 : bDone = ShiftF2KeyProc()
@@ -599,9 +578,6 @@ Namespace XCM
                         Case Keys.Shift Or Keys.F6 : bDone = ShiftF6KeyProc()
                         Case Keys.Shift Or Keys.F7 : bDone = ShiftF7KeyProc()
                         Case Keys.Shift Or Keys.F8 : bDone = ShiftF8KeyProc()
-                        Case Keys.Shift Or Keys.F9 : bDone = ShiftF9KeyProc()
-                        Case Keys.Shift Or Keys.F10 : bDone = ShiftF10KeyProc()
-                        Case Keys.Shift Or Keys.F11 : bDone = ShiftF11KeyProc()
                         Case Keys.Shift Or Keys.F12 : bDone = ShiftF12KeyProc()
                         Case Keys.Enter : bDone = EnterProc()
                         Case Keys.Shift Or Keys.Enter : bDone = ShiftEnterProc()
@@ -628,10 +604,6 @@ Namespace XCM
                 End If
                 ctrl = ctrl.Parent
             Loop
-            Return False
-        End Function
-        ''' <summary>Ｆ２キー</summary>
-        Public Overridable Function F2KeyProc() As Boolean
             Return False
         End Function
         ''' <summary>Ｆ３キー</summary>
@@ -664,10 +636,6 @@ Namespace XCM
         End Function
         ''' <summary>Ｆ１０キー</summary>
         Public Overridable Function F10KeyProc() As Boolean
-            Return False
-        End Function
-        ''' <summary>Ｆ１１キー</summary>
-        Public Overridable Function F11KeyProc() As Boolean
             Return False
         End Function
         ''' <summary>Ｆ１２キー</summary>
@@ -704,18 +672,6 @@ Namespace XCM
         End Function
         ''' <summary>シフト＋Ｆ８キー</summary>
         Public Overridable Function ShiftF8KeyProc() As Boolean
-            Return False
-        End Function
-        ''' <summary>シフト＋Ｆ９キー</summary>
-        Public Overridable Function ShiftF9KeyProc() As Boolean
-            Return False
-        End Function
-        ''' <summary>シフト＋Ｆ１０キー</summary>
-        Public Overridable Function ShiftF10KeyProc() As Boolean
-            Return False
-        End Function
-        ''' <summary>シフト＋Ｆ１１キー</summary>
-        Public Overridable Function ShiftF11KeyProc() As Boolean
             Return False
         End Function
         ''' <summary>シフト＋Ｆ１２キー</summary>
