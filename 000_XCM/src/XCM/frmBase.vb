@@ -598,8 +598,8 @@ Namespace XCM
             ' フォーカスのあるコントロールか、それを含むコントロールが職員コンボボックスのとき
             Dim ctrl As Control = getActiveControl()
             Do While ctrl IsNot Nothing AndAlso ctrl IsNot Me
-                If TypeName(ctrl) = "BT_MultiComboBox" Then
-                    If CBool(CallByName(ctrl, "StaffCombo", CallType.Get)) Then Return StaffFormProc()
+                If TypeOf ctrl Is BT_MultiComboBox Then
+                    If DirectCast(ctrl, BT_MultiComboBox).StaffCombo Then Return StaffFormProc()
                     Exit Do
                 End If
                 ctrl = ctrl.Parent
