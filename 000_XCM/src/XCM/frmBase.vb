@@ -444,10 +444,6 @@ Namespace XCM
                     Return CStr(CInt(DirectCast(ctrl, RadioButton).Checked))
                 Case TypeOf ctrl Is ListControl AndAlso Not String.IsNullOrEmpty(DirectCast(ctrl, ListControl).ValueMember)
                     Return Convert.ToString(DirectCast(ctrl, ListControl).SelectedValue)
-                Case TypeOf ctrl Is NumericUpDown
-                    Return DirectCast(ctrl, NumericUpDown).Value.ToString
-                Case ctrl.GetType.GetProperty("Checked", GetType(Boolean)) IsNot Nothing
-                    Return CStr(CInt(CBool(CallByName(ctrl, "Checked", CallType.Get))))
                 Case Else
                     Return ctrl.Text
             End Select
@@ -465,12 +461,6 @@ Namespace XCM
                         DirectCast(ctrl, RadioButton).Checked = (Val(value) <> 0)
                     Case TypeOf ctrl Is ListControl AndAlso Not String.IsNullOrEmpty(DirectCast(ctrl, ListControl).ValueMember)
                         setListValue(DirectCast(ctrl, ListControl), value)
-                    Case TypeOf ctrl Is NumericUpDown
-                        With DirectCast(ctrl, NumericUpDown)
-                            .Value = Math.Min(.Maximum, Math.Max(.Minimum, CDec(Val(value))))
-                        End With
-                    Case ctrl.GetType.GetProperty("Checked", GetType(Boolean)) IsNot Nothing
-                        CallByName(ctrl, "Checked", CallType.Set, Val(value) <> 0)
                     Case Else
                         ctrl.Text = value
                 End Select
