@@ -26,26 +26,6 @@ Namespace XCM
 #Region "メソッド"
 
         ''' <summary>
-        ''' 起動状態を登録する (この端末・利用者・画面の行を作り直す)
-        ''' </summary>
-        ''' <param name="pFormId">画面ID</param>
-        ''' <param name="pPatientNo">患者番号 (Nothing:患者未定)</param>
-        ''' <returns>Nothing:登録した それ以外:この患者を開いている他の起動状態</returns>
-        Public Shared Function setStatus(ByVal pFormId As String, ByVal pPatientNo As String) As datStartStatus
-            Return saveStatus(pFormId, pPatientNo)
-        End Function
-
-        ''' <summary>
-        ''' 起動状態の患者を変える
-        ''' </summary>
-        ''' <param name="pFormId">画面ID</param>
-        ''' <param name="pPatientNo">患者番号 (Nothing:患者を閉じる)</param>
-        ''' <returns>Nothing:変えた それ以外:この患者を開いている他の起動状態</returns>
-        Public Shared Function updStatus(ByVal pFormId As String, ByVal pPatientNo As String) As datStartStatus
-            Return saveStatus(pFormId, pPatientNo)
-        End Function
-
-        ''' <summary>
         ''' 起動状態を消す
         ''' </summary>
         ''' <param name="pFormId">画面ID</param>
@@ -58,9 +38,12 @@ Namespace XCM
         End Sub
 
         ''' <summary>
-        ''' この端末・利用者・画面の行を書く (他が開いている患者なら書かない)
+        ''' 起動状態を登録する (この端末・利用者・画面の行を書き直す。他が開いている患者なら書かない)
         ''' </summary>
-        Private Shared Function saveStatus(ByVal pFormId As String, ByVal pPatientNo As String) As datStartStatus
+        ''' <param name="pFormId">画面ID</param>
+        ''' <param name="pPatientNo">患者番号 (Nothing:患者未定・患者を閉じる)</param>
+        ''' <returns>Nothing:登録した それ以外:この患者を開いている他の起動状態</returns>
+        Public Shared Function saveStatus(ByVal pFormId As String, ByVal pPatientNo As String) As datStartStatus
             If String.IsNullOrWhiteSpace(pPatientNo) Then pPatientNo = Nothing
             Using db As New clsDB(clsSysMst.ctlConfigData, False)
                 db.ctlTran(datEnv.Enum_TRAN.TRAN_BEGIN)

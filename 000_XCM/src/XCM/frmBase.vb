@@ -501,12 +501,7 @@ Namespace XCM
         ''' <returns>True:登録した False:他の端末・利用者がこの患者を開いている</returns>
         Public Function setStartStatus(ByVal pPatientNo As String) As Boolean
             log(clsSysMst.logLevel.Debug, GetCurrentMethod.Name, "起動状態登録 Start " & pPatientNo)
-            Dim other As clsStartStatus.datStartStatus = clsStartStatus.setStatus(Me.Name, pPatientNo)
-            If other IsNot Nothing Then
-                showStartStatusError(other)
-                Return False
-            End If
-            Return True
+            Return saveStartStatus(pPatientNo)
         End Function
 
         ''' <summary>
@@ -516,12 +511,7 @@ Namespace XCM
         ''' <returns>True:変えた False:他の端末・利用者がこの患者を開いている</returns>
         Public Function updStartStatus(ByVal pPatientNo As String) As Boolean
             log(clsSysMst.logLevel.Debug, GetCurrentMethod.Name, "起動状態更新 Start " & pPatientNo)
-            Dim other As clsStartStatus.datStartStatus = clsStartStatus.updStatus(Me.Name, pPatientNo)
-            If other IsNot Nothing Then
-                showStartStatusError(other)
-                Return False
-            End If
-            Return True
+            Return saveStartStatus(pPatientNo)
         End Function
 
         ''' <summary>
@@ -533,10 +523,13 @@ Namespace XCM
             Return True
         End Function
 
-        ''' <summary>他で開かれている患者のメッセージ</summary>
-        Private Sub showStartStatusError(ByVal other As clsStartStatus.datStartStatus)
+        ''' <summary>起動状態をこの患者にする (他で開かれている患者ならメッセージを出して False)</summary>
+        Private Function saveStartStatus(ByVal pPatientNo As String) As Boolean
+            Dim other As clsStartStatus.datStartStatus = clsStartStatus.saveStatus(Me.Name, pPatientNo)
+            If other Is Nothing Then Return True
             showMsg("E0039", New String() {"端末 " & other.HOST_NM & " (" & other.USER_ID & ") で開いている患者", "起動", Nothing})
-        End Sub
+            Return False
+        End Function
 
 #End Region
 
