@@ -362,7 +362,7 @@ Namespace XCM
                     If ctrl IsNot Nothing Then values.Add(New DictionaryEntry(nm, getControlValue(ctrl)))
                 Next
             End If
-            clsLastValue.saveValues(getLastValueFormId(formId), values)
+            saveLastValues(formId, values)
         End Sub
 
         ''' <summary>
@@ -383,7 +383,7 @@ Namespace XCM
                     End If
                 Next
             End If
-            clsLastValue.saveValues(getLastValueFormId(formId), values)
+            saveLastValues(formId, values)
         End Sub
 
         ''' <summary>
@@ -393,7 +393,7 @@ Namespace XCM
         ''' <param name="formId">画面ID (省略時はこの画面の Name)</param>
         Public Sub LoadLastValue(ByVal ctlNames() As String, Optional ByVal formId As String = Nothing)
             If ctlNames Is Nothing OrElse ctlNames.Length = 0 Then Exit Sub
-            Dim ht As Hashtable = clsLastValue.loadValues(getLastValueFormId(formId))
+            Dim ht As Hashtable = loadLastValues(formId)
             For Each nm As String In ctlNames
                 If Not ht.ContainsKey(nm) Then Continue For
                 Dim ctrl As Control = findControl(nm)
@@ -410,12 +410,30 @@ Namespace XCM
         Public Function getLoadLastValue(ByVal items As ArrayList, Optional ByVal formId As String = Nothing) As Hashtable
             Dim ret As New Hashtable
             If items Is Nothing Then Return ret
-            Dim ht As Hashtable = clsLastValue.loadValues(getLastValueFormId(formId))
+            Dim ht As Hashtable = loadLastValues(formId)
             For Each de As DictionaryEntry In items
                 Dim key As String = Convert.ToString(de.Key)
                 If ht.ContainsKey(key) AndAlso Not ret.ContainsKey(key) Then ret.Add(key, ht(key))
             Next
             Return ret
+        End Function
+
+        ''' <summary>前回値を書く (この画面の利用者、画面ID の省略はこの画面の Name)</summary>
+        Private Sub saveLastValues(ByVal formId As String, ByVal values As List(Of DictionaryEntry))
+            Using lv As New clsXTI_LASTVALUE(Me)
+                lv.saveValues(getLastValueFormId(formId), values)
+            End Using
+        End Sub
+
+        ''' <summary>前回値を読む (項目名 → 値)</summary>
+        Private Function loadLastValues(ByVal formId As String) As Hashtable
+            Dim ht As New Hashtable
+            Using lv As New clsXTI_LASTVALUE(Me)
+                For Each rec As datXTI_LASTVALUE In lv.getLastValueMdfr(getLastValueFormId(formId))
+                    ht(rec.OBJECT_NM) = If(rec.LASTVALUE, String.Empty)
+                Next
+            End Using
+            Return ht
         End Function
 
         ''' <summary>前回値の画面ID</summary>
