@@ -50,7 +50,7 @@ Namespace XCM
                 ElseIf MaxByteLength > 0 Then
                     '選択部分を置き換えた後のバイト数
                     Dim after As String = Text.Remove(SelectionStart, SelectionLength).Insert(SelectionStart, e.KeyChar)
-                    If getByteLength(after) > MaxByteLength Then e.Handled = True
+                    If clsMisc.getByteLength(after) > MaxByteLength Then e.Handled = True
                 End If
             End If
             MyBase.OnKeyPress(e)
@@ -68,11 +68,6 @@ Namespace XCM
                 Case Else
                     Return True
             End Select
-        End Function
-
-        ''' <summary>Shift_JIS でのバイト数</summary>
-        Friend Shared Function getByteLength(ByVal pText As String) As Integer
-            Return System.Text.Encoding.GetEncoding(932).GetByteCount(pText)
         End Function
 #End Region
 
