@@ -7,7 +7,6 @@ Namespace XCM
 
         ''' <summary>チェック列の値 (フラグ列は VB の True と同じ -1)</summary>
         Public Enum enum_chk
-            flgOFF = 0
             flgON = -1
         End Enum
 

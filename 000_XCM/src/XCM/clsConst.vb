@@ -170,7 +170,6 @@ Namespace XCM
 
         ''' <summary>病名の貸出</summary>
         Public Enum Enum_DISEASE_RENTAL
-            CANNOT_RENT = 0
             CAN_RENT = 1
         End Enum
 
@@ -305,19 +304,16 @@ Namespace XCM
 
         ''' <summary>手術者死亡フラグの入力 (Enum_ENV.SPT_SOULD_PSN_DEATH_FLG の値)</summary>
         Public Enum Enum_SptSouldPsnDeathFlg
-            eNone = 0
             eRegistration = 1
         End Enum
 
         ''' <summary>指導者死亡フラグの入力 (Enum_ENV.SPT_GRD_PSN_DEATH_FLG の値)</summary>
         Public Enum Enum_SptGrdPsnDeathFlg
-            eNone = 0
             eRegistration = 1
         End Enum
 
         ''' <summary>ICD9 入力方式</summary>
         Public Enum CST_ICD9_INPUT_MODE
-            ICD9_CODE_AND_DATE = 0
             ICD9_CODE_ONLY = 1
         End Enum
 

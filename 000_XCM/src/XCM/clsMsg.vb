@@ -115,13 +115,6 @@ Namespace XCM
             Return getMessageRec(pMsgCd).Format(args)
         End Function
 
-        ''' <summary>保持しているメッセージを捨てる (次の参照で読み直す)</summary>
-        Public Shared Sub clear()
-            SyncLock _lock
-                _messages = Nothing
-            End SyncLock
-        End Sub
-
         ''' <summary>
         ''' メッセージマスタを読み込む
         ''' </summary>

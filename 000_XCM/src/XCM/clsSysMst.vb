@@ -111,8 +111,6 @@ Namespace XCM
             eRunning = 1
             ''' <summary>完了</summary>
             eComplete = 2
-            ''' <summary>異常終了</summary>
-            eError = 9
         End Enum
 
         ''' <summary>DataRow の変更確認結果</summary>
@@ -141,19 +139,16 @@ Namespace XCM
 #Region "設定"
 
         ''' <summary>設定ファイルの内容 (初回参照時に読み込む)</summary>
-        Public Shared Property ctlConfigData As clsConfigData
+        Public Shared ReadOnly Property ctlConfigData As clsConfigData
             Get
                 If _ctlConfigData Is Nothing Then _ctlConfigData = clsConfigData.Load()
                 Return _ctlConfigData
             End Get
-            Set(ByVal value As clsConfigData)
-                _ctlConfigData = value
-            End Set
         End Property
         Private Shared _ctlConfigData As clsConfigData
 
         ''' <summary>環境マスタの値 (初回参照時に XTM_ENV から読み込む)</summary>
-        Public Shared Property ctlEnvData As datEnv
+        Public Shared ReadOnly Property ctlEnvData As datEnv
             Get
                 If _ctlEnvData Is Nothing Then
                     Dim env As New datEnv
@@ -162,9 +157,6 @@ Namespace XCM
                 End If
                 Return _ctlEnvData
             End Get
-            Set(ByVal value As datEnv)
-                _ctlEnvData = value
-            End Set
         End Property
         Private Shared _ctlEnvData As datEnv
 

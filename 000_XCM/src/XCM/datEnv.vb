@@ -205,7 +205,6 @@ Namespace XCM
 
         ''' <summary>出勤日区分 (Enum_ENV.eATTEND_DATE_KUBUN の値)</summary>
         Public Enum Enum_ENV_ATTEND_DATE_KUBUN
-            _OFF = 0
             _ON = 1
         End Enum
 
@@ -235,13 +234,6 @@ Namespace XCM
             If _values.TryGetValue(CInt(pKey), ret) AndAlso ret IsNot Nothing Then Return ret
             Return String.Empty
         End Function
-
-        ''' <summary>
-        ''' 環境値を設定する (読込時に使う)
-        ''' </summary>
-        Public Sub setEnv(ByVal pKey As Enum_ENV, ByVal pValue As String)
-            _values(CInt(pKey)) = pValue
-        End Sub
 
         ''' <summary>
         ''' 環境マスタ (XTM_ENV) を読み込む
