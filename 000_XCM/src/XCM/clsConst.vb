@@ -360,23 +360,23 @@ Namespace XCM
         ''' 有無のコード表 (CHK_CD, CHK_NM)
         ''' </summary>
         Public Shared Function getExist() As DataTable
-            Dim dt As New DataTable("EXIST")
-            dt.Columns.Add("CHK_CD", GetType(String))
-            dt.Columns.Add("CHK_NM", GetType(String))
-            dt.Rows.Add(CInt(Enum_Chk.eTrue).ToString, "有")
-            dt.Rows.Add(CInt(Enum_Chk.eFalse).ToString, "無")
-            Return dt
+            Return getChkTable("EXIST", "有", "無")
         End Function
 
         ''' <summary>
         ''' チェックボックス表示のコード表 (CHK_CD, CHK_NM)
         ''' </summary>
         Public Shared Function getCheckBox() As DataTable
-            Dim dt As New DataTable("CHECKBOX")
+            Return getChkTable("CHECKBOX", "○", "")
+        End Function
+
+        ''' <summary>フラグ (-1/0) のコード表 (CHK_CD, CHK_NM)</summary>
+        Private Shared Function getChkTable(ByVal pTableNm As String, ByVal pTrueNm As String, ByVal pFalseNm As String) As DataTable
+            Dim dt As New DataTable(pTableNm)
             dt.Columns.Add("CHK_CD", GetType(String))
             dt.Columns.Add("CHK_NM", GetType(String))
-            dt.Rows.Add(CInt(Enum_CheckBox_Flg.Checked).ToString, "○")
-            dt.Rows.Add(CInt(Enum_CheckBox_Flg.Unchecked).ToString, "")
+            dt.Rows.Add(CStr(CST_TRUE), pTrueNm)
+            dt.Rows.Add(CStr(CST_FALSE), pFalseNm)
             Return dt
         End Function
 
