@@ -105,7 +105,7 @@ Public Class ControlsTests
     Public Sub BT_MultiRow_データ行を表示し_選択とダブルクリックの行をデータ行の位置で知らせる()
         Ui.Run(Sub()
                    Using frm As New Form
-                       Dim mlr As New BT_MultiRow With {.DetailControlName = "CtlTestDetail", .Size = New Size(200, 100)}
+                       Dim mlr As New BT_MultiRow With {.AssemblyName = "Tests", .DetailControlName = "CtlTestDetail", .Size = New Size(200, 100)}
                        mlr.Items.Add(New BT_MultiRow.clsItem With {.ControlName = "lblNo", .DataPropertyName = "NO"})
                        mlr.Items.Add(New BT_MultiRow.clsItem With {.ControlName = "lblCost", .DataPropertyName = "COST", .Format = "#,##0"})
                        frm.Controls.Add(mlr)
@@ -141,7 +141,7 @@ Public Class ControlsTests
     Public Sub BT_MultiRow_入力を書き戻し_空行への入力で行を追加する()
         Ui.Run(Sub()
                    Using frm As New Form
-                       Dim mlr As New BT_MultiRow With {.DetailControlName = "CtlTestDetail", .AllowUpdate = True, .AllowUserToAddRows = True}
+                       Dim mlr As New BT_MultiRow With {.AssemblyName = "Tests", .DetailControlName = "CtlTestDetail", .AllowUpdate = True, .AllowUserToAddRows = True}
                        mlr.Items.Add(New BT_MultiRow.clsItem With {.ControlName = "chkFlg", .DataPropertyName = "FLG"})
                        frm.Controls.Add(mlr)
                        Dim tbl As New DataTable

@@ -368,30 +368,10 @@ Namespace XCM
 
 #Region "テンプレート"
         ''' <summary>
-        ''' テンプレートのコントロールを作る (AssemblyName.クラス名、なければ読込済みのアセンブリから)
+        ''' テンプレートのコントロールを作る (AssemblyName のアセンブリの AssemblyName.クラス名)
         ''' </summary>
         Private Function createTemplate(ByVal pName As String) As Control
-            Dim tp As Type = Nothing
-            If Not String.IsNullOrEmpty(AssemblyName) Then
-                Try
-                    tp = Reflection.Assembly.Load(AssemblyName).GetType(AssemblyName & "." & pName)
-                Catch ex As IO.FileNotFoundException
-                    tp = Nothing
-                End Try
-            End If
-            If tp Is Nothing Then
-                For Each asm As Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies()
-                    Dim types As Type()
-                    Try
-                        types = asm.GetTypes()
-                    Catch ex As Reflection.ReflectionTypeLoadException
-                        types = ex.Types
-                    End Try
-                    tp = Array.Find(types, Function(t) t IsNot Nothing AndAlso t.Name = pName AndAlso GetType(Control).IsAssignableFrom(t))
-                    If tp IsNot Nothing Then Exit For
-                Next
-            End If
-            If tp Is Nothing Then Throw New TypeLoadException("テンプレートがありません: " & pName)
+            Dim tp As Type = Reflection.Assembly.Load(AssemblyName).GetType(AssemblyName & "." & pName, True)
             Return DirectCast(Activator.CreateInstance(tp), Control)
         End Function
 
@@ -486,9 +466,9 @@ Namespace XCM
         ''' <summary>DataSource の行 (DefaultView)</summary>
         Private ReadOnly Property currentView As DataView
             Get
-                If TypeOf _dataSource Is DataView Then Return DirectCast(_dataSource, DataView)
-                If TypeOf _dataSource Is DataTable Then Return DirectCast(_dataSource, DataTable).DefaultView
-                Return Nothing
+                Dim tbl As DataTable = TryCast(_dataSource, DataTable)
+                If tbl Is Nothing Then Return Nothing
+                Return tbl.DefaultView
             End Get
         End Property
 
