@@ -448,8 +448,6 @@ Namespace XCM
                 Select Case True
                     Case TypeOf ctl Is CheckBox
                         AddHandler DirectCast(ctl, CheckBox).CheckedChanged, AddressOf ctl_CheckedChanged
-                    Case TypeOf ctl Is RadioButton
-                        AddHandler DirectCast(ctl, RadioButton).CheckedChanged, AddressOf ctl_CheckedChanged
                     Case TypeOf ctl Is ComboBox
                         AddHandler DirectCast(ctl, ComboBox).SelectedIndexChanged, AddressOf ctl_SelectedIndexChanged
                         AddHandler ctl.TextChanged, AddressOf ctl_TextChanged
@@ -601,8 +599,6 @@ Namespace XCM
             Select Case True
                 Case TypeOf ctl Is CheckBox
                     DirectCast(ctl, CheckBox).Checked = Not isNull AndAlso toFlag(pValue)
-                Case TypeOf ctl Is RadioButton
-                    DirectCast(ctl, RadioButton).Checked = Not isNull AndAlso toFlag(pValue)
                 Case TypeOf ctl Is BT_MultiComboBox
                     setComboValue(DirectCast(ctl, BT_MultiComboBox), If(isNull, "", pValue.ToString))
                 Case TypeOf ctl Is BT_Date
@@ -655,18 +651,13 @@ Namespace XCM
             Return Integer.TryParse(pValue.ToString, n) AndAlso n <> 0
         End Function
 
-        ''' <summary>行の入力可否 (CanInput を持つコントロール)</summary>
+        ''' <summary>行の入力可否 (明細行テンプレートの入力: 日付・チェック・コンボ)</summary>
         Private Sub setDetailCanInput(ByVal d As BT_MultiRowDetail)
             For Each ctl As Control In getAllControls(d)
                 Select Case True
-                    Case TypeOf ctl Is BT_TextBox : DirectCast(ctl, BT_TextBox).CanInput = _canInput
-                    Case TypeOf ctl Is BT_Number : DirectCast(ctl, BT_Number).CanInput = _canInput
                     Case TypeOf ctl Is BT_Date : DirectCast(ctl, BT_Date).CanInput = _canInput
-                    Case TypeOf ctl Is BT_Mask : DirectCast(ctl, BT_Mask).CanInput = _canInput
                     Case TypeOf ctl Is BT_CheckBox : DirectCast(ctl, BT_CheckBox).CanInput = _canInput
-                    Case TypeOf ctl Is BT_RadioButton : DirectCast(ctl, BT_RadioButton).CanInput = _canInput
                     Case TypeOf ctl Is BT_MultiComboBox : DirectCast(ctl, BT_MultiComboBox).CanInput = _canInput
-                    Case TypeOf ctl Is BT_Button : DirectCast(ctl, BT_Button).CanInput = _canInput
                 End Select
             Next
         End Sub
@@ -763,10 +754,6 @@ Namespace XCM
             Select Case True
                 Case TypeOf ctl Is CheckBox
                     Dim chk As Boolean = DirectCast(ctl, CheckBox).Checked
-                    If col.DataType Is GetType(Boolean) Then Return chk
-                    val = If(chk, 1, 0)
-                Case TypeOf ctl Is RadioButton
-                    Dim chk As Boolean = DirectCast(ctl, RadioButton).Checked
                     If col.DataType Is GetType(Boolean) Then Return chk
                     val = If(chk, 1, 0)
                 Case TypeOf ctl Is BT_MultiComboBox
