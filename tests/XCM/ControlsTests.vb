@@ -56,11 +56,11 @@ Public Class ControlsTests
     Public Sub BT_Number_範囲と小数桁と符号を守り_桁区切りを除いた値を返す()
         Ui.Run(Sub()
                    Using num As New BT_Number With {.Minimum = "0", .Maximum = "99999", .DecimalPlaces = 1, .CommaFormat = True}
-                       Assert.True(num.chkValue("99999"))
-                       Assert.False(num.chkValue("100000"))
-                       Assert.False(num.chkValue("-1"))
-                       Assert.False(num.chkValue("1.25"))
-                       Assert.False(num.chkValue("1a"))
+                       num.Text = "99999" : Assert.True(validating(num))
+                       num.Text = "100000" : Assert.False(validating(num))
+                       num.Text = "-1" : Assert.False(validating(num))
+                       num.Text = "1.25" : Assert.False(validating(num))
+                       num.Text = "1a" : Assert.False(validating(num))
                        num.Text = "12345.5"
                        Assert.Equal("12345.5", num.Text)
                        Assert.Equal(12345.5, num.DblValue)

@@ -109,7 +109,7 @@ Namespace XCM
         ''' 値が数値で、小数桁と範囲に収まるか
         ''' </summary>
         ''' <param name="pText">桁区切りを除いた文字列 (空は可)</param>
-        Public Function chkValue(ByVal pText As String) As Boolean
+        Private Function chkValue(ByVal pText As String) As Boolean
             If String.IsNullOrEmpty(pText) Then Return True
             Dim dec As Decimal
             If Not Decimal.TryParse(pText, NumberStyles.AllowLeadingSign Or NumberStyles.AllowDecimalPoint, CultureInfo.InvariantCulture, dec) Then Return False
