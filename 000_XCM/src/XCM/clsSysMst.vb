@@ -255,7 +255,6 @@ Namespace XCM
                 Dim conf As clsConfigData = ctlConfigData
                 Dim lv As Integer = Math.Min(CInt(pLevel), CInt(logLevel.DEBUG))
                 If lv > conf.LogLevel Then Exit Sub
-                If String.IsNullOrEmpty(conf.LogDir) Then Exit Sub
                 SyncLock _logLock
                     Directory.CreateDirectory(conf.LogDir)
                     Dim path As String = System.IO.Path.Combine(conf.LogDir, Now.ToString("yyyyMMdd") & ".log")
