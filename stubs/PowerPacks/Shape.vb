@@ -14,14 +14,6 @@ Namespace Microsoft.VisualBasic.PowerPacks
         ''' <summary>使用可否 (描画には影響しない)</summary>
         Public Property Enabled As Boolean = True
 
-        ''' <summary>載っているコンテナ</summary>
-        Friend Owner As ShapeContainer
-
-        ''' <summary>コンテナの再描画を要求する</summary>
-        Protected Sub Invalidate()
-            If Owner IsNot Nothing Then Owner.Invalidate()
-        End Sub
-
         ''' <summary>コンテナのクライアント座標で描く (線の色は既定の文字色、太さ 1)</summary>
         Friend MustOverride Sub DrawShape(ByVal g As Graphics, ByVal p As Pen)
 

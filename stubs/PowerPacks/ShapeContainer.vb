@@ -8,26 +8,19 @@ Namespace Microsoft.VisualBasic.PowerPacks
     Public Class ShapeContainer
         Inherits UserControl
 
-        Private ReadOnly _shapes As ShapeCollection
-
         Public Sub New()
-            _shapes = New ShapeCollection(Me)
             SetStyle(ControlStyles.SupportsTransparentBackColor Or ControlStyles.OptimizedDoubleBuffer Or _
                      ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint, True)
             BackColor = Color.Transparent
         End Sub
 
         ''' <summary>載っている図形</summary>
-        Public ReadOnly Property Shapes As ShapeCollection
-            Get
-                Return _shapes
-            End Get
-        End Property
+        Public ReadOnly Property Shapes As New ShapeCollection
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             MyBase.OnPaint(e)
             Using p As New Pen(SystemColors.WindowText, 1)
-                For Each s As Shape In _shapes
+                For Each s As Shape In Shapes
                     s.DrawShape(e.Graphics, p)
                 Next
             End Using
@@ -36,27 +29,15 @@ Namespace Microsoft.VisualBasic.PowerPacks
     End Class
 
     ''' <summary>
-    ''' コンテナの図形一覧 (追加した図形の親をコンテナにする)
+    ''' コンテナの図形一覧
     ''' </summary>
     Public Class ShapeCollection
         Inherits System.Collections.ObjectModel.Collection(Of Shape)
-
-        Private ReadOnly _owner As ShapeContainer
-
-        Friend Sub New(ByVal owner As ShapeContainer)
-            _owner = owner
-        End Sub
 
         Public Sub AddRange(ByVal shapes() As Shape)
             For Each s As Shape In shapes
                 Add(s)
             Next
-        End Sub
-
-        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As Shape)
-            MyBase.InsertItem(index, item)
-            item.Owner = _owner
-            _owner.Invalidate()
         End Sub
 
     End Class
