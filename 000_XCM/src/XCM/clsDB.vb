@@ -182,20 +182,14 @@ Namespace XCM
         End Sub
 
         ''' <summary>
-        ''' プロバイダを得る (型名から Type.GetType し、その Shared Instance)
+        ''' プロバイダを得る (型名から Type.GetType し、その Shared フィールド Instance)
         ''' </summary>
         Private Shared Function getFactory(ByVal pTypeName As String) As DbProviderFactory
             SyncLock _factories
                 Dim ret As DbProviderFactory = Nothing
                 If _factories.TryGetValue(pTypeName, ret) Then Return ret
-                Dim t As Type = Type.GetType(pTypeName, True)
-                Const flg As BindingFlags = BindingFlags.Public Or BindingFlags.Static
-                Dim fi As FieldInfo = t.GetField("Instance", flg)
-                If fi IsNot Nothing Then
-                    ret = DirectCast(fi.GetValue(Nothing), DbProviderFactory)
-                Else
-                    ret = DirectCast(t.GetProperty("Instance", flg).GetValue(Nothing, Nothing), DbProviderFactory)
-                End If
+                Dim fi As FieldInfo = Type.GetType(pTypeName, True).GetField("Instance", BindingFlags.Public Or BindingFlags.Static)
+                ret = DirectCast(fi.GetValue(Nothing), DbProviderFactory)
                 _factories(pTypeName) = ret
                 Return ret
             End SyncLock
