@@ -88,13 +88,7 @@ Namespace XCM
             ' InitializeComponent() 呼び出しの後で初期化を追加します。
             If Not IsInDesigner() Then
                 _userID = clsSysMst.getLoginId()
-                Try
-                    _userName = clsSysMst.getLoginName()
-                Catch ex As Exception
-                    ' 利用者名が読めなくても画面は開く
-                    clsSysMst.log(clsSysMst.logLevel.Fatal, Me.Name, "New", ex.Message)
-                    _userName = String.Empty
-                End Try
+                _userName = clsSysMst.getLoginName()
             End If
         End Sub
 
