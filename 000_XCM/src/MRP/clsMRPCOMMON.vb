@@ -9,6 +9,8 @@ Namespace MRP
     ''' 派生クラスは帳票ワーク(端末名 HOST_NM がキー)に行を書き (setWork)、
     ''' exeReport がヘッダーワークを書いて Access レポートを印刷・プレビューする。
     ''' 印刷設定は呼出元画面ID と帳票クラス名で XTM_PRINTSETTING_ACCESS から読む。
+    ''' Access のレポートの定義はここに無いので、帳票ワークの列・既定のタイトル・ヘッダーの STR1～4 は
+    ''' 呼出元 (MEN010F010) の渡す値と帳票の名前から決めたもの。
     ''' </remarks>
     Public MustInherit Class clsMRPCOMMON
         Implements IDisposable
@@ -186,11 +188,8 @@ Namespace MRP
 
         ''' <summary>この端末の帳票ワークの行数</summary>
         Protected Function getWorkCount(ByVal db As XCM.clsDB, ByVal pTable As String) As Integer
-            Dim dt As New DataTable
-            db.setSQLDa("SELECT COUNT(*) AS CNT FROM " & pTable & " WHERE HOST_NM = @HOST_NM", False)
-            db.setParamDa("@HOST_NM", 5)
-            db.setValDa("@HOST_NM", XCM.clsConst.CST_HOST_NM, False)
-            db.execQueryDa(dt)
+            Dim dt As DataTable = XSP.clsCom.getTable(db, "SELECT COUNT(*) AS CNT FROM " & pTable & " WHERE HOST_NM = @HOST_NM", _
+                                                      "@HOST_NM", XCM.clsConst.CST_HOST_NM)
             Return CInt(dt.Rows(0)("CNT"))
         End Function
 

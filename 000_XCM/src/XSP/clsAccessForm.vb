@@ -11,9 +11,9 @@ Namespace XSP
         ''' <summary>Access の ProgId</summary>
         Private Const CST_ACCESS_PROGID As String = "Access.Application"
         ''' <summary>地域がん登録(V1) のプログラム (設定 BtgDir のフォルダ)</summary>
-        Public Const CST_GAN_V1_PG As String = "BTGTOUROK.MDE"
+        Private Const CST_GAN_V1_PG As String = "BTGTOUROK.MDE"
         ''' <summary>地域がん登録(V1) の登録画面</summary>
-        Public Const CST_GAN_V1_FORM As String = "F_TOUROKU"
+        Private Const CST_GAN_V1_FORM As String = "F_TOUROKU"
         ''' <summary>OpenForm: 通常表示</summary>
         Private Const acNormal As Integer = 0
         ''' <summary>OpenForm: ダイアログ (閉じられるまで戻らない)</summary>
@@ -39,6 +39,7 @@ Namespace XSP
                 app.Visible = True
                 app.OpenCurrentDatabase(Path.Combine(XCM.clsSysMst.ctlConfigData.BtgDir, CST_GAN_V1_PG))
                 '登録画面へは OpenArgs で 利用者ID;利用者名;患者番号;入退院歴番号;科歴番号;起動モード を渡す
+                '(登録画面はここに無いので、並びと区切りは引数の順から決めたもの)
                 app.DoCmd.OpenForm(CST_GAN_V1_FORM, acNormal, Nothing, Nothing, -1, acDialog,
                                    String.Join(";", New String() {pUserId, pUserName, pPatientNo, pHspHistoryNo.ToString, pChNo.ToString, pMode.ToString}))
                 app.CloseCurrentDatabase()
