@@ -107,8 +107,6 @@ Namespace XCM
             eNone = 0
             NoAction = 0
             Notyet = 0
-            ''' <summary>実行中</summary>
-            eRunning = 1
             ''' <summary>完了</summary>
             eComplete = 2
         End Enum
