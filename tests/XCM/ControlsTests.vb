@@ -56,11 +56,11 @@ Public Class ControlsTests
     Public Sub BT_Number_範囲と小数桁と符号を守り_桁区切りを除いた値を返す()
         Ui.Run(Sub()
                    Using num As New BT_Number With {.Minimum = "0", .Maximum = "99999", .DecimalPlaces = 1, .CommaFormat = True}
-                       Assert.True(num.chkValue("99999"))
-                       Assert.False(num.chkValue("100000"))
-                       Assert.False(num.chkValue("-1"))
-                       Assert.False(num.chkValue("1.25"))
-                       Assert.False(num.chkValue("1a"))
+                       num.Text = "99999" : Assert.True(validating(num))
+                       num.Text = "100000" : Assert.False(validating(num))
+                       num.Text = "-1" : Assert.False(validating(num))
+                       num.Text = "1.25" : Assert.False(validating(num))
+                       num.Text = "1a" : Assert.False(validating(num))
                        num.Text = "12345.5"
                        Assert.Equal("12345.5", num.Text)
                        Assert.Equal(12345.5, num.DblValue)
@@ -105,7 +105,7 @@ Public Class ControlsTests
     Public Sub BT_MultiRow_データ行を表示し_選択とダブルクリックの行をデータ行の位置で知らせる()
         Ui.Run(Sub()
                    Using frm As New Form
-                       Dim mlr As New BT_MultiRow With {.DetailControlName = "CtlTestDetail", .Size = New Size(200, 100)}
+                       Dim mlr As New BT_MultiRow With {.AssemblyName = "Tests", .DetailControlName = "CtlTestDetail", .Size = New Size(200, 100)}
                        mlr.Items.Add(New BT_MultiRow.clsItem With {.ControlName = "lblNo", .DataPropertyName = "NO"})
                        mlr.Items.Add(New BT_MultiRow.clsItem With {.ControlName = "lblCost", .DataPropertyName = "COST", .Format = "#,##0"})
                        frm.Controls.Add(mlr)
@@ -141,7 +141,7 @@ Public Class ControlsTests
     Public Sub BT_MultiRow_入力を書き戻し_空行への入力で行を追加する()
         Ui.Run(Sub()
                    Using frm As New Form
-                       Dim mlr As New BT_MultiRow With {.DetailControlName = "CtlTestDetail", .AllowUpdate = True, .AllowUserToAddRows = True}
+                       Dim mlr As New BT_MultiRow With {.AssemblyName = "Tests", .DetailControlName = "CtlTestDetail", .AllowUpdate = True, .AllowUserToAddRows = True}
                        mlr.Items.Add(New BT_MultiRow.clsItem With {.ControlName = "chkFlg", .DataPropertyName = "FLG"})
                        frm.Controls.Add(mlr)
                        Dim tbl As New DataTable

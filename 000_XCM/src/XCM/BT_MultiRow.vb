@@ -368,30 +368,10 @@ Namespace XCM
 
 #Region "テンプレート"
         ''' <summary>
-        ''' テンプレートのコントロールを作る (AssemblyName.クラス名、なければ読込済みのアセンブリから)
+        ''' テンプレートのコントロールを作る (AssemblyName のアセンブリの AssemblyName.クラス名)
         ''' </summary>
         Private Function createTemplate(ByVal pName As String) As Control
-            Dim tp As Type = Nothing
-            If Not String.IsNullOrEmpty(AssemblyName) Then
-                Try
-                    tp = Reflection.Assembly.Load(AssemblyName).GetType(AssemblyName & "." & pName)
-                Catch ex As IO.FileNotFoundException
-                    tp = Nothing
-                End Try
-            End If
-            If tp Is Nothing Then
-                For Each asm As Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies()
-                    Dim types As Type()
-                    Try
-                        types = asm.GetTypes()
-                    Catch ex As Reflection.ReflectionTypeLoadException
-                        types = ex.Types
-                    End Try
-                    tp = Array.Find(types, Function(t) t IsNot Nothing AndAlso t.Name = pName AndAlso GetType(Control).IsAssignableFrom(t))
-                    If tp IsNot Nothing Then Exit For
-                Next
-            End If
-            If tp Is Nothing Then Throw New TypeLoadException("テンプレートがありません: " & pName)
+            Dim tp As Type = Reflection.Assembly.Load(AssemblyName).GetType(AssemblyName & "." & pName, True)
             Return DirectCast(Activator.CreateInstance(tp), Control)
         End Function
 
@@ -468,8 +448,6 @@ Namespace XCM
                 Select Case True
                     Case TypeOf ctl Is CheckBox
                         AddHandler DirectCast(ctl, CheckBox).CheckedChanged, AddressOf ctl_CheckedChanged
-                    Case TypeOf ctl Is RadioButton
-                        AddHandler DirectCast(ctl, RadioButton).CheckedChanged, AddressOf ctl_CheckedChanged
                     Case TypeOf ctl Is ComboBox
                         AddHandler DirectCast(ctl, ComboBox).SelectedIndexChanged, AddressOf ctl_SelectedIndexChanged
                         AddHandler ctl.TextChanged, AddressOf ctl_TextChanged
@@ -486,9 +464,9 @@ Namespace XCM
         ''' <summary>DataSource の行 (DefaultView)</summary>
         Private ReadOnly Property currentView As DataView
             Get
-                If TypeOf _dataSource Is DataView Then Return DirectCast(_dataSource, DataView)
-                If TypeOf _dataSource Is DataTable Then Return DirectCast(_dataSource, DataTable).DefaultView
-                Return Nothing
+                Dim tbl As DataTable = TryCast(_dataSource, DataTable)
+                If tbl Is Nothing Then Return Nothing
+                Return tbl.DefaultView
             End Get
         End Property
 
@@ -621,8 +599,6 @@ Namespace XCM
             Select Case True
                 Case TypeOf ctl Is CheckBox
                     DirectCast(ctl, CheckBox).Checked = Not isNull AndAlso toFlag(pValue)
-                Case TypeOf ctl Is RadioButton
-                    DirectCast(ctl, RadioButton).Checked = Not isNull AndAlso toFlag(pValue)
                 Case TypeOf ctl Is BT_MultiComboBox
                     setComboValue(DirectCast(ctl, BT_MultiComboBox), If(isNull, "", pValue.ToString))
                 Case TypeOf ctl Is BT_Date
@@ -675,18 +651,13 @@ Namespace XCM
             Return Integer.TryParse(pValue.ToString, n) AndAlso n <> 0
         End Function
 
-        ''' <summary>行の入力可否 (CanInput を持つコントロール)</summary>
+        ''' <summary>行の入力可否 (明細行テンプレートの入力: 日付・チェック・コンボ)</summary>
         Private Sub setDetailCanInput(ByVal d As BT_MultiRowDetail)
             For Each ctl As Control In getAllControls(d)
                 Select Case True
-                    Case TypeOf ctl Is BT_TextBox : DirectCast(ctl, BT_TextBox).CanInput = _canInput
-                    Case TypeOf ctl Is BT_Number : DirectCast(ctl, BT_Number).CanInput = _canInput
                     Case TypeOf ctl Is BT_Date : DirectCast(ctl, BT_Date).CanInput = _canInput
-                    Case TypeOf ctl Is BT_Mask : DirectCast(ctl, BT_Mask).CanInput = _canInput
                     Case TypeOf ctl Is BT_CheckBox : DirectCast(ctl, BT_CheckBox).CanInput = _canInput
-                    Case TypeOf ctl Is BT_RadioButton : DirectCast(ctl, BT_RadioButton).CanInput = _canInput
                     Case TypeOf ctl Is BT_MultiComboBox : DirectCast(ctl, BT_MultiComboBox).CanInput = _canInput
-                    Case TypeOf ctl Is BT_Button : DirectCast(ctl, BT_Button).CanInput = _canInput
                 End Select
             Next
         End Sub
@@ -783,10 +754,6 @@ Namespace XCM
             Select Case True
                 Case TypeOf ctl Is CheckBox
                     Dim chk As Boolean = DirectCast(ctl, CheckBox).Checked
-                    If col.DataType Is GetType(Boolean) Then Return chk
-                    val = If(chk, 1, 0)
-                Case TypeOf ctl Is RadioButton
-                    Dim chk As Boolean = DirectCast(ctl, RadioButton).Checked
                     If col.DataType Is GetType(Boolean) Then Return chk
                     val = If(chk, 1, 0)
                 Case TypeOf ctl Is BT_MultiComboBox

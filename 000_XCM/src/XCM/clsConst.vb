@@ -170,7 +170,6 @@ Namespace XCM
 
         ''' <summary>病名の貸出</summary>
         Public Enum Enum_DISEASE_RENTAL
-            CANNOT_RENT = 0
             CAN_RENT = 1
         End Enum
 
@@ -305,19 +304,16 @@ Namespace XCM
 
         ''' <summary>手術者死亡フラグの入力 (Enum_ENV.SPT_SOULD_PSN_DEATH_FLG の値)</summary>
         Public Enum Enum_SptSouldPsnDeathFlg
-            eNone = 0
             eRegistration = 1
         End Enum
 
         ''' <summary>指導者死亡フラグの入力 (Enum_ENV.SPT_GRD_PSN_DEATH_FLG の値)</summary>
         Public Enum Enum_SptGrdPsnDeathFlg
-            eNone = 0
             eRegistration = 1
         End Enum
 
         ''' <summary>ICD9 入力方式</summary>
         Public Enum CST_ICD9_INPUT_MODE
-            ICD9_CODE_AND_DATE = 0
             ICD9_CODE_ONLY = 1
         End Enum
 
@@ -364,23 +360,23 @@ Namespace XCM
         ''' 有無のコード表 (CHK_CD, CHK_NM)
         ''' </summary>
         Public Shared Function getExist() As DataTable
-            Dim dt As New DataTable("EXIST")
-            dt.Columns.Add("CHK_CD", GetType(String))
-            dt.Columns.Add("CHK_NM", GetType(String))
-            dt.Rows.Add(CInt(Enum_Chk.eTrue).ToString, "有")
-            dt.Rows.Add(CInt(Enum_Chk.eFalse).ToString, "無")
-            Return dt
+            Return getChkTable("EXIST", "有", "無")
         End Function
 
         ''' <summary>
         ''' チェックボックス表示のコード表 (CHK_CD, CHK_NM)
         ''' </summary>
         Public Shared Function getCheckBox() As DataTable
-            Dim dt As New DataTable("CHECKBOX")
+            Return getChkTable("CHECKBOX", "○", "")
+        End Function
+
+        ''' <summary>フラグ (-1/0) のコード表 (CHK_CD, CHK_NM)</summary>
+        Private Shared Function getChkTable(ByVal pTableNm As String, ByVal pTrueNm As String, ByVal pFalseNm As String) As DataTable
+            Dim dt As New DataTable(pTableNm)
             dt.Columns.Add("CHK_CD", GetType(String))
             dt.Columns.Add("CHK_NM", GetType(String))
-            dt.Rows.Add(CInt(Enum_CheckBox_Flg.Checked).ToString, "○")
-            dt.Rows.Add(CInt(Enum_CheckBox_Flg.Unchecked).ToString, "")
+            dt.Rows.Add(CStr(CST_TRUE), pTrueNm)
+            dt.Rows.Add(CStr(CST_FALSE), pFalseNm)
             Return dt
         End Function
 

@@ -68,8 +68,6 @@ Namespace XCM
 
         ''' <summary>子画面がロード中に取消されたか (nextForm の戻り値)</summary>
         Private _cancelFlg As Boolean = False
-        ''' <summary>この画面が閉じる処理に入ったか</summary>
-        Private _closeFlg As Boolean = False
         ''' <summary>表示中の子画面 (閉じるまで親画面は操作不可)</summary>
         Private _childForm As Form = Nothing
 
@@ -90,13 +88,7 @@ Namespace XCM
             ' InitializeComponent() 呼び出しの後で初期化を追加します。
             If Not IsInDesigner() Then
                 _userID = clsSysMst.getLoginId()
-                Try
-                    _userName = clsSysMst.getLoginName()
-                Catch ex As Exception
-                    ' 利用者名が読めなくても画面は開く
-                    clsSysMst.log(clsSysMst.logLevel.Fatal, Me.Name, "New", ex.Message)
-                    _userName = String.Empty
-                End Try
+                _userName = clsSysMst.getLoginName()
             End If
         End Sub
 
@@ -104,56 +96,6 @@ Namespace XCM
         Private Function IsInDesigner() As Boolean
             Return System.ComponentModel.LicenseManager.UsageMode = System.ComponentModel.LicenseUsageMode.Designtime
         End Function
-
-#End Region
-
-#Region "プロパティ"
-
-        ''' <summary>設定ファイルの内容</summary>
-        Public ReadOnly Property ctlConfigData() As clsConfigData
-            Get
-                Return clsSysMst.ctlConfigData
-            End Get
-        End Property
-
-        ''' <summary>環境マスタの値</summary>
-        Public ReadOnly Property ctlEnvData() As datEnv
-            Get
-                Return clsSysMst.ctlEnvData
-            End Get
-        End Property
-
-        ''' <summary>
-        ''' 親画面へ返す戻り値 (閉じるときに親画面の rcvData へ渡す)
-        ''' </summary>
-        ''' <remarks>設定しないまま閉じると eClosing を返す。</remarks>
-        Public Property FormReturn() As Enum_FormReturn
-            Get
-                Return _formReturn
-            End Get
-            Set(ByVal value As Enum_FormReturn)
-                _formReturn = value
-            End Set
-        End Property
-        Private _formReturn As Enum_FormReturn = Enum_FormReturn.eCancel
-
-        ''' <summary>親画面へ返す値 (rcvData の DictionaryEntry.Value、Key はこの画面の Name)</summary>
-        Public Property ReturnValue() As Object
-            Get
-                Return _returnValue
-            End Get
-            Set(ByVal value As Object)
-                _returnValue = value
-            End Set
-        End Property
-        Private _returnValue As Object = Nothing
-
-        ''' <summary>この画面が閉じる処理に入ったか</summary>
-        Public ReadOnly Property CloseFlg() As Boolean
-            Get
-                Return _closeFlg
-            End Get
-        End Property
 
 #End Region
 
@@ -329,16 +271,7 @@ Namespace XCM
         ''' </summary>
         Private Sub childForm_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
             RemoveHandler DirectCast(sender, Form).FormClosed, AddressOf childForm_FormClosed
-            If _childForm IsNot sender Then Exit Sub
-            If TypeOf sender Is frmBase Then
-                ' 子画面の FormReturn / ReturnValue を渡す (設定の無い取消は eClosing)
-                Dim child As frmBase = DirectCast(sender, frmBase)
-                Dim ret As Enum_FormReturn = child.FormReturn
-                If ret = Enum_FormReturn.eCancel Then ret = Enum_FormReturn.eClosing
-                backForm(False, ret, New DictionaryEntry(child.Name, child.ReturnValue))
-            Else
-                backForm(False)
-            End If
+            If _childForm Is sender Then backForm(False)
         End Sub
 
         ''' <summary>子画面がロード中に取消されたことを設定する</summary>
@@ -346,9 +279,8 @@ Namespace XCM
             _cancelFlg = bCancel
         End Sub
 
-        ''' <summary>この画面が閉じる処理に入ったことを設定する</summary>
+        ''' <summary>この画面が閉じる処理に入ったことを知らせる (基底で控える状態はない)</summary>
         Public Sub setCloseFlg()
-            _closeFlg = True
         End Sub
 
         ''' <summary>
@@ -390,11 +322,6 @@ Namespace XCM
             Return _errList.Count
         End Function
 
-        ''' <summary>溜めた入力エラーを捨てる</summary>
-        Public Sub clearErrList()
-            _errList.Clear()
-        End Sub
-
         ''' <summary>
         ''' 溜めた入力エラーをエラー一覧 (XCM020F010) に表示する
         ''' </summary>
@@ -429,7 +356,7 @@ Namespace XCM
                     If ctrl IsNot Nothing Then values.Add(New DictionaryEntry(nm, getControlValue(ctrl)))
                 Next
             End If
-            clsLastValue.saveValues(getLastValueFormId(formId), values)
+            saveLastValues(formId, values)
         End Sub
 
         ''' <summary>
@@ -450,7 +377,7 @@ Namespace XCM
                     End If
                 Next
             End If
-            clsLastValue.saveValues(getLastValueFormId(formId), values)
+            saveLastValues(formId, values)
         End Sub
 
         ''' <summary>
@@ -460,7 +387,7 @@ Namespace XCM
         ''' <param name="formId">画面ID (省略時はこの画面の Name)</param>
         Public Sub LoadLastValue(ByVal ctlNames() As String, Optional ByVal formId As String = Nothing)
             If ctlNames Is Nothing OrElse ctlNames.Length = 0 Then Exit Sub
-            Dim ht As Hashtable = clsLastValue.loadValues(getLastValueFormId(formId))
+            Dim ht As Hashtable = loadLastValues(formId)
             For Each nm As String In ctlNames
                 If Not ht.ContainsKey(nm) Then Continue For
                 Dim ctrl As Control = findControl(nm)
@@ -477,12 +404,30 @@ Namespace XCM
         Public Function getLoadLastValue(ByVal items As ArrayList, Optional ByVal formId As String = Nothing) As Hashtable
             Dim ret As New Hashtable
             If items Is Nothing Then Return ret
-            Dim ht As Hashtable = clsLastValue.loadValues(getLastValueFormId(formId))
+            Dim ht As Hashtable = loadLastValues(formId)
             For Each de As DictionaryEntry In items
                 Dim key As String = Convert.ToString(de.Key)
                 If ht.ContainsKey(key) AndAlso Not ret.ContainsKey(key) Then ret.Add(key, ht(key))
             Next
             Return ret
+        End Function
+
+        ''' <summary>前回値を書く (この画面の利用者、画面ID の省略はこの画面の Name)</summary>
+        Private Sub saveLastValues(ByVal formId As String, ByVal values As List(Of DictionaryEntry))
+            Using lv As New clsXTI_LASTVALUE(Me)
+                lv.saveValues(getLastValueFormId(formId), values)
+            End Using
+        End Sub
+
+        ''' <summary>前回値を読む (項目名 → 値)</summary>
+        Private Function loadLastValues(ByVal formId As String) As Hashtable
+            Dim ht As New Hashtable
+            Using lv As New clsXTI_LASTVALUE(Me)
+                For Each rec As datXTI_LASTVALUE In lv.getLastValueMdfr(getLastValueFormId(formId))
+                    ht(rec.OBJECT_NM) = If(rec.LASTVALUE, String.Empty)
+                Next
+            End Using
+            Return ht
         End Function
 
         ''' <summary>前回値の画面ID</summary>
@@ -511,10 +456,6 @@ Namespace XCM
                     Return CStr(CInt(DirectCast(ctrl, RadioButton).Checked))
                 Case TypeOf ctrl Is ListControl AndAlso Not String.IsNullOrEmpty(DirectCast(ctrl, ListControl).ValueMember)
                     Return Convert.ToString(DirectCast(ctrl, ListControl).SelectedValue)
-                Case TypeOf ctrl Is NumericUpDown
-                    Return DirectCast(ctrl, NumericUpDown).Value.ToString
-                Case ctrl.GetType.GetProperty("Checked", GetType(Boolean)) IsNot Nothing
-                    Return CStr(CInt(CBool(CallByName(ctrl, "Checked", CallType.Get))))
                 Case Else
                     Return ctrl.Text
             End Select
@@ -532,12 +473,6 @@ Namespace XCM
                         DirectCast(ctrl, RadioButton).Checked = (Val(value) <> 0)
                     Case TypeOf ctrl Is ListControl AndAlso Not String.IsNullOrEmpty(DirectCast(ctrl, ListControl).ValueMember)
                         setListValue(DirectCast(ctrl, ListControl), value)
-                    Case TypeOf ctrl Is NumericUpDown
-                        With DirectCast(ctrl, NumericUpDown)
-                            .Value = Math.Min(.Maximum, Math.Max(.Minimum, CDec(Val(value))))
-                        End With
-                    Case ctrl.GetType.GetProperty("Checked", GetType(Boolean)) IsNot Nothing
-                        CallByName(ctrl, "Checked", CallType.Set, Val(value) <> 0)
                     Case Else
                         ctrl.Text = value
                 End Select
@@ -578,12 +513,7 @@ Namespace XCM
         ''' <returns>True:登録した False:他の端末・利用者がこの患者を開いている</returns>
         Public Function setStartStatus(ByVal pPatientNo As String) As Boolean
             log(clsSysMst.logLevel.Debug, GetCurrentMethod.Name, "起動状態登録 Start " & pPatientNo)
-            Dim other As clsStartStatus.datStartStatus = clsStartStatus.setStatus(Me.Name, pPatientNo)
-            If other IsNot Nothing Then
-                showStartStatusError(other)
-                Return False
-            End If
-            Return True
+            Return saveStartStatus(pPatientNo)
         End Function
 
         ''' <summary>
@@ -593,12 +523,7 @@ Namespace XCM
         ''' <returns>True:変えた False:他の端末・利用者がこの患者を開いている</returns>
         Public Function updStartStatus(ByVal pPatientNo As String) As Boolean
             log(clsSysMst.logLevel.Debug, GetCurrentMethod.Name, "起動状態更新 Start " & pPatientNo)
-            Dim other As clsStartStatus.datStartStatus = clsStartStatus.updStatus(Me.Name, pPatientNo)
-            If other IsNot Nothing Then
-                showStartStatusError(other)
-                Return False
-            End If
-            Return True
+            Return saveStartStatus(pPatientNo)
         End Function
 
         ''' <summary>
@@ -610,10 +535,13 @@ Namespace XCM
             Return True
         End Function
 
-        ''' <summary>他で開かれている患者のメッセージ</summary>
-        Private Sub showStartStatusError(ByVal other As clsStartStatus.datStartStatus)
+        ''' <summary>起動状態をこの患者にする (他で開かれている患者ならメッセージを出して False)</summary>
+        Private Function saveStartStatus(ByVal pPatientNo As String) As Boolean
+            Dim other As clsStartStatus.datStartStatus = clsStartStatus.saveStatus(Me.Name, pPatientNo)
+            If other Is Nothing Then Return True
             showMsg("E0039", New String() {"端末 " & other.HOST_NM & " (" & other.USER_ID & ") で開いている患者", "起動", Nothing})
-        End Sub
+            Return False
+        End Function
 
 #End Region
 
@@ -628,7 +556,6 @@ Namespace XCM
                     Dim bDone As Boolean = False
                     Select Case keyData
                         Case Keys.F1 : bDone = F1KeyProc()
-                        Case Keys.F2 : bDone = F2KeyProc()
                         Case Keys.F3 : bDone = F3KeyProc()
                         Case Keys.F4 : bDone = F4KeyProc()
                         Case Keys.F5 : bDone = F5KeyProc()
@@ -637,7 +564,6 @@ Namespace XCM
                         Case Keys.F8 : bDone = F8KeyProc()
                         Case Keys.F9 : bDone = F9KeyProc()
                         Case Keys.F10 : bDone = F10KeyProc()
-                        Case Keys.F11 : bDone = F11KeyProc()
                         Case Keys.F12 : bDone = F12KeyProc()
                         Case Keys.Shift Or Keys.F1 : bDone = ShiftF1KeyProc()
                         Case Keys.Shift Or Keys.F2 : bDone = ShiftF2KeyProc()
@@ -647,9 +573,6 @@ Namespace XCM
                         Case Keys.Shift Or Keys.F6 : bDone = ShiftF6KeyProc()
                         Case Keys.Shift Or Keys.F7 : bDone = ShiftF7KeyProc()
                         Case Keys.Shift Or Keys.F8 : bDone = ShiftF8KeyProc()
-                        Case Keys.Shift Or Keys.F9 : bDone = ShiftF9KeyProc()
-                        Case Keys.Shift Or Keys.F10 : bDone = ShiftF10KeyProc()
-                        Case Keys.Shift Or Keys.F11 : bDone = ShiftF11KeyProc()
                         Case Keys.Shift Or Keys.F12 : bDone = ShiftF12KeyProc()
                         Case Keys.Enter : bDone = EnterProc()
                         Case Keys.Shift Or Keys.Enter : bDone = ShiftEnterProc()
@@ -670,16 +593,12 @@ Namespace XCM
             ' フォーカスのあるコントロールか、それを含むコントロールが職員コンボボックスのとき
             Dim ctrl As Control = getActiveControl()
             Do While ctrl IsNot Nothing AndAlso ctrl IsNot Me
-                If TypeName(ctrl) = "BT_MultiComboBox" Then
-                    If CBool(CallByName(ctrl, "StaffCombo", CallType.Get)) Then Return StaffFormProc()
+                If TypeOf ctrl Is BT_MultiComboBox Then
+                    If DirectCast(ctrl, BT_MultiComboBox).StaffCombo Then Return StaffFormProc()
                     Exit Do
                 End If
                 ctrl = ctrl.Parent
             Loop
-            Return False
-        End Function
-        ''' <summary>Ｆ２キー</summary>
-        Public Overridable Function F2KeyProc() As Boolean
             Return False
         End Function
         ''' <summary>Ｆ３キー</summary>
@@ -712,10 +631,6 @@ Namespace XCM
         End Function
         ''' <summary>Ｆ１０キー</summary>
         Public Overridable Function F10KeyProc() As Boolean
-            Return False
-        End Function
-        ''' <summary>Ｆ１１キー</summary>
-        Public Overridable Function F11KeyProc() As Boolean
             Return False
         End Function
         ''' <summary>Ｆ１２キー</summary>
@@ -752,18 +667,6 @@ Namespace XCM
         End Function
         ''' <summary>シフト＋Ｆ８キー</summary>
         Public Overridable Function ShiftF8KeyProc() As Boolean
-            Return False
-        End Function
-        ''' <summary>シフト＋Ｆ９キー</summary>
-        Public Overridable Function ShiftF9KeyProc() As Boolean
-            Return False
-        End Function
-        ''' <summary>シフト＋Ｆ１０キー</summary>
-        Public Overridable Function ShiftF10KeyProc() As Boolean
-            Return False
-        End Function
-        ''' <summary>シフト＋Ｆ１１キー</summary>
-        Public Overridable Function ShiftF11KeyProc() As Boolean
             Return False
         End Function
         ''' <summary>シフト＋Ｆ１２キー</summary>
