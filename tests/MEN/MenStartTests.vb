@@ -152,8 +152,9 @@ Public Class MenStartTests
     End Sub
 
     <Fact>
-    Public Sub 参照のみで起動すると参照の題名で一覧を表示し登録のキーが無い()
+    Public Sub 参照のみで起動すると参照の題名で一覧と死亡日を表示し登録のキーが無い()
         ResetData()
+        TestDb.Exec("INSERT INTO MTI_DEATH (PATIENT_NO, DEATH_DT, DEATH_LCT_CD) VALUES ('" & P & "', '2024-04-10', '1')")
         Dim th = Start("MEN140F010", P)
         Dim men = WaitForm(Of MEN.MEN140F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount > 0)
         Try
@@ -162,6 +163,10 @@ Public Class MenStartTests
                 Assert.False(OnUi(men, Function() men.Controls.Find(btn, True)(0).Visible), btn)
             Next
             Assert.Equal("参照(F4)", TextOf(men, "btn012MEN000F010"))
+            '死亡日 (院内の死亡の色)
+            Assert.True(OnUi(men, Function() men.Controls.Find("pnl008MEN000F020", True)(0).Visible))
+            Assert.Contains("2024", TextOf(men, "lbl009MEN000F020"))
+            Assert.Equal(XCM.clsConst.CST_DEATH_INSIDE_BACKCOLOR, OnUi(men, Function() men.Controls.Find("lbl009MEN000F020", True)(0).BackColor))
         Finally
             EndProgram(men, th)
         End Try
