@@ -16,138 +16,66 @@ Public Class MenStartTests
             "INSERT INTO MTI_LENDITM (PATIENT_NO, HSP_HISTORY_NO, CH_NO, RECORD_MNGSTATUS_CD, RECORD_KEEPLCT_CD, RECORD_RECEIPT_DT, SUMMARY_MNGSTATUS_CD) VALUES ('" & P & "', 1, 0, '03', '01', '2024-04-12', '02')")
     End Sub
 
-#Region "起動と操作の手段"
+#Region "確かめる手段"
 
-    ''' <summary>MEN をプログラムの入口 (Sub Main) から起動する。プログラムが終わるとスレッドが終わる</summary>
-    Private Shared Function Start(ParamArray args() As String) As Thread
-        Dim th As New Thread(Sub() GetType(MEN.MEN000F010).Assembly.EntryPoint.Invoke(Nothing, New Object() {args}))
-        th.SetApartmentState(ApartmentState.STA)
-        th.IsBackground = True
-        th.Start()
-        Return th
-    End Function
 
-    ''' <summary>表示された画面 (型と条件) を待つ</summary>
-    Private Shared Function WaitForm(Of T As Form)(Optional ByVal cond As Func(Of T, Boolean) = Nothing) As T
-        Dim sw = Diagnostics.Stopwatch.StartNew()
-        Do
-            Dim forms As Form() = {}
-            Try
-                forms = Application.OpenForms.Cast(Of Form)().ToArray()
-            Catch ex As InvalidOperationException
-            End Try
-            For Each f In forms.OfType(Of T)()
-                If f.IsHandleCreated AndAlso Not f.IsDisposed AndAlso CBool(f.Invoke(Function() f.Visible AndAlso (cond Is Nothing OrElse cond(f)))) Then Return f
-            Next
-            If sw.ElapsedMilliseconds > 30000 Then Throw New TimeoutException(GetType(T).Name & " が表示されない")
-            Thread.Sleep(50)
-        Loop
-    End Function
 
-    ''' <summary>画面の UI スレッドで実行する</summary>
-    Private Shared Function OnUi(Of R)(ByVal f As Form, ByVal fn As Func(Of R)) As R
-        Return CType(f.Invoke(fn), R)
-    End Function
 
-    ''' <summary>画面のコントロールの表示文字</summary>
-    Private Shared Function TextOf(ByVal f As Form, ByVal name As String) As String
-        Return OnUi(f, Function()
-                           Dim c = f.Controls.Find(name, True)(0)
-                           Return If(TypeOf c Is XCM.BT_Button, DirectCast(c, XCM.BT_Button).ButtonText, c.Text)
-                       End Function)
-    End Function
 
-    ''' <summary>キーを押す (フォーカスのあるコントロールからフォームまでキー処理を通す)</summary>
-    Private Shared Sub Press(ByVal f As Form, ByVal key As Keys)
-        f.Invoke(Sub()
-                     Dim ctl As Control = If(f.ActiveControl, CType(f, Control))
-                     Dim msg As Message = Message.Create(ctl.Handle, &H100, New IntPtr(CInt(key)), IntPtr.Zero)
-                     ctl.PreProcessMessage(msg)
-                 End Sub)
-    End Sub
 
-    ''' <summary>患者番号入力 (XSP170F010) に番号を入れて実行し、出たメッセージ (タイトル|本文) を返す</summary>
-    ''' <param name="bothLists">一覧表示「科歴一覧」(入退院一覧と、選んだ入退院の科歴一覧)</param>
-    Private Shared Function EnterPatientNo(ByVal xsp As XSP.XSP170F010, ByVal no As String, Optional ByVal bothLists As Boolean = False) As String
-        Return OnUi(xsp, Function()
-                             Dim shown = Dialogs.Answer(DialogResult.OK)
-                             If bothLists Then DirectCast(xsp.Controls.Find("rdo011XSP170F010", True)(0), RadioButton).Checked = True
-                             xsp.Controls.Find("txt004XSP170F010", True)(0).Text = no
-                             DirectCast(xsp.Controls.Find("btn012XSP170F010", True)(0), Button).PerformClick()
-                             Return shown()
-                         End Function)
-    End Function
-
-    ''' <summary>一覧 (BT_MultiRow) の行数と、行のコントロールの文字</summary>
-    Private Shared Function ListRows(ByVal f As Form, ByVal list As String) As Integer
-        Return OnUi(f, Function() DirectCast(f.Controls.Find(list, True)(0), XCM.BT_MultiRow).RowCount)
-    End Function
-    Private Shared Function ListText(ByVal f As Form, ByVal list As String, ByVal row As Integer, ByVal ctl As String) As String
-        Return OnUi(f, Function() DirectCast(f.Controls.Find(list, True)(0), XCM.BT_MultiRow).Rows(row).Control(ctl).Text)
-    End Function
 
     ''' <summary>患者の見出しと科歴一覧 (貸出物の管理状況の列を含む) が表示されたことを確かめる</summary>
     Private Shared Sub AssertPatientShown(ByVal men As MEN.MEN010F010)
-        Assert.Equal(P, TextOf(men, "btn002MEN000F020"))
-        Assert.Equal("シケン　タロウ", TextOf(men, "lbl003MEN000F020"))
-        Assert.Equal("試験　太郎", TextOf(men, "lbl004MEN000F020"))
-        Assert.Equal("男", TextOf(men, "lbl005MEN000F020"))
-        Assert.Contains("1950", TextOf(men, "lbl006MEN000F020"))
-        Assert.False(OnUi(men, Function() men.Controls.Find("pnl008MEN000F020", True)(0).Visible))   '死亡していない
+        Assert.Equal(P, Screens.TextOf(men, "btn002MEN000F020"))
+        Assert.Equal("シケン　タロウ", Screens.TextOf(men, "lbl003MEN000F020"))
+        Assert.Equal("試験　太郎", Screens.TextOf(men, "lbl004MEN000F020"))
+        Assert.Equal("男", Screens.TextOf(men, "lbl005MEN000F020"))
+        Assert.Contains("1950", Screens.TextOf(men, "lbl006MEN000F020"))
+        Assert.False(Screens.OnUi(men, Function() men.Controls.Find("pnl008MEN000F020", True)(0).Visible))   '死亡していない
         '科歴一覧 (診療記録・サマリーの管理状況は入院単位で科歴の行にも出る)
-        Assert.Equal(1, ListRows(men, "mlr025MEN010F010"))
-        Assert.Equal("受領済", ListText(men, "mlr025MEN010F010", 0, "lbl028MEN010C013"))
-        Assert.Equal("未作成", ListText(men, "mlr025MEN010F010", 0, "lbl034MEN010C013"))
+        Assert.Equal(1, Screens.ListRows(men, "mlr025MEN010F010"))
+        Assert.Equal("受領済", Screens.ListText(men, "mlr025MEN010F010", 0, "lbl028MEN010C013"))
+        Assert.Equal("未作成", Screens.ListText(men, "mlr025MEN010F010", 0, "lbl034MEN010C013"))
     End Sub
 
-    ''' <summary>プログラムを終える (メニューの代わりに Application.Exit)。テストの後始末なので失敗は報告しない</summary>
-    Private Shared Sub EndProgram(ByVal men As Form, ByVal th As Thread)
-        If th.IsAlive Then
-            Try
-                men.Invoke(Sub() Application.Exit())
-            Catch ex As Exception
-            End Try
-            th.Join(15000)
-        End If
-    End Sub
 
 #End Region
 
     <Fact>
     Public Sub メニューから起動すると患者番号を聞き_空や無い番号は断り_有る番号で患者と一覧を表示する()
         ResetData()
-        Dim th = Start()
-        Dim men = WaitForm(Of MEN.MEN010F010)()
+        Dim th = Screens.Start()
+        Dim men = Screens.WaitForm(Of MEN.MEN010F010)()
         Try
-            Dim xsp = WaitForm(Of XSP.XSP170F010)()
-            Assert.Contains("[E0001]", EnterPatientNo(xsp, ""))
-            Assert.Contains("[E0004]", EnterPatientNo(xsp, "9999999999"))
+            Dim xsp = Screens.WaitForm(Of XSP.XSP170F010)()
+            Assert.Contains("[E0001]", Screens.EnterPatientNo(xsp, ""))
+            Assert.Contains("[E0004]", Screens.EnterPatientNo(xsp, "9999999999"))
             Assert.False(xsp.IsDisposed)
-            Assert.Null(EnterPatientNo(xsp, P, bothLists:=True))
-            WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso f.BasicInfoRec IsNot Nothing)
+            Assert.Null(Screens.EnterPatientNo(xsp, P, bothLists:=True))
+            Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso f.BasicInfoRec IsNot Nothing)
             AssertPatientShown(men)
             '入退院一覧 (診療記録・サマリーの管理状況の列)
-            Assert.Equal(1, ListRows(men, "mlr017MEN010F010"))
-            Assert.Equal("B0001", ListText(men, "mlr017MEN010F010", 0, "lbl003MEN010C011"))
-            Assert.Equal("受領済", ListText(men, "mlr017MEN010F010", 0, "lbl018MEN010C011"))
-            Assert.Equal("未作成", ListText(men, "mlr017MEN010F010", 0, "lbl024MEN010C011"))
+            Assert.Equal(1, Screens.ListRows(men, "mlr017MEN010F010"))
+            Assert.Equal("B0001", Screens.ListText(men, "mlr017MEN010F010", 0, "lbl003MEN010C011"))
+            Assert.Equal("受領済", Screens.ListText(men, "mlr017MEN010F010", 0, "lbl018MEN010C011"))
+            Assert.Equal("未作成", Screens.ListText(men, "mlr017MEN010F010", 0, "lbl024MEN010C011"))
         Finally
-            EndProgram(men, th)
+            Screens.EndProgram(men, th)
         End Try
     End Sub
 
     <Fact>
     Public Sub 他システムから患者番号で起動するとその患者を開き_患者を終えるとプログラムが終わる()
         ResetData()
-        Dim th = Start("MEN010F010", P)
-        Dim men = WaitForm(Of MEN.MEN010F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount > 0)
+        Dim th = Screens.Start("MEN010F010", P)
+        Dim men = Screens.WaitForm(Of MEN.MEN010F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount > 0)
         Try
             AssertPatientShown(men)
             Assert.False(Application.OpenForms.OfType(Of XSP.XSP170F010)().Any())
-            Press(men, Keys.F12)
+            Screens.Press(men, Keys.F12)
             Assert.True(th.Join(30000), "患者を終えてもプログラムが終わらない")
         Finally
-            EndProgram(men, th)
+            Screens.EndProgram(men, th)
         End Try
     End Sub
 
@@ -155,40 +83,40 @@ Public Class MenStartTests
     Public Sub 参照のみで起動すると参照の題名で一覧と死亡日を表示し登録のキーが無い()
         ResetData()
         TestDb.Exec("INSERT INTO MTI_DEATH (PATIENT_NO, DEATH_DT, DEATH_LCT_CD) VALUES ('" & P & "', '2024-04-10', '1')")
-        Dim th = Start("MEN140F010", P)
-        Dim men = WaitForm(Of MEN.MEN140F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount > 0)
+        Dim th = Screens.Start("MEN140F010", P)
+        Dim men = Screens.WaitForm(Of MEN.MEN140F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount > 0)
         Try
-            Assert.StartsWith("【参照】", OnUi(men, Function() men.Text))
+            Assert.StartsWith("【参照】", Screens.OnUi(men, Function() men.Text))
             For Each btn In {"btn008MEN000F010", "btn010MEN000F010", "btn011MEN000F010", "btn013MEN000F010", "btn014MEN000F010", "btn016MEN010F010", "btn024MEN010F010"}
-                Assert.False(OnUi(men, Function() men.Controls.Find(btn, True)(0).Visible), btn)
+                Assert.False(Screens.OnUi(men, Function() men.Controls.Find(btn, True)(0).Visible), btn)
             Next
-            Assert.Equal("参照(F4)", TextOf(men, "btn012MEN000F010"))
+            Assert.Equal("参照(F4)", Screens.TextOf(men, "btn012MEN000F010"))
             '死亡日 (院内の死亡の色)
-            Assert.True(OnUi(men, Function() men.Controls.Find("pnl008MEN000F020", True)(0).Visible))
-            Assert.Contains("2024", TextOf(men, "lbl009MEN000F020"))
-            Assert.Equal(XCM.clsConst.CST_DEATH_INSIDE_BACKCOLOR, OnUi(men, Function() men.Controls.Find("lbl009MEN000F020", True)(0).BackColor))
+            Assert.True(Screens.OnUi(men, Function() men.Controls.Find("pnl008MEN000F020", True)(0).Visible))
+            Assert.Contains("2024", Screens.TextOf(men, "lbl009MEN000F020"))
+            Assert.Equal(XCM.clsConst.CST_DEATH_INSIDE_BACKCOLOR, Screens.OnUi(men, Function() men.Controls.Find("lbl009MEN000F020", True)(0).BackColor))
         Finally
-            EndProgram(men, th)
+            Screens.EndProgram(men, th)
         End Try
     End Sub
 
     <Fact>
     Public Sub メニューからの患者はF12で終えると消えて次の患者番号を聞く()
         ResetData()
-        Dim th = Start()
-        Dim men = WaitForm(Of MEN.MEN010F010)()
+        Dim th = Screens.Start()
+        Dim men = Screens.WaitForm(Of MEN.MEN010F010)()
         Try
-            Dim xsp = WaitForm(Of XSP.XSP170F010)()
-            EnterPatientNo(xsp, P)
-            WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso f.BasicInfoRec IsNot Nothing)
-            Press(men, Keys.F12)
-            Dim xsp2 = WaitForm(Of XSP.XSP170F010)(Function(f) Not f Is xsp)
-            Assert.Null(OnUi(men, Function() men.BasicInfoRec))
-            Assert.Equal(0, ListRows(men, "mlr025MEN010F010"))
-            Assert.False(OnUi(men, Function() men.Controls.Find("btn002MEN000F020", True)(0).Visible))
+            Dim xsp = Screens.WaitForm(Of XSP.XSP170F010)()
+            Screens.EnterPatientNo(xsp, P)
+            Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso f.BasicInfoRec IsNot Nothing)
+            Screens.Press(men, Keys.F12)
+            Dim xsp2 = Screens.WaitForm(Of XSP.XSP170F010)(Function(f) Not f Is xsp)
+            Assert.Null(Screens.OnUi(men, Function() men.BasicInfoRec))
+            Assert.Equal(0, Screens.ListRows(men, "mlr025MEN010F010"))
+            Assert.False(Screens.OnUi(men, Function() men.Controls.Find("btn002MEN000F020", True)(0).Visible))
             Assert.True(th.IsAlive)
         Finally
-            EndProgram(men, th)
+            Screens.EndProgram(men, th)
         End Try
     End Sub
 
@@ -197,18 +125,18 @@ Public Class MenStartTests
         ResetData()
         TestDb.Exec("INSERT INTO MTI_HSP (PATIENT_NO, HSP_HISTORY_NO, DEPT_CD, WARD_CD, HSP_DT) VALUES ('" & P & "', 2, '002', 2, '2024-06-01')")
         TestDb.Exec("INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DEPT_CD, WARD_CD, START_DT, HSP_FLG, MAIN_DPM_FLG, REG_STATUS_CD) VALUES ('" & P & "', 2, 1, '002', 2, '2024-06-01', -1, -1, 1)")
-        Dim th = Start("MEN010F010", P)
-        Dim men = WaitForm(Of MEN.MEN010F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount = 2)
+        Dim th = Screens.Start("MEN010F010", P)
+        Dim men = Screens.WaitForm(Of MEN.MEN010F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount = 2)
         Try
-            Press(men, Keys.F4)
-            Dim ch = WaitForm(Of MEN.MEN030F010)()
-            Assert.Equal({2, 1, "002"}, OnUi(ch, Function() New Object() {ch.ChRec.HSP_HISTORY_NO, ch.ChRec.CH_NO, ch.ChRec.DEPT_CD}))
+            Screens.Press(men, Keys.F4)
+            Dim ch = Screens.WaitForm(Of MEN.MEN030F010)()
+            Assert.Equal({2, 1, "002"}, Screens.OnUi(ch, Function() New Object() {ch.ChRec.HSP_HISTORY_NO, ch.ChRec.CH_NO, ch.ChRec.DEPT_CD}))
             '一つ前の科歴 (DataRow から写したレコード)
-            Dim prev = OnUi(ch, Function() DirectCast(GetType(MEN.MEN030F010).GetProperty("ChRecPrevious", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ch), XSP.datMTI_CH_PLUS_OneRec))
+            Dim prev = Screens.OnUi(ch, Function() DirectCast(GetType(MEN.MEN030F010).GetProperty("ChRecPrevious", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ch), XSP.datMTI_CH_PLUS_OneRec))
             Assert.Equal({"1", "1", "001", "1", "内科"}, {CStr(prev.HSP_HISTORY_NO), CStr(prev.CH_NO), prev.DEPT_CD, prev.WARD_CD, prev.DEPT_NM})
             Assert.Equal(#4/10/2024#, prev.END_DT)
         Finally
-            EndProgram(men, th)
+            Screens.EndProgram(men, th)
         End Try
     End Sub
 

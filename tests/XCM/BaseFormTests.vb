@@ -54,12 +54,6 @@ Public Class BaseFormTests
             Received.Add(de)
         End Sub
 
-        ''' <summary>キーを押す (フォーカスのあるコントロールからフォームまでキー処理を通す)</summary>
-        Public Sub Press(ByVal key As Keys)
-            Dim ctl As Control = If(Me.ActiveControl, CType(Me, Control))
-            Dim msg As Message = Message.Create(ctl.Handle, &H100, New IntPtr(CInt(key)), IntPtr.Zero)
-            ctl.PreProcessMessage(msg)
-        End Sub
     End Class
 
     <Fact>
@@ -68,13 +62,13 @@ Public Class BaseFormTests
         Ui.Run(Sub()
                    Using f As New TestScreen("TestScreen")
                        f.Show()
-                       f.Press(Keys.F3)
+                       Screens.Press(f, Keys.F3)
                        Assert.Empty(f.Calls)
                        f.btn011MEN000F010.Visible = True
-                       f.Press(Keys.F3)
+                       Screens.Press(f, Keys.F3)
                        Assert.Equal({"F3"}, f.Calls)
                        f.btn011MEN000F010.Enabled = False
-                       f.Press(Keys.F3)
+                       Screens.Press(f, Keys.F3)
                        Assert.Equal({"F3"}, f.Calls)
                    End Using
                End Sub)
@@ -92,13 +86,13 @@ Public Class BaseFormTests
                        f.btn011MEN000F010.Visible = True
                        f.Show()
                        f.btn011MEN000F010.Focus()
-                       f.Press(Keys.Enter)
+                       Screens.Press(f, Keys.Enter)
                        Assert.Equal({"F3"}, f.Calls)
                        f.chk101.Focus()
-                       f.Press(Keys.Enter)
+                       Screens.Press(f, Keys.Enter)
                        Assert.Same(f.cmb102, f.ActiveControl)
                        grid.Focus()
-                       f.Press(Keys.Enter)
+                       Screens.Press(f, Keys.Enter)
                        Assert.Same(grid, f.ActiveControl)
                    End Using
                End Sub)
@@ -112,13 +106,13 @@ Public Class BaseFormTests
                    f.Show()
                    f.Changed = True
                    Dim msg = Dialogs.Answer(DialogResult.Cancel)
-                   f.Press(Keys.F12)
+                   Screens.Press(f, Keys.F12)
                    Assert.Equal("処 称 - 確認 [Q0005]|変更箇所があります。登録しますか？", msg())
                    Assert.False(f.IsDisposed)
                    Assert.Empty(f.Calls)
 
                    msg = Dialogs.Answer(DialogResult.Yes)
-                   f.Press(Keys.F12)
+                   Screens.Press(f, Keys.F12)
                    Assert.NotNull(msg())
                    Assert.Equal({"Upd"}, f.Calls)
                    Assert.True(f.IsDisposed)
@@ -127,7 +121,7 @@ Public Class BaseFormTests
                    Dim g As New TestScreen("TestScreen")
                    g.Show()
                    msg = Dialogs.Answer(DialogResult.Cancel)
-                   g.Press(Keys.F12)
+                   Screens.Press(g, Keys.F12)
                    Assert.Null(msg())
                    Assert.True(g.IsDisposed)
                End Sub)
@@ -145,7 +139,7 @@ Public Class BaseFormTests
                        Assert.False(owner.Enabled)
                        child.FormReturn = frmBase.Enum_FormReturn.SUCCESS_UPD
                        child.ReturnValue = 5
-                       child.Press(Keys.F12)
+                       Screens.Press(child, Keys.F12)
                        Dialogs.Pump()
                        Assert.True(owner.Enabled)
                        Assert.Equal(clsConst.CST_FORMRETURN_OK, owner.ReturnCodes.Single())
@@ -155,7 +149,7 @@ Public Class BaseFormTests
                        ' 戻り値を設定せずに閉じた子画面は eClosing を返す
                        Dim child2 As New TestScreen("TestChild2")
                        owner.nextForm(child2)
-                       child2.Press(Keys.F12)
+                       Screens.Press(child2, Keys.F12)
                        Dialogs.Pump()
                        Assert.Equal(frmBase.Enum_FormReturn.eClosing, owner.ReturnCodes(1))
                        Assert.Equal("TestChild2", owner.Received(1).Key)
@@ -180,7 +174,7 @@ Public Class BaseFormTests
                    Assert.Equal(1, f.cmb102.SelectedValue)
                    f.chk101.Checked = True
                    f.cmb102.SelectedValue = CInt(clsConst.Enum_OverWrite.Complementary)
-                   f.Press(Keys.F12)
+                   Screens.Press(f, Keys.F12)
                    Assert.True(f.IsDisposed)
 
                    Using g As New TestScreen("TestScreen")

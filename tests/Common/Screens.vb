@@ -1,0 +1,86 @@
+' テスト共通: MEN をプログラムの入口 (Sub Main) から起動し、その UI スレッドで画面を操作する (キーは UI スレッドからも押せる)。
+Imports System.Threading
+Imports System.Windows.Forms
+
+Public NotInheritable Class Screens
+
+    ''' <summary>MEN をプログラムの入口 (Sub Main) から起動する。プログラムが終わるとスレッドが終わる</summary>
+    Public Shared Function Start(ParamArray args() As String) As Thread
+        Dim th As New Thread(Sub() GetType(MEN.MEN000F010).Assembly.EntryPoint.Invoke(Nothing, New Object() {args}))
+        th.SetApartmentState(ApartmentState.STA)
+        th.IsBackground = True
+        th.Start()
+        Return th
+    End Function
+
+    ''' <summary>表示された画面 (型と条件) を待つ</summary>
+    Public Shared Function WaitForm(Of T As Form)(Optional ByVal cond As Func(Of T, Boolean) = Nothing) As T
+        Dim sw = Diagnostics.Stopwatch.StartNew()
+        Do
+            Dim forms As Form() = {}
+            Try
+                forms = Application.OpenForms.Cast(Of Form)().ToArray()
+            Catch ex As InvalidOperationException
+            End Try
+            For Each f In forms.OfType(Of T)()
+                If f.IsHandleCreated AndAlso Not f.IsDisposed AndAlso CBool(f.Invoke(Function() f.Visible AndAlso (cond Is Nothing OrElse cond(f)))) Then Return f
+            Next
+            If sw.ElapsedMilliseconds > 30000 Then Throw New TimeoutException(GetType(T).Name & " が表示されない")
+            Thread.Sleep(50)
+        Loop
+    End Function
+
+    ''' <summary>画面の UI スレッドで実行する</summary>
+    Public Shared Function OnUi(Of R)(ByVal f As Form, ByVal fn As Func(Of R)) As R
+        Return CType(f.Invoke(fn), R)
+    End Function
+
+    ''' <summary>画面のコントロールの表示文字</summary>
+    Public Shared Function TextOf(ByVal f As Form, ByVal name As String) As String
+        Return OnUi(f, Function()
+                           Dim c = f.Controls.Find(name, True)(0)
+                           Return If(TypeOf c Is XCM.BT_Button, DirectCast(c, XCM.BT_Button).ButtonText, c.Text)
+                       End Function)
+    End Function
+
+    ''' <summary>キーを押す (フォーカスのあるコントロールからフォームまでキー処理を通す)</summary>
+    Public Shared Sub Press(ByVal f As Form, ByVal key As Keys)
+        f.Invoke(Sub()
+                     Dim ctl As Control = If(f.ActiveControl, CType(f, Control))
+                     Dim msg As Message = Message.Create(ctl.Handle, &H100, New IntPtr(CInt(key)), IntPtr.Zero)
+                     ctl.PreProcessMessage(msg)
+                 End Sub)
+    End Sub
+
+    ''' <summary>一覧 (BT_MultiRow) の行数と、行のコントロールの文字</summary>
+    Public Shared Function ListRows(ByVal f As Form, ByVal list As String) As Integer
+        Return OnUi(f, Function() DirectCast(f.Controls.Find(list, True)(0), XCM.BT_MultiRow).RowCount)
+    End Function
+    Public Shared Function ListText(ByVal f As Form, ByVal list As String, ByVal row As Integer, ByVal ctl As String) As String
+        Return OnUi(f, Function() DirectCast(f.Controls.Find(list, True)(0), XCM.BT_MultiRow).Rows(row).Control(ctl).Text)
+    End Function
+
+    ''' <summary>プログラムを終える (メニューの代わりに Application.Exit)。テストの後始末なので失敗は報告しない</summary>
+    Public Shared Sub EndProgram(ByVal men As Form, ByVal th As Thread)
+        If th.IsAlive Then
+            Try
+                men.Invoke(Sub() Application.Exit())
+            Catch ex As Exception
+            End Try
+            th.Join(15000)
+        End If
+    End Sub
+
+    ''' <summary>患者番号入力 (XSP170F010) に番号を入れて実行し、出たメッセージ (タイトル|本文) を返す</summary>
+    ''' <param name="bothLists">一覧表示「科歴一覧」(入退院一覧と、選んだ入退院の科歴一覧)</param>
+    Public Shared Function EnterPatientNo(ByVal xsp As XSP.XSP170F010, ByVal no As String, Optional ByVal bothLists As Boolean = False) As String
+        Return OnUi(xsp, Function()
+                             Dim shown = Dialogs.Answer(DialogResult.OK)
+                             If bothLists Then DirectCast(xsp.Controls.Find("rdo011XSP170F010", True)(0), RadioButton).Checked = True
+                             xsp.Controls.Find("txt004XSP170F010", True)(0).Text = no
+                             DirectCast(xsp.Controls.Find("btn012XSP170F010", True)(0), Button).PerformClick()
+                             Return shown()
+                         End Function)
+    End Function
+
+End Class
