@@ -746,6 +746,42 @@ Namespace XCM
 
 #End Region
 
+#Region "一覧 (DataGridView)"
+
+        ''' <summary>
+        ''' 画面を開くとき (Load の前)、画面の一覧 (DataGridView) のセルの選択を受け取るようにする
+        ''' </summary>
+        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+            hookGridCellSelect(Me)
+            MyBase.OnLoad(e)
+        End Sub
+
+        ''' <summary>コントロールの中の一覧すべてに、セルが選ばれたときの処理を付ける</summary>
+        Private Sub hookGridCellSelect(ByVal parent As Control)
+            For Each c As Control In parent.Controls
+                If TypeOf c Is DataGridView Then AddHandler DirectCast(c, DataGridView).CellStateChanged, AddressOf grid_CellStateChanged
+                hookGridCellSelect(c)
+            Next
+        End Sub
+
+        ''' <summary>
+        ''' 複数選択しない一覧で、セルを選ぶ (Cell.Selected = True) とそのセルを現在のセルにする
+        ''' </summary>
+        ''' <remarks>
+        ''' 画面は行を探して Rows(i).Cells(1).Selected = True とし、その行を CurrentRow として読む。
+        ''' .NET の DataGridView は MultiSelect = False のとき選んだセルを現在のセルにするが、Mono はしないので、ここで同じにする。
+        ''' </remarks>
+        Private Sub grid_CellStateChanged(ByVal sender As Object, ByVal e As DataGridViewCellStateChangedEventArgs)
+            Dim dgv As DataGridView = DirectCast(sender, DataGridView)
+            If dgv.MultiSelect OrElse (e.StateChanged And DataGridViewElementStates.Selected) = 0 OrElse Not e.Cell.Selected Then Return
+            If e.Cell.RowIndex < 0 OrElse e.Cell.ColumnIndex < 0 Then Return
+            If e.Cell.Visible AndAlso dgv.CurrentCellAddress <> New Drawing.Point(e.Cell.ColumnIndex, e.Cell.RowIndex) Then dgv.CurrentCell = e.Cell
+            ' 行全体を選ぶ一覧は、その行を選んだ状態にする (Mono は現在のセルを移すときやセルを選ぶとき行の選択を外す)
+            If dgv.SelectionMode = DataGridViewSelectionMode.FullRowSelect AndAlso Not dgv.Rows(e.Cell.RowIndex).Selected Then dgv.Rows(e.Cell.RowIndex).Selected = True
+        End Sub
+
+#End Region
+
     End Class
 
 End Namespace
