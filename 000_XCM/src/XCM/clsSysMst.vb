@@ -111,16 +111,16 @@ Namespace XCM
             eComplete = 2
         End Enum
 
-        ''' <summary>DataRow の変更確認結果</summary>
+        ''' <summary>DataRow の変更確認結果 (画面の行の入力チェック chkDataRow が答える MsgBoxResult と同じ値)</summary>
         Public Enum GetDataRowCheckResult
-            ''' <summary>変更なし</summary>
-            eNO_CHANGE = 0
-            ''' <summary>変更あり</summary>
-            eCHANGE = 1
+            ''' <summary>変更なし (入力が空: Cancel)</summary>
+            eNO_CHANGE = MsgBoxResult.Cancel
+            ''' <summary>変更あり (チェックを通った: Yes)</summary>
+            eCHANGE = MsgBoxResult.Yes
             ''' <summary>キー重複</summary>
-            ePK_DUPLICATED = 2
-            ''' <summary>エラー</summary>
-            eERROR = 9
+            ePK_DUPLICATED = MsgBoxResult.Retry
+            ''' <summary>エラー (No)</summary>
+            eERROR = MsgBoxResult.No
         End Enum
 
 #End Region
