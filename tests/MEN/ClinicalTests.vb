@@ -1,0 +1,71 @@
+' 科歴 (MEN030F010) から Shift+F1..F8 で開く診療情報の画面 (病名・手術・処置・検査・補足項目・分娩・救命救急) とクリニカルパス。
+' 画面は MEN010F010 の科歴一覧から F4 で開いた科歴を経て、プログラムがつなぐとおりに開く。
+' 行を入れて画面を離れる (F12 で科歴へ、Shift+Fn で次の画面へ) と保存され、科歴の件数が変わる。
+Imports System.Windows.Forms
+
+Public Class ClinicalTests
+
+    Private Const P As String = "0000001234"
+
+    ''' <summary>テストのデータ: 女性の患者1人、入退院1件、科歴1件 (整合の取れた科歴と病棟の行)、辞書の行</summary>
+    Private Shared Sub ResetData(ParamArray more() As String)
+        TestDb.Reset(
+            "INSERT INTO XTI_BASICINFO (PATIENT_NO, PATIENT_NM, PATIENT_KNM, GENDER_CD, BIRTH_DT) VALUES ('" & P & "', '試験　花子', 'シケン　ハナコ', '2', '1980-04-01')",
+            "INSERT INTO MTI_HSP (PATIENT_NO, HSP_HISTORY_NO, BYOREKI_NO, DEPT_CD, WARD_CD, HSP_DT, OUT_HSP_DT, HSP_DAYS) VALUES ('" & P & "', 1, 'B0001', '001', 1, '2024-04-01', '2024-04-10', 10)",
+            "INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, BYOREKI_NO, DEPT_CD, WARD_CD, START_DT, END_DT, HSP_DAYS, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, REG_STATUS_CD," &
+            " START_AGE, START_MONTH_AGE, START_DAY_AGE, END_AGE, END_MONTH_AGE, END_DAY_AGE, START_CNL_CD, END_CNL_CD, END_OUTCOME_CD)" &
+            " VALUES ('" & P & "', 1, 1, 'B0001', '001', 1, '2024-04-01', '2024-04-10', 10, -1, -1, -1, '2', 44, 0, 0, 44, 0, 9, '02', '02', '01')",
+            "INSERT INTO MTI_WARD (PATIENT_NO, HSP_HISTORY_NO, CH_NO, WARD_SERIAL_NO, MAIN_WARD_FLG, WARD_CD, WARD_DAYS, WARD_START_DT, WARD_END_DT) VALUES ('" & P & "', 1, 1, 1, -1, 1, 10, '2024-04-01', '2024-04-10')",
+            "INSERT INTO MTM_DISEASE (ICD10_CD, MNG_DIV, MNG_NO, DISEASE_NM, DISEASE_KNM, NONDSP_FLG) VALUES ('I10', 'S', 1, '本態性高血圧症', 'ホンタイセイコウケツアツショウ', 0)")
+        For Each s In more
+            TestDb.Exec(s)
+        Next
+    End Sub
+
+    ''' <summary>MEN をこの患者で起動し、科歴を F4 で開く</summary>
+    Private Shared Function OpenCh(ByRef th As Threading.Thread, ByRef men As MEN.MEN010F010) As MEN.MEN030F010
+        th = Screens.Start("MEN010F010", P)
+        men = Screens.WaitForm(Of MEN.MEN010F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount > 0)
+        Screens.Press(men, Keys.F4)
+        Return Screens.WaitForm(Of MEN.MEN030F010)()
+    End Function
+
+    ''' <summary>画面のコントロールに値を入れる (利用者が入力して次へ移るのと同じく、検証のイベントを通す)</summary>
+    Private Shared Sub Enter(ByVal f As Form, ByVal name As String, ByVal value As String)
+        Screens.OnUi(f, Function()
+                            Dim c = f.Controls.Find(name, True)(0)
+                            c.Focus()
+                            c.Text = value
+                            f.ValidateChildren()
+                            Return True
+                        End Function)
+    End Sub
+
+    Private Shared Function Count(ByVal col As String) As Integer
+        Return CInt(TestDb.Scalar("SELECT " & col & " FROM MTI_CH WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 1 AND CH_NO = 1", P))
+    End Function
+
+    <Fact>
+    Public Sub 病名_SF1で開き行を入れてF12で科歴へ戻ると保存され件数が出る()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim ch = OpenCh(th, men)
+        Try
+            Screens.Press(ch, Keys.Shift Or Keys.F1)
+            Dim frm = Screens.WaitForm(Of MEN.MEN040F010)()
+            Enter(frm, "cmb003MEN040F010", "1")
+            Enter(frm, "cmb013MEN040F010", "I10")
+            Assert.Equal("本態性高血圧症", Screens.TextOf(frm, "txt016MEN040F010"))
+            Screens.Press(frm, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN040F010)().Any())
+            Dim dt = TestDb.Query("SELECT DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE FROM MTI_DISEASE WHERE PATIENT_NO = @p0", P)
+            Assert.Equal(1, dt.Rows.Count)
+            Assert.Equal({"1", "1", "I10", "本態性高血圧症"}, dt.Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
+            Assert.Equal(1, Count("DISEASE_COUNT"))
+            Assert.Equal("病名<1>(SF1)", Screens.TextOf(ch, "btn010MEN000F040"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+End Class
