@@ -270,11 +270,11 @@ Namespace XSP
                 Case Enum_ComboType.ASST2_KN_IND
                     Return clsCom.getTable(db, "SELECT ITEM_CD, CNT_CD, CNT_RNM AS CNT_NM, CNT_RNM FROM MTM_ASST2_CNT ORDER BY ITEM_CD, CNT_CD")
                 Case Enum_ComboType.CARE_DIV
-                    Return clsCom.getTable(db, "SELECT CARE_DIV_CD, CARE_DIV_NM FROM MTM_CARE_DIV ORDER BY CARE_DIV_CD")
+                    Return clsCom.getTable(db, "SELECT CARE_DIV_CD, CARE_DIV_NM, CARE_DIV_RNM, FIXED_CD, DSPORDER FROM MTM_CARE_DIV ORDER BY DSPORDER, CARE_DIV_CD")
                 Case Enum_ComboType.CARE_ASST_DIV
                     Return clsCom.getTable(db, "SELECT CARE_ASST_DIV_CD, CARE_ASST_DIV_NM FROM MTM_CARE_ASST_DIV ORDER BY CARE_ASST_DIV_CD")
                 Case Enum_ComboType.eTEST_DIV
-                    Return clsCom.getTable(db, "SELECT TEST_DIV_CD, TEST_DIV_NM, TEST_DIV_RNM FROM MTM_TEST_DIV ORDER BY TEST_DIV_CD")
+                    Return clsCom.getTable(db, "SELECT TEST_DIV_CD, TEST_DIV_NM, TEST_DIV_RNM, FIXED_CD, DSPORDER FROM MTM_TEST_DIV ORDER BY DSPORDER, TEST_DIV_CD")
                 Case Enum_ComboType.eTEST_ASST
                     Return clsCom.getTable(db, "SELECT TEST_ASST_DIV_CD, TEST_ASST_DIV_RNM AS TEST_ASST_DIV_NM FROM MTM_TEST_ASST_DIV ORDER BY TEST_ASST_DIV_CD")
                 Case Enum_ComboType.eCombo35
@@ -292,7 +292,7 @@ Namespace XSP
                 Case Enum_ComboType.eCombo103
                     Return clsCom.getTable(db, "SELECT CAUSE_4DIGS_CD, CAUSE_4GRP_NM, CAUSE_4GRP_PTN FROM MTM_CAUSE_4GRP ORDER BY CAUSE_4GRP_PTN, CAUSE_4DIGS_CD")
                 Case Enum_ComboType.eMtiComDropDiv
-                    Return clsCom.getTable(db, "SELECT OPE_DIV_CD, OPE_DIV_NM, OPE_DIV_RNM, FIXED_CD, FIXED_CD2 FROM MTM_OPE_DIV ORDER BY OPE_DIV_CD")
+                    Return clsCom.getTable(db, "SELECT OPE_DIV_CD, OPE_DIV_NM, OPE_DIV_RNM, FIXED_CD, FIXED_CD2, DSPORDER FROM MTM_OPE_DIV ORDER BY DSPORDER, OPE_DIV_CD")
                 Case Enum_ComboType.eMtiOpeAnesthesia
                     Return clsCom.getTable(db, "SELECT ASA_PS_GRP_CD, ASA_PS_GRP_RNM AS ASA_PS_GRP_NM FROM MTM_ASA_PS_GRP ORDER BY ASA_PS_GRP_CD")
                 Case Enum_ComboType.eMtiOpeAnesthesia2
