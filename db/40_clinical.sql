@@ -7,3 +7,6 @@ INSERT INTO MTM_DISEASE_DIV (DISEASE_DIV_CD, DISEASE_DIV_NM, DISEASE_DIV_RNM, DS
 -- 病名の転帰
 INSERT INTO MTM_DISEASE_OUTCOME (DISEASE_OUTCOME_CD, DISEASE_OUTCOME_NM, DISEASE_OUTCOME_RNM, FIXED_CD) VALUES
  ('1', '治癒', '治癒', '1'), ('2', '軽快', '軽快', '2'), ('3', '死亡', '死亡', '3');
+-- 手術区分 (FIXED_CD 1 = 一行目の既定の区分、9 = 二行目からの既定の区分 (clsMENCOMMON.selectCodeKbnDefIndex)。FIXED_CD2 1 = 手術 (術前・術後日数を計算する))
+INSERT INTO MTM_OPE_DIV (OPE_DIV_CD, OPE_DIV_NM, OPE_DIV_RNM, DSPORDER, FIXED_CD, FIXED_CD2) VALUES
+ ('1', '主手術', '主', 1, '1', '1'), ('2', '副手術', '副', 2, '9', '1');

@@ -16,7 +16,8 @@ Public Class ClinicalTests
             " START_AGE, START_MONTH_AGE, START_DAY_AGE, END_AGE, END_MONTH_AGE, END_DAY_AGE, START_CNL_CD, END_CNL_CD, END_OUTCOME_CD)" &
             " VALUES ('" & P & "', 1, 1, 'B0001', '001', 1, '2024-04-01', '2024-04-10', 10, -1, -1, -1, '2', 44, 0, 0, 44, 0, 9, '02', '02', '01')",
             "INSERT INTO MTI_WARD (PATIENT_NO, HSP_HISTORY_NO, CH_NO, WARD_SERIAL_NO, MAIN_WARD_FLG, WARD_CD, WARD_DAYS, WARD_START_DT, WARD_END_DT) VALUES ('" & P & "', 1, 1, 1, -1, 1, 10, '2024-04-01', '2024-04-10')",
-            "INSERT INTO MTM_DISEASE (ICD10_CD, MNG_DIV, MNG_NO, DISEASE_NM, DISEASE_KNM, NONDSP_FLG) VALUES ('I10', 'S', 1, '本態性高血圧症', 'ホンタイセイコウケツアツショウ', 0)")
+            "INSERT INTO MTM_DISEASE (ICD10_CD, MNG_DIV, MNG_NO, DISEASE_NM, DISEASE_KNM, NONDSP_FLG) VALUES ('I10', 'S', 1, '本態性高血圧症', 'ホンタイセイコウケツアツショウ', 0)",
+            "INSERT INTO MTM_OPE_NM (MNG_DIV, MNG_NO, ICD9CM1_CD, OPE_KANJI, OPE_KNM, NONDSP_FLG) VALUES ('S', 1, '4701', '腹腔鏡下虫垂切除術', 'フククウキョウカチュウスイセツジョジュツ', 0)")
         For Each s In more
             TestDb.Exec(s)
         Next
@@ -63,6 +64,30 @@ Public Class ClinicalTests
             Assert.Equal({"1", "1", "I10", "本態性高血圧症"}, dt.Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
             Assert.Equal(1, Count("DISEASE_COUNT"))
             Assert.Equal("病名<1>(SF1)", Screens.TextOf(ch, "btn010MEN000F040"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 手術_SF2で開き行を入れてF12で科歴へ戻ると保存され件数が出る()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim ch = OpenCh(th, men)
+        Try
+            Screens.Press(ch, Keys.Shift Or Keys.F2)
+            Dim frm = Screens.WaitForm(Of MEN.MEN050F010)()
+            Enter(frm, "cmb003MEN050F010", "1")
+            Enter(frm, "cmb010MEN050F010", "4701")
+            Enter(frm, "dte017MEN050F010", "2024/04/02")
+            Assert.Equal("腹腔鏡下虫垂切除術", Screens.TextOf(frm, "txt011MEN050F010"))
+            Screens.Press(frm, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN050F010)().Any())
+            Dim dt = TestDb.Query("SELECT OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, OPE_NM, OPE_DT FROM MTI_OPE WHERE PATIENT_NO = @p0", P)
+            Assert.Equal(1, dt.Rows.Count)
+            Assert.Equal({"1", "1", "4701", "腹腔鏡下虫垂切除術", "2024/04/02"}, dt.Rows(0).ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))).ToArray())
+            Assert.Equal(1, Count("OPE_COUNT"))
+            Assert.Equal("手術<1>(SF2)", Screens.TextOf(ch, "btn011MEN000F040"))
         Finally
             Screens.EndProgram(men, th)
         End Try
