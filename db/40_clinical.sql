@@ -10,3 +10,8 @@ INSERT INTO MTM_DISEASE_OUTCOME (DISEASE_OUTCOME_CD, DISEASE_OUTCOME_NM, DISEASE
 -- 手術区分 (FIXED_CD 1 = 一行目の既定の区分、9 = 二行目からの既定の区分 (clsMENCOMMON.selectCodeKbnDefIndex)。FIXED_CD2 1 = 手術 (術前・術後日数を計算する))
 INSERT INTO MTM_OPE_DIV (OPE_DIV_CD, OPE_DIV_NM, OPE_DIV_RNM, DSPORDER, FIXED_CD, FIXED_CD2) VALUES
  ('1', '主手術', '主', 1, '1', '1'), ('2', '副手術', '副', 2, '9', '1');
+-- 治療処置区分・検査区分 (FIXED_CD 1 = 新しい行の既定の区分)
+INSERT INTO MTM_CARE_DIV (CARE_DIV_CD, CARE_DIV_NM, CARE_DIV_RNM, DSPORDER, FIXED_CD) VALUES
+ ('1', '処置', '処置', 1, '1'), ('2', '治療', '治療', 2, NULL);
+INSERT INTO MTM_TEST_DIV (TEST_DIV_CD, TEST_DIV_NM, TEST_DIV_RNM, DSPORDER, FIXED_CD) VALUES
+ ('1', '検査', '検査', 1, '1'), ('2', '画像検査', '画像', 2, NULL);

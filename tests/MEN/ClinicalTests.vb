@@ -93,4 +93,52 @@ Public Class ClinicalTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 治療処置_SF3で開き行を入れてF12で科歴へ戻ると保存され件数が出る()
+        ResetData("INSERT INTO MTM_OPE_NM (MNG_DIV, MNG_NO, ICD9CM1_CD, OPE_KANJI, OPE_KNM, NONDSP_FLG) VALUES ('S', 2, '9904', '輸血', 'ユケツ', 0)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim ch = OpenCh(th, men)
+        Try
+            Screens.Press(ch, Keys.Shift Or Keys.F3)
+            Dim frm = Screens.WaitForm(Of MEN.MEN060F010)()
+            Enter(frm, "cmb003MEN060F010", "1")
+            Enter(frm, "cmb006MEN060F010", "9904")
+            Enter(frm, "dte012MEN060F010", "2024/04/03")
+            Assert.Equal("輸血", Screens.TextOf(frm, "txt007MEN060F010"))
+            Screens.Press(frm, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN060F010)().Any())
+            Dim dt = TestDb.Query("SELECT CARE_SERIAL_NO, CARE_DIV, ICD9CM_CD, CARE_NM, CARE_DT FROM MTI_CARE WHERE PATIENT_NO = @p0", P)
+            Assert.Equal(1, dt.Rows.Count)
+            Assert.Equal({"1", "1", "9904", "輸血", "2024/04/03"}, dt.Rows(0).ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))).ToArray())
+            Assert.Equal(1, Count("CARE_COUNT"))
+            Assert.Equal("処置<1>(SF3)", Screens.TextOf(ch, "btn012MEN000F040"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 検査_SF4で開き行を入れてF12で科歴へ戻ると保存され件数が出る()
+        ResetData("INSERT INTO MTM_OPE_NM (MNG_DIV, MNG_NO, ICD9CM1_CD, OPE_KANJI, OPE_KNM, NONDSP_FLG) VALUES ('S', 3, '8703', 'ＣＴ検査', 'シーティーケンサ', 0)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim ch = OpenCh(th, men)
+        Try
+            Screens.Press(ch, Keys.Shift Or Keys.F4)
+            Dim frm = Screens.WaitForm(Of MEN.MEN070F010)()
+            Enter(frm, "cmb003MEN070F010", "1")
+            Enter(frm, "cmb006MEN070F010", "8703")
+            Enter(frm, "dte012MEN070F010", "2024/04/04")
+            Assert.Equal("ＣＴ検査", Screens.TextOf(frm, "txt007MEN070F010"))
+            Screens.Press(frm, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN070F010)().Any())
+            Dim dt = TestDb.Query("SELECT TEST_SERIAL_NO, TEST_DIV, ICD9CM_CD, TEST_NM, TEST_DT FROM MTI_TEST WHERE PATIENT_NO = @p0", P)
+            Assert.Equal(1, dt.Rows.Count)
+            Assert.Equal({"1", "1", "8703", "ＣＴ検査", "2024/04/04"}, dt.Rows(0).ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))).ToArray())
+            Assert.Equal(1, Count("TEST_COUNT"))
+            Assert.Equal("検査<1>(SF4)", Screens.TextOf(ch, "btn013MEN000F040"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
