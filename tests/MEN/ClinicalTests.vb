@@ -35,6 +35,8 @@ Public Class ClinicalTests
     Private Shared Sub Enter(ByVal f As Form, ByVal name As String, ByVal value As String)
         Screens.OnUi(f, Function()
                             Dim c = f.Controls.Find(name, True)(0)
+                            '型で入力欄を切り替える入力は、表示している入力欄に入れる
+                            If TypeOf c Is XCM.BT_MultiInput Then c = c.Controls.Cast(Of Control)().First(Function(x) x.Visible)
                             c.Focus()
                             c.Text = value
                             f.ValidateChildren()
@@ -136,6 +138,47 @@ Public Class ClinicalTests
             Assert.Equal({"1", "1", "8703", "ＣＴ検査", "2024/04/04"}, dt.Rows(0).ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))).ToArray())
             Assert.Equal(1, Count("TEST_COUNT"))
             Assert.Equal("検査<1>(SF4)", Screens.TextOf(ch, "btn013MEN000F040"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 補足項目1_SF5で開き項目にチェックしてF12で科歴へ戻ると保存され有になる()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim ch = OpenCh(th, men)
+        Try
+            Screens.Press(ch, Keys.Shift Or Keys.F5)
+            Dim frm = Screens.WaitForm(Of MEN.MEN080F010)()
+            Assert.Equal("補足１項目001", Screens.TextOf(frm, "chk012MEN080F010"))
+            frm.Invoke(Sub() DirectCast(frm.Controls.Find("chk012MEN080F010", True)(0), CheckBox).Checked = True)
+            Screens.Press(frm, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN080F010)().Any())
+            Assert.Equal({"-1", "0"}, TestDb.Query("SELECT ASST_ITM001, ASST_ITM002 FROM MTI_ASST1 WHERE PATIENT_NO = @p0", P).Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
+            Assert.Equal(1, Count("ASST_ITM1_COUNT"))
+            Assert.Equal("補１/有(SF5)", Screens.TextOf(ch, "btn014MEN000F040"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 補足項目2_SF6で開き項目を入れてF12で科歴へ戻ると保存され有になる()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim ch = OpenCh(th, men)
+        Try
+            Screens.Press(ch, Keys.Shift Or Keys.F6)
+            Dim frm = Screens.WaitForm(Of MEN.MEN090F010)()
+            Assert.Equal("補足２テキスト001", Screens.TextOf(frm, "lbl005MEN090F010"))
+            Enter(frm, "ctl006MEN090F010", "経過良好")
+            Enter(frm, "ctl030MEN090F010", "3")
+            Screens.Press(frm, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN090F010)().Any())
+            Assert.Equal({"経過良好", "3"}, TestDb.Query("SELECT TEXT1, NUMBER1 FROM MTI_ASST2 WHERE PATIENT_NO = @p0", P).Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
+            Assert.Equal(1, Count("ASST_ITM2_COUNT"))
+            Assert.Equal("補２/有(SF6)", Screens.TextOf(ch, "btn015MEN000F040"))
         Finally
             Screens.EndProgram(men, th)
         End Try
