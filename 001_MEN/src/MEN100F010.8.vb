@@ -240,10 +240,10 @@ Partial Public Class MEN100F010
             ''''''''''''''''''''''''''''''''
             ''経過処置入力時は更新しない''
             ''''''''''''''''''''''''''''''''
-            If ExeMode <> Enum_ExeMode.eEntry OrElse pNewRecordFlg Then
+            If ExeMode = Enum_ExeMode.eEntry AndAlso Not pNewRecordFlg Then
 
-                ' Reached only outside entry mode or for a new record. An existing record opened
-                ' in entry mode writes nothing.
+                ' Reached only in entry mode, once the delivery has input (a new record left blank
+                ' keeps pNewRecordFlg and writes nothing).
                 Using cDB As New clsDB(clsSysMst.ctlConfigData, False), _
                       cCb As New clsMTI_CB, _
                       cCbc As New clsMTI_CB_CHILD, _
