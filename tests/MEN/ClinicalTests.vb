@@ -184,4 +184,25 @@ Public Class ClinicalTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 分娩_女性の患者でSF7で開き分娩日と児を入れてF12で科歴へ戻ると保存され件数が出る()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim ch = OpenCh(th, men)
+        Try
+            Screens.Press(ch, Keys.Shift Or Keys.F7)
+            Dim frm = Screens.WaitForm(Of MEN.MEN100F010)()
+            Enter(frm, "dte014MEN100F010", "2024/04/05")
+            Enter(frm, "cmb052MEN100F010", "2")
+            Screens.Press(frm, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN100F010)().Any())
+            Assert.Equal(#4/5/2024#, CDate(TestDb.Scalar("SELECT CB_DT FROM MTI_CB WHERE PATIENT_NO = @p0", P)))
+            Assert.Equal({"1", "2"}, TestDb.Query("SELECT CB_SERIAL_NO, GENDER_CD FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0", P).Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
+            Assert.Equal(1, Count("CB_COUNT"))
+            Assert.Equal("分娩/有(SF7)", Screens.TextOf(ch, "btn016MEN000F040"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
