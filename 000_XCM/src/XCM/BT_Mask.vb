@@ -64,6 +64,24 @@ Namespace XCM
         End Property
 #End Region
 
+#Region "関数"
+        ''' <summary>
+        ''' 入力を検証の型 (ValidatingType、時刻のマスクは DateTime) の値にする (型に合わない・空は Nothing)
+        ''' </summary>
+        ''' <remarks>画面は時刻のマスクの値を String.Format("{0:HH:mm}", ValidateText) で読む。</remarks>
+        Public Shadows Function ValidateText() As Object
+            Dim typ As Type = ValidatingType
+            If typ Is Nothing AndAlso MaskMode <> Enm_MaskMode.eNone AndAlso MaskMode <> Enm_MaskMode.Phone _
+               AndAlso MaskMode <> Enm_MaskMode.CHR10 AndAlso MaskMode <> Enm_MaskMode.eFiexedCharacter Then typ = GetType(DateTime)
+            If typ Is Nothing OrElse IsNullOrEmpty Then Return Nothing
+            Try
+                Return System.ComponentModel.TypeDescriptor.GetConverter(typ).ConvertFromString(Nothing, Globalization.CultureInfo.CurrentCulture, MyBase.Text)
+            Catch ex As Exception
+                Return Nothing
+            End Try
+        End Function
+#End Region
+
 #Region "入力制御"
         ''' <summary>型に合わない入力はフォーカスを離せない</summary>
         Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
