@@ -313,3 +313,7 @@ INSERT INTO MTM_CAESAREAN_OPERATION (CHK_CD, CHK_NM) VALUES ('0', '無'), ('1', 
 INSERT INTO MTM_CB_APGARSCORE (APGARSCORE_CD, APGARSCORE) VALUES
  ('0', '0'), ('1', '1'), ('2', '2'), ('3', '3'), ('4', '4'), ('5', '5'), ('6', '6'), ('7', '7'), ('8', '8'), ('9', '9'), ('10', '10');
 INSERT INTO MTM_CB_SB_LCT (SB_LCT_CD, SB_LCT_RNM) VALUES ('1', '院内'), ('2', '院外');
+-- 救命救急 (MEN110F010): 重症区分、入室・退室の方法
+INSERT INTO MTM_EMERGENCY_SEVERE_DIV (SEVERE_DIV_CD, SEVERE_DIV_NM) VALUES ('1', '重症'), ('2', '中等症');
+INSERT INTO MTM_EMERGENCY_IN_METHOD (IN_METHOD_CD, IN_METHOD_NM, IN_METHOD_RNM) VALUES ('1', '救急外来から', '救外'), ('2', '病棟から', '病棟');
+INSERT INTO MTM_EMERGENCY_OUT_METHOD (OUT_METHOD_CD, OUT_METHOD_NM, OUT_METHOD_RNM) VALUES ('1', '病棟へ', '病棟'), ('2', '退院', '退院');

@@ -205,4 +205,27 @@ Public Class ClinicalTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 救命救急_SF8で開き入室を入れてF12で科歴へ戻ると保存され件数が出る()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim ch = OpenCh(th, men)
+        Try
+            Screens.Press(ch, Keys.Shift Or Keys.F8)
+            Dim frm = Screens.WaitForm(Of MEN.MEN110F010)()
+            Enter(frm, "dte008MEN110F010", "2024/04/02")
+            Enter(frm, "cmb035MEN110F010", "1")
+            Enter(frm, "dte024MEN110F010", "2024/04/04")
+            Screens.Press(frm, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN110F010)().Any())
+            Dim dt = TestDb.Query("SELECT EMERGENCY_SERIAL_NO, ENTERING_DT, SEVERE_CD, LEAVING_DT FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0", P)
+            Assert.Equal(1, dt.Rows.Count)
+            Assert.Equal({"1", "2024/04/02", "1", "2024/04/04"}, dt.Rows(0).ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))).ToArray())
+            Assert.Equal(1, Count("EMERGENCY_COUNT"))
+            Assert.Equal("救命<1>(SF8)", Screens.TextOf(ch, "btn017MEN000F040"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
