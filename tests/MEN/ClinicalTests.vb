@@ -228,4 +228,27 @@ Public Class ClinicalTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub クリニカルパス_科歴のボタンで開きパスを入れてF12で科歴へ戻ると保存され件数が出る()
+        ResetData("INSERT INTO MTM_PATH (PATH_CD, PATH_NM) VALUES ('P01', '虫垂切除パス')")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim ch = OpenCh(th, men)
+        Try
+            ch.Invoke(Sub() DirectCast(ch.Controls.Find("btn076MEN030F010", True)(0), Button).PerformClick())
+            Dim frm = Screens.WaitForm(Of MEN.MEN120F010)()
+            Enter(frm, "cmb003MEN120F010", "P01")
+            Enter(frm, "dte006MEN120F010", "2024/04/02")
+            Enter(frm, "dte008MEN120F010", "2024/04/08")
+            Screens.Press(frm, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN120F010)().Any())
+            Dim dt = TestDb.Query("SELECT PATH_SERIAL_NO, PATH_CD, START_DT, END_DT FROM MTI_PATH WHERE PATIENT_NO = @p0", P)
+            Assert.Equal(1, dt.Rows.Count)
+            Assert.Equal({"1", "P01", "2024/04/02", "2024/04/08"}, dt.Rows(0).ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))).ToArray())
+            Assert.Equal(1, Count("PATH_COUNT"))
+            Assert.Equal("ｸﾘﾆｶﾙﾊﾟｽ<1>", Screens.TextOf(ch, "btn076MEN030F010"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
