@@ -182,8 +182,10 @@ Namespace XCM
             MyBase.OnSelectedIndexChanged(e)
         End Sub
 
+        ''' <summary>選択肢を入れ替えたときは何も選ばない (画面が値を入れるまで空、空は未入力)</summary>
         Protected Overrides Sub OnDataSourceChanged(ByVal e As EventArgs)
             MyBase.OnDataSourceChanged(e)
+            SelectedIndex = -1
             setLinkControlText()
         End Sub
 
