@@ -49,6 +49,31 @@ Public Class ClinicalTests
     End Function
 
     <Fact>
+    Public Sub 科歴からSF1で病名を開き_各画面のSF2からSF8で次の画面へ移り_SF12で患者を終える()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim ch = OpenCh(th, men)
+        Try
+            '女性の患者で分娩 (SF7)、環境で救命 (SF8) のボタンが出る
+            Assert.True(Screens.OnUi(ch, Function() ch.Controls.Find("btn016MEN000F040", True)(0).Visible AndAlso ch.Controls.Find("btn017MEN000F040", True)(0).Visible))
+            Dim frm As Form = ch
+            For Each s In {New With {.Key = Keys.F1, .Form = GetType(MEN.MEN040F010)}, New With {.Key = Keys.F2, .Form = GetType(MEN.MEN050F010)},
+                           New With {.Key = Keys.F3, .Form = GetType(MEN.MEN060F010)}, New With {.Key = Keys.F4, .Form = GetType(MEN.MEN070F010)},
+                           New With {.Key = Keys.F5, .Form = GetType(MEN.MEN080F010)}, New With {.Key = Keys.F6, .Form = GetType(MEN.MEN090F010)},
+                           New With {.Key = Keys.F7, .Form = GetType(MEN.MEN100F010)}, New With {.Key = Keys.F8, .Form = GetType(MEN.MEN110F010)}}
+                Dim before = frm
+                Screens.Press(before, Keys.Shift Or s.Key)
+                frm = Screens.WaitForm(Of Form)(Function(f) f.GetType() Is s.Form AndAlso f.Enabled)
+                Assert.True(before.IsDisposed OrElse Not Screens.OnUi(before, Function() before.Visible AndAlso before.Enabled), s.Form.Name)
+            Next
+            Screens.Press(frm, Keys.Shift Or Keys.F12)
+            Assert.True(th.Join(30000), "患者を終えてもプログラムが終わらない")
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub 病名_SF1で開き行を入れてF12で科歴へ戻ると保存され件数が出る()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
