@@ -181,10 +181,10 @@ Namespace XCM
             CheckRetFlg = 1
         End Enum
 
-        ''' <summary>入院期間 (当院・他院含む)</summary>
+        ''' <summary>科歴の開始経路の固定コード (1 転科、9 兼科。兼科の科歴の日数は入院の在院日数に数えない)</summary>
         Public Enum Enum_HspPriod
-            eOurHsp = 0
-            eCoveHsp = 1
+            eOurHsp = 1
+            eCoveHsp = 9
         End Enum
 
         ''' <summary>入院経路の固定コード</summary>
