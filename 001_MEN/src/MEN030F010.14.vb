@@ -112,11 +112,11 @@ Partial Public Class MEN030F010
                                 '診療科
                                 enmComboType = XSP.clsComboCom.Enum_ComboType.SECTION
                             Case Enum_Lenditem.FORMER_WARD_CD
-                                '病棟
-                                enmComboType = XSP.clsComboCom.Enum_ComboType.WARD
+                                '貸出物３の管理状況 (WARD は病棟のコンボ)
+                                enmComboType = XSP.clsComboCom.Enum_ComboType.eLendItem3MngStatus
                             Case Enum_Lenditem.FORMER_DOCTOR1_CD
-                                '主治医担当科医師
-                                enmComboType = XSP.clsComboCom.Enum_ComboType.DOCTOR
+                                '貸出物４の管理状況 (DOCTOR は医師のコンボ)
+                                enmComboType = XSP.clsComboCom.Enum_ComboType.eLendItem4MngStatus
                             Case Enum_Lenditem.BYOMEI1_CD
                                 '主病名１
                                 enmComboType = XSP.clsComboCom.Enum_ComboType.BYOMEI

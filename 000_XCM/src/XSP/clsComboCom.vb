@@ -26,7 +26,8 @@ Namespace XSP
             eMED_COST_RK_CD = DEPT_CD
             FollowupDEP = DEPT_CD
             ''' <summary>病棟 (MTM_WARD)</summary>
-            KAKUNIN_SKMS_JOUKYOU_KPC = 5
+            WARD = 5
+            KAKUNIN_SKMS_JOUKYOU_KPC = WARD
             ''' <summary>医師 (XTM_STAFF の医師)</summary>
             DOCTOR = 6
             SPE_WARD = DOCTOR
@@ -161,7 +162,9 @@ Namespace XSP
             ''' <summary>貸出物２ (サマリ) の管理状況 (MTM_LENDITEM_MNGSTATUS)</summary>
             SECTION = 63
             ''' <summary>貸出物３ (その他１) の管理状況 (MTM_LENDITEM_MNGSTATUS)</summary>
-            WARD = 73
+            eLendItem3MngStatus = 73
+            ''' <summary>貸出物４ (その他２) の管理状況 (MTM_LENDITEM_MNGSTATUS)</summary>
+            eLendItem4MngStatus = 74
             ''' <summary>貸出物５ (その他３) の管理状況 (MTM_LENDITEM_MNGSTATUS)</summary>
             BYOMEI = 64
             ''' <summary>ＤＰＣ 小児 蘇生 (MTM_DPC_CNT)</summary>
@@ -216,7 +219,7 @@ Namespace XSP
                     Return clsCom.getTable(db, "SELECT AREA_CD, AREA_NM, AREA_RNM FROM MTM_AREA ORDER BY AREA_CD")
                 Case Enum_ComboType.DEPT_CD
                     Return clsCom.getTable(db, "SELECT DEPT_CD, DEPT_NM, DEPT_RNM FROM MTM_DEPT ORDER BY DSPORDER, DEPT_CD")
-                Case Enum_ComboType.KAKUNIN_SKMS_JOUKYOU_KPC
+                Case Enum_ComboType.WARD
                     Return clsCom.getTable(db, "SELECT WARD_CD, WARD_NM, WARD_RNM, SEVERE_DIV FROM MTM_WARD ORDER BY DSPORDER, WARD_CD")
                 Case Enum_ComboType.FollowupWARD
                     Return clsCom.getTable(db, "SELECT WARD_CD AS HSP_AIM_CD, WARD_NM AS HSP_AIM_NM FROM MTM_WARD ORDER BY DSPORDER, WARD_CD")
@@ -334,9 +337,16 @@ Namespace XSP
                     Return clsCom.getTable(db, "SELECT OUT_METHOD_CD, OUT_METHOD_NM, OUT_METHOD_RNM FROM MTM_EMERGENCY_OUT_METHOD ORDER BY OUT_METHOD_CD")
                 Case Enum_ComboType.eComboType_ROUTE_IN
                     Return clsCom.getTable(db, "SELECT IN_METHOD_CD, IN_METHOD_NM, IN_METHOD_RNM FROM MTM_EMERGENCY_IN_METHOD ORDER BY IN_METHOD_CD")
-                Case Enum_ComboType.ALL0, Enum_ComboType.SECTION, Enum_ComboType.WARD, Enum_ComboType.BYOMEI
-                    ' 貸出物 (1: 診療記録、2: サマリ、3: その他１、5: その他３) の管理状況
-                    Dim lendItemCd As String = If(pType = Enum_ComboType.ALL0, "1", If(pType = Enum_ComboType.SECTION, "2", If(pType = Enum_ComboType.WARD, "3", "5")))
+                Case Enum_ComboType.ALL0, Enum_ComboType.SECTION, Enum_ComboType.eLendItem3MngStatus, Enum_ComboType.eLendItem4MngStatus, Enum_ComboType.BYOMEI
+                    ' 貸出物 (1: 診療記録、2: サマリ、3: その他１、4: その他２、5: その他３) の管理状況
+                    Dim lendItemCd As String
+                    Select Case pType
+                        Case Enum_ComboType.ALL0 : lendItemCd = "1"
+                        Case Enum_ComboType.SECTION : lendItemCd = "2"
+                        Case Enum_ComboType.eLendItem3MngStatus : lendItemCd = "3"
+                        Case Enum_ComboType.eLendItem4MngStatus : lendItemCd = "4"
+                        Case Else : lendItemCd = "5"
+                    End Select
                     Return clsCom.getTable(db, "SELECT MNGSTATUS_CD, MNGSTATUS_NM, MNGSTATUS1_RNM, FIXED_CD1 FROM MTM_LENDITEM_MNGSTATUS" & _
                         " WHERE LENDITEM_CD = @LENDITEM_CD ORDER BY MNGSTATUS_CD", "@LENDITEM_CD", lendItemCd)
                 Case Enum_ComboType.eMEN_liteSaiseki, Enum_ComboType.cmbMSTURST00, Enum_ComboType.eMEN_Tumor
