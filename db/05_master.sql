@@ -60,6 +60,10 @@ INSERT INTO MTM_DEATH_DIV (DEATH_DIV_CD, DEATH_DIV_NM, DEATH_DIV_RNM, FIXED_CD) 
  ('1', '48時間超', '48時間超', '1'), ('2', '24時間以内', '24時間以内', '2'), ('3', '48時間以内', '48時間以内', '3');
 -- 死亡場所 (FIXED_CD 1 = 死亡の新規登録で既定とする場所)
 INSERT INTO MTM_DEATH_LCT (DEATH_LCT_CD, DEATH_LCT_RNM, FIXED_CD) VALUES ('1', '院内', '1');
+-- 医師区分 (科歴の医師の一覧の区分。先頭の行を新しい行の既定とする)
+INSERT INTO MTM_DOCTOR_DIV (DOCTOR_DIV_CD, DOCTOR_DIV_NM) VALUES ('1', '主治医'), ('2', '担当医');
+-- 対診科 (コード 01～52 が対診科情報 MEN030F030 のチェックボックスになる)
+INSERT INTO MTM_OTHER_DEPT (OTHER_DEPT_CD, OTHER_DEPT_NM) VALUES ('01', '内科'), ('02', '外科'), ('03', '小児科');
 -- 手術医師区分 (FIXED_CD 1 = 既定の区分、clsComboCom.Enum_FixedCdOpeDoc.eDefRow)
 INSERT INTO MTM_OPE_DOCTOR_DIV (OPE_DOCTOR_DIV_CD, OPE_DOCTOR_DIV_NM, OPE_DOCTOR_DIV_RNM, FIXED_CD) VALUES
  ('1', '術者', '術者', '1'), ('2', '助手', '助手', NULL);
