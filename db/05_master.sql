@@ -34,11 +34,15 @@ INSERT INTO XTM_STAFF (STAFF_CD, STAFF_NM, STAFF_KNM, STAFFDIV_CD, STAFFOPK_CD, 
  ('D001', '山田　太郎', 'ヤマダ　タロウ', '01', NULL, 1, 0, 0),
  ('D002', '佐藤　花子', 'サトウ　ハナコ', '01', NULL, 2, 0, 0),
  ('C001', '鈴木　一郎', 'スズキ　イチロウ', '02', NULL, 3, 0, 0);
--- 貸出物 (1 診療記録、2 サマリー、3 科独自)。単位 UNIT_CD: 0 診療科、1 入院、2 患者
+-- 貸出物 (1 診療記録、2 サマリー、3 科独自、4・5 その他２・３)。単位 UNIT_CD: 0 診療科、1 入院、2 患者
+-- マスタは貸出物コード 1～5 を持ち、使わない貸出物は名称を空にする (画面は名称の無い貸出物を除く。MEN010F070 の貸出情報は 5 つとも単位で読む)
+-- 色 COLOR_CD_R/G/B は管理状況すべて (MEN010F070) の行の背景色
 INSERT INTO MTM_LENDITEM (LENDITEM_CD, LENDITEM_NM, LENDITEM_RNM, UNIT_CD, MNGSTATUS_CD, FIXED_CD1, COLOR_CD_R, COLOR_CD_G, COLOR_CD_B) VALUES
- ('1', '診療記録', 'カルテ', '1', NULL, NULL, 0, 0, 0),
- ('2', 'サマリー', 'サマリ', '1', NULL, NULL, 0, 0, 0),
- ('3', '科独自', '科独自', '0', NULL, NULL, 0, 0, 0);
+ ('1', '診療記録', 'カルテ', '1', NULL, NULL, 255, 255, 192),
+ ('2', 'サマリー', 'サマリ', '1', NULL, NULL, 192, 255, 192),
+ ('3', '科独自', '科独自', '0', NULL, NULL, 192, 224, 255),
+ ('4', NULL, NULL, '1', NULL, NULL, 255, 255, 255),
+ ('5', NULL, NULL, '1', NULL, NULL, 255, 255, 255);
 -- 貸出物の管理状況 (FIXED_CD1: 1 入院中 (clsConst.Enum_LendStat_Fix1.INHSP)、2 退院時の待機中 (OUTHSP)、3 受領済 (受領日が要る、clsMEN010F060))
 INSERT INTO MTM_LENDITEM_MNGSTATUS (LENDITEM_CD, MNGSTATUS_CD, MNGSTATUS_NM, MNGSTATUS1_RNM, FIXED_CD1, COLOR_CD_R, COLOR_CD_G, COLOR_CD_B) VALUES
  ('1', '01', '入院中', '入院中', '1', 0, 0, 0), ('1', '02', '未受領', '未受領', '2', 255, 0, 0), ('1', '03', '受領済', '受領済', '3', 0, 0, 255),
