@@ -85,7 +85,8 @@ Namespace XSP
             For Each drItem As DataRow In dtItem.Rows
                 Dim strCd As String = drItem("LENDITEM_CD").ToString
                 Dim strPrefix As String = clsMTI_LENDITM.getColPrefix(strCd)
-                If strPrefix Is Nothing Then Continue For
+                '名称の無い貸出物は使わない貸出物
+                If strPrefix Is Nothing OrElse String.IsNullOrEmpty(drItem("LENDITEM_NM").ToString) Then Continue For
                 '単位: 患者は (患者, 0, 0)、科歴は (患者, 入退院歴, 科歴)、入退院は (患者, 入退院歴, 0)
                 Dim iUnit As Integer = CInt(Val(drItem("UNIT_CD").ToString))
                 Dim iHsp As Integer = If(iUnit = XCM.clsConst.Enum_LendUnit.PATIENT, 0, _hspHistoryNo)
@@ -105,8 +106,8 @@ Namespace XSP
                     setComboCell(db, .Cells(c03005XSP080F010.Index), "SELECT KEEPLCT_CD AS CD, KEEPLCT_RNM AS NM FROM MTM_LENDITEM_KEEPLCT WHERE LENDITEM_CD = @LENDITEM_CD ORDER BY KEEPLCT_CD", strCd)
                     If dtCur.Rows.Count > 0 Then
                         Dim dr As DataRow = dtCur.Rows(0)
-                        .Cells(c02005XSP080F010.Index).Value = If(IsDBNull(dr("MNGSTATUS_CD")), Nothing, dr("MNGSTATUS_CD").ToString)
-                        .Cells(c03005XSP080F010.Index).Value = If(IsDBNull(dr("KEEPLCT_CD")), Nothing, dr("KEEPLCT_CD").ToString)
+                        .Cells(c02005XSP080F010.Index).Value = getComboNm(.Cells(c02005XSP080F010.Index), dr("MNGSTATUS_CD"))
+                        .Cells(c03005XSP080F010.Index).Value = getComboNm(.Cells(c03005XSP080F010.Index), dr("KEEPLCT_CD"))
                         If Not IsDBNull(dr("RECEIPT_DT")) Then .Cells(c04005XSP080F010.Index).Value = CDate(dr("RECEIPT_DT")).ToString("yyyy/MM/dd")
                         If Not IsDBNull(dr("ITEM_COUNT")) Then .Cells(c05005XSP080F010.Index).Value = dr("ITEM_COUNT").ToString
                     End If
@@ -114,21 +115,35 @@ Namespace XSP
             Next
         End Sub
 
-        ''' <summary>コンボのセルに貸出物ごとの選択肢を設定する (先頭は空白)</summary>
+        ''' <summary>コンボのセルに貸出物ごとの選択肢 (名称、先頭は空白) を設定し、コードと名称の表をセルの Tag に持つ</summary>
+        ''' <remarks>Mono のコンボのセルは選んだ文字をそのまま値にする (ValueMember を使わない) ので、値は名称で持ち、登録でコードに戻す</remarks>
         Private Sub setComboCell(ByVal db As XCM.clsDB, ByVal cell As DataGridViewCell, ByVal pSql As String, ByVal pLendItemCd As String)
             Dim dt As DataTable = clsCom.getTable(db, pSql, "@LENDITEM_CD", pLendItemCd)
-            Dim dr As DataRow = dt.NewRow()
-            dt.Rows.InsertAt(dr, 0)
-            For Each r As DataRow In dt.Rows
-                If IsDBNull(r("CD")) Then Continue For
-                r("CD") = r("CD").ToString
-            Next
             With DirectCast(cell, DataGridViewComboBoxCell)
-                .DataSource = dt
-                .ValueMember = "CD"
-                .DisplayMember = "NM"
+                .Items.Add("")
+                For Each r As DataRow In dt.Rows
+                    .Items.Add(r("NM").ToString)
+                Next
+                .Tag = dt
             End With
         End Sub
+
+        ''' <summary>コードの名称 (コンボのセルの値。無いコードは空白)</summary>
+        Private Function getComboNm(ByVal cell As DataGridViewCell, ByVal pCd As Object) As String
+            For Each r As DataRow In DirectCast(cell.Tag, DataTable).Rows
+                If r("CD").ToString = pCd.ToString Then Return r("NM").ToString
+            Next
+            Return ""
+        End Function
+
+        ''' <summary>コンボのセルで選んだ名称のコード (空白は Nothing)</summary>
+        Private Function getComboCd(ByVal cell As DataGridViewCell) As Object
+            If String.IsNullOrEmpty(CStr(cell.Value)) Then Return Nothing
+            For Each r As DataRow In DirectCast(cell.Tag, DataTable).Rows
+                If r("NM").ToString = CStr(cell.Value) Then Return r("CD").ToString
+            Next
+            Return Nothing
+        End Function
 #End Region
 
 #Region "ボタン処理"
@@ -222,8 +237,8 @@ Namespace XSP
             db.setParam("@PATIENT_NO", 5)
             db.setParam("@HSP_HISTORY_NO", 0)
             db.setParam("@CH_NO", 0)
-            db.setVal("@MNGSTATUS_CD", row.Cells(c02005XSP080F010.Index).Value, True)
-            db.setVal("@KEEPLCT_CD", row.Cells(c03005XSP080F010.Index).Value, True)
+            db.setVal("@MNGSTATUS_CD", getComboCd(row.Cells(c02005XSP080F010.Index)), True)
+            db.setVal("@KEEPLCT_CD", getComboCd(row.Cells(c03005XSP080F010.Index)), True)
             db.setVal("@RECEIPT_DT", If(String.IsNullOrEmpty(strDt), Nothing, CObj(CDate(strDt))), True)
             db.setVal("@ITEM_COUNT", If(String.IsNullOrEmpty(strCnt), Nothing, CObj(CInt(strCnt))), True)
             db.setVal("@LASTUPDUSER_CD", XCM.clsSysMst.getLoginId(), False)
