@@ -5,20 +5,22 @@ Imports System.Windows.Forms
 Public NotInheritable Class Dialogs
 
     ''' <summary>
-    ''' 次に出るメッセージボックスに答える。画面のスレッドで呼ぶこと (そのスレッドのタイマーで探す)。
-    ''' 戻り値の関数は、出たメッセージの「タイトル|本文」を返す (まだ出ていなければ Nothing)。呼ぶとタイマーを止める。
+    ''' 次に出るメッセージボックスに答える (答えを複数渡すと、続けて出るメッセージボックスに順に答える)。画面のスレッドで呼ぶこと (そのスレッドのタイマーで探す)。
+    ''' 戻り値の関数は、出たメッセージの「タイトル|本文」を返す (複数は改行区切り。まだ出ていなければ Nothing)。呼ぶとタイマーを止める。
     ''' </summary>
-    Public Shared Function Answer(ByVal result As DialogResult) As Func(Of String)
+    Public Shared Function Answer(ByVal ParamArray results() As DialogResult) As Func(Of String)
         Dim shown As String = Nothing
+        Dim answered As New List(Of Form)
         Dim tm As New Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub()
                                 For Each f As Form In Application.OpenForms
-                                    If f.GetType().Name.Contains("MessageBox") Then
-                                        tm.Stop()
+                                    If f.GetType().Name.Contains("MessageBox") AndAlso Not answered.Contains(f) Then
                                         ' Mono のメッセージボックスは本文をこのフィールドに持つ
                                         Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                        shown = f.Text & "|" & If(fi Is Nothing, "", CStr(fi.GetValue(f)))
-                                        f.DialogResult = result
+                                        shown = If(shown Is Nothing, "", shown & vbLf) & f.Text & "|" & If(fi Is Nothing, "", CStr(fi.GetValue(f)))
+                                        f.DialogResult = results(answered.Count)
+                                        answered.Add(f)
+                                        If answered.Count = results.Length Then tm.Stop()
                                         Exit For
                                     End If
                                 Next
