@@ -101,9 +101,6 @@ Public Class MEN030F040
 
     Dim cliCom As clsCom
     Dim cliMENCOMMON As clsMENCOMMON
-    ''' <summary>
-    ''' ReturnDt is a structure, and only its Value is set in this form.
-    ''' </summary>
     Dim ReturnDt As DictionaryEntry    'コントロール値
 
     Dim cliGridStyle As clsGridStyle
@@ -498,6 +495,7 @@ Public Class MEN030F040
         Try
             ' ReturnDt.Value stays Nothing until a row is confirmed, so closing without a choice
             ' makes this return False.
+            ReturnDt.Key = LastOutHsp
             ReturnValue = ReturnDt
 
             '戻り値書き込み
