@@ -384,11 +384,13 @@ Public Class Men030F010Tests
     End Sub
 
     <Fact>
-    Public Sub 科番変更で科歴番号を変えると関連の行も新しい番号になる()
+    Public Sub 科番変更は入院の科歴では断り_他の科歴は番号を変えると関連の行も新しい番号になる()
         ResetData(Ch2)
         Dim th = Screens.Start("MEN010F010", P)
         Dim men = OpenPatient(2)
         Try
+            SelectCh(men, 1, 1)
+            Assert.Contains("[E0039]", Screens.Click(men, "btn024MEN010F010"))
             SelectCh(men, 1, 2)
             Screens.Click(men, "btn024MEN010F010")
             Dim renum = Screens.WaitForm(Of MEN.MEN010F040)()
