@@ -63,3 +63,6 @@ INSERT INTO MTM_DEATH_LCT (DEATH_LCT_CD, DEATH_LCT_RNM, FIXED_CD) VALUES ('1', '
 -- 手術医師区分 (FIXED_CD 1 = 既定の区分、clsComboCom.Enum_FixedCdOpeDoc.eDefRow)
 INSERT INTO MTM_OPE_DOCTOR_DIV (OPE_DOCTOR_DIV_CD, OPE_DOCTOR_DIV_NM, OPE_DOCTOR_DIV_RNM, FIXED_CD) VALUES
  ('1', '術者', '術者', '1'), ('2', '助手', '助手', NULL);
+-- 医療費項目 (MEN020F030 は名称のある項目の欄だけを出す。TOTAL_OBJECT_FLG -1 = 合計の対象)
+INSERT INTO MTM_MED_COST_ITM (MED_COST_CD, MED_COST_NM, TOTAL_OBJECT_FLG) VALUES
+ ('01', '入院料', -1), ('02', '投薬・注射', -1), ('03', '室料差額', 0);

@@ -18,6 +18,17 @@ Namespace XSP
             Return clsCom.execDelKey(db, "MTI_MED_COST_DETAILS", pPatientNo)
         End Function
 
+        ''' <summary>１患者分のうち、日付が期間内のものを削除する</summary>
+        ''' <param name="pDateSt">期間の開始日 (日付の文字列)</param>
+        ''' <param name="pDateEd">期間の終了日 (日付の文字列)</param>
+        ''' <returns>削除件数</returns>
+        Public Function execDelMedCostDetailsBetween(ByVal db As XCM.clsDB, ByVal pPatientNo As String, _
+                                                     ByVal pDateSt As String, ByVal pDateEd As String) As Integer
+            Return clsCom.execSQL(db, "DELETE FROM MTI_MED_COST_DETAILS WHERE PATIENT_NO = @PATIENT_NO" & _
+                " AND MED_COST_DATE BETWEEN @DATE_ST AND @DATE_ED", _
+                "@PATIENT_NO", pPatientNo, "@DATE_ST", CDate(pDateSt), "@DATE_ED", CDate(pDateEd))
+        End Function
+
         ''' <summary>
         ''' １件追加する
         ''' </summary>
