@@ -52,6 +52,15 @@ Public NotInheritable Class Screens
                  End Sub)
     End Sub
 
+    ''' <summary>ボタンをクリックする。出たメッセージボックスには answer で答え、そのメッセージ (タイトル|本文) を返す (出なければ Nothing)</summary>
+    Public Shared Function Click(ByVal f As Form, ByVal button As String, Optional ByVal answer As DialogResult = DialogResult.OK) As String
+        Return OnUi(f, Function()
+                           Dim shown = Dialogs.Answer(answer)
+                           DirectCast(f.Controls.Find(button, True)(0), Button).PerformClick()
+                           Return shown()
+                       End Function)
+    End Function
+
     ''' <summary>一覧 (BT_MultiRow) の行数と、行のコントロールの文字</summary>
     Public Shared Function ListRows(ByVal f As Form, ByVal list As String) As Integer
         Return OnUi(f, Function() DirectCast(f.Controls.Find(list, True)(0), XCM.BT_MultiRow).RowCount)

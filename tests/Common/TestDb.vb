@@ -57,6 +57,8 @@ Public NotInheritable Class TestDb
         For Each s In testSql
             Exec(s)
         Next
+        ' 環境マスタはプログラムが一度だけ読むので、テストの行を入れた後で読み直す
+        XCM.clsSysMst.ctlEnvData.Load()
     End Sub
 
     ''' <summary>文をプログラムと同じ clsDB (SQL Server の代役) で実行する。値は @p0, @p1 … に順に入る</summary>
