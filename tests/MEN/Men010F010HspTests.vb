@@ -201,7 +201,7 @@ Public Class Men010F010HspTests
     End Sub
 
     <Fact>
-    Public Sub 入退院の削除はその入退院の行をすべての表から消し_他の入退院は残す()
+    Public Sub 入退院の削除はその入退院の行をすべての表から消し_他の入退院は残し_死亡退院なら死亡情報も消す()
         Dim rows As New List(Of String)
         For Each t In {"MTI_DOCTOR|DOCTOR_SERIAL_NO", "MTI_OTHER_DEPT", "MTI_ASST1", "MTI_ASST2", "MTI_CB", "MTI_INSPECT", "MTI_WARD|WARD_SERIAL_NO", "MTI_DISEASE|DISEASE_SERIAL_NO",
                        "MTI_OPE|OPE_SERIAL_NO", "MTI_OPE_DOCTOR|OPE_SERIAL_NO, OPE_DOCTOR_SERIAL_NO", "MTI_CARE|CARE_SERIAL_NO", "MTI_TEST|TEST_SERIAL_NO",
@@ -215,6 +215,9 @@ Public Class Men010F010HspTests
         rows.Add("INSERT INTO MTI_LENDITM (PATIENT_NO, HSP_HISTORY_NO, CH_NO) VALUES ('" & P & "', 0, 0), ('" & P & "', 1, 0), ('" & P & "', 2, 0)")
         rows.Add("INSERT INTO MTI_LEND (PATIENT_NO, HSP_HISTORY_NO, CH_NO, LENDSERIAL_NO) VALUES ('" & P & "', 1, 0, 1), ('" & P & "', 2, 0, 1)")
         rows.Add("INSERT INTO MTI_DPC (PATIENT_NO, HSP_DT, DEPT_CD, MODEL_YEAR, HSP_HISTORY_NO) VALUES ('" & P & "', '2024-04-01', '001', '2014000', 1), ('" & P & "', '2024-06-01', '002', '2014000', 2)")
+        '入退院2 は死亡退院 (主科の終了転帰が死亡)
+        rows.Add("UPDATE MTI_CH SET END_OUTCOME_CD = '03' WHERE PATIENT_NO = '" & P & "' AND HSP_HISTORY_NO = 2")
+        rows.Add("INSERT INTO MTI_DEATH (PATIENT_NO, DEATH_DT, DEATH_LCT_CD) VALUES ('" & P & "', '2024-06-20', '1')")
         ResetData(rows.ToArray())
         Dim tables = {"MTI_HSP", "MTI_CH", "MTI_DOCTOR", "MTI_WARD", "MTI_MED_COST", "MTI_OTHER_DEPT", "MTI_DISEASE", "MTI_OPE", "MTI_OPE_DOCTOR", "MTI_CARE", "MTI_TEST",
                       "MTI_ASST1", "MTI_ASST2", "MTI_CB", "MTI_CB_CHILD", "MTI_CB_SB", "MTI_EMERGENCY", "MTI_PATH", "MTI_LENDITM", "MTI_LEND", "MTI_INSPECT", "MTI_DPC"}
@@ -225,9 +228,48 @@ Public Class Men010F010HspTests
             Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount = 1)
             Assert.Empty(tables.Where(Function(t) Count(t, 2) > 0))
             Assert.Empty(tables.Where(Function(t) Count(t, 1) = 0))
+            '死亡退院の入退院が無くなったので死亡情報を消し、最終退院日は残った入退院の退院日
+            Assert.Equal(0, Convert.ToInt32(TestDb.Scalar("SELECT COUNT(*) FROM MTI_DEATH WHERE PATIENT_NO = '" & P & "'")))
+            Assert.Equal(#4/10/2024#, TestDb.Scalar("SELECT LASTLEFTHSP_DT FROM XTI_BASICINFO WHERE PATIENT_NO = '" & P & "'"))
         Finally
             Screens.EndProgram(men, th)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub DPC選択は様式年のDPC情報を一覧し_選んだ行を削除し_複写はこの入退院の行を作って入力画面を開く()
+        ' 入退院1 (4月) の DPC 情報が内科・小児科の2件、これから入退院2 (6月 外科) の DPC 情報を作る
+        ResetData("INSERT INTO MTI_DPC (PATIENT_NO, HSP_HISTORY_NO, HSP_DT, OUT_HSP_DT, DEPT_CD, MODEL_YEAR, DPC_002) VALUES " &
+                  "('" & P & "', 1, '2024-04-01', '2024-04-10', '001', '2014000', '64'), ('" & P & "', 1, '2024-04-01', '2024-04-10', '003', '2014000', '70')")
+        Dim dpc = Function() String.Join(" ", TestDb.Query("SELECT HSP_HISTORY_NO, CONVERT(varchar, HSP_DT, 111), DEPT_CD, MODEL_YEAR, DPC_002 FROM MTI_DPC WHERE PATIENT_NO = '" & P & "' ORDER BY HSP_DT, DEPT_CD").
+                                           Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray)))
+        Dim listed As String() = Nothing, shown As New List(Of String), entry As String = Nothing, closed As Boolean
+        LookupOwner.Run(Function() New MEN.MEN020F070(MEN.MEN000F010.Enum_ExeMode.eEntry, P, 2, "2024/06/01", "2024/06/20", "002", "2014", 0),
+                                  Sub(f)
+                                      Dim dgv = LookupOwner.Ctl(Of DataGridView)(f, "dgv001MEN020F070")
+                                      listed = LookupOwner.Column(f, "dgv001MEN020F070", "DEPT_CD")
+                                      dgv.CurrentCell = dgv.Rows(1).Cells(1)
+                                      Dim ans = Dialogs.Answer(DialogResult.Yes)
+                                      f.F5KeyProc()
+                                      shown.Add(ans())
+                                      dgv.CurrentCell = dgv.Rows(0).Cells(1)
+                                      ans = Dialogs.Answer(DialogResult.Yes)
+                                      f.F6KeyProc()
+                                      shown.Add(ans())
+                                      Dialogs.Pump()
+                                      Dim ent = Application.OpenForms.OfType(Of MEN.MEN130F050)().Single()
+                                      entry = ent.HspHistoryNo & "," & ent.Controls.Find("num032MEN130F050", True)(0).Text
+                                      '入力画面が閉じると DPC 選択も閉じる
+                                      ent.Close()
+                                      Dialogs.Pump()
+                                      closed = f.IsDisposed
+                                  End Sub)
+        Assert.Equal({"001", "003"}, listed)
+        Assert.All(shown, Sub(m) Assert.Contains("[Q0005]", m))
+        Assert.Equal("1,2024/04/01,001,2014000,64 2,2024/06/01,002,2014000,64", dpc())
+        '複写した行を様式年 2014 の入力画面で開く
+        Assert.Equal("2,64", entry)
+        Assert.True(closed)
     End Sub
 
     <Fact>
