@@ -17,7 +17,7 @@ Partial Public Class MEN020F010
             Call setHspInfo()
             '科歴情報
             Call setChInfo()
-            ' The tables below are read in Load only when their flag is set.
+            ' 病名・手術・補足項目はロードで読んだ場合だけ表示する
             If bDispDisease Then
                 '病名情報
                 Call setDisease()
