@@ -1,9 +1,9 @@
 -- 診療情報の画面 (MEN040F010～MEN120F010: 病名・手術・処置・検査・補足項目・分娩・救命救急・クリニカルパス) が開いて行を入れるのに要るマスタの行 (最小限)
 -- 辞書 (ICD10 の病名マスタ MTM_DISEASE、ICD9CM の手術名マスタ MTM_OPE_NM) は置かない (テストデータは tests/ に置く)。
 
--- 病名区分 (FIXED_CD 1 = 主病名、clsMENConst.Enum_DISEASE_FIXED_DIV.eMainDisease)
+-- 病名区分 (FIXED_CD 1 = 主病名 (clsMENConst.Enum_DISEASE_FIXED_DIV.eMainDisease、一行目の既定)、9 = 二行目からの既定 (clsMENCOMMON.selectCodeKbnDefIndex))
 INSERT INTO MTM_DISEASE_DIV (DISEASE_DIV_CD, DISEASE_DIV_NM, DISEASE_DIV_RNM, DSPORDER, FIXED_CD) VALUES
- ('1', '主病名', '主', 1, '1'), ('2', '副病名', '副', 2, '2');
+ ('1', '主病名', '主', 1, '1'), ('2', '副病名', '副', 2, '9');
 -- 病名の転帰
 INSERT INTO MTM_DISEASE_OUTCOME (DISEASE_OUTCOME_CD, DISEASE_OUTCOME_NM, DISEASE_OUTCOME_RNM, FIXED_CD) VALUES
  ('1', '治癒', '治癒', '1'), ('2', '軽快', '軽快', '2'), ('3', '死亡', '死亡', '3');

@@ -97,6 +97,33 @@ Public Class ClinicalTests
     End Sub
 
     <Fact>
+    Public Sub 病名_マスタよりで病名マスタ検索から選んだ病名が行になり保存される()
+        ResetData("INSERT INTO MTM_DISEASE (ICD10_CD, MNG_DIV, MNG_NO, DISEASE_NM, DISEASE_KNM, NONDSP_FLG) VALUES ('E119', 'S', 2, '２型糖尿病', 'ニガタトウニョウビョウ', 0)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim ch = OpenCh(th, men)
+        Try
+            Screens.Press(ch, Keys.Shift Or Keys.F1)
+            Dim frm = Screens.WaitForm(Of MEN.MEN040F010)()
+            Screens.Click(frm, "btn008MEN000F010")
+            Dim xsp = Screens.WaitForm(Of XSP.XSP110F010)()
+            xsp.Invoke(Sub()
+                           Dim dgv = DirectCast(xsp.Controls.Find("dgv012XSP110F010", True)(0), DataGridView)
+                           For Each r As DataGridViewRow In dgv.Rows
+                               r.Selected = True
+                           Next
+                       End Sub)
+            Screens.Press(xsp, Keys.F7)
+            Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso DirectCast(f.Controls.Find("dgv001MEN040F010", True)(0), DataGridView).Rows.Count = 2)
+            Screens.Press(frm, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN040F010)().Any())
+            Assert.Equal({"E119", "I10"}, TestDb.Query("SELECT ICD10_CD FROM MTI_DISEASE WHERE PATIENT_NO = @p0 ORDER BY DISEASE_SERIAL_NO", P).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+            Assert.Equal(2, Count("DISEASE_COUNT"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub 手術_SF2で開き行を入れてF12で科歴へ戻ると保存され件数が出る()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
