@@ -258,6 +258,34 @@ Public Class ClinicalTests
     End Sub
 
     <Fact>
+    Public Sub 分娩_死産のボタンで死産情報を入れると児の死産として保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim ch = OpenCh(th, men)
+        Try
+            Screens.Press(ch, Keys.Shift Or Keys.F7)
+            Dim frm = Screens.WaitForm(Of MEN.MEN100F010)()
+            Enter(frm, "dte014MEN100F010", "2024/04/05")
+            Enter(frm, "cmb052MEN100F010", "1")
+            frm.Invoke(Sub() DirectCast(frm.Controls.Find("chk081MEN100F010", True)(0), CheckBox).Checked = True)
+            Screens.Click(frm, "btn082MEN100F010")
+            Dim sb = Screens.WaitForm(Of MEN.MEN100F020)()
+            Enter(sb, "txt034MEN100F020", "S001")
+            Enter(sb, "dte036MEN100F020", "2024/04/05")
+            Enter(sb, "cmb042MEN100F020", "1")
+            Screens.Press(sb, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN100F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN100F020)().Any())
+            Assert.True(Screens.OnUi(frm, Function() DirectCast(frm.Controls.Find("chk081MEN100F010", True)(0), CheckBox).Checked))
+            Screens.Press(frm, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN100F010)().Any())
+            Assert.Equal({"1", "S001", "1"}, TestDb.Query("SELECT CB_SERIAL_NO, SB_NO, SB_LCT FROM MTI_CB_SB WHERE PATIENT_NO = @p0", P).Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
+            Assert.Equal("-1", CStr(TestDb.Scalar("SELECT STILLBIRTH FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub 救命救急_SF8で開き入室を入れてF12で科歴へ戻ると保存され件数が出る()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
