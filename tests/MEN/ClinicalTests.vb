@@ -44,6 +44,16 @@ Public Class ClinicalTests
                         End Function)
     End Sub
 
+    ''' <summary>検索の画面 (XSP) で一覧の行をすべて選び F7 で返す</summary>
+    Private Shared Sub SelectAll(ByVal f As Form, ByVal grid As String)
+        f.Invoke(Sub()
+                     For Each r As DataGridViewRow In DirectCast(f.Controls.Find(grid, True)(0), DataGridView).Rows
+                         r.Selected = True
+                     Next
+                 End Sub)
+        Screens.Press(f, Keys.F7)
+    End Sub
+
     Private Shared Function Count(ByVal col As String) As Integer
         Return CInt(TestDb.Scalar("SELECT " & col & " FROM MTI_CH WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 1 AND CH_NO = 1", P))
     End Function
@@ -106,13 +116,7 @@ Public Class ClinicalTests
             Dim frm = Screens.WaitForm(Of MEN.MEN040F010)()
             Screens.Click(frm, "btn008MEN000F010")
             Dim xsp = Screens.WaitForm(Of XSP.XSP110F010)()
-            xsp.Invoke(Sub()
-                           Dim dgv = DirectCast(xsp.Controls.Find("dgv012XSP110F010", True)(0), DataGridView)
-                           For Each r As DataGridViewRow In dgv.Rows
-                               r.Selected = True
-                           Next
-                       End Sub)
-            Screens.Press(xsp, Keys.F7)
+            SelectAll(xsp, "dgv012XSP110F010")
             Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso DirectCast(f.Controls.Find("dgv001MEN040F010", True)(0), DataGridView).Rows.Count = 2)
             Screens.Press(frm, Keys.F12)
             Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN040F010)().Any())
@@ -326,6 +330,46 @@ Public Class ClinicalTests
             Assert.Equal({"1", "P01", "2024/04/02", "2024/04/08"}, dt.Rows(0).ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))).ToArray())
             Assert.Equal(1, Count("PATH_COUNT"))
             Assert.Equal("ｸﾘﾆｶﾙﾊﾟｽ<1>", Screens.TextOf(ch, "btn076MEN030F010"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 手術_マスタよりで手術名マスタ検索から選んだ手術が行になり保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim ch = OpenCh(th, men)
+        Try
+            Screens.Press(ch, Keys.Shift Or Keys.F2)
+            Dim frm = Screens.WaitForm(Of MEN.MEN050F010)()
+            Screens.Click(frm, "btn008MEN000F010")
+            SelectAll(Screens.WaitForm(Of XSP.XSP140F010)(), "dgv008XSP140F010")
+            Screens.WaitForm(Of MEN.MEN050F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP140F010)().Any())
+            Enter(frm, "dte017MEN050F010", "2024/04/02")
+            Screens.Press(frm, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN050F010)().Any())
+            Assert.Equal({"1", "4701", "腹腔鏡下虫垂切除術"}, TestDb.Query("SELECT OPE_DIV, ICD9CM_CD, OPE_NM FROM MTI_OPE WHERE PATIENT_NO = @p0", P).Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub クリニカルパス_マスタよりでパスマスタから選んだパスが行になり保存される()
+        ResetData("INSERT INTO MTM_PATH (PATH_CD, PATH_NM) VALUES ('P01', '虫垂切除パス'), ('P02', '胆摘パス')")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim ch = OpenCh(th, men)
+        Try
+            ch.Invoke(Sub() DirectCast(ch.Controls.Find("btn076MEN030F010", True)(0), Button).PerformClick())
+            Dim frm = Screens.WaitForm(Of MEN.MEN120F010)()
+            Screens.Click(frm, "btn008MEN000F010")
+            SelectAll(Screens.WaitForm(Of XSP.XSP200F010)(), "dgv008XSP200F010")
+            Screens.WaitForm(Of MEN.MEN120F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP200F010)().Any())
+            Screens.Press(frm, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN120F010)().Any())
+            Assert.Equal({"P01", "P02"}, TestDb.Query("SELECT PATH_CD FROM MTI_PATH WHERE PATIENT_NO = @p0 ORDER BY PATH_SERIAL_NO", P).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+            Assert.Equal("ｸﾘﾆｶﾙﾊﾟｽ<2>", Screens.TextOf(ch, "btn076MEN030F010"))
         Finally
             Screens.EndProgram(men, th)
         End Try

@@ -100,54 +100,49 @@ Namespace XSP
         End Function
 
         ''' <summary>
-        ''' コンボボックスで値 (ValueMember、無ければ先頭の列) が一致する項目を選ぶ (無ければ未選択)
+        ''' コンボボックスで値 (ValueMember、無ければ先頭の列) が一致する項目を選ぶ (無ければ表示の列 (コードを表示するコンボ) で探し、それも無ければ未選択)
         ''' </summary>
         ''' <param name="pCmb">コンボボックス</param>
         ''' <param name="pValue">値 (Nothing は未選択)</param>
         Public Sub setComboValue(ByVal pCmb As ComboBox, ByVal pValue As Object)
-            setComboValues(pCmb, New Object() {pValue})
+            Dim idx As Integer = findComboIndex(pCmb, New Object() {pValue}, New String() {pCmb.ValueMember})
+            If idx < 0 AndAlso pCmb.DisplayMember <> pCmb.ValueMember Then idx = findComboIndex(pCmb, New Object() {pValue}, New String() {pCmb.DisplayMember})
+            pCmb.SelectedIndex = idx
         End Sub
 
         ''' <summary>
-        ''' コンボボックスで先頭から順の列 (ICD9CM コード・管理記号・管理番号など) がすべて一致する項目を選ぶ
+        ''' コンボボックスでコード (表示の列 DisplayMember)・管理記号 (MNG_DIV)・管理番号 (MNG_NO) がすべて一致する項目を選ぶ
         ''' </summary>
         Public Sub setManyValueComboValue(ByVal pCmb As ComboBox, ByVal pValue1 As String, ByVal pValue2 As String, _
                                           ByVal pValue3 As String)
-            setComboValues(pCmb, New Object() {pValue1, pValue2, pValue3})
+            pCmb.SelectedIndex = findComboIndex(pCmb, New Object() {pValue1, pValue2, pValue3}, New String() {pCmb.DisplayMember, "MNG_DIV", "MNG_NO"})
         End Sub
 
-        ''' <summary>値の並びが一致する項目を選ぶ (比較は文字列で)</summary>
-        Private Sub setComboValues(ByVal pCmb As ComboBox, ByVal pValues() As Object)
-            Dim idx As Integer = -1
-            If pValues(0) IsNot Nothing AndAlso Not IsDBNull(pValues(0)) Then
-                For i As Integer = 0 To pCmb.Items.Count - 1
-                    Dim item As Object = pCmb.Items(i)
-                    Dim drv As DataRowView = TryCast(item, DataRowView)
-                    Dim hit As Boolean = True
-                    For j As Integer = 0 To pValues.Length - 1
-                        Dim v As Object
-                        If drv Is Nothing Then
-                            v = item
-                        ElseIf j = 0 AndAlso Not String.IsNullOrEmpty(pCmb.ValueMember) AndAlso drv.Row.Table.Columns.Contains(pCmb.ValueMember) Then
-                            v = drv(pCmb.ValueMember)
-                        ElseIf j < drv.Row.Table.Columns.Count Then
-                            v = drv(j)
-                        Else
-                            v = Nothing
-                        End If
-                        If v Is Nothing OrElse Not String.Equals(v.ToString(), Convert.ToString(pValues(j)), StringComparison.Ordinal) Then
-                            hit = False
-                            Exit For
-                        End If
-                    Next
-                    If hit Then
-                        idx = i
+        ''' <summary>値の並びが列の並びと一致する項目の位置 (比較は文字列で、列名が空なら先頭の列。無ければ -1)</summary>
+        Private Function findComboIndex(ByVal pCmb As ComboBox, ByVal pValues() As Object, ByVal pColumns() As String) As Integer
+            If pValues(0) Is Nothing OrElse IsDBNull(pValues(0)) Then Return -1
+            For i As Integer = 0 To pCmb.Items.Count - 1
+                Dim item As Object = pCmb.Items(i)
+                Dim drv As DataRowView = TryCast(item, DataRowView)
+                Dim hit As Boolean = True
+                For j As Integer = 0 To pValues.Length - 1
+                    Dim v As Object = Nothing
+                    If drv Is Nothing Then
+                        v = item
+                    ElseIf String.IsNullOrEmpty(pColumns(j)) Then
+                        v = drv(0)
+                    ElseIf drv.Row.Table.Columns.Contains(pColumns(j)) Then
+                        v = drv(pColumns(j))
+                    End If
+                    If v Is Nothing OrElse Not String.Equals(v.ToString(), Convert.ToString(pValues(j)), StringComparison.Ordinal) Then
+                        hit = False
                         Exit For
                     End If
                 Next
-            End If
-            pCmb.SelectedIndex = idx
-        End Sub
+                If hit Then Return i
+            Next
+            Return -1
+        End Function
 
         ''' <summary>
         ''' 帳票ファイル名を帳票フォルダ (設定 ReportDir) のフルパスにする
