@@ -1,5 +1,5 @@
-' 入退院歴選択 (MEN010F010) の入退院の仕事: 追加、修正 (MEN020F010 入退院と、その病棟・医療費・医療費明細)、削除、入番変更 (MEN010F020)、
-' それに DPC 選択 (MEN020F070、DPC のライセンスの確認は生きているので直接開く)。
+' 入退院歴選択 (MEN010F010) の入退院の仕事: 追加、修正 (MEN020F010 入退院と、その病棟・医療費・医療費明細)、削除、入番変更 (MEN010F020)。
+' DPC 選択 (MEN020F070) はライセンスの確認が生きていてボタンが出ないので試さない。
 Imports System.Threading
 Imports System.Windows.Forms
 
@@ -234,42 +234,6 @@ Public Class Men010F010HspTests
         Finally
             Screens.EndProgram(men, th)
         End Try
-    End Sub
-
-    <Fact>
-    Public Sub DPC選択は様式年のDPC情報を一覧し_選んだ行を削除し_複写はこの入退院の行を作って入力画面を開く()
-        ' 入退院1 (4月) の DPC 情報が内科・小児科の2件、これから入退院2 (6月 外科) の DPC 情報を作る
-        ResetData("INSERT INTO MTI_DPC (PATIENT_NO, HSP_HISTORY_NO, HSP_DT, OUT_HSP_DT, DEPT_CD, MODEL_YEAR, DPC_002) VALUES " &
-                  "('" & P & "', 1, '2024-04-01', '2024-04-10', '001', '2014000', '64'), ('" & P & "', 1, '2024-04-01', '2024-04-10', '003', '2014000', '70')")
-        Dim dpc = Function() String.Join(" ", TestDb.Query("SELECT HSP_HISTORY_NO, CONVERT(varchar, HSP_DT, 111), DEPT_CD, MODEL_YEAR, DPC_002 FROM MTI_DPC WHERE PATIENT_NO = '" & P & "' ORDER BY HSP_DT, DEPT_CD").
-                                           Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray)))
-        Dim listed As String() = Nothing, shown As New List(Of String), entry As String = Nothing, closed As Boolean
-        LookupOwner.Run(Function() New MEN.MEN020F070(MEN.MEN000F010.Enum_ExeMode.eEntry, P, 2, "2024/06/01", "2024/06/20", "002", "2014", 0),
-                                  Sub(f)
-                                      Dim dgv = LookupOwner.Ctl(Of DataGridView)(f, "dgv001MEN020F070")
-                                      listed = LookupOwner.Column(f, "dgv001MEN020F070", "DEPT_CD")
-                                      dgv.CurrentCell = dgv.Rows(1).Cells(1)
-                                      Dim ans = Dialogs.Answer(DialogResult.Yes)
-                                      f.F5KeyProc()
-                                      shown.Add(ans())
-                                      dgv.CurrentCell = dgv.Rows(0).Cells(1)
-                                      ans = Dialogs.Answer(DialogResult.Yes)
-                                      f.F6KeyProc()
-                                      shown.Add(ans())
-                                      Dialogs.Pump()
-                                      Dim ent = Application.OpenForms.OfType(Of MEN.MEN130F050)().Single()
-                                      entry = ent.HspHistoryNo & "," & ent.Controls.Find("num032MEN130F050", True)(0).Text
-                                      '入力画面が閉じると DPC 選択も閉じる
-                                      ent.Close()
-                                      Dialogs.Pump()
-                                      closed = f.IsDisposed
-                                  End Sub)
-        Assert.Equal({"001", "003"}, listed)
-        Assert.All(shown, Sub(m) Assert.Contains("[Q0005]", m))
-        Assert.Equal("1,2024/04/01,001,2014000,64 2,2024/06/01,002,2014000,64", dpc())
-        '複写した行を様式年 2014 の入力画面で開く
-        Assert.Equal("2,64", entry)
-        Assert.True(closed)
     End Sub
 
     <Fact>

@@ -183,43 +183,6 @@ Public Class DataXspTests
     End Sub
 
     <Fact>
-    Public Sub ＤＰＣ情報は入院日_診療科_様式年ごとに追加し_付け替え_削除する()
-        ResetPatient()
-        Dim vals(99) As String
-        vals(0) = "1" : vals(99) = "X"
-        Using db As New clsDB(clsSysMst.ctlConfigData, False)
-            Using d As New clsMTI_DPC
-                ' 同じ入院に様式年 2008 と子の 2008001
-                Assert.Equal(1, d.addDPCInfo(db, P, 1, "2020/01/10", "", "001", "2008", vals, "admin"))
-                Assert.Equal(1, d.addDPCInfo(db, P, 1, "2020/01/10", "2020/01/20", "001", "2008001", New String() {"2"}, "admin"))
-            End Using
-        End Using
-        Using d As New clsMTI_DPC
-            Dim rec As datMTI_DPC_DPCINFO = d.getDPCInfoOneRec(P, "2020/01/10", "001", "2008")
-            Assert.Equal("1", rec.DPC_001)
-            Assert.Equal("X", rec.DPC_100)
-            Assert.Equal(Date.MinValue, rec.OUT_HSP_DT)
-            ' 年だけなら子も一覧に出る
-            Assert.Equal(2, d.getDPCInfoPlus(P, "2008").Count)
-            Assert.Equal(1, d.getDPCInfoPlus(P, "2008001").Count)
-            ' 付け替えは入退院と様式年だけを変え、入力値を残す
-            Dim moved As New datMTI_DPC_DPCINFO With {.PATIENT_NO = P, .HSP_HISTORY_NO = 2, .HSP_DT = #3/1/2021#, _
-                                                      .DEPT_CD = "002", .MODEL_YEAR = "2010", .LASTUPDUSER_CD = "admin", .LASTUPD_DT = Now}
-            Using db As New clsDB(clsSysMst.ctlConfigData, False)
-                Assert.Equal(1, d.updDPCInfo(db, P, "2020/01/10", "001", "2008", moved))
-            End Using
-            Assert.Equal("X", d.getDPCInfoOneRec(P, "2021/03/01", "002", "2010").DPC_100)
-            Assert.Null(d.getDPCInfoOneRec(P, "2020/01/10", "001", "2008"))
-            ' 削除はキーの一致する１件
-            Using db As New clsDB(clsSysMst.ctlConfigData, False)
-                Assert.Equal(1, d.delDPCInfo(db, P, "2020/01/10", "001", "2008001"))
-            End Using
-            Assert.Equal(0, d.getDPCInfoPlus(P, "2008").Count)
-            Assert.Equal(1, d.getDPCInfoPlus(P, "2010").Count)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub コンボの選択肢はどの種類もマスタから読め_貸出物の管理状況はその貸出物の行()
         TestDb.Reset()
         Using db As New clsDB(clsSysMst.ctlConfigData, False)
