@@ -293,10 +293,8 @@ Public Class MEN040F020
 
                 'データグリッビュー上選択されている行について、入院歴№を退避
                 If .CurrentRow IsNot Nothing AndAlso .CurrentRow.Index > -1 Then
-                    ' Cells(1) is chosen by Columns index. DisplayIndex changes in setHistoryList
-                    ' do not move it, but reordering the designer columns would. CInt throws on
-                    ' DBNull or non-numeric text.
-                    pSelectHistoryNo = CInt(.Rows(.CurrentRow.Index).Cells(1).Value)
+                    ' CInt throws on DBNull or non-numeric text.
+                    pSelectHistoryNo = CInt(.Rows(.CurrentRow.Index).Cells("c01003MEN040F020").Value)
                 End If
 
             End With
@@ -327,10 +325,8 @@ Public Class MEN040F020
 
                 'データグリッビュー上選択されている行について、科番を退避
                 If .CurrentRow IsNot Nothing AndAlso .CurrentRow.Index > -1 Then
-                    ' Cells(2) is chosen by Columns index. DisplayIndex changes in setChList do
-                    ' not move it, but reordering the designer columns would. CInt throws on
-                    ' DBNull or non-numeric text.
-                    pSelectChNo = CInt(.Rows(.CurrentRow.Index).Cells(2).Value)
+                    ' CInt throws on DBNull or non-numeric text.
+                    pSelectChNo = CInt(.Rows(.CurrentRow.Index).Cells("c01005MEN040F020").Value)
                 End If
 
             End With
@@ -417,7 +413,7 @@ Public Class MEN040F020
                     ' With no rows, pSelectHistoryNo stays 0, so setChList then matches only CH
                     ' rows whose admission number is 0.
                     .Rows(0).Selected = True
-                    pSelectHistoryNo = CInt(.Rows(.CurrentRow.Index).Cells(1).Value)
+                    pSelectHistoryNo = CInt(.Rows(.CurrentRow.Index).Cells("c01003MEN040F020").Value)
                 End If
 
                 '入院歴情報ＤＧＶの列を表示/非表示、並び順を設定
@@ -478,7 +474,7 @@ Public Class MEN040F020
                     ' With no rows, pSelectChNo keeps its previous value. setDiseaseList then uses
                     ' it together with the new admission number.
                     .Rows(0).Selected = True
-                    pSelectChNo = CInt(.Rows(.CurrentRow.Index).Cells(2).Value)
+                    pSelectChNo = CInt(.Rows(.CurrentRow.Index).Cells("c01005MEN040F020").Value)
                 End If
 
                 '科歴情報ＤＧＶの列を表示/非表示、並び順を設定

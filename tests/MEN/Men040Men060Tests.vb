@@ -1,0 +1,98 @@
+' 病名 (MEN040F010) と治療処置 (MEN060F010) の画面の仕事: 過去よりの複写、行の操作、名称検索、修飾語、マスタ登録。
+' 画面は MEN010F010 の科歴一覧から F4 で開いた科歴 (MEN030F010) を経て、Shift+F1 / Shift+F3 で開く。
+' 患者は入退院が2件: 1件目 (過去) の科歴に病名と処置があり、2件目 (今回) の科歴を開く。
+Imports System.Windows.Forms
+
+Public Class Men040Men060Tests
+
+    Private Const P As String = "0000001234"
+
+    ''' <summary>テストのデータ: 女性の患者1人、過去の入退院 (病名・処置あり) と今回の入退院、それぞれ科歴1件、辞書の行</summary>
+    Private Shared Sub ResetData(ParamArray more() As String)
+        Dim sql As New List(Of String) From {
+            "INSERT INTO XTI_BASICINFO (PATIENT_NO, PATIENT_NM, PATIENT_KNM, GENDER_CD, BIRTH_DT) VALUES ('" & P & "', '試験　花子', 'シケン　ハナコ', '2', '1980-04-01')",
+            "INSERT INTO MTM_DISEASE (ICD10_CD, MNG_DIV, MNG_NO, DISEASE_NM, DISEASE_KNM, NONDSP_FLG) VALUES ('I10', 'S', 1, '本態性高血圧症', 'ホンタイセイコウケツアツショウ', 0), ('E119', 'S', 2, '２型糖尿病', 'ニガタトウニョウビョウ', 0)",
+            "INSERT INTO MTM_OPE_NM (MNG_DIV, MNG_NO, ICD9CM1_CD, OPE_KANJI, OPE_KNM, NONDSP_FLG) VALUES ('S', 2, '9904', '輸血', 'ユケツ', 0), ('S', 3, '9925', '化学療法', 'カガクリョウホウ', 0)",
+            "INSERT INTO MTI_DISEASE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE, DISEASE_MNG_DIV, DISEASE_MNG_NO) VALUES ('" & P & "', 1, 1, 1, '1', 'E119', '２型糖尿病', 'S', 2)",
+            "INSERT INTO MTI_CARE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, CARE_SERIAL_NO, CARE_DIV, ICD9CM_CD, CARE_NM, CARE_DT, MNG_DIV, MNG_NO) VALUES ('" & P & "', 1, 1, 1, '1', '9925', '化学療法', '2023-05-03', 'S', 3)"}
+        For Each h In {New With {.No = 1, .B = "B0001", .S = "2023-05-01", .E = "2023-05-10"}, New With {.No = 2, .B = "B0002", .S = "2024-04-01", .E = "2024-04-10"}}
+            sql.Add("INSERT INTO MTI_HSP (PATIENT_NO, HSP_HISTORY_NO, BYOREKI_NO, DEPT_CD, WARD_CD, HSP_DT, OUT_HSP_DT, HSP_DAYS) VALUES ('" & P & "', " & h.No & ", '" & h.B & "', '001', 1, '" & h.S & "', '" & h.E & "', 10)")
+            sql.Add("INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, BYOREKI_NO, DEPT_CD, WARD_CD, START_DT, END_DT, HSP_DAYS, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, REG_STATUS_CD," &
+                    " START_AGE, START_MONTH_AGE, START_DAY_AGE, END_AGE, END_MONTH_AGE, END_DAY_AGE, START_CNL_CD, END_CNL_CD, END_OUTCOME_CD, DISEASE_COUNT, CARE_COUNT)" &
+                    " VALUES ('" & P & "', " & h.No & ", 1, '" & h.B & "', '001', 1, '" & h.S & "', '" & h.E & "', 10, -1, -1, -1, '2', 43, 0, 0, 43, 0, 9, '02', '02', '01', " & (2 - h.No) & ", " & (2 - h.No) & ")")
+            sql.Add("INSERT INTO MTI_WARD (PATIENT_NO, HSP_HISTORY_NO, CH_NO, WARD_SERIAL_NO, MAIN_WARD_FLG, WARD_CD, WARD_DAYS, WARD_START_DT, WARD_END_DT) VALUES ('" & P & "', " & h.No & ", 1, 1, -1, 1, 10, '" & h.S & "', '" & h.E & "')")
+        Next
+        TestDb.Reset(sql.Concat(more).ToArray())
+    End Sub
+
+    ''' <summary>MEN をこの患者で起動し、今回の入退院の科歴を F4 で開き、Shift+key で病名・処置などの画面を開く</summary>
+    Private Shared Function Open(Of T As Form)(ByVal key As Keys, ByRef th As Threading.Thread, ByRef men As MEN.MEN010F010) As T
+        th = Screens.Start("MEN010F010", P)
+        men = Screens.WaitForm(Of MEN.MEN010F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount > 0)
+        Screens.Press(men, Keys.F4)
+        Dim ch = Screens.WaitForm(Of MEN.MEN030F010)()
+        Assert.Equal(2, ch.HspHistoryNo)
+        Screens.Press(ch, Keys.Shift Or key)
+        Return Screens.WaitForm(Of T)(Function(f) f.Enabled)
+    End Function
+
+    ''' <summary>F12 で科歴へ戻り (保存され)、その画面が閉じるのを待つ</summary>
+    Private Shared Sub Back(Of T As Form)(ByVal frm As T)
+        Screens.Press(frm, Keys.F12)
+        Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of T)().Any())
+    End Sub
+
+    ''' <summary>画面のコントロールに値を入れる (利用者が入力して次へ移るのと同じく、検証のイベントを通す)</summary>
+    Private Shared Sub Enter(ByVal f As Form, ByVal name As String, ByVal value As String)
+        Screens.OnUi(f, Function()
+                            Dim c = f.Controls.Find(name, True)(0)
+                            c.Focus()
+                            c.Text = value
+                            f.ValidateChildren()
+                            Return True
+                        End Function)
+    End Sub
+
+    Private Shared Function Rows(ByVal sql As String) As String()
+        Return TestDb.Query(sql, P).Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) CStr(x)))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub 病名_過去よりで過去の科歴の病名をF3で追加しF12で戻ると行になり保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            Screens.Click(frm, "btn009MEN000F010")
+            Dim past = Screens.WaitForm(Of MEN.MEN040F020)(Function(f) DirectCast(f.Controls.Find("dgv007MEN040F020", True)(0), DataGridView).Rows.Count = 1)
+            Screens.Press(past, Keys.F3)
+            Screens.Press(past, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN040F020)().Any())
+            Back(frm)
+            Assert.Equal({"1|E119|２型糖尿病"}, Rows("SELECT DISEASE_SERIAL_NO, ICD10_CD, DISEASE FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 治療処置_過去よりで過去の科歴の処置をF3で追加しF12で戻ると行になり保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN060F010)(Keys.F3, th, men)
+        Try
+            Screens.Click(frm, "btn009MEN000F010")
+            Dim past = Screens.WaitForm(Of MEN.MEN050F020)(Function(f) f.Enabled)
+            Screens.Press(past, Keys.F3)
+            Screens.Press(past, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN060F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN050F020)().Any())
+            '実施日は複写されない (今回の科歴の日を入れる)
+            Enter(frm, "dte012MEN060F010", "2024/04/03")
+            Back(frm)
+            Assert.Equal({"1|9925|化学療法"}, Rows("SELECT CARE_SERIAL_NO, ICD9CM_CD, CARE_NM FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+End Class
