@@ -95,4 +95,86 @@ Public Class Men040Men060Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 病名_下の行へ移りF5で削除しF12で戻ると残りの行が保存され件数が変わる()
+        ResetData("INSERT INTO MTI_DISEASE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE, DISEASE_MNG_DIV, DISEASE_MNG_NO) VALUES " &
+                  "('" & P & "', 2, 1, 1, '1', 'I10', '本態性高血圧症', 'S', 1), ('" & P & "', 2, 1, 2, '2', 'E119', '２型糖尿病', 'S', 2)",
+                  "UPDATE MTI_CH SET DISEASE_COUNT = 2 WHERE HSP_HISTORY_NO = 2")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            Assert.Equal("I10", Screens.TextOf(frm, "cmb013MEN040F010"))
+            Screens.Click(frm, "btn007MEN000F010")
+            Assert.Equal("E119", Screens.TextOf(frm, "cmb013MEN040F010"))
+            Assert.Contains("削除", Screens.Click(frm, "btn013MEN000F010", DialogResult.Yes))
+            Back(frm)
+            Assert.Equal({"I10"}, Rows("SELECT ICD10_CD FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+            Assert.Equal(1, CInt(TestDb.Scalar("SELECT DISEASE_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 病名_修飾語で修飾語マスタから選んだ修飾語が病名に付き保存される()
+        ResetData("INSERT INTO MTM_DISEASE_MDFR (CONNECT_POSITION_DIV, MDFR_NM) VALUES ('0', '左'), ('1', '疑い')")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            Enter(frm, "cmb013MEN040F010", "I10")
+            Screens.Click(frm, "btn029MEN040F010")
+            Dim xsp = Screens.WaitForm(Of XSP.XSP190F010)(Function(f) DirectCast(f.Controls.Find("dgv008XSP190F010", True)(0), DataGridView).Rows.Count = 2)
+            xsp.Invoke(Sub()
+                           For Each r As DataGridViewRow In DirectCast(xsp.Controls.Find("dgv008XSP190F010", True)(0), DataGridView).Rows
+                               r.Selected = CStr(DirectCast(r.DataBoundItem, DataRowView)("MDFR_NM")) = "疑い"
+                           Next
+                       End Sub)
+            Screens.Press(xsp, Keys.F7)
+            Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP190F010)().Any())
+            Assert.Equal("本態性高血圧症疑い", Screens.TextOf(frm, "txt016MEN040F010"))
+            Back(frm)
+            Assert.Equal({"I10|本態性高血圧症疑い"}, Rows("SELECT ICD10_CD, DISEASE FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 病名_前回の修飾語のボタンで修飾語が病名の前に付く()
+        ResetData("INSERT INTO XTI_LASTVALUE (USER_ID, FORM_ID, OBJECT_NM, LASTVALUE) VALUES ('admin', 'XSP190F010', 'MDFR1_BTN', '左'), ('admin', 'XSP190F010', 'MDFR1_CONPOSIDIV', '0')")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            Enter(frm, "cmb013MEN040F010", "I10")
+            Assert.Equal("左", Screens.TextOf(frm, "btn030MEN040F010"))
+            Screens.Click(frm, "btn030MEN040F010")
+            Assert.Equal("左本態性高血圧症", Screens.TextOf(frm, "txt016MEN040F010"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 治療処置_マスタよりで手術名マスタ検索から選んだ処置が行になり保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN060F010)(Keys.F3, th, men)
+        Try
+            Screens.Click(frm, "btn008MEN000F010")
+            Dim xsp = Screens.WaitForm(Of XSP.XSP140F010)()
+            xsp.Invoke(Sub()
+                           For Each r As DataGridViewRow In DirectCast(xsp.Controls.Find("dgv008XSP140F010", True)(0), DataGridView).Rows
+                               r.Selected = r.Cells.Cast(Of DataGridViewCell)().Any(Function(c) CStr(If(TypeOf c.Value Is DBNull, "", c.Value)) = "輸血")
+                           Next
+                       End Sub)
+            Screens.Press(xsp, Keys.F7)
+            Screens.WaitForm(Of MEN.MEN060F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP140F010)().Any())
+            Enter(frm, "dte012MEN060F010", "2024/04/03")
+            Back(frm)
+            Assert.Equal({"9904|輸血"}, Rows("SELECT ICD9CM_CD, CARE_NM FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
