@@ -177,4 +177,25 @@ Public Class Men040Men060Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 病名_マスタ登録で辞書Fの病名を病名マスタにUで登録し_行がその病名になり保存される()
+        ResetData("INSERT INTO MTM_DISEASE (ICD10_CD, MNG_DIV, MNG_NO, DISEASE_NM, DISEASE_KNM, NONDSP_FLG) VALUES ('I10', 'F', 5, '高血圧の疑い', 'コウケツアツノウタガイ', 0)",
+                  "INSERT INTO MTI_DISEASE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE, DISEASE_MNG_DIV, DISEASE_MNG_NO) VALUES ('" & P & "', 2, 1, 1, '1', 'I10', '高血圧の疑い', 'F', 5)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            Screens.Click(frm, "btn010MEN000F010")
+            Dim mst = Screens.WaitForm(Of MEN.MEN040F030)(Function(f) f.Enabled)
+            Enter(mst, "txt056MEN040F030", "高血圧疑い")
+            Enter(mst, "txt058MEN040F030", "コウケツアツウタガイ")
+            Screens.Press(mst, Keys.F3)
+            Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN040F030)().Any())
+            Back(frm)
+            Assert.Equal({"I10|高血圧疑い|コウケツアツウタガイ"}, Rows("SELECT ICD10_CD, DISEASE_NM, DISEASE_KNM FROM MTM_DISEASE WHERE MNG_DIV = 'U' AND @p0 IS NOT NULL"))
+            Assert.Equal({"I10|U"}, Rows("SELECT ICD10_CD, DISEASE_MNG_DIV FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
