@@ -198,4 +198,75 @@ Public Class Men040Men060Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 病名_F3で行を足し二つ目の病名を入れるとF12で二行が保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            Enter(frm, "cmb013MEN040F010", "I10")
+            Screens.Click(frm, "btn011MEN000F010")
+            Assert.Equal(2, Screens.OnUi(frm, Function() DirectCast(frm.Controls.Find("dgv001MEN040F010", True)(0), DataGridView).Rows.Count))
+            Enter(frm, "cmb013MEN040F010", "E119")
+            Back(frm)
+            Assert.Equal({"1|1|I10", "2|2|E119"}, Rows("SELECT DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY DISEASE_SERIAL_NO"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 病名_名称検索で病名の名前から探した病名が行に入る()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            '病名の欄に打つ (ICD10 が空のまま検証すると、上書きの設定では病名が消える)
+            frm.Invoke(Sub() frm.Controls.Find("txt016MEN040F010", True)(0).Text = "糖尿")
+            Screens.Click(frm, "btn017MEN040F010")
+            Dim xsp = Screens.WaitForm(Of XSP.XSP110F010)()
+            Assert.Equal(1, Screens.OnUi(xsp, Function() DirectCast(xsp.Controls.Find("dgv012XSP110F010", True)(0), DataGridView).Rows.Count))
+            xsp.Invoke(Sub() DirectCast(xsp.Controls.Find("dgv012XSP110F010", True)(0), DataGridView).Rows(0).Selected = True)
+            Screens.Press(xsp, Keys.F7)
+            Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP110F010)().Any())
+            Assert.Equal("E119", Screens.TextOf(frm, "cmb013MEN040F010"))
+            Back(frm)
+            Assert.Equal({"E119|２型糖尿病"}, Rows("SELECT ICD10_CD, DISEASE FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 治療処置_F6で行を複写しF12で戻ると二行が保存される()
+        ResetData("INSERT INTO MTI_CARE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, CARE_SERIAL_NO, CARE_DIV, ICD9CM_CD, CARE_NM, CARE_DT, MNG_DIV, MNG_NO) VALUES ('" & P & "', 2, 1, 1, '1', '9904', '輸血', '2024-04-03', 'S', 2)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN060F010)(Keys.F3, th, men)
+        Try
+            Assert.Contains("複写", Screens.Click(frm, "btn014MEN000F010", DialogResult.Yes))
+            Back(frm)
+            Assert.Equal({"1|9904|2024/04/03", "2|9904|2024/04/03"}, Rows("SELECT CARE_SERIAL_NO, ICD9CM_CD, DATE_FORMAT(CARE_DT, '%Y/%m/%d') FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY CARE_SERIAL_NO"))
+            Assert.Equal(2, CInt(TestDb.Scalar("SELECT CARE_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 治療処置_下の行を上へで入れ替えF12で戻ると入れ替えた順に保存される()
+        ResetData("INSERT INTO MTI_CARE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, CARE_SERIAL_NO, CARE_DIV, ICD9CM_CD, CARE_NM, CARE_DT, MNG_DIV, MNG_NO) VALUES " &
+                  "('" & P & "', 2, 1, 1, '1', '9904', '輸血', '2024-04-03', 'S', 2), ('" & P & "', 2, 1, 2, '1', '9925', '化学療法', '2024-04-03', 'S', 3)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN060F010)(Keys.F3, th, men)
+        Try
+            Screens.Click(frm, "btn007MEN000F010")
+            Assert.Equal("9925", Screens.TextOf(frm, "cmb006MEN060F010"))
+            Screens.Click(frm, "btn004MEN000F010")
+            Back(frm)
+            Assert.Equal({"1|9925", "2|9904"}, Rows("SELECT CARE_SERIAL_NO, ICD9CM_CD FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY CARE_SERIAL_NO"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
