@@ -1,0 +1,236 @@
+' 科歴の子画面 (補足項目・分娩・救命救急・クリニカルパス) の行の操作・計算・検索のボタン。
+' プログラムの入口から MEN010F010 を患者番号で開き、科歴 (F4) から Shift+Fn・ボタンで画面を開いて、利用者と同じくキーとボタンで操作する。
+' 画面は離れると (F12 で科歴へ) 保存する。
+Imports System.Windows.Forms
+
+Public Class Men080To120Tests
+
+    Private Const P As String = "0000001234"
+
+    ''' <summary>テストのデータ: 女性の患者1人、入退院1件、科歴1件</summary>
+    Private Shared Sub ResetData(ParamArray more() As String)
+        TestDb.Reset(
+            "INSERT INTO XTI_BASICINFO (PATIENT_NO, PATIENT_NM, PATIENT_KNM, GENDER_CD, BIRTH_DT) VALUES ('" & P & "', '試験　花子', 'シケン　ハナコ', '2', '1980-04-01')",
+            "INSERT INTO MTI_HSP (PATIENT_NO, HSP_HISTORY_NO, BYOREKI_NO, DEPT_CD, WARD_CD, HSP_DT, OUT_HSP_DT, HSP_DAYS) VALUES ('" & P & "', 1, 'B0001', '001', 1, '2024-04-01', '2024-04-10', 10)",
+            "INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, BYOREKI_NO, DEPT_CD, WARD_CD, START_DT, END_DT, HSP_DAYS, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, REG_STATUS_CD," &
+            " START_AGE, START_MONTH_AGE, START_DAY_AGE, END_AGE, END_MONTH_AGE, END_DAY_AGE, START_CNL_CD, END_CNL_CD, END_OUTCOME_CD)" &
+            " VALUES ('" & P & "', 1, 1, 'B0001', '001', 1, '2024-04-01', '2024-04-10', 10, -1, -1, -1, '2', 44, 0, 0, 44, 0, 9, '02', '02', '01')",
+            "INSERT INTO MTI_WARD (PATIENT_NO, HSP_HISTORY_NO, CH_NO, WARD_SERIAL_NO, MAIN_WARD_FLG, WARD_CD, WARD_DAYS, WARD_START_DT, WARD_END_DT) VALUES ('" & P & "', 1, 1, 1, -1, 1, 10, '2024-04-01', '2024-04-10')")
+        For Each s In more
+            TestDb.Exec(s)
+        Next
+    End Sub
+
+#Region "操作の手段"
+
+    ''' <summary>MEN をこの患者で起動し、科歴を F4 で開き、そこから Shift+key の画面 (key が None ならクリニカルパスのボタン) を開く</summary>
+    Private Shared Function Open(Of T As Form)(ByVal key As Keys, ByRef th As Threading.Thread, ByRef men As MEN.MEN010F010) As T
+        th = Screens.Start("MEN010F010", P)
+        men = Screens.WaitForm(Of MEN.MEN010F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount > 0)
+        Screens.Press(men, Keys.F4)
+        Dim ch = Screens.WaitForm(Of MEN.MEN030F010)()
+        If key = Keys.None Then
+            ch.Invoke(Sub() DirectCast(ch.Controls.Find("btn076MEN030F010", True)(0), Button).PerformClick())
+        Else
+            Screens.Press(ch, Keys.Shift Or key)
+        End If
+        Return Screens.WaitForm(Of T)(Function(f) f.Enabled)
+    End Function
+
+    ''' <summary>F12 で科歴へ戻り、画面が閉じる (保存される) のを待つ</summary>
+    Private Shared Sub BackToCh(Of T As Form)(ByVal frm As T)
+        Screens.Press(frm, Keys.F12)
+        Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of T)().Any())
+    End Sub
+
+    ''' <summary>画面のコントロールに値を入れる (利用者が入力して次へ移るのと同じく、検証のイベントを通す)</summary>
+    Private Shared Sub Enter(ByVal f As Form, ByVal name As String, ByVal value As String)
+        Screens.OnUi(f, Function()
+                            Dim c = f.Controls.Find(name, True)(0)
+                            c.Focus()
+                            c.Text = value
+                            f.ValidateChildren()
+                            Return True
+                        End Function)
+    End Sub
+
+    ''' <summary>キーを押し、出るメッセージボックスに順に答える。出たメッセージ (タイトル|本文) を返す</summary>
+    Private Shared Function PressAnswer(ByVal f As Form, ByVal key As Keys, ParamArray answers() As DialogResult) As String
+        Return Screens.OnUi(f, Function()
+                                   Dim shown = Dialogs.Answer(answers.Concat({DialogResult.OK}).ToArray())
+                                   Screens.Press(f, key)
+                                   Return shown()
+                               End Function)
+    End Function
+
+    Private Shared Function Rows(ByVal sql As String) As String()
+        Return TestDb.Query(sql, P).Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))))).ToArray()
+    End Function
+
+#End Region
+
+#Region "分娩 (MEN100F010)"
+
+    <Fact>
+    Public Sub 分娩_F3で児を追加しF7で確定して児数ボタンで数えると二人とも保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
+        Try
+            Enter(frm, "dte014MEN100F010", "2024/04/05")
+            Enter(frm, "cmb052MEN100F010", "2")
+            Screens.Press(frm, Keys.F3)
+            Enter(frm, "cmb052MEN100F010", "1")
+            Screens.Press(frm, Keys.F7)
+            Assert.Equal(2, Screens.OnUi(frm, Function() DirectCast(frm.Controls.Find("dgv050MEN100F010", True)(0), DataGridView).Rows.Count))
+            Screens.Click(frm, "btn040MEN100F010")
+            Assert.Equal("2", Screens.TextOf(frm, "num041MEN100F010"))
+            BackToCh(frm)
+            Assert.Equal({"1,2", "2,1"}, Rows("SELECT CB_SERIAL_NO, GENDER_CD FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0 ORDER BY CB_SERIAL_NO"))
+            Assert.Equal("2", CStr(TestDb.Scalar("SELECT CHD_COUNT FROM MTI_CB WHERE PATIENT_NO = @p0", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    ''' <summary>分娩 1件と児 2人 (男・女)</summary>
+    Private Shared ReadOnly Cb() As String = {
+        "INSERT INTO MTI_CB (PATIENT_NO, HSP_HISTORY_NO, CH_NO, CB_DT, CB_AGE, CB_MONTH_AGE, CHD_COUNT) VALUES ('" & P & "', 1, 1, '2024-04-05', 44, 0, 2)",
+        "INSERT INTO MTI_CB_CHILD (PATIENT_NO, HSP_HISTORY_NO, CH_NO, CB_SERIAL_NO, GENDER_CD, STILLBIRTH) VALUES ('" & P & "', 1, 1, 1, '1', 0), ('" & P & "', 1, 1, 2, '2', 0)",
+        "UPDATE MTI_CH SET CB_COUNT = 1"}
+
+    Private Shared Function Gender(ByVal frm As Form) As String
+        Return Screens.OnUi(frm, Function() CStr(DirectCast(frm.Controls.Find("cmb052MEN100F010", True)(0), ComboBox).SelectedValue))
+    End Function
+
+    <Fact>
+    Public Sub 分娩_F5で児の行を削除すると残りの児が保存される()
+        ResetData(Cb)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
+        Try
+            Assert.Contains("削除", PressAnswer(frm, Keys.F5, DialogResult.Yes))
+            Assert.Equal("2", Gender(frm))
+            BackToCh(frm)
+            Assert.Equal({"1,2"}, Rows("SELECT CB_SERIAL_NO, GENDER_CD FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0 ORDER BY CB_SERIAL_NO"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 分娩_下ボタンで児の順を入れ替え_Func1Func2で行を移ると順のとおり保存される()
+        ResetData(Cb)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
+        Try
+            Screens.Click(frm, "btn005MEN000F010")
+            Assert.Equal("1", Gender(frm))
+            Screens.Click(frm, "btn006MEN000F010")
+            Assert.Equal("2", Gender(frm))
+            Screens.Click(frm, "btn007MEN000F010")
+            Assert.Equal("1", Gender(frm))
+            BackToCh(frm)
+            Assert.Equal({"1,2", "2,1"}, Rows("SELECT CB_SERIAL_NO, GENDER_CD FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0 ORDER BY CB_SERIAL_NO"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 分娩_F8で取り消すと児の入力が元に戻る()
+        ResetData(Cb)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
+        Try
+            Enter(frm, "num071MEN100F010", "3000")
+            Assert.Contains("取消", PressAnswer(frm, Keys.F8, DialogResult.Yes))
+            Assert.Equal("", Screens.TextOf(frm, "num071MEN100F010"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 分娩_削除ボタンで分娩情報を削除すると科歴へ戻り件数が0になる()
+        ResetData(Cb)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
+        Try
+            Assert.Contains("分娩情報の削除", Screens.Click(frm, "btn043MEN100F010", DialogResult.Yes))
+            Dim ch = Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN100F010)().Any())
+            Assert.Equal(0, CInt(TestDb.Scalar("SELECT COUNT(*) FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0", P)) + CInt(TestDb.Scalar("SELECT COUNT(*) FROM MTI_CB WHERE PATIENT_NO = @p0", P)))
+            Assert.Equal(0, CInt(TestDb.Scalar("SELECT CB_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0", P)))
+            Assert.Equal("分娩/無(SF7)", Screens.TextOf(ch, "btn016MEN000F040"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+#End Region
+
+#Region "救命救急 (MEN110F010)"
+
+    <Fact>
+    Public Sub 救命救急_在室日数と所要時間のボタンで入室から退室までを計算し保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN110F010)(Keys.F8, th, men)
+        Try
+            Enter(frm, "dte008MEN110F010", "2024/04/02")
+            Enter(frm, "msk009MEN110F010", "10:00")
+            Enter(frm, "dte024MEN110F010", "2024/04/04")
+            Enter(frm, "msk025MEN110F010", "12:30")
+            Enter(frm, "cmb035MEN110F010", "1")
+            Enter(frm, "num038MEN110F010", "9")
+            Screens.Click(frm, "btn037MEN110F010")
+            Screens.Click(frm, "btn040MEN110F010")
+            Assert.Equal("3", Screens.TextOf(frm, "num038MEN110F010"))
+            Assert.Equal("0050:30", Screens.TextOf(frm, "msk041MEN110F010"))
+            BackToCh(frm)
+            Assert.Equal({"1,3,0050:30"}, Rows("SELECT EMERGENCY_SERIAL_NO, IN_ROOM_DAYS, MED_REQUIRED_TIME FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 救命救急_F3で入室を追加しF7で確定すると二件とも保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN110F010)(Keys.F8, th, men)
+        Try
+            Enter(frm, "dte008MEN110F010", "2024/04/02")
+            Enter(frm, "cmb035MEN110F010", "1")
+            Screens.Press(frm, Keys.F3)
+            Enter(frm, "dte008MEN110F010", "2024/04/06")
+            Enter(frm, "cmb035MEN110F010", "2")
+            Screens.Press(frm, Keys.F7)
+            BackToCh(frm)
+            Assert.Equal({"1,2024/04/02,1", "2,2024/04/06,2"}, Rows("SELECT EMERGENCY_SERIAL_NO, ENTERING_DT, SEVERE_CD FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0 ORDER BY EMERGENCY_SERIAL_NO"))
+            Assert.Equal(2, CInt(TestDb.Scalar("SELECT EMERGENCY_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 救命救急_F5で行を削除し_下ボタンで順を入れ替えると順のとおり保存される()
+        ResetData("INSERT INTO MTI_EMERGENCY (PATIENT_NO, HSP_HISTORY_NO, CH_NO, EMERGENCY_SERIAL_NO, ENTERING_DT, SEVERE_CD) VALUES ('" & P & "', 1, 1, 1, '2024-04-02', '1'), ('" & P & "', 1, 1, 2, '2024-04-04', '2'), ('" & P & "', 1, 1, 3, '2024-04-06', '1')",
+                  "UPDATE MTI_CH SET EMERGENCY_COUNT = 3")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN110F010)(Keys.F8, th, men)
+        Try
+            Assert.Contains("削除", PressAnswer(frm, Keys.F5, DialogResult.Yes))
+            Screens.Click(frm, "btn005MEN000F010")
+            BackToCh(frm)
+            Assert.Equal({"1,2024/04/06", "2,2024/04/04"}, Rows("SELECT EMERGENCY_SERIAL_NO, ENTERING_DT FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0 ORDER BY EMERGENCY_SERIAL_NO"))
+            Assert.Equal(2, CInt(TestDb.Scalar("SELECT EMERGENCY_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+#End Region
+
+End Class
