@@ -233,4 +233,96 @@ Public Class Men080To120Tests
 
 #End Region
 
+#Region "クリニカルパス (MEN120F010)"
+
+    ''' <summary>検索の画面 (XSP) で一覧の row 行目を選び F7 で返す</summary>
+    Private Shared Sub Pick(ByVal f As Form, ByVal grid As String, ByVal row As Integer)
+        f.Invoke(Sub()
+                     Dim dgv = DirectCast(f.Controls.Find(grid, True)(0), DataGridView)
+                     dgv.CurrentCell = dgv.Rows(row).Cells(0)
+                 End Sub)
+        Screens.Press(f, Keys.F7)
+    End Sub
+
+    Private Const Paths As String = "INSERT INTO MTM_PATH (PATH_CD, PATH_NM) VALUES ('P01', '虫垂切除パス'), ('P02', '胆摘パス')"
+    Private Const Reasons As String = "INSERT INTO MTM_VARIANCE_REASON (REASON_CD, REASON_NM) VALUES ('R1', '入院延長'), ('R2', '合併症')"
+
+    <Fact>
+    Public Sub クリニカルパス_パスの検索ボタンで選んだパスが行に入り保存される()
+        ResetData(Paths)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN120F010)(Keys.None, th, men)
+        Try
+            Screens.Click(frm, "btn002MEN120F010")
+            Pick(Screens.WaitForm(Of XSP.XSP200F010)(), "dgv008XSP200F010", 1)
+            Screens.WaitForm(Of MEN.MEN120F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP200F010)().Any())
+            Assert.Equal("胆摘パス", Screens.TextOf(frm, "lbl004MEN120F010"))
+            Enter(frm, "dte006MEN120F010", "2024/04/02")
+            BackToCh(frm)
+            Assert.Equal({"1,P02"}, Rows("SELECT PATH_SERIAL_NO, PATH_CD FROM MTI_PATH WHERE PATIENT_NO = @p0"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub クリニカルパス_バリアンス理由の検索ボタンで選んだ理由が入り保存される()
+        ResetData(Paths, Reasons)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN120F010)(Keys.None, th, men)
+        Try
+            Enter(frm, "cmb003MEN120F010", "P01")
+            Enter(frm, "dte006MEN120F010", "2024/04/02")
+            Screens.Click(frm, "btn020MEN120F010")
+            Pick(Screens.WaitForm(Of XSP.XSP220F010)(), "dgv008XSP220F010", 1)
+            Screens.WaitForm(Of MEN.MEN120F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP220F010)().Any())
+            BackToCh(frm)
+            Assert.Equal({"P01,R2"}, Rows("SELECT PATH_CD, REASON1_CD FROM MTI_PATH WHERE PATIENT_NO = @p0"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub クリニカルパス_バリアンス理由でF1を押すと理由の検索が開き選んだ理由が入る()
+        ResetData(Paths, Reasons)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN120F010)(Keys.None, th, men)
+        Try
+            Enter(frm, "cmb003MEN120F010", "P01")
+            Enter(frm, "dte006MEN120F010", "2024/04/02")
+            Enter(frm, "cmb030MEN120F010", "")
+            Screens.Press(frm, Keys.F1)
+            Pick(Screens.WaitForm(Of XSP.XSP220F010)(), "dgv008XSP220F010", 0)
+            Screens.WaitForm(Of MEN.MEN120F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP220F010)().Any())
+            BackToCh(frm)
+            Assert.Equal({"P01,R1"}, Rows("SELECT PATH_CD, REASON4_CD FROM MTI_PATH WHERE PATIENT_NO = @p0"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub クリニカルパス_指示医の検索ボタンで職員検索から選んだ医師が入り保存される()
+        ResetData(Paths)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN120F010)(Keys.None, th, men)
+        Try
+            Enter(frm, "cmb003MEN120F010", "P01")
+            Enter(frm, "dte006MEN120F010", "2024/04/02")
+            frm.BeginInvoke(Sub() DirectCast(frm.Controls.Find("btn009MEN120F010", True)(0), Button).PerformClick())
+            Dim stf = Screens.WaitForm(Of XSP.XSP050F010)()
+            Assert.Equal(2, Screens.OnUi(stf, Function() DirectCast(stf.Controls.Find("dgv007XSP050F010", True)(0), DataGridView).Rows.Count))
+            Pick(stf, "dgv007XSP050F010", 1)
+            Screens.WaitForm(Of MEN.MEN120F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP050F010)().Any())
+            Assert.Equal("佐藤　花子", Screens.TextOf(frm, "lbl011MEN120F010"))
+            BackToCh(frm)
+            Assert.Equal({"P01,D002"}, Rows("SELECT PATH_CD, DOCTOR_CD FROM MTI_PATH WHERE PATIENT_NO = @p0"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+#End Region
+
 End Class
