@@ -47,6 +47,8 @@ Public Class Men080To120Tests
     Private Shared Sub Enter(ByVal f As Form, ByVal name As String, ByVal value As String)
         Screens.OnUi(f, Function()
                             Dim c = f.Controls.Find(name, True)(0)
+                            '型で入力欄を切り替える入力は、表示している入力欄に入れる
+                            If TypeOf c Is XCM.BT_MultiInput Then c = c.Controls.Cast(Of Control)().First(Function(x) x.Visible)
                             c.Focus()
                             c.Text = value
                             f.ValidateChildren()
@@ -318,6 +320,48 @@ Public Class Men080To120Tests
             Assert.Equal("佐藤　花子", Screens.TextOf(frm, "lbl011MEN120F010"))
             BackToCh(frm)
             Assert.Equal({"P01,D002"}, Rows("SELECT PATH_CD, DOCTOR_CD FROM MTI_PATH WHERE PATIENT_NO = @p0"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+#End Region
+
+#Region "補足項目 (MEN080F010, MEN090F010)"
+
+    Private Shared Function SelectedTab(ByVal frm As Form, ByVal tab As String) As String
+        Return Screens.OnUi(frm, Function() DirectCast(frm.Controls.Find(tab, True)(0), TabControl).SelectedTab.Text)
+    End Function
+
+    <Fact>
+    Public Sub 補足項目1_F10で次のタブへ移り項目にチェックすると保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN080F010)(Keys.F5, th, men)
+        Try
+            Screens.Press(frm, Keys.F10)
+            Assert.Equal("補助項目１－２", SelectedTab(frm, "tab001MEN080F010"))
+            Assert.Equal("補足１項目073", Screens.TextOf(frm, "chk163MEN080F010"))
+            frm.Invoke(Sub() DirectCast(frm.Controls.Find("chk163MEN080F010", True)(0), CheckBox).Checked = True)
+            BackToCh(frm)
+            Assert.Equal({"0,-1"}, Rows("SELECT ASST_ITM001, ASST_ITM073 FROM MTI_ASST1 WHERE PATIENT_NO = @p0"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 補足項目2_日付の項目と次のタブの選択の項目を入れると保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN090F010)(Keys.F6, th, men)
+        Try
+            Enter(frm, "ctl054MEN090F010", "2024/04/03")
+            Screens.Press(frm, Keys.F10)
+            Assert.Equal("補助項目２－２", SelectedTab(frm, "tab001MEN090F010"))
+            Enter(frm, "ctl081MEN090F010", "2")
+            BackToCh(frm)
+            Assert.Equal({"2024/04/03,2"}, Rows("SELECT DATE1, COMBO1 FROM MTI_ASST2 WHERE PATIENT_NO = @p0"))
         Finally
             Screens.EndProgram(men, th)
         End Try
