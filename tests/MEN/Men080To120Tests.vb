@@ -169,6 +169,21 @@ Public Class Men080To120Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 分娩_分娩日が入院日の前日なら離れるときに問い_いいえで画面に残り保存されない()
+        ResetData(Cb)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
+        Try
+            Enter(frm, "dte014MEN100F010", "2024/03/31")
+            Assert.Contains("分娩日が入院日より１日前です", PressAnswer(frm, Keys.F12, DialogResult.No))
+            Assert.True(Screens.OnUi(frm, Function() frm.Visible))
+            Assert.Equal(#4/5/2024#, CDate(TestDb.Scalar("SELECT CB_DT FROM MTI_CB WHERE PATIENT_NO = @p0", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 #Region "救命救急 (MEN110F010)"
@@ -228,6 +243,43 @@ Public Class Men080To120Tests
             BackToCh(frm)
             Assert.Equal({"1,2024/04/06", "2,2024/04/04"}, Rows("SELECT EMERGENCY_SERIAL_NO, ENTERING_DT FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0 ORDER BY EMERGENCY_SERIAL_NO"))
             Assert.Equal(2, CInt(TestDb.Scalar("SELECT EMERGENCY_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 救命救急_在室日数を計算と違う値にして離れると再計算を問い_はいで計算した日数が保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN110F010)(Keys.F8, th, men)
+        Try
+            Enter(frm, "dte008MEN110F010", "2024/04/02")
+            Enter(frm, "dte024MEN110F010", "2024/04/04")
+            Enter(frm, "cmb035MEN110F010", "1")
+            Enter(frm, "num038MEN110F010", "5")
+            Assert.Contains("在室日数が変更されています", PressAnswer(frm, Keys.F12, DialogResult.Yes))
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN110F010)().Any())
+            Assert.Equal({"1,3"}, Rows("SELECT EMERGENCY_SERIAL_NO, IN_ROOM_DAYS FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 救命救急_退室が入室より前ならエラー一覧が出て保存されない()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN110F010)(Keys.F8, th, men)
+        Try
+            Enter(frm, "dte008MEN110F010", "2024/04/04")
+            Enter(frm, "dte024MEN110F010", "2024/04/02")
+            Enter(frm, "cmb035MEN110F010", "1")
+            Screens.Press(frm, Keys.F12)
+            Dim err = Screens.WaitForm(Of XCM.XCM020F010)()
+            Assert.Contains("入室日と退出日", Screens.OnUi(err, Function() CStr(DirectCast(err.dgv004XCM020F010.DataSource, DataTable).Rows(0)("MSG_TEXT"))))
+            Assert.True(Screens.OnUi(frm, Function() frm.Visible))
+            Assert.Equal(0, CInt(TestDb.Scalar("SELECT COUNT(*) FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0", P)))
         Finally
             Screens.EndProgram(men, th)
         End Try
