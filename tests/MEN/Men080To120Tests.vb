@@ -285,6 +285,26 @@ Public Class Men080To120Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 救命救急_Func2Func1で行を移り_F8で取り消すと行の入力が元に戻る()
+        ResetData("INSERT INTO MTI_EMERGENCY (PATIENT_NO, HSP_HISTORY_NO, CH_NO, EMERGENCY_SERIAL_NO, ENTERING_DT, SEVERE_CD) VALUES ('" & P & "', 1, 1, 1, '2024-04-02', '1'), ('" & P & "', 1, 1, 2, '2024-04-04', '2')",
+                  "UPDATE MTI_CH SET EMERGENCY_COUNT = 2")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN110F010)(Keys.F8, th, men)
+        Try
+            Screens.Click(frm, "btn007MEN000F010")
+            Assert.Equal("2024/04/04", Screens.TextOf(frm, "dte008MEN110F010"))
+            Enter(frm, "dte008MEN110F010", "2024/04/05")
+            Assert.Equal("2024/04/05", Screens.TextOf(frm, "dte008MEN110F010"))
+            Assert.Contains("取消", PressAnswer(frm, Keys.F8, DialogResult.Yes))
+            Assert.Equal("2024/04/04", Screens.TextOf(frm, "dte008MEN110F010"))
+            Screens.Click(frm, "btn006MEN000F010")
+            Assert.Equal("2024/04/02", Screens.TextOf(frm, "dte008MEN110F010"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 #Region "クリニカルパス (MEN120F010)"

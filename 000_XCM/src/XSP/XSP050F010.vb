@@ -90,6 +90,11 @@ Namespace XSP
                     "@DOCTOR_ONLY", If(_doctorFlg, 1, 0), "@STAFFDIV_DOCTOR", CST_STAFFDIV_DOCTOR, _
                     "@KEYWORD", "%" & txt005XSP050F010.Text.Trim() & "%")
             End Using
+            '一覧の見出し (列は SELECT の順)
+            Dim heads() As String = {"コード", "氏名", "カナ氏名", "職種"}
+            For i As Integer = 0 To heads.Length - 1
+                dgv007XSP050F010.Columns(i).HeaderText = heads(i)
+            Next
         End Sub
 #End Region
 
