@@ -184,6 +184,33 @@ Public Class Men080To120Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 分娩_死産のチェックを外すと死産情報の削除を問い_はいで死産情報が消えて保存される()
+        ResetData(Cb)
+        TestDb.Exec("UPDATE MTI_CB_CHILD SET STILLBIRTH = -1 WHERE CB_SERIAL_NO = 1")
+        TestDb.Exec("INSERT INTO MTI_CB_SB (PATIENT_NO, HSP_HISTORY_NO, CH_NO, CB_SERIAL_NO, SB_NO, SB_LCT) VALUES ('" & P & "', 1, 1, 1, 'S001', '1')")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
+        Try
+            'マウスでのクリック (チェックが外れてから MouseClick が来る)
+            Dim shown = Screens.OnUi(frm, Function()
+                                              Dim answer = Dialogs.Answer(DialogResult.Yes)
+                                              Dim chk = DirectCast(frm.Controls.Find("chk081MEN100F010", True)(0), CheckBox)
+                                              Assert.True(chk.Checked)
+                                              chk.Focus()
+                                              chk.Checked = False
+                                              GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(chk, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                              Return answer()
+                                          End Function)
+            Assert.Contains("死産情報を削除", shown)
+            BackToCh(frm)
+            Assert.Equal(0, CInt(TestDb.Scalar("SELECT COUNT(*) FROM MTI_CB_SB WHERE PATIENT_NO = @p0", P)))
+            Assert.Equal({"1,0", "2,0"}, Rows("SELECT CB_SERIAL_NO, STILLBIRTH FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0 ORDER BY CB_SERIAL_NO"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 #Region "救命救急 (MEN110F010)"
