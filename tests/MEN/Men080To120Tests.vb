@@ -424,6 +424,34 @@ Public Class Men080To120Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub クリニカルパス_F3で行を足し_上ボタンで順を入れ替え_F5で行を消すと残りが保存される()
+        ResetData(Paths, "INSERT INTO MTM_PATH (PATH_CD, PATH_NM) VALUES ('P03', '白内障パス')")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN120F010)(Keys.None, th, men)
+        Try
+            Enter(frm, "cmb003MEN120F010", "P01")
+            Enter(frm, "dte006MEN120F010", "2024/04/02")
+            Screens.Press(frm, Keys.F3)
+            Enter(frm, "cmb003MEN120F010", "P02")
+            Enter(frm, "dte006MEN120F010", "2024/04/03")
+            Screens.Press(frm, Keys.F3)
+            Enter(frm, "cmb003MEN120F010", "P03")
+            Enter(frm, "dte006MEN120F010", "2024/04/04")
+            Screens.Press(frm, Keys.F7)
+            Screens.Click(frm, "btn004MEN000F010")
+            Assert.Equal("P03", Screens.TextOf(frm, "cmb003MEN120F010"))
+            Screens.Click(frm, "btn006MEN000F010")
+            Assert.Equal("P01", Screens.TextOf(frm, "cmb003MEN120F010"))
+            Assert.Contains("削除", PressAnswer(frm, Keys.F5, DialogResult.Yes))
+            BackToCh(frm)
+            Assert.Equal({"1,P03", "2,P02"}, Rows("SELECT PATH_SERIAL_NO, PATH_CD FROM MTI_PATH WHERE PATIENT_NO = @p0 ORDER BY PATH_SERIAL_NO"))
+            Assert.Equal(2, CInt(TestDb.Scalar("SELECT PATH_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 #Region "補足項目 (MEN080F010, MEN090F010)"
