@@ -211,6 +211,27 @@ Public Class Men080To120Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 分娩_一覧で行を選びEnterで移ると前の行の入力が確定しその行が出る()
+        ResetData(Cb)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
+        Try
+            Enter(frm, "num071MEN100F010", "3000")
+            frm.Invoke(Sub()
+                           Dim dgv = DirectCast(frm.Controls.Find("dgv050MEN100F010", True)(0), DataGridView)
+                           dgv.Focus()
+                           dgv.CurrentCell = dgv.Rows(1).Cells(1)
+                       End Sub)
+            Screens.Press(frm, Keys.Enter)
+            Assert.Equal("2", Gender(frm))
+            BackToCh(frm)
+            Assert.Equal({"1,3000"}, Rows("SELECT CB_SERIAL_NO, NEWBORN_WEIGHT FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0 AND CB_SERIAL_NO = 1"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 #Region "救命救急 (MEN110F010)"
