@@ -232,6 +232,22 @@ Public Class Men080To120Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 分娩_児の身長と体重を入れると小数の身長のまま保存される()
+        ResetData(Cb)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
+        Try
+            Enter(frm, "num068MEN100F010", "49.5")
+            Enter(frm, "num071MEN100F010", "3000")
+            Assert.Null(PressAnswer(frm, Keys.F12))
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN100F010)().Any())
+            Assert.Equal({"1,49.5,3000"}, Rows("SELECT CB_SERIAL_NO, NEWBORN_STATURE, NEWBORN_WEIGHT FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0 AND CB_SERIAL_NO = 1"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 #Region "救命救急 (MEN110F010)"
