@@ -269,4 +269,46 @@ Public Class Men040Men060Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 治療処置_名称検索で処置の名前から探した処置が行に入り保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN060F010)(Keys.F3, th, men)
+        Try
+            frm.Invoke(Sub() frm.Controls.Find("txt007MEN060F010", True)(0).Text = "輸血")
+            Screens.Click(frm, "btn008MEN060F010")
+            Dim xsp = Screens.WaitForm(Of XSP.XSP140F010)()
+            Assert.Equal(1, Screens.OnUi(xsp, Function() DirectCast(xsp.Controls.Find("dgv008XSP140F010", True)(0), DataGridView).Rows.Count))
+            xsp.Invoke(Sub() DirectCast(xsp.Controls.Find("dgv008XSP140F010", True)(0), DataGridView).Rows(0).Selected = True)
+            Screens.Press(xsp, Keys.F7)
+            Screens.WaitForm(Of MEN.MEN060F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP140F010)().Any())
+            Enter(frm, "dte012MEN060F010", "2024/04/03")
+            Back(frm)
+            Assert.Equal({"9904|輸血"}, Rows("SELECT ICD9CM_CD, CARE_NM FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 治療処置_マスタ登録で辞書Fの処置を手術名マスタにUで登録し_行がその処置になり保存される()
+        ResetData("INSERT INTO MTM_OPE_NM (MNG_DIV, MNG_NO, ICD9CM1_CD, OPE_KANJI, OPE_KNM, NONDSP_FLG) VALUES ('F', 7, '9904', '輸血（自己）', 'ユケツジコ', 0)",
+                  "INSERT INTO MTI_CARE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, CARE_SERIAL_NO, CARE_DIV, ICD9CM_CD, CARE_NM, CARE_DT, MNG_DIV, MNG_NO) VALUES ('" & P & "', 2, 1, 1, '1', '9904', '輸血（自己）', '2024-04-03', 'F', 7)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN060F010)(Keys.F3, th, men)
+        Try
+            Screens.Click(frm, "btn010MEN000F010")
+            Dim mst = Screens.WaitForm(Of MEN.MEN050F030)(Function(f) f.Enabled)
+            Enter(mst, "txt039MEN050F030", "自己血輸血")
+            Enter(mst, "txt041MEN050F030", "ジコケツユケツ")
+            Screens.Press(mst, Keys.F3)
+            Screens.WaitForm(Of MEN.MEN060F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN050F030)().Any())
+            Back(frm)
+            Assert.Equal({"9904|自己血輸血|ジコケツユケツ"}, Rows("SELECT ICD9CM1_CD, OPE_KANJI, OPE_KNM FROM MTM_OPE_NM WHERE MNG_DIV = 'U' AND @p0 IS NOT NULL"))
+            Assert.Equal({"9904|U"}, Rows("SELECT ICD9CM_CD, MNG_DIV FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
