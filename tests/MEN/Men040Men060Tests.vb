@@ -54,7 +54,7 @@ Public Class Men040Men060Tests
     End Sub
 
     Private Shared Function Rows(ByVal sql As String) As String()
-        Return TestDb.Query(sql, P).Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) CStr(x)))).ToArray()
+        Return TestDb.Query(sql, P).Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) Convert.ToString(x)))).ToArray()
     End Function
 
     <Fact>
@@ -306,6 +306,28 @@ Public Class Men040Men060Tests
             Back(frm)
             Assert.Equal({"9904|自己血輸血|ジコケツユケツ"}, Rows("SELECT ICD9CM1_CD, OPE_KANJI, OPE_KNM FROM MTM_OPE_NM WHERE MNG_DIV = 'U' AND @p0 IS NOT NULL"))
             Assert.Equal({"9904|U"}, Rows("SELECT ICD9CM_CD, MNG_DIV FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 病名_ICD9のボタンでICD9病名マスタから選んだコードと病名が入り保存される()
+        'ICD10 か ICD9 のどちらかがあればよい設定
+        ResetData("INSERT INTO MTM_DISEASE9 (DISEASE_CD, DISEASE_NM, GRP_CD1, GRP_CD2) VALUES ('4019', '本態性高血圧症', '7', '40')",
+                  "UPDATE XTM_ENV SET ENV_VALUE = '1' WHERE ENV_KEY = 'Flow_Reg_Date'")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            'ICD9 で探せるのは ICD10 が空の行
+            Screens.Click(frm, "btn014MEN040F010")
+            Dim xsp = Screens.WaitForm(Of XSP.XSP230F010)(Function(f) DirectCast(f.Controls.Find("dgv009XSP230F010", True)(0), DataGridView).Rows.Count = 1)
+            Screens.Press(xsp, Keys.F7)
+            Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP230F010)().Any())
+            Assert.Equal("4019", Screens.TextOf(frm, "cmb015MEN040F010"))
+            Assert.Equal("本態性高血圧症", Screens.TextOf(frm, "txt016MEN040F010"))
+            Back(frm)
+            Assert.Equal({"|4019|本態性高血圧症"}, Rows("SELECT ICD10_CD, ICD9_CD, DISEASE FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
             Screens.EndProgram(men, th)
         End Try
