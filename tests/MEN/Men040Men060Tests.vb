@@ -333,4 +333,41 @@ Public Class Men040Men060Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 病名_過去よりの全件追加で表示した病名をすべて行にして閉じ保存される()
+        ResetData("INSERT INTO MTI_DISEASE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE, DISEASE_MNG_DIV, DISEASE_MNG_NO) VALUES ('" & P & "', 1, 1, 2, '2', 'I10', '本態性高血圧症', 'S', 1)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            Screens.Click(frm, "btn009MEN000F010")
+            Dim past = Screens.WaitForm(Of MEN.MEN040F020)(Function(f) DirectCast(f.Controls.Find("dgv007MEN040F020", True)(0), DataGridView).Rows.Count = 2)
+            Assert.Contains("全件追加", Screens.Click(past, "btn007MEN000F010", DialogResult.Yes))
+            Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN040F020)().Any())
+            Back(frm)
+            Assert.Equal({"E119", "I10"}, Rows("SELECT ICD10_CD FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY ICD10_CD"))
+            Assert.Equal(2, CInt(TestDb.Scalar("SELECT DISEASE_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 病名_外因分類のボタンで外因分類マスタから選んだ外因が入り保存される()
+        ResetData("INSERT INTO MTM_CAUSE_GRP (CAUSE_GRP_CD, CAUSE_4GRP_PTN, CAUSE_GRP_NM, CAUSE_L_GRP_CD) VALUES ('W01', '1', '滑って転倒', 'W')")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            Enter(frm, "cmb013MEN040F010", "I10")
+            Screens.Click(frm, "btn048MEN040F010")
+            Dim xsp = Screens.WaitForm(Of XSP.XSP130F010)(Function(f) DirectCast(f.Controls.Find("dgv008XSP130F010", True)(0), DataGridView).Rows.Count = 1)
+            Screens.Press(xsp, Keys.F7)
+            Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP130F010)().Any())
+            Assert.Equal("滑って転倒", Screens.TextOf(frm, "txt050MEN040F010"))
+            Back(frm)
+            Assert.Equal({"I10|W01|W"}, Rows("SELECT ICD10_CD, CAUSE_GRP_CD, CAUSE_L_GRP_CD FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
