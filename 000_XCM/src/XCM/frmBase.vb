@@ -190,7 +190,13 @@ Namespace XCM
             Dim rec As clsMsg.datMessage = clsMsg.getMessageRec(msgCd)
             Dim text As String = rec.Format(args)
             log(clsSysMst.logLevel.Normal, "dspMsg", msgCd & " " & text)
+            Dim owned() As Form = Me.OwnedForms
             Dim ret As DialogResult = MessageBox.Show(Me, text, rec.Caption(Me.Text), buttons, rec.Icon, defaultButton)
+            ' 閉じたメッセージボックスが所有フォームに残る実行環境 (Mono) では外す (所有フォームは画面だけにする)
+            For Each f As Form In Me.OwnedForms.Except(owned).Where(Function(x) Not x.Visible).ToArray()
+                Me.RemoveOwnedForm(f)
+                f.Dispose()
+            Next
             log(clsSysMst.logLevel.Normal, "dspMsg", msgCd & " → " & ret.ToString)
             Return CType(CInt(ret), MsgBoxResult)
         End Function
