@@ -282,7 +282,7 @@ CREATE TABLE MTI_CARE (
   M_GRP_CD varchar(10),
   NEW_REG_DT datetime,
   REMARKS1 varchar(200),
-  REMARKS2 float,
+  REMARKS2 double,
   SCORE_CD varchar(10),
   PRIMARY KEY (PATIENT_NO, HSP_HISTORY_NO, CH_NO, CARE_SERIAL_NO)
 );
@@ -344,7 +344,7 @@ CREATE TABLE MTI_CB_CHILD (
   LASTUPDUSER_CD varchar(10),
   LASTUPD_DT datetime,
   NEWBORN_NO varchar(10),
-  NEWBORN_STATURE float,
+  NEWBORN_STATURE double,
   NEWBORN_WEIGHT int,
   STILLBIRTH int,
   PRIMARY KEY (PATIENT_NO, HSP_HISTORY_NO, CH_NO, CB_SERIAL_NO)
@@ -464,14 +464,14 @@ CREATE TABLE MTI_CH (
   START_DT datetime,
   START_MONTH_AGE int,
   START_TIME varchar(5),
-  STATURE float,
+  STATURE double,
   TAKE_AMBULANCE_CHK varchar(1),
   TELNUMBER varchar(200),
   TEST_COUNT int,
   TIME_OUT_FLG int,
   TOTAL_MED_COST int,
   WARD_CD varchar(4),
-  WEIGHT float,
+  WEIGHT double,
   ZIP_CD varchar(8),
   PRIMARY KEY (PATIENT_NO, HSP_HISTORY_NO, CH_NO)
 );
@@ -551,7 +551,7 @@ CREATE TABLE MTI_DISEASE (
   ONSET_DT datetime,
   PLURAL_GRP_CD varchar(10),
   REMARKS1 varchar(200),
-  REMARKS2 float,
+  REMARKS2 double,
   SPECIMEN_NO varchar(50),
   S_GRP_CD varchar(10),
   PRIMARY KEY (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO)
@@ -763,12 +763,12 @@ CREATE TABLE MTI_HSP (
   REFERENCE_REMARKS varchar(200),
   REMARKS varchar(200),
   SAME_DISEASE_LAST_HSP_DT datetime,
-  STATURE float,
+  STATURE double,
   TAKE_AMBULANCE_CHK varchar(1),
   TIME_OUT_FLG int,
   TOTAL_MED_COST int,
   WARD_CD int,
-  WEIGHT float,
+  WEIGHT double,
   PRIMARY KEY (PATIENT_NO, HSP_HISTORY_NO)
 );
 
@@ -1162,7 +1162,7 @@ CREATE TABLE MTI_OPE (
   PLAN_EMERGENCY_CD varchar(2),
   PRE_OPE_DAYS int,
   REMARKS1 varchar(200),
-  REMARKS2 float,
+  REMARKS2 double,
   SCORE_CD varchar(10),
   SPT_DISEASE_ICD10_CD varchar(10),
   SPT_DISEASE_MNG_DIV1 varchar(10),
@@ -1288,7 +1288,7 @@ CREATE TABLE MTI_TEST (
   M_GRP_CD varchar(10),
   NEW_REG_DT datetime,
   REMARKS1 varchar(200),
-  REMARKS2 float,
+  REMARKS2 double,
   SCORE_CD varchar(10),
   TEST_DIV varchar(10),
   TEST_DT datetime,

@@ -13,7 +13,7 @@ Public Class Men010To030MoreTests
         TestDb.Reset(New String() {
             "INSERT INTO XTI_BASICINFO (PATIENT_NO, PATIENT_NM, PATIENT_KNM, GENDER_CD, BIRTH_DT) VALUES ('" & P & "', '試験　次郎', 'シケン　ジロウ', '1', '1950-04-01')",
             "INSERT INTO MTI_HSP (PATIENT_NO, HSP_HISTORY_NO, BYOREKI_NO, DEPT_CD, WARD_CD, HSP_DT, OUT_HSP_DT, HSP_DAYS) VALUES ('" & P & "', 1, 'B0001', '001', 1, '2024-04-01', '2024-04-10', 10)",
-            "INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, BYOREKI_NO, DEPT_CD, WARD_CD, START_CNL_CD, START_DT, START_AGE, END_DT, END_CNL_CD, END_AGE, HSP_DAYS, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, REG_STATUS_CD) VALUES ('" & P & "', 1, 1, 'B0001', '001', 1, '01', '2024-04-01', 74, '2024-04-10', '01', 74, 10, -1, -1, -1, 9)"
+            "INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, BYOREKI_NO, DEPT_CD, WARD_CD, START_CNL_CD, START_DT, START_AGE, START_MONTH_AGE, START_DAY_AGE, END_DT, END_CNL_CD, END_AGE, END_MONTH_AGE, END_DAY_AGE, HSP_DAYS, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, REG_STATUS_CD) VALUES ('" & P & "', 1, 1, 'B0001', '001', 1, '01', '2024-04-01', 74, 0, 0, '2024-04-10', '01', 74, 0, 9, 10, -1, -1, -1, 9)"
         }.Concat(more).ToArray())
     End Sub
 
@@ -56,6 +56,56 @@ Public Class Men010To030MoreTests
                                    Dim c = f.Controls.Find(name, True)(0)
                                    Return If(TypeOf c Is ComboBox, Convert.ToString(DirectCast(c, ComboBox).SelectedValue), c.Text)
                                End Function)
+    End Function
+
+    ''' <summary>科歴一覧で科歴を選び F4 で科歴の画面を開く</summary>
+    Private Shared Function OpenCh(ByVal men As MEN.MEN010F010, ByVal hsp As Integer, ByVal ch As Integer) As MEN.MEN030F010
+        men.Invoke(Sub()
+                       Dim mlr = DirectCast(men.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow)
+                       Dim dt = DirectCast(mlr.DataSource, DataTable)
+                       mlr.SelectedIndex = dt.Rows.IndexOf(dt.Select("HSP_HISTORY_NO = " & hsp & " AND CH_NO = " & ch)(0))
+                   End Sub)
+        Screens.Press(men, Keys.F4)
+        Return Screens.WaitForm(Of MEN.MEN030F010)()
+    End Function
+
+    ''' <summary>科歴の画面を F12 で離れ、保存の確認に Yes で答えて保存し、一覧に戻るのを待つ。出たメッセージを返す</summary>
+    Private Shared Function LeaveAndSave(ByVal men As MEN.MEN010F010, ByVal ch As MEN.MEN030F010, ByVal rows As Integer) As String
+        Dim shown = Screens.OnUi(ch, Function()
+                                         Dim s = Dialogs.Answer(DialogResult.Yes, DialogResult.OK)
+                                         Screens.Press(ch, Keys.F12)
+                                         Return s()
+                                     End Function)
+        Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount = rows)
+        Return shown
+    End Function
+
+    ''' <summary>ボタンのあるタブを開き、ボタンを押して確認に Yes で答える。出たメッセージを返す</summary>
+    Private Shared Function ClickYes(ByVal f As Form, ByVal button As String) As String
+        f.Invoke(Sub()
+                     Dim p = f.Controls.Find(button, True)(0).Parent
+                     Do Until p Is Nothing OrElse TypeOf p Is TabPage
+                         p = p.Parent
+                     Loop
+                     If p IsNot Nothing Then DirectCast(p.Parent, TabControl).SelectedTab = DirectCast(p, TabPage)
+                 End Sub)
+        Return Screens.Click(f, button, DialogResult.Yes)
+    End Function
+
+    ''' <summary>入力欄に入って値を入れ、次の欄へ移る (離れるときの Validated が動く)</summary>
+    Private Shared Sub Enter(ByVal f As Form, ByVal name As String, ByVal value As String, ByVal nextName As String)
+        f.Invoke(Sub()
+                     f.Activate()
+                     Dim c = f.Controls.Find(name, True)(0)
+                     c.Select()
+                     If TypeOf c Is XCM.BT_Date Then DirectCast(c, XCM.BT_Date).DateValue = CDate(value) Else c.Text = value
+                     Application.DoEvents()
+                     f.Controls.Find(nextName, True)(0).Select()
+                 End Sub)
+    End Sub
+
+    Private Shared Function ChValue(ByVal col As String, ByVal hsp As Integer, ByVal ch As Integer) As String
+        Return Convert.ToString(TestDb.Scalar("SELECT " & col & " FROM MTI_CH WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = @p1 AND CH_NO = @p2", P, hsp, ch))
     End Function
 
 #End Region
@@ -112,6 +162,55 @@ Public Class Men010To030MoreTests
         Try
             Assert.True(lendShown(men))
             Assert.True(Screens.OnUi(men, Function() DirectCast(men.Controls.Find("rdo010MEN010F010", True)(0), RadioButton).Checked))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+#End Region
+
+
+#Region "科歴 (MEN030F010)"
+
+    ''' <summary>入退院2 (5/1 から入院中) とその科歴1 (直近の科歴は入退院1 の科歴1)</summary>
+    Private Const Hsp2 As String = "INSERT INTO MTI_HSP (PATIENT_NO, HSP_HISTORY_NO, DEPT_CD, WARD_CD, HSP_DT) VALUES ('" & P & "', 2, '002', 2, '2024-05-01')"
+    Private Const Hsp2Ch1 As String = "INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DEPT_CD, WARD_CD, START_CNL_CD, START_DT, START_AGE, START_MONTH_AGE, HSP_DAYS, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, REG_STATUS_CD) VALUES ('" & P & "', 2, 1, '002', 2, '01', '2024-05-01', 74, 1, 0, -1, -1, 0, 1)"
+
+    <Fact>
+    Public Sub 直近の科歴から住所_身長体重_感染症_アレルギー_職業_保険を写して保存する()
+        ResetData("INSERT INTO MTM_AREA (AREA_CD, AREA_NM) VALUES ('01', '都心')",
+                  "INSERT INTO MTM_JOB (JOB_CD, JOB_NM, JOB_RNM) VALUES ('01', '会社員', '会社員'), ('02', '農業', '農業')",
+                  "UPDATE MTI_CH SET ZIP_CD = '100-0005', AREA_CD = '01', ADDRESS_NM = '東京都千代田区丸の内', TELNUMBER = '03-1111-2222', STATURE = 170.5, WEIGHT = 61.2, " &
+                  "INFECTION1 = '2', OTHER_INFECTION = '結核', ALLERGY1 = '01', OTHER_ALLERGY = 'そば', CURRENT_JOB_CD = '01', PAST_JOB_CD = '02', INSURANCE_CD1 = '02', INSURANCE_CD2 = '99'",
+                  Hsp2, Hsp2Ch1)
+        Dim th As Thread = Nothing
+        Dim men = OpenPatient(th, 2)
+        Try
+            Dim ch = OpenCh(men, 2, 1)
+            For Each btn In {"btn001", "btn085", "btn155", "btn178", "btn200", "btn204", "btn208"}
+                Assert.Contains("直近の科歴から情報を取得", ClickYes(ch, btn & "MEN030F010"))
+            Next
+            Assert.Equal({"100-0005", "東京都千代田区丸の内", "170.5", "2", "02"}, {ValueOf(ch, "msk003MEN030F010"), ValueOf(ch, "txt008MEN030F010"), ValueOf(ch, "num087MEN030F010"), ValueOf(ch, "cmb157MEN030F010"), ValueOf(ch, "cmb206MEN030F010")})
+            Assert.Contains("変更を保存", LeaveAndSave(men, ch, 2))
+            Assert.Equal({"100-0005", "01", "東京都千代田区丸の内", "03-1111-2222", "170.5", "61.2", "2", "結核", "01", "そば", "01", "02", "02", "99"},
+                         {"ZIP_CD", "AREA_CD", "ADDRESS_NM", "TELNUMBER", "STATURE", "WEIGHT", "INFECTION1", "OTHER_INFECTION", "ALLERGY1", "OTHER_ALLERGY", "CURRENT_JOB_CD", "PAST_JOB_CD", "INSURANCE_CD1", "INSURANCE_CD2"}.Select(Function(c) ChValue(c, 2, 1)).ToArray())
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 郵便番号を入れると地区と住所が入り保存される()
+        ResetData("INSERT INTO MTM_AREA (AREA_CD, AREA_NM) VALUES ('01', '都心')",
+                  "INSERT INTO MTM_ADDRESS (ZIP_CD, AREA_CD, PREFECTURE_NM, MUNICIPALITY_NM, DISTRICT_NM) VALUES ('100-0001', '01', '東京都', '千代田区', '千代田')")
+        Dim th As Thread = Nothing
+        Dim men = OpenPatient(th, 1)
+        Try
+            Dim ch = OpenCh(men, 1, 1)
+            Enter(ch, "msk003MEN030F010", "100-0001", "txt010MEN030F010")
+            Assert.Equal({"01", "東京都千代田区千代田"}, {ValueOf(ch, "cmb005MEN030F010"), ValueOf(ch, "txt008MEN030F010")})
+            Assert.Contains("変更を保存", LeaveAndSave(men, ch, 1))
+            Assert.Equal({"100-0001", "01", "東京都千代田区千代田"}, {ChValue("ZIP_CD", 1, 1), ChValue("AREA_CD", 1, 1), ChValue("ADDRESS_NM", 1, 1)})
         Finally
             Screens.EndProgram(men, th)
         End Try

@@ -7,12 +7,11 @@ Namespace XSP
         Implements IDisposable
 
 #Region "取得"
-        ''' <summary>郵便番号 (先頭３桁) の住所を取得する</summary>
-        ''' <param name="pZipCd">郵便番号 (先頭３桁で引く)</param>
+        ''' <summary>郵便番号の住所を取得する</summary>
+        ''' <param name="pZipCd">郵便番号 (住所マスタと同じ 999-9999 の形)</param>
         ''' <returns>datMTM_ADDRESS_OneRec のリスト</returns>
         Public Function getMTM_ADDRESS_Zip(ByVal pZipCd As String) As ArrayList
-            Dim zip As String = If(pZipCd, String.Empty).Replace("-", String.Empty).Trim()
-            If zip.Length > 3 Then zip = zip.Substring(0, 3)
+            Dim zip As String = If(pZipCd, String.Empty).Trim()
             Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
                 Return clsCom.getList(db, GetType(datMTM_ADDRESS_OneRec), _
                     "SELECT * FROM MTM_ADDRESS WHERE ZIP_CD = @ZIP_CD ORDER BY AREA_CD", "@ZIP_CD", zip)
