@@ -216,6 +216,73 @@ Public Class Men010To030MoreTests
         End Try
     End Sub
 
+
+    <Fact>
+    Public Sub 救命救急へは重症度のある病棟の期間を救命救急として登録し_登録済みの期間は重ねない()
+        ResetData("UPDATE MTM_WARD SET SEVERE_DIV = '1' WHERE WARD_CD = 2",
+                  "INSERT INTO MTI_WARD (PATIENT_NO, HSP_HISTORY_NO, CH_NO, WARD_SERIAL_NO, MAIN_WARD_FLG, WARD_CD, WARD_DAYS, WARD_START_DT, WARD_END_DT) VALUES " &
+                  "('" & P & "', 1, 1, 1, -1, 1, 3, '2024-04-01', '2024-04-03'), ('" & P & "', 1, 1, 2, 0, 2, 8, '2024-04-03', '2024-04-10')")
+        Dim th As Thread = Nothing
+        Dim men = OpenPatient(th, 1)
+        Try
+            Dim ch = OpenCh(men, 1, 1)
+            Assert.Contains("[I0014]", Screens.Click(ch, "btn127MEN030F010"))
+            Assert.Equal("救命<1>(SF8)", Screens.TextOf(ch, "btn017MEN000F040"))
+            Assert.Equal("1|2024-04-03|2024-04-10|1|8", CStr(TestDb.Scalar("SELECT CONCAT(EMERGENCY_SERIAL_NO, '|', DATE(ENTERING_DT), '|', DATE(LEAVING_DT), '|', SEVERE_CD, '|', IN_ROOM_DAYS) FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0", P)))
+            Assert.Equal("1", ChValue("EMERGENCY_COUNT", 1, 1))
+            Assert.Contains("[I0001]", Screens.Click(ch, "btn127MEN030F010"))
+            Assert.Equal(1L, Convert.ToInt64(TestDb.Scalar("SELECT COUNT(*) FROM MTI_EMERGENCY")))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 医療費合計で入れた医療費を科歴を離れるとき科歴の医療費として保存する()
+        ResetData()
+        Dim th As Thread = Nothing
+        Dim men = OpenPatient(th, 1)
+        Try
+            Dim ch = OpenCh(men, 1, 1)
+            Screens.Click(ch, "btn072MEN030F010")
+            Dim cost = Screens.WaitForm(Of MEN.MEN020F030)()
+            cost.Invoke(Sub()
+                            cost.Controls.Find("num010MEN020F030", True)(0).Text = "1000"
+                            cost.Controls.Find("num013MEN020F030", True)(0).Text = "2000"
+                        End Sub)
+            Screens.Press(cost, Keys.F7)
+            Screens.Press(cost, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled)
+            Assert.Equal("3000", ValueOf(ch, "num073MEN030F010"))
+            Assert.Contains("変更を保存", LeaveAndSave(men, ch, 1))
+            Assert.Equal("1000|2000", CStr(TestDb.Scalar("SELECT CONCAT(MED_COST01, '|', MED_COST02) FROM MTI_MED_COST WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 1 AND CH_NO = 1", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 終了日を変えると在院日数を再計算するか聞き_在院日数のボタンは聞かずに計算する()
+        ResetData()
+        Dim th As Thread = Nothing
+        Dim men = OpenPatient(th, 1)
+        Try
+            Dim ch = OpenCh(men, 1, 1)
+            Dim shown = Screens.OnUi(ch, Function()
+                                             Dim s = Dialogs.Answer(DialogResult.Yes)
+                                             Enter(ch, "dte052MEN030F010", "2024/04/12", "txt231MEN030F010")
+                                             Return s()
+                                         End Function)
+            Assert.Contains("在院日数が変更されています。再計算", shown)
+            Assert.Equal("12", ValueOf(ch, "num079MEN030F010"))
+            ch.Invoke(Sub() ch.Controls.Find("num079MEN030F010", True)(0).Text = "5")
+            Assert.Null(Screens.Click(ch, "btn078MEN030F010"))
+            Assert.Equal("12", ValueOf(ch, "num079MEN030F010"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 End Class
