@@ -167,6 +167,38 @@ Public Class Men010To030MoreTests
         End Try
     End Sub
 
+
+    <Fact>
+    Public Sub 入退院一覧の行のダブルクリックで入退院を開き_科歴一覧でEnterを押すとその科歴を開く()
+        ResetData("INSERT INTO MTI_HSP (PATIENT_NO, HSP_HISTORY_NO, BYOREKI_NO, DEPT_CD, WARD_CD, HSP_DT, OUT_HSP_DT, HSP_DAYS) VALUES ('" & P & "', 2, 'B0002', '002', 2, '2024-06-01', '2024-06-20', 20)",
+                  "INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, BYOREKI_NO, DEPT_CD, WARD_CD, START_DT, END_DT, HSP_DAYS, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, REG_STATUS_CD) VALUES ('" & P & "', 2, 1, 'B0002', '002', 2, '2024-06-01', '2024-06-20', 20, -1, -1, -1, 9)")
+        Dim th = Screens.Start()
+        Dim men = Screens.WaitForm(Of MEN.MEN010F010)()
+        Try
+            '患者番号の入力で入退院一覧と科歴一覧を選ぶ
+            Screens.EnterPatientNo(Screens.WaitForm(Of XSP.XSP170F010)(), P, bothLists:=True)
+            Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso DirectCast(f.Controls.Find("mlr017MEN010F010", True)(0), XCM.BT_MultiRow).RowCount = 2)
+            Dim row = Screens.OnUi(men, Function() DirectCast(men.Controls.Find("mlr017MEN010F010", True)(0), XCM.BT_MultiRow).Rows(1).Control("lbl003MEN010C011"))
+            Assert.Equal("B0001", Screens.OnUi(men, Function() row.Text))
+            men.Invoke(Sub()
+                           DirectCast(row.Parent, Control).Focus()
+                           GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(row, {EventArgs.Empty})
+                       End Sub)
+            Dim hsp = Screens.WaitForm(Of MEN.MEN020F010)()
+            Assert.Equal("1", Screens.TextOf(hsp, "lbl003MEN020F010"))
+            Screens.Press(hsp, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN020F010)().Any())
+            '科歴一覧 (選んだ入退院1 の科歴) で Enter
+            Assert.Equal(1, Screens.ListRows(men, "mlr025MEN010F010"))
+            '一覧にフォーカスがあるときの Enter (Xvfb ではフォーカスが移らないので、一覧がキーを受けたときの処理を呼ぶ)
+            men.Invoke(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(men.Controls.Find("mlr025MEN010F010", True)(0), {New KeyEventArgs(Keys.Enter)}))
+            Dim ch = Screens.WaitForm(Of MEN.MEN030F010)()
+            Assert.Equal({1, 1}, Screens.OnUi(ch, Function() New Integer() {ch.HspHistoryNo, ch.ChNo}))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 
