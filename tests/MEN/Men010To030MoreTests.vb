@@ -317,4 +317,55 @@ Public Class Men010To030MoreTests
 
 #End Region
 
+
+#Region "医療費明細 (MEN020F050・MEN020F060)"
+
+    <Fact>
+    Public Sub 医療費明細の一覧でF4で直した明細とF5で消した明細が入退院のF7で保存される()
+        '医療費の入力 2 (明細): 入院期間 (4/1～4/10) の明細 2 日分
+        ResetData("UPDATE XTM_ENV SET ENV_VALUE = '2' WHERE ENV_KEY IN ('ENV15', 'MEN_EDIT_HOSP_FLAG')",
+                  "INSERT INTO MTI_MED_COST_DETAILS (PATIENT_NO, MED_COST_DATE, SERIAL_NO, MED_COST01) VALUES ('" & P & "', '2024-04-02', 1, 100), ('" & P & "', '2024-04-03', 1, 70)")
+        Dim th As Thread = Nothing
+        Dim men = OpenPatient(th, 1)
+        Try
+            Screens.Click(men, "btn009MEN000F010")
+            Dim hsp = Screens.WaitForm(Of MEN.MEN020F010)()
+            Screens.Click(hsp, "btn016MEN020F010")
+            Dim cost = Screens.WaitForm(Of MEN.MEN020F030)()
+            Screens.Click(cost, "btn001MEN020F030")
+            Dim list = Screens.WaitForm(Of MEN.MEN020F050)()
+            Dim selectRow = Sub(i As Integer) list.Invoke(Sub()
+                                                               Dim dgv = DirectCast(list.Controls.Find("dgv008MEN020F050", True)(0), DataGridView)
+                                                               dgv.CurrentCell = dgv.Rows(i).Cells(0)
+                                                           End Sub)
+            Dim rows = Function() Screens.OnUi(list, Function() DirectCast(list.Controls.Find("dgv008MEN020F050", True)(0), DataGridView).RowCount)
+            Assert.Equal(2, rows())
+            '4/2 の明細を直す
+            selectRow(0)
+            Screens.Press(list, Keys.F4)
+            Dim day = Screens.WaitForm(Of MEN.MEN020F060)()
+            Assert.Equal("100", ValueOf(day, "num009MEN020F060"))
+            day.Invoke(Sub() day.Controls.Find("num009MEN020F060", True)(0).Text = "150")
+            Screens.Press(day, Keys.F7)
+            Screens.Press(day, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN020F050)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN020F060)().Any())
+            '4/3 の明細を消す
+            selectRow(1)
+            Screens.Press(list, Keys.F5)
+            Assert.Equal(1, rows())
+            Screens.Press(list, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN020F030)(Function(f) f.Enabled AndAlso f.Controls.Find("num010MEN020F030", True)(0).Text = "150")
+            Screens.Press(cost, Keys.F7)
+            Screens.Press(cost, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN020F010)(Function(f) f.Enabled AndAlso f.Controls.Find("num017MEN020F010", True)(0).Text = "150")
+            Screens.Press(hsp, Keys.F7)
+            Assert.Equal({"2024/04/02,1,150"}, TestDb.Query("SELECT CONVERT(varchar, MED_COST_DATE, 111), SERIAL_NO, MED_COST01 FROM MTI_MED_COST_DETAILS WHERE PATIENT_NO = @p0", P).
+                         Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray)).ToArray())
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+#End Region
+
 End Class
