@@ -315,6 +315,28 @@ Public Class Men010To030MoreTests
         End Try
     End Sub
 
+
+    <Fact>
+    Public Sub 紹介元より複写は入院の科歴の紹介元を紹介先に写して保存する()
+        '入退院1 を科歴1 (4/1～4/5 内科、紹介元 中央病院) から科歴2 (4/5～4/10 外科、退院) へ転科
+        ResetData("INSERT INTO MTM_MED_AGENCY (MED_AGENCY_CD, MED_AGENCY_NM) VALUES ('0001', '中央病院'), ('0002', '北クリニック')",
+                  "UPDATE MTI_CH SET END_DT = '2024-04-05', END_DAY_AGE = 4, END_CNL_CD = '03', HSP_DAYS = 5, OUT_HSP_FLG = 0, INTRODUCED_CD = '0001', INTRODUCED_NM = '中央病院', INTRODUCED_DOCTOR_NM = '田中', INTRODUCED_REMARKS = '精査'",
+                  "INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DEPT_CD, WARD_CD, START_CNL_CD, START_DT, START_AGE, START_MONTH_AGE, START_DAY_AGE, END_DT, END_CNL_CD, END_AGE, END_MONTH_AGE, END_DAY_AGE, HSP_DAYS, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, REG_STATUS_CD) " &
+                  "VALUES ('" & P & "', 1, 2, '002', 1, '03', '2024-04-05', 74, 0, 4, '2024-04-10', '01', 74, 0, 9, 6, 0, 0, -1, 1)",
+                  "UPDATE MTI_HSP SET CHANGE_DEPT_CHK = '1'")
+        Dim th As Thread = Nothing
+        Dim men = OpenPatient(th, 2)
+        Try
+            Dim ch = OpenCh(men, 1, 2)
+            Assert.Contains("紹介元より複写", ClickYes(ch, "btn142MEN030F010"))
+            Assert.Equal({"0001", "中央病院", "田中"}, {ValueOf(ch, "cmb145MEN030F010"), ValueOf(ch, "txt146MEN030F010"), ValueOf(ch, "txt149MEN030F010")})
+            Assert.Contains("変更を保存", LeaveAndSave(men, ch, 2))
+            Assert.Equal({"0001", "中央病院", "田中", "精査"}, {"REFERENCE_CD", "REFERENCE_NM", "REFERENCE_DOCTOR_NM", "REFERENCE_REMARKS"}.Select(Function(c) ChValue(c, 1, 2)).ToArray())
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 
