@@ -337,6 +337,28 @@ Public Class Men010To030MoreTests
         End Try
     End Sub
 
+
+    <Fact>
+    Public Sub 医師の日付表示に切り替えると病棟を隠して医師の診療開始日を入れられ_保存される()
+        ResetData("INSERT INTO MTI_DOCTOR (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DOCTOR_SERIAL_NO, DOCTOR_DIV, DOCTOR_CD, MAIN_DOCTOR_FLG) VALUES ('" & P & "', 1, 1, 1, '1', 'D001', -1)")
+        Dim th As Thread = Nothing
+        Dim men = OpenPatient(th, 1)
+        Try
+            Dim ch = OpenCh(men, 1, 1)
+            Dim shown = Function(name As String) Screens.OnUi(ch, Function() If(name.StartsWith("mlr"), ch.Controls.Find(name, True)(0).Visible,
+                                                                                    DirectCast(ch.Controls.Find("mlr125MEN030F010", True)(0), XCM.BT_MultiRow).Rows(0).Control(name).Visible))
+            Assert.Equal({False, True}, {shown("dte009MEN030C011"), shown("mlr126MEN030F010")})
+            ch.Invoke(Sub() DirectCast(ch.Controls.Find("btn025MEN000F040", True)(0), CheckBox).Checked = True)
+            Assert.Equal("<<", Screens.TextOf(ch, "btn025MEN000F040"))
+            Assert.Equal({True, False}, {shown("dte009MEN030C011"), shown("mlr126MEN030F010")})
+            ch.Invoke(Sub() DirectCast(DirectCast(ch.Controls.Find("mlr125MEN030F010", True)(0), XCM.BT_MultiRow).Rows(0).Control("dte009MEN030C011"), XCM.BT_Date).DateValue = #4/2/2024#)
+            Assert.Contains("変更を保存", LeaveAndSave(men, ch, 1))
+            Assert.Equal("2024/04/02", CDate(TestDb.Scalar("SELECT ATTEND_START_DT FROM MTI_DOCTOR WHERE PATIENT_NO = @p0", P)).ToString("yyyy/MM/dd"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 
