@@ -359,6 +359,36 @@ Public Class Men010To030MoreTests
         End Try
     End Sub
 
+
+    <Fact>
+    Public Sub 退院のチェックは終了日と転科でない終了経路を求め_主科が無ければこの科歴を主科にして保存する()
+        '入院中の入退院2 の科歴1 (主科でない)
+        ResetData(Hsp2, Hsp2Ch1, "UPDATE MTI_CH SET MAIN_DPM_FLG = 0 WHERE HSP_HISTORY_NO = 2")
+        Dim th As Thread = Nothing
+        Dim men = OpenPatient(th, 2)
+        Try
+            Dim ch = OpenCh(men, 2, 1)
+            Dim checkOut = Function() Screens.OnUi(ch, Function()
+                                                           Dim s = Dialogs.Answer(DialogResult.OK)
+                                                           DirectCast(ch.Controls.Find("chk019MEN030F010", True)(0), CheckBox).Checked = True
+                                                           Dim msg = s()
+                                                           Return If(msg, "") & "|" & DirectCast(ch.Controls.Find("chk019MEN030F010", True)(0), CheckBox).Checked
+                                                       End Function)
+            Assert.Matches("\[E0016\].*\|False$", checkOut())
+            Enter(ch, "dte052MEN030F010", "2024/05/10", "txt231MEN030F010")
+            ch.Invoke(Sub() DirectCast(ch.Controls.Find("cmb064MEN030F010", True)(0), ComboBox).SelectedValue = "03")
+            Assert.Matches("\[E0003\].*\|False$", checkOut())
+            ch.Invoke(Sub() DirectCast(ch.Controls.Find("cmb064MEN030F010", True)(0), ComboBox).SelectedValue = "01")
+            Assert.Equal("|True", checkOut())
+            Assert.True(Screens.OnUi(ch, Function() DirectCast(ch.Controls.Find("chk018MEN030F010", True)(0), CheckBox).Checked))
+            Assert.Contains("変更を保存", LeaveAndSave(men, ch, 2))
+            Assert.Equal({"-1", "-1", "01"}, {ChValue("OUT_HSP_FLG", 2, 1), ChValue("MAIN_DPM_FLG", 2, 1), ChValue("END_CNL_CD", 2, 1)})
+            Assert.Equal("2024/05/10", CDate(TestDb.Scalar("SELECT OUT_HSP_DT FROM MTI_HSP WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2", P)).ToString("yyyy/MM/dd"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 
