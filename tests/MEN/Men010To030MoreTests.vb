@@ -199,6 +199,37 @@ Public Class Men010To030MoreTests
         End Try
     End Sub
 
+
+    <Fact>
+    Public Sub メニューからの患者番号の入力で入退院歴番号と科歴番号も入れるとその科歴の画面を開く()
+        ResetData(Hsp2, Hsp2Ch1)
+        Dim th = Screens.Start()
+        Dim men = Screens.WaitForm(Of MEN.MEN010F010)()
+        Try
+            Dim xsp = Screens.WaitForm(Of XSP.XSP170F010)()
+            xsp.Invoke(Sub()
+                           xsp.Controls.Find("num006XSP170F010", True)(0).Text = "1"
+                           xsp.Controls.Find("num008XSP170F010", True)(0).Text = "1"
+                       End Sub)
+            Assert.Null(Screens.EnterPatientNo(xsp, P))
+            '(科歴の画面は患者番号の入力が閉じた後で開き、表示の後で科歴を読む)
+            Dim ch = Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.ChRec IsNot Nothing)
+            ch.Invoke(Sub() Dialogs.Pump())
+            Assert.Equal({1, 1}, Screens.OnUi(ch, Function() New Integer() {ch.HspHistoryNo, ch.ChNo}))
+            Assert.Equal("001", Screens.OnUi(ch, Function() ch.ChRec.DEPT_CD))
+            '科歴の画面を離れる (保存の確認があれば保存しない) と患者の一覧 (科歴 2 件) に戻る
+            Screens.OnUi(ch, Function()
+                                 Dim s = Dialogs.Answer(DialogResult.No, DialogResult.OK)
+                                 Screens.Press(ch, Keys.F12)
+                                 Return s()
+                             End Function)
+            Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount = 2)
+            Assert.Equal(P, Screens.TextOf(men, "btn002MEN000F020"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 
