@@ -10,7 +10,8 @@ INSERT INTO MTM_WARD (WARD_CD, WARD_NM, WARD_RNM, DSPORDER, SEVERE_DIV) VALUES
  (1, '東病棟', '東', 1, NULL), (2, '西病棟', '西', 2, NULL);
 -- 入院経路・退院経路・転帰 (経路の FIXED_CD 1 = 転科、入院経路の 9 = 兼科、退院経路と転帰の 3 = 死亡)
 INSERT INTO MTM_HSP_CNL (HSP_CNL_CD, HSP_CNL_NM, HSP_CNL_RNM, FIXED_CD, FIXED_CD2, FIXED_CD3) VALUES
- ('01', '外来から入院', '外来', '2', NULL, NULL), ('02', '救急外来から入院', '救急', '3', NULL, NULL), ('03', '転科', '転科', '1', NULL, NULL);
+ ('01', '外来から入院', '外来', '2', NULL, NULL), ('02', '救急外来から入院', '救急', '3', NULL, NULL), ('03', '転科', '転科', '1', NULL, NULL),
+ ('09', '兼科', '兼科', '9', NULL, NULL);
 INSERT INTO MTM_OUT_HSP_CNL (OUT_HSP_CNL_CD, OUT_HSP_CNL_NM, OUT_HSP_CNL_RNM, FIXED_CD, FIXED_CD3) VALUES
  ('01', '自宅へ退院', '自宅', '2', NULL), ('02', '他院へ転院', '転院', '4', NULL), ('03', '転科', '転科', '1', NULL), ('04', '死亡', '死亡', '3', NULL);
 INSERT INTO MTM_OUT_HSP_OUTCOME (OUT_HSP_OUTCOME_CD, OUT_HSP_OUTCOME_NM, OUT_HSP_OUTCOME_RNM, FIXED_CD) VALUES

@@ -98,7 +98,11 @@ Public Class Men010To030MoreTests
                      f.Activate()
                      Dim c = f.Controls.Find(name, True)(0)
                      c.Select()
-                     If TypeOf c Is XCM.BT_Date Then DirectCast(c, XCM.BT_Date).DateValue = CDate(value) Else c.Text = value
+                     Select Case True
+                         Case TypeOf c Is XCM.BT_Date : DirectCast(c, XCM.BT_Date).DateValue = CDate(value)
+                         Case TypeOf c Is ComboBox : DirectCast(c, ComboBox).SelectedValue = value
+                         Case Else : c.Text = value
+                     End Select
                      Application.DoEvents()
                      f.Controls.Find(nextName, True)(0).Select()
                  End Sub)
@@ -415,6 +419,43 @@ Public Class Men010To030MoreTests
             Assert.Contains("変更を保存", LeaveAndSave(men, ch, 2))
             Assert.Equal({"-1", "-1", "01"}, {ChValue("OUT_HSP_FLG", 2, 1), ChValue("MAIN_DPM_FLG", 2, 1), ChValue("END_CNL_CD", 2, 1)})
             Assert.Equal("2024/05/10", CDate(TestDb.Scalar("SELECT OUT_HSP_DT FROM MTI_HSP WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2", P)).ToString("yyyy/MM/dd"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+
+    <Fact>
+    Public Sub 開始経路を兼科にすると入院の科歴では断り_他の科歴では主科と退院と医療費を入れられなくして保存する()
+        '入退院1 を科歴1 (4/1～4/5 内科、入院・主科) から科歴2 (4/5 から外科) へ転科 (入院経路の兼科は 09)
+        ResetData("UPDATE MTI_HSP SET OUT_HSP_DT = NULL, CHANGE_DEPT_CHK = '1'",
+                  "UPDATE MTI_CH SET END_DT = '2024-04-05', END_DAY_AGE = 4, END_CNL_CD = '03', HSP_DAYS = 5, OUT_HSP_FLG = 0",
+                  "INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DEPT_CD, WARD_CD, START_CNL_CD, START_DT, START_AGE, START_MONTH_AGE, START_DAY_AGE, HSP_DAYS, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, REG_STATUS_CD) " &
+                  "VALUES ('" & P & "', 1, 2, '002', 1, '03', '2024-04-05', 74, 0, 4, 0, 0, 0, 0, 1)")
+        Dim th As Thread = Nothing
+        Dim men = OpenPatient(th, 2)
+        Dim choose = Function(ch As Form) Screens.OnUi(ch, Function()
+                                                               Dim s = Dialogs.Answer(DialogResult.OK)
+                                                               Enter(ch, "cmb037MEN030F010", "09", "txt231MEN030F010")
+                                                               Return s()
+                                                           End Function)
+        Try
+            Dim ch = OpenCh(men, 1, 1)
+            Assert.Contains("[E0003]", choose(ch))
+            Assert.Equal("01", ValueOf(ch, "cmb037MEN030F010"))
+            Screens.OnUi(ch, Function()
+                                 Dim s = Dialogs.Answer(DialogResult.No, DialogResult.OK)
+                                 Screens.Press(ch, Keys.F12)
+                                 Return s()
+                             End Function)
+            Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN030F010)().Any())
+            ch = OpenCh(men, 1, 2)
+            Assert.Null(choose(ch))
+            Assert.Equal({False, False, False}, Screens.OnUi(ch, Function() New Boolean() {DirectCast(ch.Controls.Find("chk018MEN030F010", True)(0), XCM.BT_CheckBox).CanInput,
+                                                                                          DirectCast(ch.Controls.Find("chk019MEN030F010", True)(0), XCM.BT_CheckBox).CanInput,
+                                                                                          ch.Controls.Find("grp071MEN030F010", True)(0).Visible}))
+            Assert.Contains("変更を保存", LeaveAndSave(men, ch, 2))
+            Assert.Equal("09", ChValue("START_CNL_CD", 1, 2))
         Finally
             Screens.EndProgram(men, th)
         End Try
