@@ -100,7 +100,10 @@ Public Class Men010To030MoreTests
                      c.Select()
                      Select Case True
                          Case TypeOf c Is XCM.BT_Date : DirectCast(c, XCM.BT_Date).DateValue = CDate(value)
-                         Case TypeOf c Is ComboBox : DirectCast(c, ComboBox).SelectedValue = value
+                         Case TypeOf c Is ComboBox    'コードの行を選ぶ (コードの列が数値でも)
+                             Dim cb = DirectCast(c, ComboBox)
+                             Dim dt = DirectCast(cb.DataSource, DataTable)
+                             cb.SelectedIndex = dt.Rows.IndexOf(dt.Rows.Cast(Of DataRow)().First(Function(r) Convert.ToString(r(cb.ValueMember)) = value))
                          Case Else : c.Text = value
                      End Select
                      Application.DoEvents()
@@ -458,6 +461,26 @@ Public Class Men010To030MoreTests
             Assert.Equal("09", ChValue("START_CNL_CD", 1, 2))
         Finally
             Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+
+    <Fact>
+    Public Sub 登録状況を完了にすると完了日と登録者にサインインしている職員が入り保存される()
+        '職員コードでサインインする利用者 (C001)
+        ResetData(Hsp2, Hsp2Ch1, "INSERT INTO XTM_USER (USER_ID, USER_NM, STAFF_CD) VALUES ('C001', '鈴木　一郎', 'C001')",
+                  "INSERT INTO XTM_USER_AUTHORITY (USER_ID, AUTHORITY_CD) SELECT 'C001', AUTHORITY_CD FROM XTM_USER_AUTHORITY WHERE USER_ID = 'admin'")
+        Dim th = Screens.Start("/user:C001", "MEN010F010", P)
+        Dim men = Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount = 2)
+        Try
+            Dim ch = OpenCh(men, 2, 1)
+            Enter(ch, "cmb240MEN030F010", "9", "txt231MEN030F010")
+            Assert.Equal({Today.ToString("yyyy/MM/dd"), "C001"}, {ValueOf(ch, "dte243MEN030F010"), ValueOf(ch, "cmb245MEN030F010")})
+            Assert.Contains("変更を保存", LeaveAndSave(men, ch, 2))
+            Assert.Equal({"9", "C001", Today.ToString("yyyy/MM/dd")}, {ChValue("REG_STATUS_CD", 2, 1), ChValue("REG_PERSON_CD", 2, 1), CDate(ChValue("REG_FINISHED_DT", 2, 1)).ToString("yyyy/MM/dd")})
+        Finally
+            Screens.EndProgram(men, th)
+            XCM.clsSysMst.setLoginId(Nothing)
         End Try
     End Sub
 
