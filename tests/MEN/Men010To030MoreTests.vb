@@ -484,6 +484,40 @@ Public Class Men010To030MoreTests
         End Try
     End Sub
 
+
+    <Fact>
+    Public Sub 同一疾病の再入院の前回退院日を前回退院日選択で選んだ科歴の終了日にして保存する()
+        '入退院1 は科歴1 (4/1～4/5) から科歴2 (4/5～4/10 退院) へ転科、入退院2 (5/1 から入院中)
+        ResetData(Hsp2, Hsp2Ch1,
+                  "UPDATE MTI_CH SET END_DT = '2024-04-05', END_DAY_AGE = 4, END_CNL_CD = '03', HSP_DAYS = 5, OUT_HSP_FLG = 0 WHERE HSP_HISTORY_NO = 1",
+                  "INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DEPT_CD, WARD_CD, START_CNL_CD, START_DT, START_AGE, START_MONTH_AGE, START_DAY_AGE, END_DT, END_CNL_CD, END_AGE, END_MONTH_AGE, END_DAY_AGE, HSP_DAYS, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, REG_STATUS_CD) " &
+                  "VALUES ('" & P & "', 1, 2, '002', 1, '03', '2024-04-05', 74, 0, 4, '2024-04-10', '01', 74, 0, 9, 6, 0, 0, -1, 9)")
+        Dim th As Thread = Nothing
+        Dim men = OpenPatient(th, 3)
+        Try
+            Dim ch = OpenCh(men, 2, 1)
+            ch.Invoke(Sub() DirectCast(ch.Controls.Find("chk100MEN030F010", True)(0), CheckBox).Checked = True)
+            Assert.Equal("2024/04/10", ValueOf(ch, "dte102MEN030F010"))   '直前の退院日
+            Screens.Click(ch, "btn101MEN030F010")
+            Dim last = Screens.WaitForm(Of MEN.MEN030F040)()
+            '入退院1 を選び、その科歴1 (4/5 に終了) を選んで科歴で確定 (Func2)
+            last.Invoke(Sub()
+                            DirectCast(last.Controls.Find("dgv009MEN030F040", True)(0), DataGridView).Rows(0).Selected = True
+                            Dim dgv = DirectCast(last.Controls.Find("dgv016MEN030F040", True)(0), DataGridView)
+                            Dim row = dgv.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells("c05016MEN030F040").FormattedValue) = "2024/04/05")
+                            dgv.CurrentCell = row.Cells(0)
+                            row.Selected = True
+                        End Sub)
+            Screens.Click(last, "btn007MEN000F010")
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled)
+            Assert.Equal("2024/04/05", ValueOf(ch, "dte102MEN030F010"))
+            Assert.Contains("変更を保存", LeaveAndSave(men, ch, 3))
+            Assert.Equal({"-1", "2024/04/05"}, {ChValue("DISEASE_READMISSION_FLG", 2, 1), CDate(ChValue("SAME_DISEASE_LAST_HSP_DT", 2, 1)).ToString("yyyy/MM/dd")})
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 
