@@ -429,7 +429,7 @@ Public Class Men010To030MoreTests
 
 
     <Fact>
-    Public Sub 開始経路を兼科にすると入院の科歴では断り_他の科歴では主科と退院と医療費を入れられなくして保存する()
+    Public Sub 開始経路を兼科にすると入院の科歴では断り_他の科歴では主科と退院と医療費と終了経路の転科を入れられなくして保存する()
         '入退院1 を科歴1 (4/1～4/5 内科、入院・主科) から科歴2 (4/5 から外科) へ転科 (入院経路の兼科は 09)
         ResetData("UPDATE MTI_HSP SET OUT_HSP_DT = NULL, CHANGE_DEPT_CHK = '1'",
                   "UPDATE MTI_CH SET END_DT = '2024-04-05', END_DAY_AGE = 4, END_CNL_CD = '03', HSP_DAYS = 5, OUT_HSP_FLG = 0",
@@ -457,8 +457,15 @@ Public Class Men010To030MoreTests
             Assert.Equal({False, False, False}, Screens.OnUi(ch, Function() New Boolean() {DirectCast(ch.Controls.Find("chk018MEN030F010", True)(0), XCM.BT_CheckBox).CanInput,
                                                                                           DirectCast(ch.Controls.Find("chk019MEN030F010", True)(0), XCM.BT_CheckBox).CanInput,
                                                                                           ch.Controls.Find("grp071MEN030F010", True)(0).Visible}))
+            '兼科の科歴の終了経路は転科にできない
+            Assert.Contains("[E0003]", Screens.OnUi(ch, Function()
+                                                           Dim s = Dialogs.Answer(DialogResult.OK)
+                                                           Enter(ch, "cmb064MEN030F010", "03", "txt231MEN030F010")
+                                                           Return s()
+                                                       End Function))
+            Assert.Equal("", ValueOf(ch, "cmb064MEN030F010"))
             Assert.Contains("変更を保存", LeaveAndSave(men, ch, 2))
-            Assert.Equal("09", ChValue("START_CNL_CD", 1, 2))
+            Assert.Equal({"09", ""}, {ChValue("START_CNL_CD", 1, 2), ChValue("END_CNL_CD", 1, 2)})
         Finally
             Screens.EndProgram(men, th)
         End Try
