@@ -1,6 +1,8 @@
-' 入退院歴選択 (MEN010F010) と科歴 (MEN030F010) の、ほかのテストで通らない仕事: 患者終了のチェック、貸出情報の表示と前回値、
-' 科歴の画面で直近の科歴から写すボタン、郵便番号からの住所、在院日数、救命救急へ、医療費合計。
-' プログラムの入口から患者番号で起動し (他システムから)、画面のボタンとキーを押す。
+' 入退院歴選択 (MEN010F010)・科歴 (MEN030F010)・医療費明細 (MEN020F050/F060)・チェック処理 (MEN010F060) の、ほかのテストで通らない仕事:
+' 患者終了のチェック、貸出情報の表示と前回値、一覧の行からの入退院・科歴、患者番号の入力からの科歴、
+' 科歴の画面の入力 (直近の科歴から写す、郵便番号からの住所、在院日数、退院・開始経路・登録状況の判定、再入院の日付) とボタン
+' (救命救急へ、医療費合計、紹介元より複写、医師の日付表示)、医療費明細の修正・削除、チェックの全解除と前回値。
+' プログラムの入口から起動し (多くは他システムから患者番号で)、画面のボタンとキーを押す。
 Imports System.Threading
 Imports System.Windows.Forms
 
@@ -571,6 +573,36 @@ Public Class Men010To030MoreTests
             Screens.Press(hsp, Keys.F7)
             Assert.Equal({"2024/04/02,1,150"}, TestDb.Query("SELECT CONVERT(varchar, MED_COST_DATE, 111), SERIAL_NO, MED_COST01 FROM MTI_MED_COST_DETAILS WHERE PATIENT_NO = @p0", P).
                          Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray)).ToArray())
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+#End Region
+
+
+#Region "チェック処理 (MEN010F060)"
+
+    <Fact>
+    Public Sub チェック処理は全解除で選択を外し_閉じると選んだチェックを覚えて次に開いたとき戻す()
+        ResetData()
+        Dim th As Thread = Nothing
+        Dim men = OpenPatient(th, 1)
+        Try
+            Screens.Click(men, "btn006MEN000F010")
+            Dim chk = Screens.WaitForm(Of MEN.MEN010F060)()
+            Dim boxes = Function(f As Form) Screens.OnUi(f, Function() New Boolean() {DirectCast(f.Controls.Find("chk019MEN010F060", True)(0), CheckBox).Checked,
+                                                                                     DirectCast(f.Controls.Find("chk020MEN010F060", True)(0), CheckBox).Checked})
+            Screens.Click(chk, "btn006MEN000F010")     '全選択
+            Assert.Equal({True, True}, boxes(chk))
+            Screens.Click(chk, "btn007MEN000F010")     '全解除
+            Assert.Equal({False, False}, boxes(chk))
+            chk.Invoke(Sub() DirectCast(chk.Controls.Find("chk020MEN010F060", True)(0), CheckBox).Checked = True)
+            Screens.Press(chk, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN010F060)().Any())
+            Screens.Click(men, "btn006MEN000F010")
+            chk = Screens.WaitForm(Of MEN.MEN010F060)(Function(f) Not f.IsDisposed)
+            Assert.Equal({False, True}, boxes(chk))
         Finally
             Screens.EndProgram(men, th)
         End Try
