@@ -311,13 +311,15 @@ Public Class Men010To030MoreTests
 
     <Fact>
     Public Sub 医療費合計で入れた医療費を科歴を離れるとき科歴の医療費として保存する()
-        ResetData()
+        '医療費の編集 3 (科歴：医療費合計を直接入力)
+        ResetData("UPDATE XTM_ENV SET ENV_VALUE = '3' WHERE ENV_KEY = 'MEN_EDIT_HOSP_FLAG'")
         Dim th As Thread = Nothing
         Dim men = OpenPatient(th, 1)
         Try
             Dim ch = OpenCh(men, 1, 1)
             Screens.Click(ch, "btn072MEN030F010")
             Dim cost = Screens.WaitForm(Of MEN.MEN020F030)()
+            Assert.True(Screens.OnUi(cost, Function() DirectCast(cost.Controls.Find("num010MEN020F030", True)(0), XCM.BT_Number).CanInput AndAlso cost.Controls.Find("btn015MEN000F010", True)(0).Visible))
             cost.Invoke(Sub()
                             cost.Controls.Find("num010MEN020F030", True)(0).Text = "1000"
                             cost.Controls.Find("num013MEN020F030", True)(0).Text = "2000"
