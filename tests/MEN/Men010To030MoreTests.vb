@@ -1,7 +1,7 @@
 ' 入退院歴選択 (MEN010F010)・科歴 (MEN030F010)・医療費明細 (MEN020F050/F060)・チェック処理 (MEN010F060) の、ほかのテストで通らない仕事:
 ' 患者終了のチェック、貸出情報の表示と前回値、一覧の行からの入退院・科歴、患者番号の入力からの科歴、
 ' 科歴の画面の入力 (直近の科歴から写す、郵便番号からの住所、在院日数、退院・開始経路・登録状況の判定、再入院の日付) とボタン
-' (救命救急へ、医療費合計、紹介元より複写、医師の日付表示)、医療費明細の修正・削除、チェックの全解除と前回値。
+' (救命救急へ、医療費合計、紹介元より複写、医師の日付表示)、医療費合計の参照、医療費明細の修正・削除、チェックの全解除と前回値。
 ' プログラムの入口から起動し (多くは他システムから患者番号で)、画面のボタンとキーを押す。
 Imports System.Threading
 Imports System.Windows.Forms
@@ -532,7 +532,7 @@ Public Class Men010To030MoreTests
 #End Region
 
 
-#Region "医療費明細 (MEN020F050・MEN020F060)"
+#Region "医療費 (MEN020F030・MEN020F050・MEN020F060)"
 
     <Fact>
     Public Sub 医療費明細の一覧でF4で直した明細とF5で消した明細が入退院のF7で保存される()
@@ -575,6 +575,25 @@ Public Class Men010To030MoreTests
             Screens.Press(hsp, Keys.F7)
             Assert.Equal({"2024/04/02,1,150"}, TestDb.Query("SELECT CONVERT(varchar, MED_COST_DATE, 111), SERIAL_NO, MED_COST01 FROM MTI_MED_COST_DETAILS WHERE PATIENT_NO = @p0", P).
                          Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray)).ToArray())
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+
+    <Fact>
+    Public Sub 医療費の入力が３なら入退院の医療費合計は登録済みの医療費を参照で開く()
+        ResetData("UPDATE XTM_ENV SET ENV_VALUE = '3' WHERE ENV_KEY = 'ENV15'",
+                  "INSERT INTO MTI_MED_COST (PATIENT_NO, HSP_HISTORY_NO, CH_NO, MED_COST01, MED_COST02) VALUES ('" & P & "', 1, 0, 1000, 2000)")
+        Dim th As Thread = Nothing
+        Dim men = OpenPatient(th, 1)
+        Try
+            Screens.Click(men, "btn009MEN000F010")
+            Dim hsp = Screens.WaitForm(Of MEN.MEN020F010)()
+            Screens.Click(hsp, "btn016MEN020F010")
+            Dim cost = Screens.WaitForm(Of MEN.MEN020F030)()
+            Assert.Equal({"1000", "2000"}, {ValueOf(cost, "num010MEN020F030"), ValueOf(cost, "num013MEN020F030")})
+            Assert.False(Screens.OnUi(cost, Function() DirectCast(cost.Controls.Find("num010MEN020F030", True)(0), XCM.BT_Number).CanInput OrElse cost.Controls.Find("btn015MEN000F010", True)(0).Visible))
         Finally
             Screens.EndProgram(men, th)
         End Try
