@@ -370,4 +370,24 @@ Public Class Men040Men060Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 病名_ICDOMのボタンで形態コードのマスタから選んだ形態が入り保存される()
+        ResetData("INSERT INTO MTM_DISEASE (ICD10_CD, MNG_DIV, MNG_NO, DISEASE_NM, DISEASE_KNM, NONDSP_FLG) VALUES ('C169', 'S', 3, '胃癌', 'イガン', 0)",
+                  "INSERT INTO MTM_DISEASE_FORM (MNG_DIV, MNG_NO, FORM6_CD, FORM_CD, FORM_ENGLISHNM, FORM_NM) VALUES ('S', 1, '814032', '8140/3', 'Adenocarcinoma', '腺癌')")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            Enter(frm, "cmb013MEN040F010", "C169")
+            Screens.Click(frm, "btn041MEN040F010")
+            Dim xsp = Screens.WaitForm(Of XSP.XSP120F010)(Function(f) DirectCast(f.Controls.Find("dgv008XSP120F010", True)(0), DataGridView).Rows.Count = 1)
+            Screens.Press(xsp, Keys.F7)
+            Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP120F010)().Any())
+            Assert.Equal("8140/3", Screens.TextOf(frm, "cmb042MEN040F010"))
+            Back(frm)
+            Assert.Equal({"C169|8140/3|814032|S|1"}, Rows("SELECT ICD10_CD, ICDO_FORM_CD, ICDO_FORM_6DIGS_CD, ICDO_MNG_DIV, ICDO_MNG_NO FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
