@@ -390,4 +390,56 @@ Public Class Men040Men060Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 病名_下の行を上へで入れ替えF12で戻ると入れ替えた順に保存される()
+        ResetData("INSERT INTO MTI_DISEASE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE, DISEASE_MNG_DIV, DISEASE_MNG_NO) VALUES " &
+                  "('" & P & "', 2, 1, 1, '1', 'I10', '本態性高血圧症', 'S', 1), ('" & P & "', 2, 1, 2, '2', 'E119', '２型糖尿病', 'S', 2)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            Screens.Click(frm, "btn007MEN000F010")
+            Screens.Click(frm, "btn004MEN000F010")
+            Back(frm)
+            Assert.Equal({"1|E119", "2|I10"}, Rows("SELECT DISEASE_SERIAL_NO, ICD10_CD FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY DISEASE_SERIAL_NO"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 治療処置_F5で行を削除しF12で戻ると残りの行が保存され件数が変わる()
+        ResetData("INSERT INTO MTI_CARE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, CARE_SERIAL_NO, CARE_DIV, ICD9CM_CD, CARE_NM, CARE_DT, MNG_DIV, MNG_NO) VALUES " &
+                  "('" & P & "', 2, 1, 1, '1', '9904', '輸血', '2024-04-03', 'S', 2), ('" & P & "', 2, 1, 2, '1', '9925', '化学療法', '2024-04-03', 'S', 3)", "UPDATE MTI_CH SET CARE_COUNT = 2 WHERE HSP_HISTORY_NO = 2")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN060F010)(Keys.F3, th, men)
+        Try
+            Assert.Equal("9904", Screens.TextOf(frm, "cmb006MEN060F010"))
+            Assert.Contains("削除", Screens.Click(frm, "btn013MEN000F010", DialogResult.Yes))
+            Back(frm)
+            Assert.Equal({"9925"}, Rows("SELECT ICD9CM_CD FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+            Assert.Equal(1, CInt(TestDb.Scalar("SELECT CARE_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 治療処置_F8で入力を取り消すと元の値に戻り_元の値で保存される()
+        ResetData("INSERT INTO MTI_CARE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, CARE_SERIAL_NO, CARE_DIV, ICD9CM_CD, CARE_NM, CARE_DT, MNG_DIV, MNG_NO) VALUES " &
+                  "('" & P & "', 2, 1, 1, '1', '9904', '輸血', '2024-04-03', 'S', 2), ('" & P & "', 2, 1, 2, '1', '9925', '化学療法', '2024-04-03', 'S', 3)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN060F010)(Keys.F3, th, men)
+        Try
+            Enter(frm, "cmb006MEN060F010", "9925")
+            Enter(frm, "dte012MEN060F010", "2024/04/05")
+            Assert.Contains("取消", Screens.Click(frm, "btn016MEN000F010", DialogResult.Yes))
+            Assert.Equal("9904", Screens.TextOf(frm, "cmb006MEN060F010"))
+            Assert.Equal("2024/04/03", Screens.TextOf(frm, "dte012MEN060F010"))
+            Back(frm)
+            Assert.Equal({"1|9904|2024/04/03", "2|9925|2024/04/03"}, Rows("SELECT CARE_SERIAL_NO, ICD9CM_CD, DATE_FORMAT(CARE_DT, '%Y/%m/%d') FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY CARE_SERIAL_NO"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
