@@ -442,4 +442,42 @@ Public Class Men040Men060Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 治療処置_F3で行を足し二つ目の処置を入れるとF12で二行が保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN060F010)(Keys.F3, th, men)
+        Try
+            Enter(frm, "cmb006MEN060F010", "9904")
+            Enter(frm, "dte012MEN060F010", "2024/04/03")
+            Screens.Click(frm, "btn011MEN000F010")
+            Assert.Equal(2, Screens.OnUi(frm, Function() DirectCast(frm.Controls.Find("dgv001MEN060F010", True)(0), DataGridView).Rows.Count))
+            Enter(frm, "cmb006MEN060F010", "9925")
+            Enter(frm, "dte012MEN060F010", "2024/04/04")
+            Back(frm)
+            Assert.Equal({"1|9904|輸血", "2|9925|化学療法"}, Rows("SELECT CARE_SERIAL_NO, ICD9CM_CD, CARE_NM FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY CARE_SERIAL_NO"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 病名_F7で行を確定すると一覧に出て_F8の取消は確定した値に戻す()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            Dim grid = Function() Screens.OnUi(frm, Function() String.Join("|", DirectCast(frm.Controls.Find("dgv001MEN040F010", True)(0), DataGridView).Rows(0).Cells.Cast(Of DataGridViewCell)().Where(Function(c) c.Visible).Select(Function(c) Convert.ToString(c.FormattedValue))))
+            Enter(frm, "cmb013MEN040F010", "I10")
+            Assert.DoesNotContain("I10", grid())
+            Screens.Click(frm, "btn015MEN000F010")
+            Assert.Contains("I10", grid())
+            Enter(frm, "cmb013MEN040F010", "E119")
+            Assert.Contains("取消", Screens.Click(frm, "btn016MEN000F010", DialogResult.Yes))
+            Assert.Equal("I10", Screens.TextOf(frm, "cmb013MEN040F010"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
