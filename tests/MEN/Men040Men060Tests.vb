@@ -480,4 +480,34 @@ Public Class Men040Men060Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 病名_過去よりの全情報表示で今回の科歴の病名と過去の病名を並べる()
+        ResetData("INSERT INTO MTI_DISEASE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE, DISEASE_MNG_DIV, DISEASE_MNG_NO) VALUES ('" & P & "', 2, 1, 1, '1', 'I10', '本態性高血圧症', 'S', 1)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            Screens.Click(frm, "btn009MEN000F010")
+            Dim past = Screens.WaitForm(Of MEN.MEN040F020)(Function(f) f.Enabled)
+            Dim codes = Function() Screens.OnUi(past, Function() DirectCast(past.Controls.Find("dgv007MEN040F020", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) Convert.ToString(r.Cells("c03007MEN040F020").Value)).ToArray())
+            Assert.Equal({"E119"}, codes())
+            Screens.Click(past, "btn006MEN000F010")
+            Assert.Equal({"I10", "E119"}, codes())
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 病名_マスタ登録は辞書Fでない病名ではメッセージを出し開かない()
+        ResetData("INSERT INTO MTI_DISEASE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE, DISEASE_MNG_DIV, DISEASE_MNG_NO) VALUES ('" & P & "', 2, 1, 1, '1', 'I10', '本態性高血圧症', 'S', 1)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            Assert.Contains("マスタに追加", Screens.Click(frm, "btn010MEN000F010"))
+            Assert.False(Screens.OnUi(frm, Function() Application.OpenForms.OfType(Of MEN.MEN040F030)().Any()))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
