@@ -23,11 +23,17 @@ Public NotInheritable Class Screens
             Catch ex As InvalidOperationException
             End Try
             For Each f In forms.OfType(Of T)()
-                If f.IsHandleCreated AndAlso Not f.IsDisposed AndAlso CBool(f.Invoke(Function() f.Visible AndAlso (cond Is Nothing OrElse cond(f)))) Then Return f
+                If f.IsHandleCreated AndAlso Not f.IsDisposed AndAlso TryOnUi(f, Function() f.Visible AndAlso (cond Is Nothing OrElse cond(f))) Then Return f
             Next
             If sw.ElapsedMilliseconds > 30000 Then Throw New TimeoutException(GetType(T).Name & " が表示されない")
             Thread.Sleep(50)
         Loop
+    End Function
+
+    ''' <summary>画面の UI スレッドで実行し、2 秒で答えなければ False (前のテストが終えられなかったプログラムの画面は答えない)</summary>
+    Private Shared Function TryOnUi(ByVal f As Form, ByVal fn As Func(Of Boolean)) As Boolean
+        Dim ar = f.BeginInvoke(fn)
+        Return ar.AsyncWaitHandle.WaitOne(2000) AndAlso CBool(f.EndInvoke(ar))
     End Function
 
     ''' <summary>画面の UI スレッドで実行する</summary>
@@ -69,14 +75,36 @@ Public NotInheritable Class Screens
         Return OnUi(f, Function() DirectCast(f.Controls.Find(list, True)(0), XCM.BT_MultiRow).Rows(row).Control(ctl).Text)
     End Function
 
-    ''' <summary>プログラムを終える (メニューの代わりに Application.Exit)。テストの後始末なので失敗は報告しない</summary>
+    ''' <summary>
+    ''' プログラムを終える (メニューの代わりに Application.Exit)。テストの後始末なので失敗は報告しない。
+    ''' 失敗したテストが残した確認には「いいえ」で答え、それでも終わらなければスレッドを止める (次のテストへ持ち越さない)
+    ''' </summary>
     Public Shared Sub EndProgram(ByVal men As Form, ByVal th As Thread)
-        If th.IsAlive Then
-            Try
-                men.Invoke(Sub() Application.Exit())
-            Catch ex As Exception
-            End Try
-            th.Join(15000)
+        If th Is Nothing OrElse Not th.IsAlive Then Exit Sub
+        Try
+            TryOnUi(men, Function()
+                             Dialogs.Answer(DialogResult.No, DialogResult.No, DialogResult.No)
+                             Application.Exit()
+                             Return True
+                         End Function)
+        Catch ex As Exception
+        End Try
+        If th.Join(15000) Then Exit Sub
+        '閉じるのを断った画面 (入力エラーの残る画面など) は破棄して、プログラムの UI スレッドを終える
+        Try
+            Dim f0 = Application.OpenForms.Cast(Of Form)().First(Function(f) f.IsHandleCreated AndAlso Not f.IsDisposed)
+            TryOnUi(f0, Function()
+                            For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
+                                f.Dispose()
+                            Next
+                            Application.ExitThread()
+                            Return True
+                        End Function)
+        Catch ex As Exception
+        End Try
+        If Not th.Join(15000) Then
+            th.Abort()
+            th.Join(5000)
         End If
     End Sub
 

@@ -452,7 +452,8 @@ Public Class Men080To120Tests
             Dim stf = Screens.WaitForm(Of XSP.XSP050F010)()
             Assert.Equal(2, Screens.OnUi(stf, Function() DirectCast(stf.Controls.Find("dgv007XSP050F010", True)(0), DataGridView).Rows.Count))
             Pick(stf, "dgv007XSP050F010", 1)
-            Screens.WaitForm(Of MEN.MEN120F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP050F010)().Any())
+            '選んだ医師は閉じた後の rcvData で入る
+            Screens.WaitForm(Of MEN.MEN120F010)(Function(f) f.Enabled AndAlso f.Controls.Find("lbl011MEN120F010", True)(0).Text <> "")
             Assert.Equal("佐藤　花子", Screens.TextOf(frm, "lbl011MEN120F010"))
             BackToCh(frm)
             Assert.Equal({"P01,D002"}, Rows("SELECT PATH_CD, DOCTOR_CD FROM MTI_PATH WHERE PATIENT_NO = @p0"))
