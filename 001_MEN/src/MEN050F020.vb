@@ -486,10 +486,7 @@ Public Class MEN050F020
                 If .CurrentRow IsNot Nothing AndAlso _
                     .CurrentRow.Index > -1 Then
 
-                    ' The cell is read by position, not name. The position follows the order of
-                    ' Columns, not DisplayIndex, so inserting a grid column changes which value is
-                    ' taken.
-                    pSelectHistoryNo = .Rows(.CurrentRow.Index).Cells(1).Value
+                    pSelectHistoryNo = .Rows(.CurrentRow.Index).Cells("c01003MEN050F020").Value
 
                 End If
 
@@ -531,8 +528,7 @@ Public Class MEN050F020
                 If .CurrentRow IsNot Nothing AndAlso _
                     .CurrentRow.Index > -1 Then
 
-                    ' Same positional read as the history grid, at cell index 2.
-                    pSelectChNo = .Rows(.CurrentRow.Index).Cells(2).Value
+                    pSelectChNo = .Rows(.CurrentRow.Index).Cells("c01005MEN050F020").Value
 
                 End If
 
@@ -638,7 +634,7 @@ Public Class MEN050F020
 
                     '選択入番を更新
                     '(科歴情報再表示時にも更新されるが、入退院歴情報行を操作しなかった場合の初期値設定)
-                    pSelectHistoryNo = .Rows(.CurrentRow.Index).Cells(1).Value
+                    pSelectHistoryNo = .Rows(.CurrentRow.Index).Cells("c01003MEN050F020").Value
 
                 End If
 
@@ -661,8 +657,6 @@ Public Class MEN050F020
                 'グリッドの表示位置設定
                 For j = 0 To DSPCOL_NAME_HISTORY.GetUpperBound(0)
 
-                    ' DisplayIndex only changes the visible order. Cells(n) still follows the
-                    ' Columns order.
                     .Columns(DSPCOL_NAME_HISTORY(j)).DisplayIndex = j
 
                 Next
@@ -721,7 +715,7 @@ Public Class MEN050F020
 
                     '選択科番を更新
                     '(検索情報再表示時にも更新されるが、科歴情報行を操作しなかった場合の初期値設定)
-                    pSelectChNo = .Rows(.CurrentRow.Index).Cells(2).Value
+                    pSelectChNo = .Rows(.CurrentRow.Index).Cells("c01005MEN050F020").Value
 
                 End If
 

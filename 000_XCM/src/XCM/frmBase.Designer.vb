@@ -10,6 +10,7 @@ Partial Public Class frmBase
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
+        If disposing Then unhookGridEvents(Me)
         MyBase.Dispose(disposing)
     End Sub
 

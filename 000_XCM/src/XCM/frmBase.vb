@@ -780,6 +780,20 @@ Namespace XCM
             If dgv.SelectionMode = DataGridViewSelectionMode.FullRowSelect AndAlso Not dgv.Rows(e.Cell.RowIndex).Selected Then dgv.Rows(e.Cell.RowIndex).Selected = True
         End Sub
 
+        ''' <summary>
+        ''' 画面を破棄するとき (子のコントロールの破棄の前)、画面の一覧 (DataGridView) のイベントを外す
+        ''' </summary>
+        ''' <remarks>
+        ''' Mono の DataGridView は破棄のときに選択を外して SelectionChanged を起こす (.NET は起こさない)。
+        ''' 画面は閉じるときに一覧の元の表を放すので、閉じた後に画面の行変更の処理が動かないようにする。
+        ''' </remarks>
+        Private Sub unhookGridEvents(ByVal parent As Control)
+            For Each c As Control In parent.Controls
+                If TypeOf c Is DataGridView Then DirectCast(GetType(System.ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(c), System.ComponentModel.EventHandlerList).Dispose()
+                unhookGridEvents(c)
+            Next
+        End Sub
+
 #End Region
 
     End Class

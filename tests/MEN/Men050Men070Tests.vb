@@ -1,0 +1,85 @@
+' 手術 (MEN050F010) と検査 (MEN070F010) の画面の仕事: 過去情報の複写、手術医師、名称検索、行の操作、マスタ追加。
+' 画面は MEN010F010 の科歴一覧から F4 で開いた科歴 (2回目の入院) を経て、Shift+F2 / Shift+F4 で開く。
+' 1回目の入院の科歴には手術 (医師の行つき) と検査が入っている (過去情報)。
+Imports System.Windows.Forms
+
+Public Class Men050Men070Tests
+
+    Private Const P As String = "0000005070"
+
+    ''' <summary>テストのデータ: 患者1人、入退院2件 (各科歴1件、整合の取れた科歴と病棟の行)。1回目の科歴に手術・手術医師・検査。辞書の行</summary>
+    Private Shared Sub ResetData(ParamArray more() As String)
+        Dim rows As New List(Of String) From {
+            "INSERT INTO XTI_BASICINFO (PATIENT_NO, PATIENT_NM, PATIENT_KNM, GENDER_CD, BIRTH_DT) VALUES ('" & P & "', '試験　次郎', 'シケン　ジロウ', '1', '1970-04-01')",
+            "INSERT INTO MTI_HSP (PATIENT_NO, HSP_HISTORY_NO, BYOREKI_NO, DEPT_CD, WARD_CD, HSP_DT, OUT_HSP_DT, HSP_DAYS) VALUES ('" & P & "', 1, 'B0001', '001', 1, '2023-04-01', '2023-04-10', 10), ('" & P & "', 2, 'B0002', '001', 1, '2024-04-01', '2024-04-10', 10)"}
+        For Each h In {New With {.No = 1, .Y = "2023", .Age = 53}, New With {.No = 2, .Y = "2024", .Age = 54}}
+            rows.Add("INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, BYOREKI_NO, DEPT_CD, WARD_CD, START_DT, END_DT, HSP_DAYS, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, REG_STATUS_CD," &
+                     " START_AGE, START_MONTH_AGE, START_DAY_AGE, END_AGE, END_MONTH_AGE, END_DAY_AGE, START_CNL_CD, END_CNL_CD, END_OUTCOME_CD)" &
+                     " VALUES ('" & P & "', " & h.No & ", 1, 'B000" & h.No & "', '001', 1, '" & h.Y & "-04-01', '" & h.Y & "-04-10', 10, -1, -1, -1, '2', " & h.Age & ", 0, 0, " & h.Age & ", 0, 9, '02', '02', '01')")
+            rows.Add("INSERT INTO MTI_WARD (PATIENT_NO, HSP_HISTORY_NO, CH_NO, WARD_SERIAL_NO, MAIN_WARD_FLG, WARD_CD, WARD_DAYS, WARD_START_DT, WARD_END_DT) VALUES ('" & P & "', " & h.No & ", 1, 1, -1, 1, 10, '" & h.Y & "-04-01', '" & h.Y & "-04-10')")
+        Next
+        rows.AddRange({
+            "INSERT INTO MTI_OPE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, MNG_DIV, MNG_NO, OPE_NM, OPE_DT) VALUES ('" & P & "', 1, 1, 1, '1', '4701', 'S', 1, '腹腔鏡下虫垂切除術', '2023-04-02')",
+            "INSERT INTO MTI_OPE_DOCTOR (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DOCTOR_SERIAL_NO, OPE_DOCTOR_DIV, DOCTOR_CD) VALUES ('" & P & "', 1, 1, 1, 1, '1', 'D001'), ('" & P & "', 1, 1, 1, 2, '2', 'D002')",
+            "INSERT INTO MTI_TEST (PATIENT_NO, HSP_HISTORY_NO, CH_NO, TEST_SERIAL_NO, TEST_DIV, ICD9CM_CD, MNG_DIV, MNG_NO, TEST_NM, TEST_DT) VALUES ('" & P & "', 1, 1, 1, '2', '8703', 'S', 3, 'ＣＴ検査', '2023-04-03')",
+            "INSERT INTO MTM_OPE_NM (MNG_DIV, MNG_NO, ICD9CM1_CD, OPE_KANJI, OPE_KNM, NONDSP_FLG) VALUES ('S', 1, '4701', '腹腔鏡下虫垂切除術', 'フククウキョウカチュウスイセツジョジュツ', 0)," &
+            " ('S', 2, '5123', '腹腔鏡下胆嚢摘出術', 'フククウキョウカタンノウテキシュツジュツ', 0), ('S', 3, '8703', 'ＣＴ検査', 'シーティーケンサ', 0)"})
+        rows.AddRange(more)
+        TestDb.Reset(rows.ToArray())
+    End Sub
+
+    ''' <summary>MEN をこの患者で起動し、科歴 (2回目の入院) を F4 で開き、Shift+Fn で手術・検査の画面を開く</summary>
+    Private Shared Function Open(Of T As Form)(ByVal key As Keys, ByRef th As Threading.Thread, ByRef men As MEN.MEN010F010) As T
+        th = Screens.Start("MEN010F010", P)
+        men = Screens.WaitForm(Of MEN.MEN010F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount > 0)
+        Screens.Press(men, Keys.F4)
+        Dim ch = Screens.WaitForm(Of MEN.MEN030F010)()
+        Screens.Press(ch, Keys.Shift Or key)
+        Return Screens.WaitForm(Of T)(Function(f) f.Enabled)
+    End Function
+
+    ''' <summary>画面のコントロールに値を入れる (利用者が入力して次へ移るのと同じく、検証のイベントを通す)</summary>
+    Private Shared Sub Enter(ByVal f As Form, ByVal name As String, ByVal value As String)
+        Screens.OnUi(f, Function()
+                            Dim c = f.Controls.Find(name, True)(0)
+                            c.Focus()
+                            c.Text = value
+                            f.ValidateChildren()
+                            Return True
+                        End Function)
+    End Sub
+
+    ''' <summary>子の画面が閉じて親の画面に戻るのを待つ</summary>
+    Private Shared Function Back(Of T As Form, C As Form)() As T
+        Return Screens.WaitForm(Of T)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of C)().Any())
+    End Function
+
+    ''' <summary>F12 で科歴へ戻り (保存)、表の行を返す</summary>
+    Private Shared Function SaveAndQuery(Of T As Form)(ByVal frm As T, ByVal sql As String) As String()
+        Screens.Press(frm, Keys.F12)
+        Back(Of MEN.MEN030F010, T)()
+        Return TestDb.Query(sql, P).Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub 手術_過去よりで前の入院の手術を選ぶと医師の行とともに複写され保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            Screens.Click(frm, "btn009MEN000F010")
+            Dim past = Screens.WaitForm(Of MEN.MEN050F020)(Function(f) f.Enabled)
+            Screens.Press(past, Keys.F3)
+            Screens.Press(past, Keys.F12)
+            Back(Of MEN.MEN050F010, MEN.MEN050F020)()
+            '複写するのは手術 (区分・コード・名称) と医師で、実施日は入れる
+            Enter(frm, "dte017MEN050F010", "2024/04/02")
+            Assert.Equal({"2|1|1|4701|腹腔鏡下虫垂切除術|2024/04/02"},
+                         SaveAndQuery(frm, "SELECT HSP_HISTORY_NO, OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, OPE_NM, OPE_DT FROM MTI_OPE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+            Assert.Equal({"1|1|1|D001", "1|2|2|D002"}, TestDb.Query("SELECT OPE_SERIAL_NO, OPE_DOCTOR_SERIAL_NO, OPE_DOCTOR_DIV, DOCTOR_CD FROM MTI_OPE_DOCTOR WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY OPE_DOCTOR_SERIAL_NO", P).Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+End Class
