@@ -82,4 +82,47 @@ Public Class Men050Men070Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 検査_過去よりで前の入院の検査を選ぶと複写され保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Try
+            Screens.Click(frm, "btn009MEN000F010")
+            Dim past = Screens.WaitForm(Of MEN.MEN050F020)(Function(f) f.Enabled)
+            Assert.Equal("検査情報複写", Screens.OnUi(past, Function() past.Text))
+            Screens.Press(past, Keys.F3)
+            Screens.Press(past, Keys.F12)
+            Back(Of MEN.MEN070F010, MEN.MEN050F020)()
+            Enter(frm, "dte012MEN070F010", "2024/04/04")
+            Assert.Equal({"2|1|2|8703|ＣＴ検査|2024/04/04"},
+                         SaveAndQuery(frm, "SELECT HSP_HISTORY_NO, TEST_SERIAL_NO, TEST_DIV, ICD9CM_CD, TEST_NM, TEST_DT FROM MTI_TEST WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 検査_マスタよりで手術名マスタから選んだ検査が行になり保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Try
+            Screens.Click(frm, "btn008MEN000F010")
+            Dim xsp = Screens.WaitForm(Of XSP.XSP140F010)(Function(f) f.Enabled)
+            xsp.Invoke(Sub()
+                           For Each r As DataGridViewRow In DirectCast(xsp.Controls.Find("dgv008XSP140F010", True)(0), DataGridView).Rows
+                               r.Selected = CStr(r.Cells("c01008XSP140F010").Value) = "8703"
+                           Next
+                       End Sub)
+            Screens.Press(xsp, Keys.F7)
+            Back(Of MEN.MEN070F010, XSP.XSP140F010)()
+            Enter(frm, "dte012MEN070F010", "2024/04/04")
+            Assert.Equal({"1|1|8703|ＣＴ検査|2024/04/04"},
+                         SaveAndQuery(frm, "SELECT TEST_SERIAL_NO, TEST_DIV, ICD9CM_CD, TEST_NM, TEST_DT FROM MTI_TEST WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
