@@ -58,7 +58,7 @@ Public Class Men050Men070Tests
     Private Shared Function SaveAndQuery(Of T As Form)(ByVal frm As T, ByVal sql As String) As String()
         Screens.Press(frm, Keys.F12)
         Back(Of MEN.MEN030F010, T)()
-        Return TestDb.Query(sql, P).Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))))).ToArray()
+        Return TestDb.Query(sql, P).Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), Convert.ToString(x))))).ToArray()
     End Function
 
     <Fact>
@@ -120,6 +120,36 @@ Public Class Men050Men070Tests
             Enter(frm, "dte012MEN070F010", "2024/04/04")
             Assert.Equal({"1|1|8703|ＣＴ検査|2024/04/04"},
                          SaveAndQuery(frm, "SELECT TEST_SERIAL_NO, TEST_DIV, ICD9CM_CD, TEST_NM, TEST_DT FROM MTI_TEST WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    ''' <summary>手術の行を入れる (区分・ICD9CM・実施日)</summary>
+    Private Shared Sub EnterOpe(ByVal frm As Form, ByVal icd9 As String, ByVal dt As String)
+        Enter(frm, "cmb003MEN050F010", "1")
+        Enter(frm, "cmb010MEN050F010", icd9)
+        Enter(frm, "dte017MEN050F010", dt)
+    End Sub
+
+    <Fact>
+    Public Sub 手術医師_行の職員検索で選んだ医師が既定の区分で保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            EnterOpe(frm, "5123", "2024/04/02")
+            '職員検索はモーダルで開く
+            frm.BeginInvoke(Sub() DirectCast(DirectCast(frm.Controls.Find("mlr072MEN050F010", True)(0), XCM.BT_MultiRow).Rows(0).Control("btn006MEN050C011"), Button).PerformClick())
+            Dim staff = Screens.WaitForm(Of XSP.XSP050F010)(Function(f) f.Enabled)
+            staff.Invoke(Sub()
+                             Dim dgv = DirectCast(staff.Controls.Find("dgv007XSP050F010", True)(0), DataGridView)
+                             dgv.CurrentCell = dgv.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = "D002").Cells(0)
+                         End Sub)
+            Screens.Press(staff, Keys.F7)
+            Screens.WaitForm(Of MEN.MEN050F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP050F010)().Any())
+            Assert.Equal("佐藤　花子", Screens.ListText(frm, "mlr072MEN050F010", 0, "lbl005MEN050C011"))
+            Assert.Equal({"1|1|1|D002"}, SaveAndQuery(frm, "SELECT OPE_SERIAL_NO, OPE_DOCTOR_SERIAL_NO, OPE_DOCTOR_DIV, DOCTOR_CD FROM MTI_OPE_DOCTOR WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
             Screens.EndProgram(men, th)
         End Try
