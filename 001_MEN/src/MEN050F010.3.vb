@@ -655,6 +655,7 @@ Partial Public Class MEN050F010
         Try
             '明細番号挿入
             datDispOpeDoctor.Rows(e.Index).Item("OPE_DOCTOR_SERIAL_NO") = datDispOpeDoctor.Rows.Count
+            datDispOpeDoctor.Rows(e.Index).Item("OPE_SERIAL_NO") = pNowSerialNo
         Catch ex As Exception
             '手術医師情報マルチロウ明細行追加エラー
             ErrorProc(ex, True)

@@ -7,7 +7,7 @@ Namespace XCM
     ''' </summary>
     ''' <remarks>
     ''' 見出しに HeaderControlName、各行に DetailControlName (BT_MultiRowDetail の派生) を
-    ''' AssemblyName のアセンブリから作る。DataSource (DataTable) の削除していない行ごとに 1 行を (DefaultView の並び順で) 作り、
+    ''' AssemblyName のアセンブリから作る。DataSource (DataTable) の DefaultView の行ごとに 1 行を作り、
     ''' Items (clsItem) の ControlName のコントロールに DataPropertyName の列を表示する。
     ''' AllowUpdate の間は入力をデータ行に書き戻し、AllowUserToAddRows の間は末尾の空行への入力で行を追加する。
     ''' イベントの Index は DataSource.Rows の添字、DetailIndex は表示上の行位置 (Rows の添字)。
@@ -461,13 +461,12 @@ Namespace XCM
 #End Region
 
 #Region "表示"
-        ''' <summary>DataSource の行 (削除していない行を DefaultView の並び順で)</summary>
-        ''' <remarks>DefaultView の RowFilter では行を絞らない (空行に入力して追加した行は、絞込みの列が未設定でも一覧に残す)</remarks>
+        ''' <summary>DataSource の行 (DefaultView)</summary>
         Private ReadOnly Property currentView As DataView
             Get
                 Dim tbl As DataTable = TryCast(_dataSource, DataTable)
                 If tbl Is Nothing Then Return Nothing
-                Return New DataView(tbl, "", tbl.DefaultView.Sort, DataViewRowState.CurrentRows)
+                Return tbl.DefaultView
             End Get
         End Property
 
