@@ -187,7 +187,7 @@ Public Class MEN050F050
             ' refreshes the doctor list and moves focus.
             With dgv001MEN050F050
                 '選択されている手術情報の連番を格納
-                pSelectOpeNo = .Rows(.CurrentRow.Index).Cells(3).Value
+                pSelectOpeNo = .Rows(.CurrentRow.Index).Cells("OPE_SERIAL_NO").Value
             End With
 
             '手術医師情報を一覧に表示する
@@ -218,7 +218,7 @@ Public Class MEN050F050
                 ' the copy-all button show E0003.
                 If .CurrentRow IsNot Nothing AndAlso .CurrentRow.Index > -1 Then
                     '選択されている手術情報の連番を格納
-                    pSelectOpeNo = .Rows(.CurrentRow.Index).Cells(3).Value
+                    pSelectOpeNo = .Rows(.CurrentRow.Index).Cells("OPE_SERIAL_NO").Value
                 End If
             End With
 

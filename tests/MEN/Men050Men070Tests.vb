@@ -155,4 +155,24 @@ Public Class Men050Men070Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 手術医師情報複写_同じ科歴の別の手術の医師を全件追加すると閉じて今の手術の医師として保存される()
+        ResetData("INSERT INTO MTI_OPE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, MNG_DIV, MNG_NO, OPE_NM, OPE_DT, PRE_OPE_DAYS, AFTER_OPE_DAYS) VALUES" &
+                  " ('" & P & "', 2, 1, 1, '1', '5123', 'S', 2, '腹腔鏡下胆嚢摘出術', '2024/04/02', 1, 8), ('" & P & "', 2, 1, 2, '2', '4701', 'S', 1, '腹腔鏡下虫垂切除術', '2024/04/03', 2, 7)",
+                  "INSERT INTO MTI_OPE_DOCTOR (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DOCTOR_SERIAL_NO, OPE_DOCTOR_DIV, DOCTOR_CD) VALUES ('" & P & "', 2, 1, 2, 1, '1', 'D001'), ('" & P & "', 2, 1, 2, 2, '2', 'D002')")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            Assert.Equal("腹腔鏡下胆嚢摘出術", Screens.TextOf(frm, "txt011MEN050F010"))
+            Screens.Click(frm, "btn073MEN050F010")
+            Dim copy = Screens.WaitForm(Of MEN.MEN050F050)(Function(f) f.Enabled)
+            Screens.Click(copy, "btn006MEN000F010", DialogResult.Yes)
+            Back(Of MEN.MEN050F010, MEN.MEN050F050)()
+            Assert.Equal({"1|1|1|D001", "1|2|2|D002", "2|1|1|D001", "2|2|2|D002"},
+                         SaveAndQuery(frm, "SELECT OPE_SERIAL_NO, OPE_DOCTOR_SERIAL_NO, OPE_DOCTOR_DIV, DOCTOR_CD FROM MTI_OPE_DOCTOR WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY OPE_SERIAL_NO, OPE_DOCTOR_SERIAL_NO"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
