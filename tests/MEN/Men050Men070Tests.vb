@@ -155,11 +155,22 @@ Public Class Men050Men070Tests
         End Try
     End Sub
 
+    ''' <summary>2回目の入院の科歴に保存した手術2件 (胆嚢摘出: 医師 D001、虫垂切除: 医師 D002)</summary>
+    Private Shared ReadOnly TwoOpes As String() = {
+        "INSERT INTO MTI_OPE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, MNG_DIV, MNG_NO, OPE_NM, OPE_DT, PRE_OPE_DAYS, AFTER_OPE_DAYS) VALUES" &
+        " ('" & P & "', 2, 1, 1, '1', '5123', 'S', 2, '腹腔鏡下胆嚢摘出術', '2024/04/02', 1, 8), ('" & P & "', 2, 1, 2, '2', '4701', 'S', 1, '腹腔鏡下虫垂切除術', '2024/04/03', 2, 7)",
+        "INSERT INTO MTI_OPE_DOCTOR (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DOCTOR_SERIAL_NO, OPE_DOCTOR_DIV, DOCTOR_CD) VALUES ('" & P & "', 2, 1, 1, 1, '1', 'D001'), ('" & P & "', 2, 1, 2, 1, '1', 'D002')"}
+
+    ''' <summary>F12 で保存した手術 (通番順の ICD9CM) と手術医師 (手術通番:医師)</summary>
+    Private Shared Function SavedOpes(ByVal frm As MEN.MEN050F010) As String()
+        Dim opes = SaveAndQuery(frm, "SELECT ICD9CM_CD FROM MTI_OPE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY OPE_SERIAL_NO")
+        Dim docs = TestDb.Query("SELECT OPE_SERIAL_NO, DOCTOR_CD FROM MTI_OPE_DOCTOR WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY OPE_SERIAL_NO, OPE_DOCTOR_SERIAL_NO", P)
+        Return opes.Concat(docs.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0)) & ":" & CStr(r(1)))).ToArray()
+    End Function
+
     <Fact>
     Public Sub 手術医師情報複写_同じ科歴の別の手術の医師を全件追加すると閉じて今の手術の医師として保存される()
-        ResetData("INSERT INTO MTI_OPE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, MNG_DIV, MNG_NO, OPE_NM, OPE_DT, PRE_OPE_DAYS, AFTER_OPE_DAYS) VALUES" &
-                  " ('" & P & "', 2, 1, 1, '1', '5123', 'S', 2, '腹腔鏡下胆嚢摘出術', '2024/04/02', 1, 8), ('" & P & "', 2, 1, 2, '2', '4701', 'S', 1, '腹腔鏡下虫垂切除術', '2024/04/03', 2, 7)",
-                  "INSERT INTO MTI_OPE_DOCTOR (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DOCTOR_SERIAL_NO, OPE_DOCTOR_DIV, DOCTOR_CD) VALUES ('" & P & "', 2, 1, 2, 1, '1', 'D001'), ('" & P & "', 2, 1, 2, 2, '2', 'D002')")
+        ResetData(TwoOpes)
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
         Try
@@ -168,8 +179,7 @@ Public Class Men050Men070Tests
             Dim copy = Screens.WaitForm(Of MEN.MEN050F050)(Function(f) f.Enabled)
             Screens.Click(copy, "btn006MEN000F010", DialogResult.Yes)
             Back(Of MEN.MEN050F010, MEN.MEN050F050)()
-            Assert.Equal({"1|1|1|D001", "1|2|2|D002", "2|1|1|D001", "2|2|2|D002"},
-                         SaveAndQuery(frm, "SELECT OPE_SERIAL_NO, OPE_DOCTOR_SERIAL_NO, OPE_DOCTOR_DIV, DOCTOR_CD FROM MTI_OPE_DOCTOR WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY OPE_SERIAL_NO, OPE_DOCTOR_SERIAL_NO"))
+            Assert.Equal({"5123", "4701", "1:D001", "1:D002", "2:D002"}, SavedOpes(frm))
         Finally
             Screens.EndProgram(men, th)
         End Try
@@ -192,6 +202,46 @@ Public Class Men050Men070Tests
             Enter(frm, "dte017MEN050F010", "2024/04/02")
             Assert.Equal({"1|1|5123|腹腔鏡下胆嚢摘出術|S|2"},
                          SaveAndQuery(frm, "SELECT OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, OPE_NM, MNG_DIV, MNG_NO FROM MTI_OPE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 手術_削除で選んだ手術とその医師が消え_残りが通番を詰めて保存される()
+        ResetData(TwoOpes)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            Assert.Equal("5123", Screens.TextOf(frm, "cmb010MEN050F010"))
+            Screens.Click(frm, "btn013MEN000F010", DialogResult.Yes)
+            Assert.Equal({"4701", "1:D002"}, SavedOpes(frm))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 手術_複写で選んだ手術が医師とともに新しい行になり保存される()
+        ResetData(TwoOpes)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            Screens.Click(frm, "btn014MEN000F010", DialogResult.Yes)
+            Assert.Equal({"5123", "4701", "5123", "1:D001", "2:D002", "3:D001"}, SavedOpes(frm))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 手術_下へで表示順が入れ替わり医師とともに保存される()
+        ResetData(TwoOpes)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            Screens.Click(frm, "btn005MEN000F010")
+            Assert.Equal({"4701", "5123", "1:D002", "2:D001"}, SavedOpes(frm))
         Finally
             Screens.EndProgram(men, th)
         End Try
