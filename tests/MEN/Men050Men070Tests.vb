@@ -247,4 +247,25 @@ Public Class Men050Men070Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 手術名マスタ追加_病歴大将で追加した手術をマスタに追加すると行がマスタの手術になり保存される()
+        ResetData("INSERT INTO MTM_OPE_NM (MNG_DIV, MNG_NO, ICD9CM1_CD, OPE_KANJI, NONDSP_FLG) VALUES ('F', 9, '5123', '胆摘（院内）', 0)",
+                  "INSERT INTO MTI_OPE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, MNG_DIV, MNG_NO, OPE_NM, OPE_DT, PRE_OPE_DAYS, AFTER_OPE_DAYS) VALUES" &
+                  " ('" & P & "', 2, 1, 1, '1', '5123', 'F', 9, '胆摘（院内）', '2024/04/02', 1, 8)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            Screens.Click(frm, "btn010MEN000F010")
+            Dim mst = Screens.WaitForm(Of MEN.MEN050F030)(Function(f) f.Enabled)
+            Assert.Equal("胆摘（院内）", Screens.TextOf(mst, "txt039MEN050F030"))
+            mst.Invoke(Sub() mst.Controls.Find("txt041MEN050F030", True)(0).Text = "タンテキ")
+            Screens.Press(mst, Keys.F3)
+            Back(Of MEN.MEN050F010, MEN.MEN050F030)()
+            Assert.Equal({"5123|U|1|胆摘（院内）|タンテキ"}, TestDb.Query("SELECT ICD9CM1_CD, MNG_DIV, MNG_NO, OPE_KANJI, OPE_KNM FROM MTM_OPE_NM WHERE MNG_DIV = 'U'").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
+            Assert.Equal({"5123|U|1|胆摘（院内）"}, SaveAndQuery(frm, "SELECT ICD9CM_CD, MNG_DIV, MNG_NO, OPE_NM FROM MTI_OPE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class

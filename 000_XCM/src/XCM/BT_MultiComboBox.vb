@@ -189,12 +189,12 @@ Namespace XCM
             setLinkControlText()
         End Sub
 
-        ''' <summary>入力したコードで行を選ぶ。一致しない入力は FindChk の間は消す</summary>
+        ''' <summary>入力したコードで行を選ぶ (選択中の行のコードと同じなら選び直さない: 同じコードの行が複数ある)。一致しない入力は FindChk の間は消す</summary>
         Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
             Dim txt As String = MyBase.Text
             Dim idx As Integer = If(txt.Length = 0, -1, FindStringExact(txt))
             If idx >= 0 Then
-                If SelectedIndex <> idx Then SelectedIndex = idx
+                If SelectedIndex < 0 OrElse GetItemText(SelectedItem) <> txt Then SelectedIndex = idx
             ElseIf SelectedIndex >= 0 OrElse txt.Length > 0 Then
                 SelectedIndex = -1
                 If FindChk Then MyBase.Text = "" Else MyBase.Text = txt
