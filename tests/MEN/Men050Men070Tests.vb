@@ -268,4 +268,76 @@ Public Class Men050Men070Tests
         End Try
     End Sub
 
+    ''' <summary>2回目の入院の科歴に保存した検査2件 (ＣＴ検査、胸部Ｘ線)</summary>
+    Private Shared ReadOnly TwoTests As String() = {
+        "INSERT INTO MTM_OPE_NM (MNG_DIV, MNG_NO, ICD9CM1_CD, OPE_KANJI, OPE_KNM, NONDSP_FLG) VALUES ('S', 4, '8744', '胸部Ｘ線検査', 'キョウブエックスセンケンサ', 0)",
+        "INSERT INTO MTI_TEST (PATIENT_NO, HSP_HISTORY_NO, CH_NO, TEST_SERIAL_NO, TEST_DIV, ICD9CM_CD, MNG_DIV, MNG_NO, TEST_NM, TEST_DT) VALUES" &
+        " ('" & P & "', 2, 1, 1, '1', '8703', 'S', 3, 'ＣＴ検査', '2024/04/02'), ('" & P & "', 2, 1, 2, '2', '8744', 'S', 4, '胸部Ｘ線検査', '2024/04/03')"}
+
+    ''' <summary>F12 で保存した検査 (通番順の ICD9CM)</summary>
+    Private Shared Function SavedTests(ByVal frm As MEN.MEN070F010) As String()
+        Return SaveAndQuery(frm, "SELECT ICD9CM_CD FROM MTI_TEST WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY TEST_SERIAL_NO")
+    End Function
+
+    <Fact>
+    Public Sub 検査_名称検索で名前から探した検査が行になり保存される()
+        ResetData(TwoTests)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Try
+            Screens.Press(frm, Keys.F3)
+            Screens.Click(frm, "btn008MEN070F010")
+            Dim xsp = Screens.WaitForm(Of XSP.XSP140F010)(Function(f) f.Enabled)
+            xsp.Invoke(Sub() xsp.Controls.Find("txt006XSP140F010", True)(0).Text = "胸部")
+            Screens.Click(xsp, "btn007XSP140F010")
+            Screens.Press(xsp, Keys.F7)
+            Back(Of MEN.MEN070F010, XSP.XSP140F010)()
+            Assert.Equal("胸部Ｘ線検査", Screens.TextOf(frm, "txt007MEN070F010"))
+            Enter(frm, "dte012MEN070F010", "2024/04/05")
+            Assert.Equal({"8703", "8744", "8744"}, SavedTests(frm))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 検査_削除で選んだ検査が消えて保存される()
+        ResetData(TwoTests)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Try
+            Assert.Equal("8703", Screens.TextOf(frm, "cmb006MEN070F010"))
+            Screens.Click(frm, "btn013MEN000F010", DialogResult.Yes)
+            Assert.Equal({"8744"}, SavedTests(frm))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 検査_複写で選んだ検査が新しい行になり保存される()
+        ResetData(TwoTests)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Try
+            Screens.Click(frm, "btn014MEN000F010", DialogResult.Yes)
+            Assert.Equal({"8703", "8744", "8703"}, SavedTests(frm))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 検査_下へで表示順が入れ替わり保存される()
+        ResetData(TwoTests)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Try
+            Screens.Click(frm, "btn005MEN000F010")
+            Assert.Equal({"8744", "8703"}, SavedTests(frm))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
