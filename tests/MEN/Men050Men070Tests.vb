@@ -340,4 +340,23 @@ Public Class Men050Men070Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 検査_マスタ追加で病歴大将で追加した検査をマスタに追加すると行がマスタの検査になり保存される()
+        ResetData("INSERT INTO MTM_OPE_NM (MNG_DIV, MNG_NO, ICD9CM1_CD, OPE_KANJI, NONDSP_FLG) VALUES ('F', 7, '8703', '造影ＣＴ（院内）', 0)",
+                  "INSERT INTO MTI_TEST (PATIENT_NO, HSP_HISTORY_NO, CH_NO, TEST_SERIAL_NO, TEST_DIV, ICD9CM_CD, MNG_DIV, MNG_NO, TEST_NM, TEST_DT) VALUES" &
+                  " ('" & P & "', 2, 1, 1, '1', '8703', 'F', 7, '造影ＣＴ（院内）', '2024/04/02')")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Try
+            Screens.Click(frm, "btn010MEN000F010")
+            Dim mst = Screens.WaitForm(Of MEN.MEN050F030)(Function(f) f.Enabled)
+            mst.Invoke(Sub() mst.Controls.Find("txt041MEN050F030", True)(0).Text = "ゾウエイシーティー")
+            Screens.Press(mst, Keys.F3)
+            Back(Of MEN.MEN070F010, MEN.MEN050F030)()
+            Assert.Equal({"8703|U|1|造影ＣＴ（院内）"}, SaveAndQuery(frm, "SELECT ICD9CM_CD, MNG_DIV, MNG_NO, TEST_NM FROM MTI_TEST WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
