@@ -353,8 +353,8 @@ Partial Public Class MEN050F010
                 calcRequiredTime = cliMENCOMMON.calcDateTime(clsMENCOMMON.Enum_Mode.eTime4, _
                                                              IIf(String.IsNullOrEmpty(dte017MEN050F010.Text), nullDate, dte017MEN050F010.DateValue), _
                                                              IIf(String.IsNullOrEmpty(dte020MEN050F010.Text), nullDate, dte020MEN050F010.DateValue), _
-                                                             IIf(msk018MEN050F010.IsNullOrEmpty, Nothing, String.Format("{0:HH:mm}", (CType(msk018MEN050F010, Windows.Forms.MaskedTextBox)).ValidateText)), _
-                                                             IIf(msk021MEN050F010.IsNullOrEmpty, Nothing, String.Format("{0:HH:mm}", (CType(msk021MEN050F010, Windows.Forms.MaskedTextBox)).ValidateText)))
+                                                             IIf(msk018MEN050F010.IsNullOrEmpty, Nothing, String.Format("{0:HH:mm}", msk018MEN050F010.ValidateText)), _
+                                                             IIf(msk021MEN050F010.IsNullOrEmpty, Nothing, String.Format("{0:HH:mm}", msk021MEN050F010.ValidateText)))
             End If
 
         Catch ex As Exception

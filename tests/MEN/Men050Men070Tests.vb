@@ -359,4 +359,59 @@ Public Class Men050Men070Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 手術_所要時間のボタンで実施の開始から終了までの時間が入り保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            EnterOpe(frm, "5123", "2024/04/02")
+            Enter(frm, "msk018MEN050F010", "09:00")
+            Enter(frm, "dte020MEN050F010", "2024/04/02")
+            Enter(frm, "msk021MEN050F010", "11:30")
+            Screens.Click(frm, "btn022MEN050F010")
+            Assert.Equal("02:30", Screens.TextOf(frm, "msk023MEN050F010"))
+            Assert.Equal({"09:00|11:30|02:30|1|8"}, SaveAndQuery(frm, "SELECT OPE_TIME, END_TIME, OPE_REQUIRED_TIME, PRE_OPE_DAYS, AFTER_OPE_DAYS FROM MTI_OPE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 手術医師_登録医から選択で科歴の医師だけが選択肢になる()
+        ResetData("INSERT INTO MTI_DOCTOR (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DOCTOR_SERIAL_NO, DOCTOR_CD, DOCTOR_DIV) VALUES ('" & P & "', 2, 1, 1, 'D002', '1')")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            Dim doctors = Function() Screens.OnUi(frm, Function()
+                                                            Dim m = DirectCast(frm.Controls.Find("mlr072MEN050F010", True)(0), XCM.BT_MultiRow)
+                                                            Return DirectCast(m.Rows(0).Control("cmb004MEN050C011"), ComboBox).Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("STAFF_CD"))).ToArray()
+                                                        End Function)
+            EnterOpe(frm, "5123", "2024/04/02")
+            Assert.Equal({"D001", "D002"}, doctors())
+            frm.Invoke(Sub() DirectCast(DirectCast(frm.Controls.Find("mlr072MEN050F010", True)(0), XCM.BT_MultiRow).HeaderControls("chk003MEN050C010"), CheckBox).Checked = True)
+            Assert.Equal({"D002"}, doctors())
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 手術医師_行の削除ボタンで医師の行が消えて保存される()
+        ResetData(TwoOpes)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            Assert.Equal("D001", Screens.ListText(frm, "mlr072MEN050F010", 0, "cmb004MEN050C011"))
+            Screens.OnUi(frm, Function()
+                                  Dim shown = Dialogs.Answer(DialogResult.Yes)
+                                  DirectCast(DirectCast(frm.Controls.Find("mlr072MEN050F010", True)(0), XCM.BT_MultiRow).Rows(0).Control("btn007MEN050C011"), Button).PerformClick()
+                                  Return shown()
+                              End Function)
+            Assert.Equal({"5123", "4701", "2:D002"}, SavedOpes(frm))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class

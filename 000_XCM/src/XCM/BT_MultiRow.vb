@@ -162,6 +162,7 @@ Namespace XCM
         Public Property DetailBorderStyle As BorderStyle = BorderStyle.None
 
         ''' <summary>末尾に入力用の空行を置く</summary>
+        ''' <remarks>表示の後で止めたときは空行を残し、止めている間は空行への入力で行を追加しない (画面は止めている間に各行の選択肢を入れ替える)</remarks>
         Public Property AllowUserToAddRows As Boolean
             Get
                 Return _allowUserToAddRows
@@ -169,7 +170,7 @@ Namespace XCM
             Set(ByVal value As Boolean)
                 If _allowUserToAddRows = value Then Return
                 _allowUserToAddRows = value
-                If lstDetail.Count > 0 Then bindAll()
+                If value AndAlso currentView IsNot Nothing AndAlso lstDetail.Count <= currentView.Count Then bindAll()
             End Set
         End Property
 
@@ -733,7 +734,7 @@ Namespace XCM
 
             If d.Index < 0 Then
                 '空行への入力: 空のままなら追加しない
-                If IsDBNull(val) OrElse (TypeOf ctl Is CheckBox AndAlso Not DirectCast(ctl, CheckBox).Checked) Then Return
+                If Not _allowUserToAddRows OrElse IsDBNull(val) OrElse (TypeOf ctl Is CheckBox AndAlso Not DirectCast(ctl, CheckBox).Checked) Then Return
                 Dim dr As DataRow = tbl.NewRow()
                 dr(col) = val
                 tbl.Rows.Add(dr)
