@@ -414,4 +414,25 @@ Public Class Men050Men070Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 手術_過去よりの全件追加で前の入院の手術がすべて複写され_閉じて保存される()
+        ResetData("INSERT INTO MTI_OPE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, MNG_DIV, MNG_NO, OPE_NM, OPE_DT) VALUES ('" & P & "', 1, 1, 2, '2', '5123', 'S', 2, '腹腔鏡下胆嚢摘出術', '2023-04-03')")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            Screens.Click(frm, "btn009MEN000F010")
+            Dim past = Screens.WaitForm(Of MEN.MEN050F020)(Function(f) f.Enabled)
+            Screens.Click(past, "btn007MEN000F010", DialogResult.Yes)
+            Back(Of MEN.MEN050F010, MEN.MEN050F020)()
+            Assert.Equal(2, Screens.OnUi(frm, Function() DirectCast(frm.Controls.Find("dgv001MEN050F010", True)(0), DataGridView).Rows.Count))
+            '複写した最後の手術から実施日を入れ、カーソル上で前の手術へ
+            Enter(frm, "dte017MEN050F010", "2024/04/03")
+            Screens.Click(frm, "btn006MEN000F010")
+            Enter(frm, "dte017MEN050F010", "2024/04/02")
+            Assert.Equal({"4701", "5123", "1:D001", "1:D002"}, SavedOpes(frm))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
