@@ -435,4 +435,24 @@ Public Class Men050Men070Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 手術_ICD9CMのボタンで入れかけたコードから探した手術が行になり保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            frm.Invoke(Sub() frm.Controls.Find("cmb010MEN050F010", True)(0).Text = "512")
+            Screens.Click(frm, "btn009MEN050F010")
+            Dim xsp = Screens.WaitForm(Of XSP.XSP140F010)(Function(f) f.Enabled)
+            Assert.Equal({"5123"}, Screens.OnUi(xsp, Function() DirectCast(xsp.Controls.Find("dgv008XSP140F010", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray()))
+            Screens.Press(xsp, Keys.F7)
+            Back(Of MEN.MEN050F010, XSP.XSP140F010)()
+            Assert.Equal("腹腔鏡下胆嚢摘出術", Screens.TextOf(frm, "txt011MEN050F010"))
+            Enter(frm, "dte017MEN050F010", "2024/04/02")
+            Assert.Equal({"1|5123|腹腔鏡下胆嚢摘出術|S|2"}, SaveAndQuery(frm, "SELECT OPE_DIV, ICD9CM_CD, OPE_NM, MNG_DIV, MNG_NO FROM MTI_OPE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
