@@ -455,4 +455,19 @@ Public Class Men050Men070Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 手術_対応病名に科歴の病名を選ぶと病名が手術とともに保存される()
+        ResetData("INSERT INTO MTI_DISEASE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE_MNG_DIV, DISEASE_MNG_NO, DISEASE, DISEASE_OUTCOME_CD) VALUES ('" & P & "', 2, 1, 1, '1', 'K801', 'S', 5, '胆嚢結石症', '1')")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            EnterOpe(frm, "5123", "2024/04/02")
+            Enter(frm, "cmb057MEN050F010", "K801")
+            Assert.Equal("胆嚢結石症", Screens.TextOf(frm, "lbl058MEN050F010"))
+            Assert.Equal({"1|K801|胆嚢結石症|1|S|5"}, SaveAndQuery(frm, "SELECT SPT_DISEASE_SERIAL_NO, SPT_DISEASE_ICD10_CD, SPT_DISEASE_NM, SPT_DISEASE_OUTCOME_CD, SPT_DISEASE_MNG_DIV1, SPT_DISEASE_MNG_NO FROM MTI_OPE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
