@@ -470,4 +470,55 @@ Public Class Men050Men070Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 手術_取消で入れかけた修正が元に戻り_元のまま保存される()
+        ResetData(TwoOpes)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            Enter(frm, "cmb003MEN050F010", "2")
+            Screens.Click(frm, "btn016MEN000F010", DialogResult.Yes)
+            Assert.Equal("1", Screens.TextOf(frm, "cmb003MEN050F010"))
+            Assert.Equal({"1|1", "2|2"}, SaveAndQuery(frm, "SELECT OPE_SERIAL_NO, OPE_DIV FROM MTI_OPE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY OPE_SERIAL_NO"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 検査_取消で入れかけた修正が元に戻り_元のまま保存される()
+        ResetData(TwoTests)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Try
+            Enter(frm, "cmb003MEN070F010", "2")
+            Screens.Click(frm, "btn016MEN000F010", DialogResult.Yes)
+            Assert.Equal("1", Screens.TextOf(frm, "cmb003MEN070F010"))
+            Assert.Equal({"1|1", "2|2"}, SaveAndQuery(frm, "SELECT TEST_SERIAL_NO, TEST_DIV FROM MTI_TEST WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY TEST_SERIAL_NO"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 検査_ICD9CMのボタンで入れかけたコードから探した検査が行になり保存される()
+        ResetData(TwoTests)
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Try
+            Screens.Press(frm, Keys.F3)
+            frm.Invoke(Sub() frm.Controls.Find("cmb006MEN070F010", True)(0).Text = "874")
+            Screens.Click(frm, "btn005MEN070F010")
+            Dim xsp = Screens.WaitForm(Of XSP.XSP140F010)(Function(f) f.Enabled)
+            Assert.Equal({"8744"}, Screens.OnUi(xsp, Function() DirectCast(xsp.Controls.Find("dgv008XSP140F010", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray()))
+            Screens.Press(xsp, Keys.F7)
+            Back(Of MEN.MEN070F010, XSP.XSP140F010)()
+            Assert.Equal("胸部Ｘ線検査", Screens.TextOf(frm, "txt007MEN070F010"))
+            Enter(frm, "dte012MEN070F010", "2024/04/05")
+            Assert.Equal({"8703", "8744", "8744"}, SavedTests(frm))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
