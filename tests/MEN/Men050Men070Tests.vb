@@ -521,4 +521,26 @@ Public Class Men050Men070Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 手術_過去よりの全情報表示で今の科歴と前の入院の手術が並び_選んだ手術が複写される()
+        ResetData(TwoOpes(0))
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            Screens.Click(frm, "btn009MEN000F010")
+            Dim past = Screens.WaitForm(Of MEN.MEN050F020)(Function(f) f.Enabled)
+            Screens.Click(past, "btn006MEN000F010")
+            Dim grid = Function() DirectCast(past.Controls.Find("dgv007MEN050F020", True)(0), DataGridView)
+            Assert.Equal({"5123", "4701", "4701"}, Screens.OnUi(past, Function() grid().Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("c03007MEN050F020").Value)).ToArray()))
+            past.Invoke(Sub() grid().CurrentCell = grid().Rows(2).Cells("c03007MEN050F020"))
+            Screens.Press(past, Keys.F3)
+            Screens.Press(past, Keys.F12)
+            Back(Of MEN.MEN050F010, MEN.MEN050F020)()
+            Enter(frm, "dte017MEN050F010", "2024/04/04")
+            Assert.Equal({"5123", "4701", "4701", "3:D001", "3:D002"}, SavedOpes(frm))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
