@@ -23,7 +23,9 @@ Public NotInheritable Class Screens
             Catch ex As InvalidOperationException
             End Try
             For Each f In forms.OfType(Of T)()
-                If f.IsHandleCreated AndAlso Not f.IsDisposed AndAlso TryOnUi(f, Function() f.Visible AndAlso (cond Is Nothing OrElse cond(f))) Then Return f
+                Dim ok As Func(Of Boolean) = Function() f.Visible AndAlso (cond Is Nothing OrElse cond(f))
+                '二度目は UI スレッドが今の処理 (子画面を閉じた後の rcvData や ShowDialog の後の処理) を終えてから答える
+                If f.IsHandleCreated AndAlso Not f.IsDisposed AndAlso TryOnUi(f, ok) AndAlso TryOnUi(f, ok) Then Return f
             Next
             If sw.ElapsedMilliseconds > 30000 Then Throw New TimeoutException(GetType(T).Name & " が表示されない")
             Thread.Sleep(50)

@@ -147,7 +147,8 @@ Public Class Men050Men070Tests
                              dgv.CurrentCell = dgv.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = "D002").Cells(0)
                          End Sub)
             Screens.Press(staff, Keys.F7)
-            Screens.WaitForm(Of MEN.MEN050F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP050F010)().Any())
+            '選んだ医師はモーダルの職員検索が閉じた後で行に入る
+            Screens.WaitForm(Of MEN.MEN050F010)(Function(f) f.Enabled AndAlso Screens.ListText(f, "mlr072MEN050F010", 0, "lbl005MEN050C011") <> "")
             Assert.Equal("佐藤　花子", Screens.ListText(frm, "mlr072MEN050F010", 0, "lbl005MEN050C011"))
             Assert.Equal({"1|1|1|D002"}, SaveAndQuery(frm, "SELECT OPE_SERIAL_NO, OPE_DOCTOR_SERIAL_NO, OPE_DOCTOR_DIV, DOCTOR_CD FROM MTI_OPE_DOCTOR WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
