@@ -249,7 +249,7 @@ Public Class Men050Men070Tests
     End Sub
 
     <Fact>
-    Public Sub 手術名マスタ追加_病歴大将で追加した手術をマスタに追加すると行がマスタの手術になり保存される()
+    Public Sub 手術名マスタ追加_辞書Fの手術をマスタにUで追加すると行がマスタの手術になり保存される()
         ResetData("INSERT INTO MTM_OPE_NM (MNG_DIV, MNG_NO, ICD9CM1_CD, OPE_KANJI, NONDSP_FLG) VALUES ('F', 9, '5123', '胆摘（院内）', 0)",
                   "INSERT INTO MTI_OPE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, MNG_DIV, MNG_NO, OPE_NM, OPE_DT, PRE_OPE_DAYS, AFTER_OPE_DAYS) VALUES" &
                   " ('" & P & "', 2, 1, 1, '1', '5123', 'F', 9, '胆摘（院内）', '2024/04/02', 1, 8)")
@@ -342,7 +342,7 @@ Public Class Men050Men070Tests
     End Sub
 
     <Fact>
-    Public Sub 検査_マスタ追加で病歴大将で追加した検査をマスタに追加すると行がマスタの検査になり保存される()
+    Public Sub 検査_マスタ追加で辞書Fの検査をマスタにUで追加すると行がマスタの検査になり保存される()
         ResetData("INSERT INTO MTM_OPE_NM (MNG_DIV, MNG_NO, ICD9CM1_CD, OPE_KANJI, NONDSP_FLG) VALUES ('F', 7, '8703', '造影ＣＴ（院内）', 0)",
                   "INSERT INTO MTI_TEST (PATIENT_NO, HSP_HISTORY_NO, CH_NO, TEST_SERIAL_NO, TEST_DIV, ICD9CM_CD, MNG_DIV, MNG_NO, TEST_NM, TEST_DT) VALUES" &
                   " ('" & P & "', 2, 1, 1, '1', '8703', 'F', 7, '造影ＣＴ（院内）', '2024/04/02')")
