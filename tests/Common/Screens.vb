@@ -13,6 +13,38 @@ Public NotInheritable Class Screens
         Return th
     End Function
 
+    ''' <summary>MEN を他システムからその患者で起動し、科歴一覧が出るのを待つ</summary>
+    Public Shared Function OpenPatient(ByVal patient As String, ByRef th As Thread) As MEN.MEN010F010
+        th = Start("MEN010F010", patient)
+        Return WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount > 0)
+    End Function
+
+    ''' <summary>MEN をその患者で起動し、選ばれている科歴を F4 で開く</summary>
+    Public Shared Function OpenCh(ByVal patient As String, ByRef th As Thread, ByRef men As MEN.MEN010F010) As MEN.MEN030F010
+        men = OpenPatient(patient, th)
+        Press(men, Keys.F4)
+        Return WaitForm(Of MEN.MEN030F010)()
+    End Function
+
+    ''' <summary>F12 で画面を閉じ、科歴へ戻るのを待つ</summary>
+    Public Shared Sub BackToCh(Of T As Form)(ByVal frm As T)
+        Press(frm, Keys.F12)
+        WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of T)().Any())
+    End Sub
+
+    ''' <summary>画面のコントロールに値を入れる (利用者が入力して次へ移るのと同じく、検証のイベントを通す)</summary>
+    Public Shared Sub Enter(ByVal f As Form, ByVal name As String, ByVal value As String)
+        OnUi(f, Function()
+                    Dim c = f.Controls.Find(name, True)(0)
+                    '型で入力欄を切り替える入力は、表示している入力欄に入れる
+                    If TypeOf c Is XCM.BT_MultiInput Then c = c.Controls.Cast(Of Control)().First(Function(x) x.Visible)
+                    c.Focus()
+                    c.Text = value
+                    f.ValidateChildren()
+                    Return True
+                End Function)
+    End Sub
+
     ''' <summary>表示された画面 (型と条件) を待つ</summary>
     Public Shared Function WaitForm(Of T As Form)(Optional ByVal cond As Func(Of T, Boolean) = Nothing) As T
         Dim sw = Diagnostics.Stopwatch.StartNew()

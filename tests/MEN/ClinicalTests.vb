@@ -23,27 +23,6 @@ Public Class ClinicalTests
         Next
     End Sub
 
-    ''' <summary>MEN をこの患者で起動し、科歴を F4 で開く</summary>
-    Private Shared Function OpenCh(ByRef th As Threading.Thread, ByRef men As MEN.MEN010F010) As MEN.MEN030F010
-        th = Screens.Start("MEN010F010", P)
-        men = Screens.WaitForm(Of MEN.MEN010F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount > 0)
-        Screens.Press(men, Keys.F4)
-        Return Screens.WaitForm(Of MEN.MEN030F010)()
-    End Function
-
-    ''' <summary>画面のコントロールに値を入れる (利用者が入力して次へ移るのと同じく、検証のイベントを通す)</summary>
-    Private Shared Sub Enter(ByVal f As Form, ByVal name As String, ByVal value As String)
-        Screens.OnUi(f, Function()
-                            Dim c = f.Controls.Find(name, True)(0)
-                            '型で入力欄を切り替える入力は、表示している入力欄に入れる
-                            If TypeOf c Is XCM.BT_MultiInput Then c = c.Controls.Cast(Of Control)().First(Function(x) x.Visible)
-                            c.Focus()
-                            c.Text = value
-                            f.ValidateChildren()
-                            Return True
-                        End Function)
-    End Sub
-
     ''' <summary>検索の画面 (XSP) で一覧の行をすべて選び F7 で返す</summary>
     Private Shared Sub SelectAll(ByVal f As Form, ByVal grid As String)
         f.Invoke(Sub()
@@ -62,7 +41,7 @@ Public Class ClinicalTests
     Public Sub 科歴からSF1で病名を開き_各画面のSF2からSF8で次の画面へ移り_SF12で患者を終える()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim ch = OpenCh(th, men)
+        Dim ch = Screens.OpenCh(P, th, men)
         Try
             '女性の患者で分娩 (SF7)、環境で救命 (SF8) のボタンが出る
             Assert.True(Screens.OnUi(ch, Function() ch.Controls.Find("btn016MEN000F040", True)(0).Visible AndAlso ch.Controls.Find("btn017MEN000F040", True)(0).Visible))
@@ -87,15 +66,14 @@ Public Class ClinicalTests
     Public Sub 病名_SF1で開き行を入れてF12で科歴へ戻ると保存され件数が出る()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim ch = OpenCh(th, men)
+        Dim ch = Screens.OpenCh(P, th, men)
         Try
             Screens.Press(ch, Keys.Shift Or Keys.F1)
             Dim frm = Screens.WaitForm(Of MEN.MEN040F010)()
-            Enter(frm, "cmb003MEN040F010", "1")
-            Enter(frm, "cmb013MEN040F010", "I10")
+            Screens.Enter(frm, "cmb003MEN040F010", "1")
+            Screens.Enter(frm, "cmb013MEN040F010", "I10")
             Assert.Equal("本態性高血圧症", Screens.TextOf(frm, "txt016MEN040F010"))
-            Screens.Press(frm, Keys.F12)
-            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN040F010)().Any())
+            Screens.BackToCh(frm)
             Dim dt = TestDb.Query("SELECT DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE FROM MTI_DISEASE WHERE PATIENT_NO = @p0", P)
             Assert.Equal(1, dt.Rows.Count)
             Assert.Equal({"1", "1", "I10", "本態性高血圧症"}, dt.Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
@@ -110,7 +88,7 @@ Public Class ClinicalTests
     Public Sub 病名_マスタよりで病名マスタ検索から選んだ病名が行になり保存される()
         ResetData("INSERT INTO MTM_DISEASE (ICD10_CD, MNG_DIV, MNG_NO, DISEASE_NM, DISEASE_KNM, NONDSP_FLG) VALUES ('E119', 'S', 2, '２型糖尿病', 'ニガタトウニョウビョウ', 0)")
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim ch = OpenCh(th, men)
+        Dim ch = Screens.OpenCh(P, th, men)
         Try
             Screens.Press(ch, Keys.Shift Or Keys.F1)
             Dim frm = Screens.WaitForm(Of MEN.MEN040F010)()
@@ -118,8 +96,7 @@ Public Class ClinicalTests
             Dim xsp = Screens.WaitForm(Of XSP.XSP110F010)()
             SelectAll(xsp, "dgv012XSP110F010")
             Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso DirectCast(f.Controls.Find("dgv001MEN040F010", True)(0), DataGridView).Rows.Count = 2)
-            Screens.Press(frm, Keys.F12)
-            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN040F010)().Any())
+            Screens.BackToCh(frm)
             Assert.Equal({"E119", "I10"}, TestDb.Query("SELECT ICD10_CD FROM MTI_DISEASE WHERE PATIENT_NO = @p0 ORDER BY DISEASE_SERIAL_NO", P).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
             Assert.Equal(2, Count("DISEASE_COUNT"))
         Finally
@@ -131,16 +108,15 @@ Public Class ClinicalTests
     Public Sub 手術_SF2で開き行を入れてF12で科歴へ戻ると保存され件数が出る()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim ch = OpenCh(th, men)
+        Dim ch = Screens.OpenCh(P, th, men)
         Try
             Screens.Press(ch, Keys.Shift Or Keys.F2)
             Dim frm = Screens.WaitForm(Of MEN.MEN050F010)()
-            Enter(frm, "cmb003MEN050F010", "1")
-            Enter(frm, "cmb010MEN050F010", "4701")
-            Enter(frm, "dte017MEN050F010", "2024/04/02")
+            Screens.Enter(frm, "cmb003MEN050F010", "1")
+            Screens.Enter(frm, "cmb010MEN050F010", "4701")
+            Screens.Enter(frm, "dte017MEN050F010", "2024/04/02")
             Assert.Equal("腹腔鏡下虫垂切除術", Screens.TextOf(frm, "txt011MEN050F010"))
-            Screens.Press(frm, Keys.F12)
-            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN050F010)().Any())
+            Screens.BackToCh(frm)
             Dim dt = TestDb.Query("SELECT OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, OPE_NM, OPE_DT FROM MTI_OPE WHERE PATIENT_NO = @p0", P)
             Assert.Equal(1, dt.Rows.Count)
             Assert.Equal({"1", "1", "4701", "腹腔鏡下虫垂切除術", "2024/04/02"}, dt.Rows(0).ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))).ToArray())
@@ -155,16 +131,15 @@ Public Class ClinicalTests
     Public Sub 治療処置_SF3で開き行を入れてF12で科歴へ戻ると保存され件数が出る()
         ResetData("INSERT INTO MTM_OPE_NM (MNG_DIV, MNG_NO, ICD9CM1_CD, OPE_KANJI, OPE_KNM, NONDSP_FLG) VALUES ('S', 2, '9904', '輸血', 'ユケツ', 0)")
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim ch = OpenCh(th, men)
+        Dim ch = Screens.OpenCh(P, th, men)
         Try
             Screens.Press(ch, Keys.Shift Or Keys.F3)
             Dim frm = Screens.WaitForm(Of MEN.MEN060F010)()
-            Enter(frm, "cmb003MEN060F010", "1")
-            Enter(frm, "cmb006MEN060F010", "9904")
-            Enter(frm, "dte012MEN060F010", "2024/04/03")
+            Screens.Enter(frm, "cmb003MEN060F010", "1")
+            Screens.Enter(frm, "cmb006MEN060F010", "9904")
+            Screens.Enter(frm, "dte012MEN060F010", "2024/04/03")
             Assert.Equal("輸血", Screens.TextOf(frm, "txt007MEN060F010"))
-            Screens.Press(frm, Keys.F12)
-            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN060F010)().Any())
+            Screens.BackToCh(frm)
             Dim dt = TestDb.Query("SELECT CARE_SERIAL_NO, CARE_DIV, ICD9CM_CD, CARE_NM, CARE_DT FROM MTI_CARE WHERE PATIENT_NO = @p0", P)
             Assert.Equal(1, dt.Rows.Count)
             Assert.Equal({"1", "1", "9904", "輸血", "2024/04/03"}, dt.Rows(0).ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))).ToArray())
@@ -179,16 +154,15 @@ Public Class ClinicalTests
     Public Sub 検査_SF4で開き行を入れてF12で科歴へ戻ると保存され件数が出る()
         ResetData("INSERT INTO MTM_OPE_NM (MNG_DIV, MNG_NO, ICD9CM1_CD, OPE_KANJI, OPE_KNM, NONDSP_FLG) VALUES ('S', 3, '8703', 'ＣＴ検査', 'シーティーケンサ', 0)")
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim ch = OpenCh(th, men)
+        Dim ch = Screens.OpenCh(P, th, men)
         Try
             Screens.Press(ch, Keys.Shift Or Keys.F4)
             Dim frm = Screens.WaitForm(Of MEN.MEN070F010)()
-            Enter(frm, "cmb003MEN070F010", "1")
-            Enter(frm, "cmb006MEN070F010", "8703")
-            Enter(frm, "dte012MEN070F010", "2024/04/04")
+            Screens.Enter(frm, "cmb003MEN070F010", "1")
+            Screens.Enter(frm, "cmb006MEN070F010", "8703")
+            Screens.Enter(frm, "dte012MEN070F010", "2024/04/04")
             Assert.Equal("ＣＴ検査", Screens.TextOf(frm, "txt007MEN070F010"))
-            Screens.Press(frm, Keys.F12)
-            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN070F010)().Any())
+            Screens.BackToCh(frm)
             Dim dt = TestDb.Query("SELECT TEST_SERIAL_NO, TEST_DIV, ICD9CM_CD, TEST_NM, TEST_DT FROM MTI_TEST WHERE PATIENT_NO = @p0", P)
             Assert.Equal(1, dt.Rows.Count)
             Assert.Equal({"1", "1", "8703", "ＣＴ検査", "2024/04/04"}, dt.Rows(0).ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))).ToArray())
@@ -203,14 +177,13 @@ Public Class ClinicalTests
     Public Sub 補足項目1_SF5で開き項目にチェックしてF12で科歴へ戻ると保存され有になる()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim ch = OpenCh(th, men)
+        Dim ch = Screens.OpenCh(P, th, men)
         Try
             Screens.Press(ch, Keys.Shift Or Keys.F5)
             Dim frm = Screens.WaitForm(Of MEN.MEN080F010)()
             Assert.Equal("補足１項目001", Screens.TextOf(frm, "chk012MEN080F010"))
             frm.Invoke(Sub() DirectCast(frm.Controls.Find("chk012MEN080F010", True)(0), CheckBox).Checked = True)
-            Screens.Press(frm, Keys.F12)
-            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN080F010)().Any())
+            Screens.BackToCh(frm)
             Assert.Equal({"-1", "0"}, TestDb.Query("SELECT ASST_ITM001, ASST_ITM002 FROM MTI_ASST1 WHERE PATIENT_NO = @p0", P).Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
             Assert.Equal(1, Count("ASST_ITM1_COUNT"))
             Assert.Equal("補１/有(SF5)", Screens.TextOf(ch, "btn014MEN000F040"))
@@ -223,15 +196,14 @@ Public Class ClinicalTests
     Public Sub 補足項目2_SF6で開き項目を入れてF12で科歴へ戻ると保存され有になる()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim ch = OpenCh(th, men)
+        Dim ch = Screens.OpenCh(P, th, men)
         Try
             Screens.Press(ch, Keys.Shift Or Keys.F6)
             Dim frm = Screens.WaitForm(Of MEN.MEN090F010)()
             Assert.Equal("補足２テキスト001", Screens.TextOf(frm, "lbl005MEN090F010"))
-            Enter(frm, "ctl006MEN090F010", "経過良好")
-            Enter(frm, "ctl030MEN090F010", "3")
-            Screens.Press(frm, Keys.F12)
-            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN090F010)().Any())
+            Screens.Enter(frm, "ctl006MEN090F010", "経過良好")
+            Screens.Enter(frm, "ctl030MEN090F010", "3")
+            Screens.BackToCh(frm)
             Assert.Equal({"経過良好", "3"}, TestDb.Query("SELECT TEXT1, NUMBER1 FROM MTI_ASST2 WHERE PATIENT_NO = @p0", P).Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
             Assert.Equal(1, Count("ASST_ITM2_COUNT"))
             Assert.Equal("補２/有(SF6)", Screens.TextOf(ch, "btn015MEN000F040"))
@@ -244,14 +216,13 @@ Public Class ClinicalTests
     Public Sub 分娩_女性の患者でSF7で開き分娩日と児を入れてF12で科歴へ戻ると保存され件数が出る()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim ch = OpenCh(th, men)
+        Dim ch = Screens.OpenCh(P, th, men)
         Try
             Screens.Press(ch, Keys.Shift Or Keys.F7)
             Dim frm = Screens.WaitForm(Of MEN.MEN100F010)()
-            Enter(frm, "dte014MEN100F010", "2024/04/05")
-            Enter(frm, "cmb052MEN100F010", "2")
-            Screens.Press(frm, Keys.F12)
-            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN100F010)().Any())
+            Screens.Enter(frm, "dte014MEN100F010", "2024/04/05")
+            Screens.Enter(frm, "cmb052MEN100F010", "2")
+            Screens.BackToCh(frm)
             Assert.Equal(#4/5/2024#, CDate(TestDb.Scalar("SELECT CB_DT FROM MTI_CB WHERE PATIENT_NO = @p0", P)))
             Assert.Equal({"1", "2"}, TestDb.Query("SELECT CB_SERIAL_NO, GENDER_CD FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0", P).Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
             Assert.Equal(1, Count("CB_COUNT"))
@@ -265,23 +236,22 @@ Public Class ClinicalTests
     Public Sub 分娩_死産のボタンで死産情報を入れると児の死産として保存される()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim ch = OpenCh(th, men)
+        Dim ch = Screens.OpenCh(P, th, men)
         Try
             Screens.Press(ch, Keys.Shift Or Keys.F7)
             Dim frm = Screens.WaitForm(Of MEN.MEN100F010)()
-            Enter(frm, "dte014MEN100F010", "2024/04/05")
-            Enter(frm, "cmb052MEN100F010", "1")
+            Screens.Enter(frm, "dte014MEN100F010", "2024/04/05")
+            Screens.Enter(frm, "cmb052MEN100F010", "1")
             frm.Invoke(Sub() DirectCast(frm.Controls.Find("chk081MEN100F010", True)(0), CheckBox).Checked = True)
             Screens.Click(frm, "btn082MEN100F010")
             Dim sb = Screens.WaitForm(Of MEN.MEN100F020)()
-            Enter(sb, "txt034MEN100F020", "S001")
-            Enter(sb, "dte036MEN100F020", "2024/04/05")
-            Enter(sb, "cmb042MEN100F020", "1")
+            Screens.Enter(sb, "txt034MEN100F020", "S001")
+            Screens.Enter(sb, "dte036MEN100F020", "2024/04/05")
+            Screens.Enter(sb, "cmb042MEN100F020", "1")
             Screens.Press(sb, Keys.F12)
             Screens.WaitForm(Of MEN.MEN100F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN100F020)().Any())
             Assert.True(Screens.OnUi(frm, Function() DirectCast(frm.Controls.Find("chk081MEN100F010", True)(0), CheckBox).Checked))
-            Screens.Press(frm, Keys.F12)
-            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN100F010)().Any())
+            Screens.BackToCh(frm)
             Assert.Equal({"1", "S001", "1"}, TestDb.Query("SELECT CB_SERIAL_NO, SB_NO, SB_LCT FROM MTI_CB_SB WHERE PATIENT_NO = @p0", P).Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
             Assert.Equal("-1", CStr(TestDb.Scalar("SELECT STILLBIRTH FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0", P)))
         Finally
@@ -293,15 +263,14 @@ Public Class ClinicalTests
     Public Sub 救命救急_SF8で開き入室を入れてF12で科歴へ戻ると保存され件数が出る()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim ch = OpenCh(th, men)
+        Dim ch = Screens.OpenCh(P, th, men)
         Try
             Screens.Press(ch, Keys.Shift Or Keys.F8)
             Dim frm = Screens.WaitForm(Of MEN.MEN110F010)()
-            Enter(frm, "dte008MEN110F010", "2024/04/02")
-            Enter(frm, "cmb035MEN110F010", "1")
-            Enter(frm, "dte024MEN110F010", "2024/04/04")
-            Screens.Press(frm, Keys.F12)
-            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN110F010)().Any())
+            Screens.Enter(frm, "dte008MEN110F010", "2024/04/02")
+            Screens.Enter(frm, "cmb035MEN110F010", "1")
+            Screens.Enter(frm, "dte024MEN110F010", "2024/04/04")
+            Screens.BackToCh(frm)
             Dim dt = TestDb.Query("SELECT EMERGENCY_SERIAL_NO, ENTERING_DT, SEVERE_CD, LEAVING_DT FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0", P)
             Assert.Equal(1, dt.Rows.Count)
             Assert.Equal({"1", "2024/04/02", "1", "2024/04/04"}, dt.Rows(0).ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))).ToArray())
@@ -316,15 +285,14 @@ Public Class ClinicalTests
     Public Sub クリニカルパス_科歴のボタンで開きパスを入れてF12で科歴へ戻ると保存され件数が出る()
         ResetData("INSERT INTO MTM_PATH (PATH_CD, PATH_NM) VALUES ('P01', '虫垂切除パス')")
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim ch = OpenCh(th, men)
+        Dim ch = Screens.OpenCh(P, th, men)
         Try
             ch.Invoke(Sub() DirectCast(ch.Controls.Find("btn076MEN030F010", True)(0), Button).PerformClick())
             Dim frm = Screens.WaitForm(Of MEN.MEN120F010)()
-            Enter(frm, "cmb003MEN120F010", "P01")
-            Enter(frm, "dte006MEN120F010", "2024/04/02")
-            Enter(frm, "dte008MEN120F010", "2024/04/08")
-            Screens.Press(frm, Keys.F12)
-            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN120F010)().Any())
+            Screens.Enter(frm, "cmb003MEN120F010", "P01")
+            Screens.Enter(frm, "dte006MEN120F010", "2024/04/02")
+            Screens.Enter(frm, "dte008MEN120F010", "2024/04/08")
+            Screens.BackToCh(frm)
             Dim dt = TestDb.Query("SELECT PATH_SERIAL_NO, PATH_CD, START_DT, END_DT FROM MTI_PATH WHERE PATIENT_NO = @p0", P)
             Assert.Equal(1, dt.Rows.Count)
             Assert.Equal({"1", "P01", "2024/04/02", "2024/04/08"}, dt.Rows(0).ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))).ToArray())
@@ -339,16 +307,15 @@ Public Class ClinicalTests
     Public Sub 手術_マスタよりで手術名マスタ検索から選んだ手術が行になり保存される()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim ch = OpenCh(th, men)
+        Dim ch = Screens.OpenCh(P, th, men)
         Try
             Screens.Press(ch, Keys.Shift Or Keys.F2)
             Dim frm = Screens.WaitForm(Of MEN.MEN050F010)()
             Screens.Click(frm, "btn008MEN000F010")
             SelectAll(Screens.WaitForm(Of XSP.XSP140F010)(), "dgv008XSP140F010")
             Screens.WaitForm(Of MEN.MEN050F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP140F010)().Any())
-            Enter(frm, "dte017MEN050F010", "2024/04/02")
-            Screens.Press(frm, Keys.F12)
-            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN050F010)().Any())
+            Screens.Enter(frm, "dte017MEN050F010", "2024/04/02")
+            Screens.BackToCh(frm)
             Assert.Equal({"1", "4701", "腹腔鏡下虫垂切除術"}, TestDb.Query("SELECT OPE_DIV, ICD9CM_CD, OPE_NM FROM MTI_OPE WHERE PATIENT_NO = @p0", P).Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
         Finally
             Screens.EndProgram(men, th)
@@ -359,15 +326,14 @@ Public Class ClinicalTests
     Public Sub クリニカルパス_マスタよりでパスマスタから選んだパスが行になり保存される()
         ResetData("INSERT INTO MTM_PATH (PATH_CD, PATH_NM) VALUES ('P01', '虫垂切除パス'), ('P02', '胆摘パス')")
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim ch = OpenCh(th, men)
+        Dim ch = Screens.OpenCh(P, th, men)
         Try
             ch.Invoke(Sub() DirectCast(ch.Controls.Find("btn076MEN030F010", True)(0), Button).PerformClick())
             Dim frm = Screens.WaitForm(Of MEN.MEN120F010)()
             Screens.Click(frm, "btn008MEN000F010")
             SelectAll(Screens.WaitForm(Of XSP.XSP200F010)(), "dgv008XSP200F010")
             Screens.WaitForm(Of MEN.MEN120F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP200F010)().Any())
-            Screens.Press(frm, Keys.F12)
-            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN120F010)().Any())
+            Screens.BackToCh(frm)
             Assert.Equal({"P01", "P02"}, TestDb.Query("SELECT PATH_CD FROM MTI_PATH WHERE PATIENT_NO = @p0 ORDER BY PATH_SERIAL_NO", P).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
             Assert.Equal("ｸﾘﾆｶﾙﾊﾟｽ<2>", Screens.TextOf(ch, "btn076MEN030F010"))
         Finally

@@ -15,12 +15,6 @@ Public Class Men010F010HspTests
             "INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, BYOREKI_NO, DEPT_CD, WARD_CD, START_DT, END_DT, HSP_DAYS, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, REG_STATUS_CD) VALUES ('" & P & "', 1, 1, 'B0001', '001', 1, '2024-04-01', '2024-04-10', 10, -1, -1, -1, 9), ('" & P & "', 2, 1, 'B0002', '002', 2, '2024-06-01', '2024-06-20', 20, -1, -1, -1, 9)"}.Concat(more).ToArray())
     End Sub
 
-    ''' <summary>他システムからの起動でこの患者の入退院歴選択を開く (科歴一覧の先頭 = 入退院2 が選ばれる)</summary>
-    Private Shared Function OpenPatient(ByRef th As Thread) As MEN.MEN010F010
-        th = Screens.Start("MEN010F010", P)
-        Return Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount > 0)
-    End Function
-
     ''' <summary>入退院の修正 (MEN020F010) を開く</summary>
     Private Shared Function OpenHsp(ByVal men As MEN.MEN010F010) As MEN.MEN020F010
         Screens.Click(men, "btn009MEN000F010")
@@ -35,7 +29,7 @@ Public Class Men010F010HspTests
     Public Sub 入退院の追加は最大の入退院歴番号の次で科歴の画面を開き_入院中の入退院があれば断る()
         ResetData()
         Dim th As Thread = Nothing
-        Dim men = OpenPatient(th)
+        Dim men = Screens.OpenPatient(P, th)
         Try
             Assert.Null(Screens.Click(men, "btn008MEN000F010"))
             Dim ch = Screens.WaitForm(Of MEN.MEN030F010)()
@@ -45,7 +39,7 @@ Public Class Men010F010HspTests
         End Try
 
         TestDb.Exec("UPDATE MTI_HSP SET OUT_HSP_DT = NULL WHERE PATIENT_NO = '" & P & "' AND HSP_HISTORY_NO = 1")
-        men = OpenPatient(th)
+        men = Screens.OpenPatient(P, th)
         Try
             Assert.Contains("[E0033]", Screens.Click(men, "btn008MEN000F010"))
             Assert.False(Application.OpenForms.OfType(Of MEN.MEN030F010)().Any())
@@ -58,7 +52,7 @@ Public Class Men010F010HspTests
     Public Sub 入退院の修正は選んだ入退院を表示し_F7で備考とDPC番号を保存し_閉じると一覧を読み直す()
         ResetData()
         Dim th As Thread = Nothing
-        Dim men = OpenPatient(th)
+        Dim men = Screens.OpenPatient(P, th)
         Try
             Dim hsp = OpenHsp(men)
             Assert.Equal({"2", "B0002", "外科", "西病棟", "2024/06/01", "2024/06/20", "20"},
@@ -87,7 +81,7 @@ Public Class Men010F010HspTests
         ResetData("INSERT INTO MTI_WARD (PATIENT_NO, HSP_HISTORY_NO, CH_NO, WARD_SERIAL_NO, MAIN_WARD_FLG, WARD_CD, WARD_DAYS, WARD_START_DT, WARD_END_DT) VALUES " &
                   "('" & P & "', 2, 1, 1, -1, 2, 9, '2024-06-01', '2024-06-10'), ('" & P & "', 2, 1, 2, 0, 1, 10, '2024-06-10', '2024-06-20')")
         Dim th As Thread = Nothing
-        Dim men = OpenPatient(th)
+        Dim men = Screens.OpenPatient(P, th)
         Try
             Dim hsp = OpenHsp(men)
             Screens.Click(hsp, "btn012MEN020F010")
@@ -104,7 +98,7 @@ Public Class Men010F010HspTests
         ' 医療費の入力 1 (合計)、入退院画面で医療費合計を直接入力
         ResetData("UPDATE XTM_ENV SET ENV_VALUE = '1' WHERE ENV_KEY IN ('ENV15', 'MEN_EDIT_HOSP_FLAG')")
         Dim th As Thread = Nothing
-        Dim men = OpenPatient(th)
+        Dim men = Screens.OpenPatient(P, th)
         Try
             Dim hsp = OpenHsp(men)
             Screens.Click(hsp, "btn016MEN020F010")
@@ -146,7 +140,7 @@ Public Class Men010F010HspTests
     Public Sub 医療費明細の一覧で追加した一日分の明細が合計に入り_入退院のF7で明細として保存する()
         ResetData("UPDATE XTM_ENV SET ENV_VALUE = '2' WHERE ENV_KEY IN ('ENV15', 'MEN_EDIT_HOSP_FLAG')")
         Dim th As Thread = Nothing
-        Dim men = OpenPatient(th)
+        Dim men = Screens.OpenPatient(P, th)
         Try
             Dim hsp As MEN.MEN020F010 = Nothing, cost As MEN.MEN020F030 = Nothing
             Dim list = OpenCostDetails(men, hsp, cost)
@@ -186,7 +180,7 @@ Public Class Men010F010HspTests
         Dim logPath = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AccessStandIn.log")
         IO.File.Delete(logPath)
         Dim th As Thread = Nothing
-        Dim men = OpenPatient(th)
+        Dim men = Screens.OpenPatient(P, th)
         Try
             Dim hsp As MEN.MEN020F010 = Nothing, cost As MEN.MEN020F030 = Nothing
             Dim list = OpenCostDetails(men, hsp, cost)
@@ -222,7 +216,7 @@ Public Class Men010F010HspTests
         Dim tables = {"MTI_HSP", "MTI_CH", "MTI_DOCTOR", "MTI_WARD", "MTI_MED_COST", "MTI_OTHER_DEPT", "MTI_DISEASE", "MTI_OPE", "MTI_OPE_DOCTOR", "MTI_CARE", "MTI_TEST",
                       "MTI_ASST1", "MTI_ASST2", "MTI_CB", "MTI_CB_CHILD", "MTI_CB_SB", "MTI_EMERGENCY", "MTI_PATH", "MTI_LENDITM", "MTI_LEND", "MTI_INSPECT", "MTI_DPC"}
         Dim th As Thread = Nothing
-        Dim men = OpenPatient(th)
+        Dim men = Screens.OpenPatient(P, th)
         Try
             Assert.Contains("[Q0005]", Screens.Click(men, "btn010MEN000F010", DialogResult.Yes))
             Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount = 1)
@@ -245,7 +239,7 @@ Public Class Men010F010HspTests
                   "UPDATE MTI_DISEASE SET HSP_HISTORY_NO = 7 WHERE PATIENT_NO = '" & P & "' AND HSP_HISTORY_NO = 1")
         Dim numbers = Function(t As String) String.Join(",", TestDb.Query("SELECT HSP_HISTORY_NO FROM " & t & " WHERE PATIENT_NO = '" & P & "' ORDER BY HSP_HISTORY_NO").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
         Dim th As Thread = Nothing
-        Dim men = OpenPatient(th)
+        Dim men = Screens.OpenPatient(P, th)
         Try
             '入院日の順 (4月の 7 → 5、6月の 2 → 6)
             Screens.Click(men, "btn016MEN010F010")

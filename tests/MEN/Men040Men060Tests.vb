@@ -27,31 +27,11 @@ Public Class Men040Men060Tests
 
     ''' <summary>MEN をこの患者で起動し、今回の入退院の科歴を F4 で開き、Shift+key で病名・処置などの画面を開く</summary>
     Private Shared Function Open(Of T As Form)(ByVal key As Keys, ByRef th As Threading.Thread, ByRef men As MEN.MEN010F010) As T
-        th = Screens.Start("MEN010F010", P)
-        men = Screens.WaitForm(Of MEN.MEN010F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount > 0)
-        Screens.Press(men, Keys.F4)
-        Dim ch = Screens.WaitForm(Of MEN.MEN030F010)()
+        Dim ch = Screens.OpenCh(P, th, men)
         Assert.Equal(2, ch.HspHistoryNo)
         Screens.Press(ch, Keys.Shift Or key)
         Return Screens.WaitForm(Of T)(Function(f) f.Enabled)
     End Function
-
-    ''' <summary>F12 で科歴へ戻り (保存され)、その画面が閉じるのを待つ</summary>
-    Private Shared Sub Back(Of T As Form)(ByVal frm As T)
-        Screens.Press(frm, Keys.F12)
-        Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of T)().Any())
-    End Sub
-
-    ''' <summary>画面のコントロールに値を入れる (利用者が入力して次へ移るのと同じく、検証のイベントを通す)</summary>
-    Private Shared Sub Enter(ByVal f As Form, ByVal name As String, ByVal value As String)
-        Screens.OnUi(f, Function()
-                            Dim c = f.Controls.Find(name, True)(0)
-                            c.Focus()
-                            c.Text = value
-                            f.ValidateChildren()
-                            Return True
-                        End Function)
-    End Sub
 
     Private Shared Function Rows(ByVal sql As String) As String()
         Return TestDb.Query(sql, P).Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) Convert.ToString(x)))).ToArray()
@@ -68,7 +48,7 @@ Public Class Men040Men060Tests
             Screens.Press(past, Keys.F3)
             Screens.Press(past, Keys.F12)
             Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN040F020)().Any())
-            Back(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"1|E119|２型糖尿病"}, Rows("SELECT DISEASE_SERIAL_NO, ICD10_CD, DISEASE FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
             Screens.EndProgram(men, th)
@@ -87,8 +67,8 @@ Public Class Men040Men060Tests
             Screens.Press(past, Keys.F12)
             Screens.WaitForm(Of MEN.MEN060F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN050F020)().Any())
             '実施日は複写されない (今回の科歴の日を入れる)
-            Enter(frm, "dte012MEN060F010", "2024/04/03")
-            Back(frm)
+            Screens.Enter(frm, "dte012MEN060F010", "2024/04/03")
+            Screens.BackToCh(frm)
             Assert.Equal({"1|9925|化学療法"}, Rows("SELECT CARE_SERIAL_NO, ICD9CM_CD, CARE_NM FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
             Screens.EndProgram(men, th)
@@ -107,7 +87,7 @@ Public Class Men040Men060Tests
             Screens.Click(frm, "btn007MEN000F010")
             Assert.Equal("E119", Screens.TextOf(frm, "cmb013MEN040F010"))
             Assert.Contains("削除", Screens.Click(frm, "btn013MEN000F010", DialogResult.Yes))
-            Back(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"I10"}, Rows("SELECT ICD10_CD FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
             Assert.Equal(1, CInt(TestDb.Scalar("SELECT DISEASE_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2", P)))
         Finally
@@ -121,7 +101,7 @@ Public Class Men040Men060Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
         Try
-            Enter(frm, "cmb013MEN040F010", "I10")
+            Screens.Enter(frm, "cmb013MEN040F010", "I10")
             Screens.Click(frm, "btn029MEN040F010")
             Dim xsp = Screens.WaitForm(Of XSP.XSP190F010)(Function(f) DirectCast(f.Controls.Find("dgv008XSP190F010", True)(0), DataGridView).Rows.Count = 2)
             xsp.Invoke(Sub()
@@ -132,7 +112,7 @@ Public Class Men040Men060Tests
             Screens.Press(xsp, Keys.F7)
             Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP190F010)().Any())
             Assert.Equal("本態性高血圧症疑い", Screens.TextOf(frm, "txt016MEN040F010"))
-            Back(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"I10|本態性高血圧症疑い"}, Rows("SELECT ICD10_CD, DISEASE FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
             Screens.EndProgram(men, th)
@@ -145,7 +125,7 @@ Public Class Men040Men060Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
         Try
-            Enter(frm, "cmb013MEN040F010", "I10")
+            Screens.Enter(frm, "cmb013MEN040F010", "I10")
             Assert.Equal("左", Screens.TextOf(frm, "btn030MEN040F010"))
             Screens.Click(frm, "btn030MEN040F010")
             Assert.Equal("左本態性高血圧症", Screens.TextOf(frm, "txt016MEN040F010"))
@@ -169,8 +149,8 @@ Public Class Men040Men060Tests
                        End Sub)
             Screens.Press(xsp, Keys.F7)
             Screens.WaitForm(Of MEN.MEN060F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP140F010)().Any())
-            Enter(frm, "dte012MEN060F010", "2024/04/03")
-            Back(frm)
+            Screens.Enter(frm, "dte012MEN060F010", "2024/04/03")
+            Screens.BackToCh(frm)
             Assert.Equal({"9904|輸血"}, Rows("SELECT ICD9CM_CD, CARE_NM FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
             Screens.EndProgram(men, th)
@@ -186,11 +166,11 @@ Public Class Men040Men060Tests
         Try
             Screens.Click(frm, "btn010MEN000F010")
             Dim mst = Screens.WaitForm(Of MEN.MEN040F030)(Function(f) f.Enabled)
-            Enter(mst, "txt056MEN040F030", "高血圧疑い")
-            Enter(mst, "txt058MEN040F030", "コウケツアツウタガイ")
+            Screens.Enter(mst, "txt056MEN040F030", "高血圧疑い")
+            Screens.Enter(mst, "txt058MEN040F030", "コウケツアツウタガイ")
             Screens.Press(mst, Keys.F3)
             Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN040F030)().Any())
-            Back(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"I10|高血圧疑い|コウケツアツウタガイ"}, Rows("SELECT ICD10_CD, DISEASE_NM, DISEASE_KNM FROM MTM_DISEASE WHERE MNG_DIV = 'U' AND @p0 IS NOT NULL"))
             Assert.Equal({"I10|U"}, Rows("SELECT ICD10_CD, DISEASE_MNG_DIV FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
@@ -204,11 +184,11 @@ Public Class Men040Men060Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
         Try
-            Enter(frm, "cmb013MEN040F010", "I10")
+            Screens.Enter(frm, "cmb013MEN040F010", "I10")
             Screens.Click(frm, "btn011MEN000F010")
             Assert.Equal(2, Screens.OnUi(frm, Function() DirectCast(frm.Controls.Find("dgv001MEN040F010", True)(0), DataGridView).Rows.Count))
-            Enter(frm, "cmb013MEN040F010", "E119")
-            Back(frm)
+            Screens.Enter(frm, "cmb013MEN040F010", "E119")
+            Screens.BackToCh(frm)
             Assert.Equal({"1|1|I10", "2|2|E119"}, Rows("SELECT DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY DISEASE_SERIAL_NO"))
         Finally
             Screens.EndProgram(men, th)
@@ -230,7 +210,7 @@ Public Class Men040Men060Tests
             Screens.Press(xsp, Keys.F7)
             Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP110F010)().Any())
             Assert.Equal("E119", Screens.TextOf(frm, "cmb013MEN040F010"))
-            Back(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"E119|２型糖尿病"}, Rows("SELECT ICD10_CD, DISEASE FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
             Screens.EndProgram(men, th)
@@ -244,7 +224,7 @@ Public Class Men040Men060Tests
         Dim frm = Open(Of MEN.MEN060F010)(Keys.F3, th, men)
         Try
             Assert.Contains("複写", Screens.Click(frm, "btn014MEN000F010", DialogResult.Yes))
-            Back(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"1|9904|2024/04/03", "2|9904|2024/04/03"}, Rows("SELECT CARE_SERIAL_NO, ICD9CM_CD, DATE_FORMAT(CARE_DT, '%Y/%m/%d') FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY CARE_SERIAL_NO"))
             Assert.Equal(2, CInt(TestDb.Scalar("SELECT CARE_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2", P)))
         Finally
@@ -262,7 +242,7 @@ Public Class Men040Men060Tests
             Screens.Click(frm, "btn007MEN000F010")
             Assert.Equal("9925", Screens.TextOf(frm, "cmb006MEN060F010"))
             Screens.Click(frm, "btn004MEN000F010")
-            Back(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"1|9925", "2|9904"}, Rows("SELECT CARE_SERIAL_NO, ICD9CM_CD FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY CARE_SERIAL_NO"))
         Finally
             Screens.EndProgram(men, th)
@@ -282,8 +262,8 @@ Public Class Men040Men060Tests
             xsp.Invoke(Sub() DirectCast(xsp.Controls.Find("dgv008XSP140F010", True)(0), DataGridView).Rows(0).Selected = True)
             Screens.Press(xsp, Keys.F7)
             Screens.WaitForm(Of MEN.MEN060F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP140F010)().Any())
-            Enter(frm, "dte012MEN060F010", "2024/04/03")
-            Back(frm)
+            Screens.Enter(frm, "dte012MEN060F010", "2024/04/03")
+            Screens.BackToCh(frm)
             Assert.Equal({"9904|輸血"}, Rows("SELECT ICD9CM_CD, CARE_NM FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
             Screens.EndProgram(men, th)
@@ -299,11 +279,11 @@ Public Class Men040Men060Tests
         Try
             Screens.Click(frm, "btn010MEN000F010")
             Dim mst = Screens.WaitForm(Of MEN.MEN050F030)(Function(f) f.Enabled)
-            Enter(mst, "txt039MEN050F030", "自己血輸血")
-            Enter(mst, "txt041MEN050F030", "ジコケツユケツ")
+            Screens.Enter(mst, "txt039MEN050F030", "自己血輸血")
+            Screens.Enter(mst, "txt041MEN050F030", "ジコケツユケツ")
             Screens.Press(mst, Keys.F3)
             Screens.WaitForm(Of MEN.MEN060F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN050F030)().Any())
-            Back(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"9904|自己血輸血|ジコケツユケツ"}, Rows("SELECT ICD9CM1_CD, OPE_KANJI, OPE_KNM FROM MTM_OPE_NM WHERE MNG_DIV = 'U' AND @p0 IS NOT NULL"))
             Assert.Equal({"9904|U"}, Rows("SELECT ICD9CM_CD, MNG_DIV FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
@@ -326,7 +306,7 @@ Public Class Men040Men060Tests
             Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP230F010)().Any())
             Assert.Equal("4019", Screens.TextOf(frm, "cmb015MEN040F010"))
             Assert.Equal("本態性高血圧症", Screens.TextOf(frm, "txt016MEN040F010"))
-            Back(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"|4019|本態性高血圧症"}, Rows("SELECT ICD10_CD, ICD9_CD, DISEASE FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
             Screens.EndProgram(men, th)
@@ -343,7 +323,7 @@ Public Class Men040Men060Tests
             Dim past = Screens.WaitForm(Of MEN.MEN040F020)(Function(f) DirectCast(f.Controls.Find("dgv007MEN040F020", True)(0), DataGridView).Rows.Count = 2)
             Assert.Contains("全件追加", Screens.Click(past, "btn007MEN000F010", DialogResult.Yes))
             Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN040F020)().Any())
-            Back(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"E119", "I10"}, Rows("SELECT ICD10_CD FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY ICD10_CD"))
             Assert.Equal(2, CInt(TestDb.Scalar("SELECT DISEASE_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2", P)))
         Finally
@@ -357,13 +337,13 @@ Public Class Men040Men060Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
         Try
-            Enter(frm, "cmb013MEN040F010", "I10")
+            Screens.Enter(frm, "cmb013MEN040F010", "I10")
             Screens.Click(frm, "btn048MEN040F010")
             Dim xsp = Screens.WaitForm(Of XSP.XSP130F010)(Function(f) DirectCast(f.Controls.Find("dgv008XSP130F010", True)(0), DataGridView).Rows.Count = 1)
             Screens.Press(xsp, Keys.F7)
             Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP130F010)().Any())
             Assert.Equal("滑って転倒", Screens.TextOf(frm, "txt050MEN040F010"))
-            Back(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"I10|W01|W"}, Rows("SELECT ICD10_CD, CAUSE_GRP_CD, CAUSE_L_GRP_CD FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
             Screens.EndProgram(men, th)
@@ -377,13 +357,13 @@ Public Class Men040Men060Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
         Try
-            Enter(frm, "cmb013MEN040F010", "C169")
+            Screens.Enter(frm, "cmb013MEN040F010", "C169")
             Screens.Click(frm, "btn041MEN040F010")
             Dim xsp = Screens.WaitForm(Of XSP.XSP120F010)(Function(f) DirectCast(f.Controls.Find("dgv008XSP120F010", True)(0), DataGridView).Rows.Count = 1)
             Screens.Press(xsp, Keys.F7)
             Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP120F010)().Any())
             Assert.Equal("8140/3", Screens.TextOf(frm, "cmb042MEN040F010"))
-            Back(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"C169|8140/3|814032|S|1"}, Rows("SELECT ICD10_CD, ICDO_FORM_CD, ICDO_FORM_6DIGS_CD, ICDO_MNG_DIV, ICDO_MNG_NO FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
             Screens.EndProgram(men, th)
@@ -399,7 +379,7 @@ Public Class Men040Men060Tests
         Try
             Screens.Click(frm, "btn007MEN000F010")
             Screens.Click(frm, "btn004MEN000F010")
-            Back(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"1|E119", "2|I10"}, Rows("SELECT DISEASE_SERIAL_NO, ICD10_CD FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY DISEASE_SERIAL_NO"))
         Finally
             Screens.EndProgram(men, th)
@@ -415,7 +395,7 @@ Public Class Men040Men060Tests
         Try
             Assert.Equal("9904", Screens.TextOf(frm, "cmb006MEN060F010"))
             Assert.Contains("削除", Screens.Click(frm, "btn013MEN000F010", DialogResult.Yes))
-            Back(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"9925"}, Rows("SELECT ICD9CM_CD FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
             Assert.Equal(1, CInt(TestDb.Scalar("SELECT CARE_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2", P)))
         Finally
@@ -430,12 +410,12 @@ Public Class Men040Men060Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN060F010)(Keys.F3, th, men)
         Try
-            Enter(frm, "cmb006MEN060F010", "9925")
-            Enter(frm, "dte012MEN060F010", "2024/04/05")
+            Screens.Enter(frm, "cmb006MEN060F010", "9925")
+            Screens.Enter(frm, "dte012MEN060F010", "2024/04/05")
             Assert.Contains("取消", Screens.Click(frm, "btn016MEN000F010", DialogResult.Yes))
             Assert.Equal("9904", Screens.TextOf(frm, "cmb006MEN060F010"))
             Assert.Equal("2024/04/03", Screens.TextOf(frm, "dte012MEN060F010"))
-            Back(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"1|9904|2024/04/03", "2|9925|2024/04/03"}, Rows("SELECT CARE_SERIAL_NO, ICD9CM_CD, DATE_FORMAT(CARE_DT, '%Y/%m/%d') FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY CARE_SERIAL_NO"))
         Finally
             Screens.EndProgram(men, th)
@@ -448,13 +428,13 @@ Public Class Men040Men060Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN060F010)(Keys.F3, th, men)
         Try
-            Enter(frm, "cmb006MEN060F010", "9904")
-            Enter(frm, "dte012MEN060F010", "2024/04/03")
+            Screens.Enter(frm, "cmb006MEN060F010", "9904")
+            Screens.Enter(frm, "dte012MEN060F010", "2024/04/03")
             Screens.Click(frm, "btn011MEN000F010")
             Assert.Equal(2, Screens.OnUi(frm, Function() DirectCast(frm.Controls.Find("dgv001MEN060F010", True)(0), DataGridView).Rows.Count))
-            Enter(frm, "cmb006MEN060F010", "9925")
-            Enter(frm, "dte012MEN060F010", "2024/04/04")
-            Back(frm)
+            Screens.Enter(frm, "cmb006MEN060F010", "9925")
+            Screens.Enter(frm, "dte012MEN060F010", "2024/04/04")
+            Screens.BackToCh(frm)
             Assert.Equal({"1|9904|輸血", "2|9925|化学療法"}, Rows("SELECT CARE_SERIAL_NO, ICD9CM_CD, CARE_NM FROM MTI_CARE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY CARE_SERIAL_NO"))
         Finally
             Screens.EndProgram(men, th)
@@ -468,11 +448,11 @@ Public Class Men040Men060Tests
         Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
         Try
             Dim grid = Function() Screens.OnUi(frm, Function() String.Join("|", DirectCast(frm.Controls.Find("dgv001MEN040F010", True)(0), DataGridView).Rows(0).Cells.Cast(Of DataGridViewCell)().Where(Function(c) c.Visible).Select(Function(c) Convert.ToString(c.FormattedValue))))
-            Enter(frm, "cmb013MEN040F010", "I10")
+            Screens.Enter(frm, "cmb013MEN040F010", "I10")
             Assert.DoesNotContain("I10", grid())
             Screens.Click(frm, "btn015MEN000F010")
             Assert.Contains("I10", grid())
-            Enter(frm, "cmb013MEN040F010", "E119")
+            Screens.Enter(frm, "cmb013MEN040F010", "E119")
             Assert.Contains("取消", Screens.Click(frm, "btn016MEN000F010", DialogResult.Yes))
             Assert.Equal("I10", Screens.TextOf(frm, "cmb013MEN040F010"))
         Finally

@@ -30,24 +30,10 @@ Public Class Men050Men070Tests
 
     ''' <summary>MEN をこの患者で起動し、科歴 (2回目の入院) を F4 で開き、Shift+Fn で手術・検査の画面を開く</summary>
     Private Shared Function Open(Of T As Form)(ByVal key As Keys, ByRef th As Threading.Thread, ByRef men As MEN.MEN010F010) As T
-        th = Screens.Start("MEN010F010", P)
-        men = Screens.WaitForm(Of MEN.MEN010F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount > 0)
-        Screens.Press(men, Keys.F4)
-        Dim ch = Screens.WaitForm(Of MEN.MEN030F010)()
+        Dim ch = Screens.OpenCh(P, th, men)
         Screens.Press(ch, Keys.Shift Or key)
         Return Screens.WaitForm(Of T)(Function(f) f.Enabled)
     End Function
-
-    ''' <summary>画面のコントロールに値を入れる (利用者が入力して次へ移るのと同じく、検証のイベントを通す)</summary>
-    Private Shared Sub Enter(ByVal f As Form, ByVal name As String, ByVal value As String)
-        Screens.OnUi(f, Function()
-                            Dim c = f.Controls.Find(name, True)(0)
-                            c.Focus()
-                            c.Text = value
-                            f.ValidateChildren()
-                            Return True
-                        End Function)
-    End Sub
 
     ''' <summary>子の画面が閉じて親の画面に戻るのを待つ</summary>
     Private Shared Function Back(Of T As Form, C As Form)() As T
@@ -73,7 +59,7 @@ Public Class Men050Men070Tests
             Screens.Press(past, Keys.F12)
             Back(Of MEN.MEN050F010, MEN.MEN050F020)()
             '複写するのは手術 (区分・コード・名称) と医師で、実施日は入れる
-            Enter(frm, "dte017MEN050F010", "2024/04/02")
+            Screens.Enter(frm, "dte017MEN050F010", "2024/04/02")
             Assert.Equal({"2|1|1|4701|腹腔鏡下虫垂切除術|2024/04/02"},
                          SaveAndQuery(frm, "SELECT HSP_HISTORY_NO, OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, OPE_NM, OPE_DT FROM MTI_OPE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
             Assert.Equal({"1|1|1|D001", "1|2|2|D002"}, TestDb.Query("SELECT OPE_SERIAL_NO, OPE_DOCTOR_SERIAL_NO, OPE_DOCTOR_DIV, DOCTOR_CD FROM MTI_OPE_DOCTOR WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY OPE_DOCTOR_SERIAL_NO", P).Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
@@ -94,7 +80,7 @@ Public Class Men050Men070Tests
             Screens.Press(past, Keys.F3)
             Screens.Press(past, Keys.F12)
             Back(Of MEN.MEN070F010, MEN.MEN050F020)()
-            Enter(frm, "dte012MEN070F010", "2024/04/04")
+            Screens.Enter(frm, "dte012MEN070F010", "2024/04/04")
             Assert.Equal({"2|1|2|8703|ＣＴ検査|2024/04/04"},
                          SaveAndQuery(frm, "SELECT HSP_HISTORY_NO, TEST_SERIAL_NO, TEST_DIV, ICD9CM_CD, TEST_NM, TEST_DT FROM MTI_TEST WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
@@ -117,7 +103,7 @@ Public Class Men050Men070Tests
                        End Sub)
             Screens.Press(xsp, Keys.F7)
             Back(Of MEN.MEN070F010, XSP.XSP140F010)()
-            Enter(frm, "dte012MEN070F010", "2024/04/04")
+            Screens.Enter(frm, "dte012MEN070F010", "2024/04/04")
             Assert.Equal({"1|1|8703|ＣＴ検査|2024/04/04"},
                          SaveAndQuery(frm, "SELECT TEST_SERIAL_NO, TEST_DIV, ICD9CM_CD, TEST_NM, TEST_DT FROM MTI_TEST WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
@@ -127,9 +113,9 @@ Public Class Men050Men070Tests
 
     ''' <summary>手術の行を入れる (区分・ICD9CM・実施日)</summary>
     Private Shared Sub EnterOpe(ByVal frm As Form, ByVal icd9 As String, ByVal dt As String)
-        Enter(frm, "cmb003MEN050F010", "1")
-        Enter(frm, "cmb010MEN050F010", icd9)
-        Enter(frm, "dte017MEN050F010", dt)
+        Screens.Enter(frm, "cmb003MEN050F010", "1")
+        Screens.Enter(frm, "cmb010MEN050F010", icd9)
+        Screens.Enter(frm, "dte017MEN050F010", dt)
     End Sub
 
     <Fact>
@@ -200,7 +186,7 @@ Public Class Men050Men070Tests
             Screens.Press(xsp, Keys.F7)
             Back(Of MEN.MEN050F010, XSP.XSP140F010)()
             Assert.Equal("腹腔鏡下胆嚢摘出術", Screens.TextOf(frm, "txt011MEN050F010"))
-            Enter(frm, "dte017MEN050F010", "2024/04/02")
+            Screens.Enter(frm, "dte017MEN050F010", "2024/04/02")
             Assert.Equal({"1|1|5123|腹腔鏡下胆嚢摘出術|S|2"},
                          SaveAndQuery(frm, "SELECT OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, OPE_NM, MNG_DIV, MNG_NO FROM MTI_OPE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
@@ -294,7 +280,7 @@ Public Class Men050Men070Tests
             Screens.Press(xsp, Keys.F7)
             Back(Of MEN.MEN070F010, XSP.XSP140F010)()
             Assert.Equal("胸部Ｘ線検査", Screens.TextOf(frm, "txt007MEN070F010"))
-            Enter(frm, "dte012MEN070F010", "2024/04/05")
+            Screens.Enter(frm, "dte012MEN070F010", "2024/04/05")
             Assert.Equal({"8703", "8744", "8744"}, SavedTests(frm))
         Finally
             Screens.EndProgram(men, th)
@@ -367,9 +353,9 @@ Public Class Men050Men070Tests
         Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
         Try
             EnterOpe(frm, "5123", "2024/04/02")
-            Enter(frm, "msk018MEN050F010", "09:00")
-            Enter(frm, "dte020MEN050F010", "2024/04/02")
-            Enter(frm, "msk021MEN050F010", "11:30")
+            Screens.Enter(frm, "msk018MEN050F010", "09:00")
+            Screens.Enter(frm, "dte020MEN050F010", "2024/04/02")
+            Screens.Enter(frm, "msk021MEN050F010", "11:30")
             Screens.Click(frm, "btn022MEN050F010")
             Assert.Equal("02:30", Screens.TextOf(frm, "msk023MEN050F010"))
             Assert.Equal({"09:00|11:30|02:30|1|8"}, SaveAndQuery(frm, "SELECT OPE_TIME, END_TIME, OPE_REQUIRED_TIME, PRE_OPE_DAYS, AFTER_OPE_DAYS FROM MTI_OPE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
@@ -427,9 +413,9 @@ Public Class Men050Men070Tests
             Back(Of MEN.MEN050F010, MEN.MEN050F020)()
             Assert.Equal(2, Screens.OnUi(frm, Function() DirectCast(frm.Controls.Find("dgv001MEN050F010", True)(0), DataGridView).Rows.Count))
             '複写した最後の手術から実施日を入れ、カーソル上で前の手術へ
-            Enter(frm, "dte017MEN050F010", "2024/04/03")
+            Screens.Enter(frm, "dte017MEN050F010", "2024/04/03")
             Screens.Click(frm, "btn006MEN000F010")
-            Enter(frm, "dte017MEN050F010", "2024/04/02")
+            Screens.Enter(frm, "dte017MEN050F010", "2024/04/02")
             Assert.Equal({"4701", "5123", "1:D001", "1:D002"}, SavedOpes(frm))
         Finally
             Screens.EndProgram(men, th)
@@ -449,7 +435,7 @@ Public Class Men050Men070Tests
             Screens.Press(xsp, Keys.F7)
             Back(Of MEN.MEN050F010, XSP.XSP140F010)()
             Assert.Equal("腹腔鏡下胆嚢摘出術", Screens.TextOf(frm, "txt011MEN050F010"))
-            Enter(frm, "dte017MEN050F010", "2024/04/02")
+            Screens.Enter(frm, "dte017MEN050F010", "2024/04/02")
             Assert.Equal({"1|5123|腹腔鏡下胆嚢摘出術|S|2"}, SaveAndQuery(frm, "SELECT OPE_DIV, ICD9CM_CD, OPE_NM, MNG_DIV, MNG_NO FROM MTI_OPE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
             Screens.EndProgram(men, th)
@@ -463,7 +449,7 @@ Public Class Men050Men070Tests
         Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
         Try
             EnterOpe(frm, "5123", "2024/04/02")
-            Enter(frm, "cmb057MEN050F010", "K801")
+            Screens.Enter(frm, "cmb057MEN050F010", "K801")
             Assert.Equal("胆嚢結石症", Screens.TextOf(frm, "lbl058MEN050F010"))
             Assert.Equal({"1|K801|胆嚢結石症|1|S|5"}, SaveAndQuery(frm, "SELECT SPT_DISEASE_SERIAL_NO, SPT_DISEASE_ICD10_CD, SPT_DISEASE_NM, SPT_DISEASE_OUTCOME_CD, SPT_DISEASE_MNG_DIV1, SPT_DISEASE_MNG_NO FROM MTI_OPE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
@@ -477,7 +463,7 @@ Public Class Men050Men070Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
         Try
-            Enter(frm, "cmb003MEN050F010", "2")
+            Screens.Enter(frm, "cmb003MEN050F010", "2")
             Screens.Click(frm, "btn016MEN000F010", DialogResult.Yes)
             Assert.Equal("1", Screens.TextOf(frm, "cmb003MEN050F010"))
             Assert.Equal({"1|1", "2|2"}, SaveAndQuery(frm, "SELECT OPE_SERIAL_NO, OPE_DIV FROM MTI_OPE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY OPE_SERIAL_NO"))
@@ -492,7 +478,7 @@ Public Class Men050Men070Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
         Try
-            Enter(frm, "cmb003MEN070F010", "2")
+            Screens.Enter(frm, "cmb003MEN070F010", "2")
             Screens.Click(frm, "btn016MEN000F010", DialogResult.Yes)
             Assert.Equal("1", Screens.TextOf(frm, "cmb003MEN070F010"))
             Assert.Equal({"1|1", "2|2"}, SaveAndQuery(frm, "SELECT TEST_SERIAL_NO, TEST_DIV FROM MTI_TEST WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY TEST_SERIAL_NO"))
@@ -515,7 +501,7 @@ Public Class Men050Men070Tests
             Screens.Press(xsp, Keys.F7)
             Back(Of MEN.MEN070F010, XSP.XSP140F010)()
             Assert.Equal("胸部Ｘ線検査", Screens.TextOf(frm, "txt007MEN070F010"))
-            Enter(frm, "dte012MEN070F010", "2024/04/05")
+            Screens.Enter(frm, "dte012MEN070F010", "2024/04/05")
             Assert.Equal({"8703", "8744", "8744"}, SavedTests(frm))
         Finally
             Screens.EndProgram(men, th)
@@ -537,7 +523,7 @@ Public Class Men050Men070Tests
             Screens.Press(past, Keys.F3)
             Screens.Press(past, Keys.F12)
             Back(Of MEN.MEN050F010, MEN.MEN050F020)()
-            Enter(frm, "dte017MEN050F010", "2024/04/04")
+            Screens.Enter(frm, "dte017MEN050F010", "2024/04/04")
             Assert.Equal({"5123", "4701", "4701", "3:D001", "3:D002"}, SavedOpes(frm))
         Finally
             Screens.EndProgram(men, th)

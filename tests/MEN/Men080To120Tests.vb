@@ -25,10 +25,7 @@ Public Class Men080To120Tests
 
     ''' <summary>MEN をこの患者で起動し、科歴を F4 で開き、そこから Shift+key の画面 (key が None ならクリニカルパスのボタン) を開く</summary>
     Private Shared Function Open(Of T As Form)(ByVal key As Keys, ByRef th As Threading.Thread, ByRef men As MEN.MEN010F010) As T
-        th = Screens.Start("MEN010F010", P)
-        men = Screens.WaitForm(Of MEN.MEN010F010)(Function(f) DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount > 0)
-        Screens.Press(men, Keys.F4)
-        Dim ch = Screens.WaitForm(Of MEN.MEN030F010)()
+        Dim ch = Screens.OpenCh(P, th, men)
         If key = Keys.None Then
             ch.Invoke(Sub() DirectCast(ch.Controls.Find("btn076MEN030F010", True)(0), Button).PerformClick())
         Else
@@ -36,25 +33,6 @@ Public Class Men080To120Tests
         End If
         Return Screens.WaitForm(Of T)(Function(f) f.Enabled)
     End Function
-
-    ''' <summary>F12 で科歴へ戻り、画面が閉じる (保存される) のを待つ</summary>
-    Private Shared Sub BackToCh(Of T As Form)(ByVal frm As T)
-        Screens.Press(frm, Keys.F12)
-        Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of T)().Any())
-    End Sub
-
-    ''' <summary>画面のコントロールに値を入れる (利用者が入力して次へ移るのと同じく、検証のイベントを通す)</summary>
-    Private Shared Sub Enter(ByVal f As Form, ByVal name As String, ByVal value As String)
-        Screens.OnUi(f, Function()
-                            Dim c = f.Controls.Find(name, True)(0)
-                            '型で入力欄を切り替える入力は、表示している入力欄に入れる
-                            If TypeOf c Is XCM.BT_MultiInput Then c = c.Controls.Cast(Of Control)().First(Function(x) x.Visible)
-                            c.Focus()
-                            c.Text = value
-                            f.ValidateChildren()
-                            Return True
-                        End Function)
-    End Sub
 
     ''' <summary>キーを押し、出るメッセージボックスに順に答える。出たメッセージ (タイトル|本文) を返す</summary>
     Private Shared Function PressAnswer(ByVal f As Form, ByVal key As Keys, ParamArray answers() As DialogResult) As String
@@ -79,15 +57,15 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
         Try
-            Enter(frm, "dte014MEN100F010", "2024/04/05")
-            Enter(frm, "cmb052MEN100F010", "2")
+            Screens.Enter(frm, "dte014MEN100F010", "2024/04/05")
+            Screens.Enter(frm, "cmb052MEN100F010", "2")
             Screens.Press(frm, Keys.F3)
-            Enter(frm, "cmb052MEN100F010", "1")
+            Screens.Enter(frm, "cmb052MEN100F010", "1")
             Screens.Press(frm, Keys.F7)
             Assert.Equal(2, Screens.OnUi(frm, Function() DirectCast(frm.Controls.Find("dgv050MEN100F010", True)(0), DataGridView).Rows.Count))
             Screens.Click(frm, "btn040MEN100F010")
             Assert.Equal("2", Screens.TextOf(frm, "num041MEN100F010"))
-            BackToCh(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"1,2", "2,1"}, Rows("SELECT CB_SERIAL_NO, GENDER_CD FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0 ORDER BY CB_SERIAL_NO"))
             Assert.Equal("2", CStr(TestDb.Scalar("SELECT CHD_COUNT FROM MTI_CB WHERE PATIENT_NO = @p0", P)))
         Finally
@@ -113,7 +91,7 @@ Public Class Men080To120Tests
         Try
             Assert.Contains("削除", PressAnswer(frm, Keys.F5, DialogResult.Yes))
             Assert.Equal("2", Gender(frm))
-            BackToCh(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"1,2"}, Rows("SELECT CB_SERIAL_NO, GENDER_CD FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0 ORDER BY CB_SERIAL_NO"))
         Finally
             Screens.EndProgram(men, th)
@@ -132,7 +110,7 @@ Public Class Men080To120Tests
             Assert.Equal("2", Gender(frm))
             Screens.Click(frm, "btn007MEN000F010")
             Assert.Equal("1", Gender(frm))
-            BackToCh(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"1,2", "2,1"}, Rows("SELECT CB_SERIAL_NO, GENDER_CD FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0 ORDER BY CB_SERIAL_NO"))
         Finally
             Screens.EndProgram(men, th)
@@ -145,7 +123,7 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
         Try
-            Enter(frm, "num071MEN100F010", "3000")
+            Screens.Enter(frm, "num071MEN100F010", "3000")
             Assert.Contains("取消", PressAnswer(frm, Keys.F8, DialogResult.Yes))
             Assert.Equal("", Screens.TextOf(frm, "num071MEN100F010"))
         Finally
@@ -175,7 +153,7 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
         Try
-            Enter(frm, "dte014MEN100F010", "2024/03/31")
+            Screens.Enter(frm, "dte014MEN100F010", "2024/03/31")
             Assert.Contains("分娩日が入院日より１日前です", PressAnswer(frm, Keys.F12, DialogResult.No))
             Assert.True(Screens.OnUi(frm, Function() frm.Visible))
             Assert.Equal(#4/5/2024#, CDate(TestDb.Scalar("SELECT CB_DT FROM MTI_CB WHERE PATIENT_NO = @p0", P)))
@@ -203,7 +181,7 @@ Public Class Men080To120Tests
                                               Return answer()
                                           End Function)
             Assert.Contains("死産情報を削除", shown)
-            BackToCh(frm)
+            Screens.BackToCh(frm)
             Assert.Equal(0, CInt(TestDb.Scalar("SELECT COUNT(*) FROM MTI_CB_SB WHERE PATIENT_NO = @p0", P)))
             Assert.Equal({"1,0", "2,0"}, Rows("SELECT CB_SERIAL_NO, STILLBIRTH FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0 ORDER BY CB_SERIAL_NO"))
         Finally
@@ -217,7 +195,7 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
         Try
-            Enter(frm, "num071MEN100F010", "3000")
+            Screens.Enter(frm, "num071MEN100F010", "3000")
             frm.Invoke(Sub()
                            Dim dgv = DirectCast(frm.Controls.Find("dgv050MEN100F010", True)(0), DataGridView)
                            dgv.Focus()
@@ -225,7 +203,7 @@ Public Class Men080To120Tests
                        End Sub)
             Screens.Press(frm, Keys.Enter)
             Assert.Equal("2", Gender(frm))
-            BackToCh(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"1,3000"}, Rows("SELECT CB_SERIAL_NO, NEWBORN_WEIGHT FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0 AND CB_SERIAL_NO = 1"))
         Finally
             Screens.EndProgram(men, th)
@@ -238,8 +216,8 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
         Try
-            Enter(frm, "num068MEN100F010", "49.5")
-            Enter(frm, "num071MEN100F010", "3000")
+            Screens.Enter(frm, "num068MEN100F010", "49.5")
+            Screens.Enter(frm, "num071MEN100F010", "3000")
             Assert.Null(PressAnswer(frm, Keys.F12))
             Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN100F010)().Any())
             Assert.Equal({"1,49.5,3000"}, Rows("SELECT CB_SERIAL_NO, NEWBORN_STATURE, NEWBORN_WEIGHT FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0 AND CB_SERIAL_NO = 1"))
@@ -258,17 +236,17 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN110F010)(Keys.F8, th, men)
         Try
-            Enter(frm, "dte008MEN110F010", "2024/04/02")
-            Enter(frm, "msk009MEN110F010", "10:00")
-            Enter(frm, "dte024MEN110F010", "2024/04/04")
-            Enter(frm, "msk025MEN110F010", "12:30")
-            Enter(frm, "cmb035MEN110F010", "1")
-            Enter(frm, "num038MEN110F010", "9")
+            Screens.Enter(frm, "dte008MEN110F010", "2024/04/02")
+            Screens.Enter(frm, "msk009MEN110F010", "10:00")
+            Screens.Enter(frm, "dte024MEN110F010", "2024/04/04")
+            Screens.Enter(frm, "msk025MEN110F010", "12:30")
+            Screens.Enter(frm, "cmb035MEN110F010", "1")
+            Screens.Enter(frm, "num038MEN110F010", "9")
             Screens.Click(frm, "btn037MEN110F010")
             Screens.Click(frm, "btn040MEN110F010")
             Assert.Equal("3", Screens.TextOf(frm, "num038MEN110F010"))
             Assert.Equal("0050:30", Screens.TextOf(frm, "msk041MEN110F010"))
-            BackToCh(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"1,3,0050:30"}, Rows("SELECT EMERGENCY_SERIAL_NO, IN_ROOM_DAYS, MED_REQUIRED_TIME FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0"))
         Finally
             Screens.EndProgram(men, th)
@@ -281,13 +259,13 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN110F010)(Keys.F8, th, men)
         Try
-            Enter(frm, "dte008MEN110F010", "2024/04/02")
-            Enter(frm, "cmb035MEN110F010", "1")
+            Screens.Enter(frm, "dte008MEN110F010", "2024/04/02")
+            Screens.Enter(frm, "cmb035MEN110F010", "1")
             Screens.Press(frm, Keys.F3)
-            Enter(frm, "dte008MEN110F010", "2024/04/06")
-            Enter(frm, "cmb035MEN110F010", "2")
+            Screens.Enter(frm, "dte008MEN110F010", "2024/04/06")
+            Screens.Enter(frm, "cmb035MEN110F010", "2")
             Screens.Press(frm, Keys.F7)
-            BackToCh(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"1,2024/04/02,1", "2,2024/04/06,2"}, Rows("SELECT EMERGENCY_SERIAL_NO, ENTERING_DT, SEVERE_CD FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0 ORDER BY EMERGENCY_SERIAL_NO"))
             Assert.Equal(2, CInt(TestDb.Scalar("SELECT EMERGENCY_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0", P)))
         Finally
@@ -304,7 +282,7 @@ Public Class Men080To120Tests
         Try
             Assert.Contains("削除", PressAnswer(frm, Keys.F5, DialogResult.Yes))
             Screens.Click(frm, "btn005MEN000F010")
-            BackToCh(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"1,2024/04/06", "2,2024/04/04"}, Rows("SELECT EMERGENCY_SERIAL_NO, ENTERING_DT FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0 ORDER BY EMERGENCY_SERIAL_NO"))
             Assert.Equal(2, CInt(TestDb.Scalar("SELECT EMERGENCY_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0", P)))
         Finally
@@ -318,10 +296,10 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN110F010)(Keys.F8, th, men)
         Try
-            Enter(frm, "dte008MEN110F010", "2024/04/02")
-            Enter(frm, "dte024MEN110F010", "2024/04/04")
-            Enter(frm, "cmb035MEN110F010", "1")
-            Enter(frm, "num038MEN110F010", "5")
+            Screens.Enter(frm, "dte008MEN110F010", "2024/04/02")
+            Screens.Enter(frm, "dte024MEN110F010", "2024/04/04")
+            Screens.Enter(frm, "cmb035MEN110F010", "1")
+            Screens.Enter(frm, "num038MEN110F010", "5")
             Assert.Contains("在室日数が変更されています", PressAnswer(frm, Keys.F12, DialogResult.Yes))
             Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN110F010)().Any())
             Assert.Equal({"1,3"}, Rows("SELECT EMERGENCY_SERIAL_NO, IN_ROOM_DAYS FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0"))
@@ -336,9 +314,9 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN110F010)(Keys.F8, th, men)
         Try
-            Enter(frm, "dte008MEN110F010", "2024/04/04")
-            Enter(frm, "dte024MEN110F010", "2024/04/02")
-            Enter(frm, "cmb035MEN110F010", "1")
+            Screens.Enter(frm, "dte008MEN110F010", "2024/04/04")
+            Screens.Enter(frm, "dte024MEN110F010", "2024/04/02")
+            Screens.Enter(frm, "cmb035MEN110F010", "1")
             Screens.Press(frm, Keys.F12)
             Dim err = Screens.WaitForm(Of XCM.XCM020F010)()
             Assert.Contains("入室日と退出日", Screens.OnUi(err, Function() CStr(DirectCast(err.dgv004XCM020F010.DataSource, DataTable).Rows(0)("MSG_TEXT"))))
@@ -358,7 +336,7 @@ Public Class Men080To120Tests
         Try
             Screens.Click(frm, "btn007MEN000F010")
             Assert.Equal("2024/04/04", Screens.TextOf(frm, "dte008MEN110F010"))
-            Enter(frm, "dte008MEN110F010", "2024/04/05")
+            Screens.Enter(frm, "dte008MEN110F010", "2024/04/05")
             Assert.Equal("2024/04/05", Screens.TextOf(frm, "dte008MEN110F010"))
             Assert.Contains("取消", PressAnswer(frm, Keys.F8, DialogResult.Yes))
             Assert.Equal("2024/04/04", Screens.TextOf(frm, "dte008MEN110F010"))
@@ -395,8 +373,8 @@ Public Class Men080To120Tests
             Pick(Screens.WaitForm(Of XSP.XSP200F010)(), "dgv008XSP200F010", 1)
             Screens.WaitForm(Of MEN.MEN120F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP200F010)().Any())
             Assert.Equal("胆摘パス", Screens.TextOf(frm, "lbl004MEN120F010"))
-            Enter(frm, "dte006MEN120F010", "2024/04/02")
-            BackToCh(frm)
+            Screens.Enter(frm, "dte006MEN120F010", "2024/04/02")
+            Screens.BackToCh(frm)
             Assert.Equal({"1,P02"}, Rows("SELECT PATH_SERIAL_NO, PATH_CD FROM MTI_PATH WHERE PATIENT_NO = @p0"))
         Finally
             Screens.EndProgram(men, th)
@@ -409,12 +387,12 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN120F010)(Keys.None, th, men)
         Try
-            Enter(frm, "cmb003MEN120F010", "P01")
-            Enter(frm, "dte006MEN120F010", "2024/04/02")
+            Screens.Enter(frm, "cmb003MEN120F010", "P01")
+            Screens.Enter(frm, "dte006MEN120F010", "2024/04/02")
             Screens.Click(frm, "btn020MEN120F010")
             Pick(Screens.WaitForm(Of XSP.XSP220F010)(), "dgv008XSP220F010", 1)
             Screens.WaitForm(Of MEN.MEN120F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP220F010)().Any())
-            BackToCh(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"P01,R2"}, Rows("SELECT PATH_CD, REASON1_CD FROM MTI_PATH WHERE PATIENT_NO = @p0"))
         Finally
             Screens.EndProgram(men, th)
@@ -427,13 +405,13 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN120F010)(Keys.None, th, men)
         Try
-            Enter(frm, "cmb003MEN120F010", "P01")
-            Enter(frm, "dte006MEN120F010", "2024/04/02")
-            Enter(frm, "cmb030MEN120F010", "")
+            Screens.Enter(frm, "cmb003MEN120F010", "P01")
+            Screens.Enter(frm, "dte006MEN120F010", "2024/04/02")
+            Screens.Enter(frm, "cmb030MEN120F010", "")
             Screens.Press(frm, Keys.F1)
             Pick(Screens.WaitForm(Of XSP.XSP220F010)(), "dgv008XSP220F010", 0)
             Screens.WaitForm(Of MEN.MEN120F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of XSP.XSP220F010)().Any())
-            BackToCh(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"P01,R1"}, Rows("SELECT PATH_CD, REASON4_CD FROM MTI_PATH WHERE PATIENT_NO = @p0"))
         Finally
             Screens.EndProgram(men, th)
@@ -446,8 +424,8 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN120F010)(Keys.None, th, men)
         Try
-            Enter(frm, "cmb003MEN120F010", "P01")
-            Enter(frm, "dte006MEN120F010", "2024/04/02")
+            Screens.Enter(frm, "cmb003MEN120F010", "P01")
+            Screens.Enter(frm, "dte006MEN120F010", "2024/04/02")
             frm.BeginInvoke(Sub() DirectCast(frm.Controls.Find("btn009MEN120F010", True)(0), Button).PerformClick())
             Dim stf = Screens.WaitForm(Of XSP.XSP050F010)()
             Assert.Equal(2, Screens.OnUi(stf, Function() DirectCast(stf.Controls.Find("dgv007XSP050F010", True)(0), DataGridView).Rows.Count))
@@ -455,7 +433,7 @@ Public Class Men080To120Tests
             '選んだ医師は閉じた後の rcvData で入る
             Screens.WaitForm(Of MEN.MEN120F010)(Function(f) f.Enabled AndAlso f.Controls.Find("lbl011MEN120F010", True)(0).Text <> "")
             Assert.Equal("佐藤　花子", Screens.TextOf(frm, "lbl011MEN120F010"))
-            BackToCh(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"P01,D002"}, Rows("SELECT PATH_CD, DOCTOR_CD FROM MTI_PATH WHERE PATIENT_NO = @p0"))
         Finally
             Screens.EndProgram(men, th)
@@ -468,21 +446,21 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN120F010)(Keys.None, th, men)
         Try
-            Enter(frm, "cmb003MEN120F010", "P01")
-            Enter(frm, "dte006MEN120F010", "2024/04/02")
+            Screens.Enter(frm, "cmb003MEN120F010", "P01")
+            Screens.Enter(frm, "dte006MEN120F010", "2024/04/02")
             Screens.Press(frm, Keys.F3)
-            Enter(frm, "cmb003MEN120F010", "P02")
-            Enter(frm, "dte006MEN120F010", "2024/04/03")
+            Screens.Enter(frm, "cmb003MEN120F010", "P02")
+            Screens.Enter(frm, "dte006MEN120F010", "2024/04/03")
             Screens.Press(frm, Keys.F3)
-            Enter(frm, "cmb003MEN120F010", "P03")
-            Enter(frm, "dte006MEN120F010", "2024/04/04")
+            Screens.Enter(frm, "cmb003MEN120F010", "P03")
+            Screens.Enter(frm, "dte006MEN120F010", "2024/04/04")
             Screens.Press(frm, Keys.F7)
             Screens.Click(frm, "btn004MEN000F010")
             Assert.Equal("P03", Screens.TextOf(frm, "cmb003MEN120F010"))
             Screens.Click(frm, "btn006MEN000F010")
             Assert.Equal("P01", Screens.TextOf(frm, "cmb003MEN120F010"))
             Assert.Contains("削除", PressAnswer(frm, Keys.F5, DialogResult.Yes))
-            BackToCh(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"1,P03", "2,P02"}, Rows("SELECT PATH_SERIAL_NO, PATH_CD FROM MTI_PATH WHERE PATIENT_NO = @p0 ORDER BY PATH_SERIAL_NO"))
             Assert.Equal(2, CInt(TestDb.Scalar("SELECT PATH_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0", P)))
         Finally
@@ -508,7 +486,7 @@ Public Class Men080To120Tests
             Assert.Equal("補助項目１－２", SelectedTab(frm, "tab001MEN080F010"))
             Assert.Equal("補足１項目073", Screens.TextOf(frm, "chk163MEN080F010"))
             frm.Invoke(Sub() DirectCast(frm.Controls.Find("chk163MEN080F010", True)(0), CheckBox).Checked = True)
-            BackToCh(frm)
+            Screens.BackToCh(frm)
             Assert.Equal({"0,-1"}, Rows("SELECT ASST_ITM001, ASST_ITM073 FROM MTI_ASST1 WHERE PATIENT_NO = @p0"))
         Finally
             Screens.EndProgram(men, th)
@@ -521,11 +499,11 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN090F010)(Keys.F6, th, men)
         Try
-            Enter(frm, "ctl054MEN090F010", "2024/04/03")
+            Screens.Enter(frm, "ctl054MEN090F010", "2024/04/03")
             Screens.Press(frm, Keys.F10)
             Assert.Equal("補助項目２－２", SelectedTab(frm, "tab001MEN090F010"))
-            Enter(frm, "ctl081MEN090F010", "2")
-            BackToCh(frm)
+            Screens.Enter(frm, "ctl081MEN090F010", "2")
+            Screens.BackToCh(frm)
             Assert.Equal({"2024/04/03,2"}, Rows("SELECT DATE1, COMBO1 FROM MTI_ASST2 WHERE PATIENT_NO = @p0"))
         Finally
             Screens.EndProgram(men, th)
