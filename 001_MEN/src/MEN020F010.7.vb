@@ -186,6 +186,8 @@ Partial Public Class MEN020F010
                             lbl019MEN020F010.Text = CST_UNREGISTERED
                         End If
                     End If
+                Case GetType(MEN020F070).Name 'ＤＰＣ選択
+                    Call repaint()
                 Case Else
                     MyBase.rcvData(ret, de)
             End Select
