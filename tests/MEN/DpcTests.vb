@@ -1,0 +1,170 @@
+' ＤＰＣ登録: 入退院 (MEN020F010) の DPC 登録ボタンの処理、ＤＰＣ選択 (MEN020F070)、登録画面 MEN130F010～F040。
+' ライセンスの確認 (XSP.clsXTM_PRODUCT.chkDPCLicense) は生きていてボタンが出ないので、確認の後で動く処理 (Func1Proc など) を呼ぶ。
+Imports System.Threading
+Imports System.Windows.Forms
+
+Public Class DpcTests
+
+    Private Const P As String = "0000006001"
+
+    ''' <summary>テストのデータ: 女性の患者1人、退院日 outDt の10日の入退院1件 (内科) と科歴1件</summary>
+    Private Shared Sub ResetData(ByVal outDt As String, ParamArray more() As String)
+        TestDb.Reset({
+            "INSERT INTO XTI_BASICINFO (PATIENT_NO, PATIENT_NM, PATIENT_KNM, GENDER_CD, BIRTH_DT) VALUES ('" & P & "', '試験　花子', 'シケン　ハナコ', '2', '1960-05-01')",
+            "INSERT INTO MTI_HSP (PATIENT_NO, HSP_HISTORY_NO, BYOREKI_NO, DEPT_CD, WARD_CD, HSP_DT, OUT_HSP_DT, HSP_DAYS) VALUES ('" & P & "', 1, 'B0001', '001', 1, DATE_SUB('" & outDt & "', INTERVAL 9 DAY), '" & outDt & "', 10)",
+            "INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, BYOREKI_NO, DEPT_CD, WARD_CD, START_DT, END_DT, HSP_DAYS, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, REG_STATUS_CD) VALUES ('" & P & "', 1, 1, 'B0001', '001', 1, DATE_SUB('" & outDt & "', INTERVAL 9 DAY), '" & outDt & "', 10, -1, -1, -1, 9)"}.Concat(more).ToArray())
+    End Sub
+
+    ''' <summary>DPC情報の行 (入院日、診療科、様式年、DPC_nnn の値)</summary>
+    Private Shared Function Ins(ByVal hspDt As String, ByVal dept As String, ByVal model As String, ByVal col As String, ByVal value As String) As String
+        Return "INSERT INTO MTI_DPC (PATIENT_NO, HSP_HISTORY_NO, HSP_DT, DEPT_CD, MODEL_YEAR, " & col & ") VALUES ('" & P & "', 1, '" & hspDt & "', '" & dept & "', '" & model & "', '" & value & "')"
+    End Function
+
+    ''' <summary>DPC情報の行 (入院日,診療科,様式年,DPC_nnn の値) を入院日順に</summary>
+    Private Shared Function Dpc(ByVal col As String, Optional ByVal where As String = "") As String()
+        Return TestDb.Query("SELECT DATE_FORMAT(HSP_DT, '%Y/%m/%d'), DEPT_CD, MODEL_YEAR, " & col & " FROM MTI_DPC WHERE PATIENT_NO = '" & P & "'" & where & " ORDER BY HSP_DT, MODEL_YEAR").Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray)).ToArray()
+    End Function
+
+    ''' <summary>MEN をこの患者で起動し、入退院 (MEN020F010) を開く</summary>
+    Private Shared Function OpenHsp(ByRef th As Thread, ByRef men As MEN.MEN010F010) As MEN.MEN020F010
+        men = Screens.OpenPatient(P, th)
+        Screens.Click(men, "btn009MEN000F010")
+        Return Screens.WaitForm(Of MEN.MEN020F010)()
+    End Function
+
+    ''' <summary>入退院の DPC 登録ボタンの処理 (Func1～3Proc) を呼び、ＤＰＣ選択を待つ</summary>
+    Private Shared Function OpenSel(ByVal hsp As MEN.MEN020F010, ByVal n As Integer) As MEN.MEN020F070
+        Screens.OnUi(hsp, Function() CallByName(hsp, "Func" & n & "Proc", CallType.Method))
+        Return Screens.WaitForm(Of MEN.MEN020F070)(Function(f) f.Enabled)
+    End Function
+
+    ''' <summary>ＤＰＣ選択の一覧 (入院日,診療科,連番)</summary>
+    Private Shared Function SelRows(ByVal sel As MEN.MEN020F070) As String()
+        Return Screens.OnUi(sel, Function() DirectCast(sel.Controls.Find("dgv001MEN020F070", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow)() _
+            .Select(Function(r) String.Join(",", {2, 1, 4}.Select(Function(i) If(TypeOf r.Cells(i).Value Is Date, CDate(r.Cells(i).Value).ToString("yyyy/MM/dd"), r.Cells(i).Value)))).ToArray())
+    End Function
+
+    ''' <summary>ＤＰＣ選択の一覧の行を選ぶ</summary>
+    Private Shared Sub SelectRow(ByVal sel As MEN.MEN020F070, ByVal row As Integer)
+        Screens.OnUi(sel, Function()
+                              Dim dgv = DirectCast(sel.Controls.Find("dgv001MEN020F070", True)(0), DataGridView)
+                              dgv.CurrentCell = dgv.Rows(row).Cells(1)
+                              Return True
+                          End Function)
+    End Sub
+
+    ''' <summary>キーを押し、その後に出るメッセージボックス (子画面が閉じた後のものも) に順に答えて、画面 T が条件になるまで待つ</summary>
+    Private Shared Function PressWait(Of T As Form)(ByVal f As Form, ByVal key As Keys, ByVal cond As Func(Of T, Boolean), ParamArray answers() As DialogResult) As T
+        Dim shown = Screens.OnUi(f, Function()
+                                        Dim a = Dialogs.Answer(answers)
+                                        Screens.Press(f, key)
+                                        Return a
+                                    End Function)
+        Try
+            Return Screens.WaitForm(Of T)(cond)
+        Finally
+            shown()
+        End Try
+    End Function
+
+    ''' <summary>キーを押し、出たメッセージ (タイトル|本文) を返す</summary>
+    Private Shared Function PressMsg(ByVal f As Form, ByVal key As Keys) As String
+        Return Screens.OnUi(f, Function()
+                                   Dim shown = Dialogs.Answer(DialogResult.OK)
+                                   Screens.Press(f, key)
+                                   Return shown()
+                               End Function)
+    End Function
+
+    ''' <summary>登録画面が閉じ、選択も閉じて入退院へ戻るのを待つ</summary>
+    Private Shared Function BackToHsp(ByVal f As Form, ByVal key As Keys, ParamArray answers() As DialogResult) As MEN.MEN020F010
+        Return PressWait(Of MEN.MEN020F010)(f, key, Function(h) h.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN020F070)().Any(), answers)
+    End Function
+
+    <Fact>
+    Public Sub ライセンスの確認は出荷のデータで断り_入退院はDPC登録のボタンを隠す()
+        ' 2014 年度、同一疾患の前回退院から4日の再入院 (確認が通れば三つとも出る入退院)
+        ResetData("2015-06-10", "UPDATE MTI_HSP SET SAME_DISEASE_LAST_HSP_DT = '2015-05-28'")
+        Assert.False(New XSP.clsXTM_PRODUCT().chkDPCLicense())
+        Dim th As Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim hsp = OpenHsp(th, men)
+        Try
+            Assert.Equal({True, False, False, False}, Screens.OnUi(hsp, Function() {"btn015", "btn006", "btn007", "btn008"}.Select(Function(b) hsp.Controls.Find(b & "MEN000F010", True)(0).Visible).ToArray()))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ＤＰＣ選択は患者の様式年のDPC情報を並べ_F4上書F5削除F6複写F3新規は確認の後で書いて登録画面を開く()
+        ' 2008 年度の入退院 (2009/06/01～06/10 内科) と、前の入退院 (外科) の2008年度のDPC情報2件と2006年度の1件
+        ResetData("2009-06-10", Ins("2008-10-01", "002", "2008000", "DPC_005", "R2"), Ins("2008-12-01", "002", "2008000", "DPC_005", "R1"), Ins("2007-12-01", "002", "2006", "DPC_005", "X"))
+        Dim th As Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim hsp = OpenHsp(th, men)
+        Try
+            Dim sel = OpenSel(hsp, 1)
+            Assert.Equal({"2008/10/01,外科,0", "2008/12/01,外科,0"}, SelRows(sel))
+            'F4: 選んだ行を入退院のキーへ移し、その値で登録画面を開く。閉じると選択も閉じて入退院へ戻る
+            SelectRow(sel, 1)
+            Dim ent = PressWait(Of MEN.MEN130F020)(sel, Keys.F4, Function(f) f.Enabled, DialogResult.Yes)
+            Assert.Equal("R1", Screens.TextOf(ent, "txt030MEN130F020"))
+            Assert.Equal({"2007/12/01,002,2006,X", "2008/10/01,002,2008000,R2", "2009/06/01,001,2008000,R1"}, Dpc("DPC_005"))
+            hsp = BackToHsp(ent, Keys.F12, DialogResult.Yes)
+            'F5: 選んだ行を削除して一覧を読み直す
+            sel = OpenSel(hsp, 1)
+            SelectRow(sel, 1)
+            PressWait(Of MEN.MEN020F070)(sel, Keys.F5, Function(f) SelRows(f).Length = 1, DialogResult.Yes)
+            Assert.Equal({"2007/12/01,002,2006,X", "2008/10/01,002,2008000,R2"}, Dpc("DPC_005"))
+            'F6: 選んだ行を入退院のキーへ複写して登録画面を開く
+            ent = PressWait(Of MEN.MEN130F020)(sel, Keys.F6, Function(f) f.Enabled, DialogResult.Yes)
+            Assert.Equal("R2", Screens.TextOf(ent, "txt030MEN130F020"))
+            Assert.Equal({"2008/10/01,002,2008000,R2", "2009/06/01,001,2008000,R2"}, Dpc("DPC_005", " AND MODEL_YEAR = '2008000'"))
+            hsp = BackToHsp(ent, Keys.F12, DialogResult.Yes)
+            'F3: 入退院のキーの登録画面を開く
+            sel = OpenSel(hsp, 1)
+            ent = PressWait(Of MEN.MEN130F020)(sel, Keys.F3, Function(f) f.Enabled, DialogResult.Yes)
+            Assert.Equal("R2", Screens.TextOf(ent, "txt030MEN130F020"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ＤＰＣ選択は行が無いと上書と削除と複写をメッセージで断る()
+        ResetData("2009-06-10")
+        Dim th As Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim hsp = OpenHsp(th, men)
+        Try
+            Dim sel = OpenSel(hsp, 1)
+            For Each key In {Keys.F4, Keys.F5, Keys.F6}
+                Assert.Contains("[E0014]", PressMsg(sel, key))
+            Next
+            Assert.False(Application.OpenForms.OfType(Of MEN.MEN130F020)().Any())
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DPC登録AとBは同一疾患の前回の入院と今回の入院の期間で枝番001と002のDPC情報を選ぶ()
+        ' 2014 年度、同一疾患の前回の入院 (05/20～05/28) から4日の再入院 (06/01～06/10)
+        ResetData("2015-06-10", "UPDATE MTI_HSP SET HSP_HISTORY_NO = 2, SAME_DISEASE_LAST_HSP_DT = '2015-05-28'", "UPDATE MTI_CH SET HSP_HISTORY_NO = 2",
+                  "INSERT INTO MTI_HSP (PATIENT_NO, HSP_HISTORY_NO, BYOREKI_NO, DEPT_CD, WARD_CD, HSP_DT, OUT_HSP_DT, HSP_DAYS) VALUES ('" & P & "', 1, 'B0001', '001', 1, '2015-05-20', '2015-05-28', 9)",
+                  "INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, BYOREKI_NO, DEPT_CD, WARD_CD, START_DT, END_DT, HSP_DAYS, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, REG_STATUS_CD) VALUES ('" & P & "', 1, 1, 'B0001', '001', 1, '2015-05-20', '2015-05-28', 9, -1, -1, -1, 9)",
+                  Ins("2015-06-01", "001", "2014000", "DPC_005", "P"), Ins("2015-06-01", "001", "2014001", "DPC_005", "A"), Ins("2015-06-01", "001", "2014002", "DPC_005", "B"))
+        '枝番の行を選び、その期間 (病棟開始日～終了日) で 2014 年度の子の登録画面を開く
+        For Each n In {2, 3}
+            Dim th As Thread = Nothing, men As MEN.MEN010F010 = Nothing
+            Dim hsp = OpenHsp(th, men)
+            Try
+                Dim sel = OpenSel(hsp, n)
+                Assert.Equal({"2015/06/01,内科," & (n - 1)}, SelRows(sel))
+                Dim ent = PressWait(Of MEN.MEN130F050)(sel, Keys.F3, Function(f) f.Enabled, DialogResult.Yes)
+                Assert.Equal(If(n = 2, "2015/05/20～2015/05/28", "2015/06/01～2015/06/10"), Screens.TextOf(ent, "lbl009MEN000F030") & "～" & Screens.TextOf(ent, "lbl012MEN000F030"))
+            Finally
+                Screens.EndProgram(men, th)
+            End Try
+        Next
+    End Sub
+
+End Class
