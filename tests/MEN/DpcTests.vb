@@ -167,4 +167,48 @@ Public Class DpcTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub DPC2006登録はDPC情報とマスタの項目名を表示し_F7で行を入れ直して保存し_誤りはエラー一覧に出して保存しない()
+        ResetData("2007-06-10", Ins("2007-06-01", "001", "2006", "DPC_002, DPC_005", "1000', '2"))
+        Dim th As Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim hsp = OpenHsp(th, men)
+        Try
+            Dim ent = PressWait(Of MEN.MEN130F010)(OpenSel(hsp, 1), Keys.F4, Function(f) f.Enabled, DialogResult.Yes)
+            Assert.Equal({"年齢", "1000", "入院状態", "2"}, {"lbl008", "num009", "lbl015", "txt016"}.Select(Function(c) Screens.TextOf(ent, c & "MEN130F010")).ToArray())
+            Screens.Enter(ent, "txt016MEN130F010", "3")
+            Screens.Press(ent, Keys.F7)
+            Assert.Equal({"2007/06/01,001,2006,1000,3,admin"}, Dpc("DPC_002, DPC_005, LASTUPDUSER_CD"))
+            '入院状態は 0～3、A、I、R
+            Screens.Enter(ent, "txt016MEN130F010", "9")
+            Screens.Press(ent, Keys.F7)
+            Assert.Equal({"E0021"}, LookupOwner.Column(Screens.WaitForm(Of XCM.XCM020F010)(), "dgv004XCM020F010", "MSG_CD"))
+            Assert.Equal({"2007/06/01,001,2006,3"}, Dpc("DPC_005"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Theory>
+    <InlineData("MEN130F020", "2009-06-10", "2008000", "DPC_005", "txt030", "lbl029", "既往歴")>
+    <InlineData("MEN130F030", "2011-06-10", "2010000", "DPC_007", "txt038", "lbl037", "入院時意識障害ある場合のＪＣＳ")>
+    <InlineData("MEN130F040", "2013-06-10", "2012000", "DPC_007", "txt038", "lbl037", "入院時意識障害ある場合のＪＣＳ")>
+    Public Sub DPC2008から2012の登録はDPC情報とマスタの項目名を表示し_F7は必須の欠けをエラー一覧に出し_閉じるときこのまま登録で保存する(id As String, outDt As String, model As String, col As String, txt As String, lbl As String, name As String)
+        ResetData(outDt, Ins(outDt.Substring(0, 8) & "01", "001", model, col, "2"))
+        Dim th As Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim hsp = OpenHsp(th, men)
+        Try
+            Dim ent = PressWait(Of Form)(OpenSel(hsp, 1), Keys.F4, Function(f) f.Name = id AndAlso f.Enabled, DialogResult.Yes)
+            Assert.Equal({name, "2"}, {lbl, txt}.Select(Function(c) Screens.TextOf(ent, c & id)).ToArray())
+            Screens.Enter(ent, txt & id, "3")
+            Screens.Press(ent, Keys.F7)
+            Assert.Contains("E0001", LookupOwner.Column(Screens.WaitForm(Of XCM.XCM020F010)(), "dgv004XCM020F010", "MSG_CD"))
+            Assert.Equal("2", Dpc(col)(0).Split(","c)(3))
+            '閉じる: 変更を登録する → エラー一覧 → エラーがあるがこのまま登録する
+            BackToHsp(ent, Keys.F12, DialogResult.Yes, DialogResult.Yes)
+            Assert.Equal({outDt.Substring(0, 8).Replace("-", "/") & "01,001," & model & ",3"}, Dpc(col))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
