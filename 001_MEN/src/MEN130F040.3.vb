@@ -24,8 +24,7 @@ Partial Public Class MEN130F040
 #Region "イベント"
 
     Private Sub cmb133MEN130F040_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmb133MEN130F040.SelectedIndexChanged
-        ' The reason arrays are filled only in eChild and eTrans mode, so in any other mode this
-        ' handler never records an index. In eTrans mode the plan list is filled before cmbR1 is
+        ' The plan list is filled before the reason arrays (cmbR1 to cmbR3) are
         ' built. Any index change raised by that first fill is therefore ignored and does not
         ' overwrite the baseline.
         If cmbR1 Is Nothing OrElse cmbR2 Is Nothing OrElse cmbR3 Is Nothing Then
@@ -395,10 +394,9 @@ Partial Public Class MEN130F040
             strData(1) = New String() {"7", "第7版"}
             objMenCom.setComboBoxData(Me.cmb118MEN130F040, strData)
 
-            ' Only one plan list is filled: cmb123 in eChild mode, cmb133 in eTrans mode. Any
-            ' other mode fills neither and leaves cmbR1 to cmbR3 as Nothing.
+            ' 再入院調査 (cmb123) は親、再転棟調査 (cmb133) は子の画面のタブ (Load で外すタブと同じ)
             Select Case styleMode
-                Case clsMENCOMMON.Enum_StyleMode.eChild
+                Case clsMENCOMMON.Enum_StyleMode.eParent
                     ReDim strData(2)
                     '再入院計画
                     strData(0) = New String() {"1", "計画的再入院"}
@@ -456,7 +454,7 @@ Partial Public Class MEN130F040
                     '・その他
                     cmbR3(4) = New String() {"5", "その他"}
 
-                Case clsMENCOMMON.Enum_StyleMode.eTrans
+                Case clsMENCOMMON.Enum_StyleMode.eChild
                     ReDim strData(2)
                     '再入院計画
                     strData(0) = New String() {"1", "計画的再転棟"}
@@ -466,7 +464,7 @@ Partial Public Class MEN130F040
                     ' handlers track.
                     objMenCom.setComboBoxData(Me.cmb133MEN130F040, strData)
 
-                    ' The eTrans lists keep the same codes and entry counts as the eChild lists;
+                    ' The child lists keep the same codes and entry counts as the parent lists;
                     ' only some labels differ. A stored code therefore picks the same slot in
                     ' either mode. cmbR1 uses codes 1 to 6, and cmbR2 and cmbR3 use 1 to 5.
                     ReDim cmbR1(5)

@@ -211,4 +211,17 @@ Public Class DpcTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DPC2012登録の親の画面は再入院調査の再入院種別を選べる()
+        ResetData("2013-06-10")
+        Dim th As Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim hsp = OpenHsp(th, men)
+        Try
+            Dim ent = PressWait(Of MEN.MEN130F040)(OpenSel(hsp, 1), Keys.F3, Function(f) f.Enabled, DialogResult.Yes)
+            Assert.Equal({"計画的再入院", "予期された再入院", "予期せぬ再入院"}, Screens.OnUi(ent, Function() DirectCast(DirectCast(ent.Controls.Find("cmb123MEN130F040", True)(0), ComboBox).DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("value"))).ToArray()))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class
