@@ -15,8 +15,6 @@ Module modMain
 
     ''' <summary>既定の起動画面</summary>
     Private Const CST_DEFAULT_FORM_ID As String = "MEN010F010"
-    ''' <summary>利用者指定の引数</summary>
-    Private Const CST_ARG_USER As String = "/user:"
 
     <STAThread()> _
     Public Sub Main(ByVal args As String())
@@ -52,16 +50,8 @@ Module modMain
     ''' <param name="args">起動引数</param>
     ''' <returns>起動画面（引数が正しくない場合はNothing）</returns>
     Public Function getStartForm(ByVal args As String()) As Form
-        Dim lstArg As New List(Of String)
-
-        For Each strArg As String In args
-            If strArg.StartsWith(CST_ARG_USER, StringComparison.OrdinalIgnoreCase) Then
-                '利用者の指定（サインイン）
-                clsSysMst.setLoginId(strArg.Substring(CST_ARG_USER.Length))
-            Else
-                lstArg.Add(strArg)
-            End If
-        Next
+        '利用者の指定（サインイン）
+        Dim lstArg As List(Of String) = clsSysMst.setLoginArgs(args)
 
         Dim strFormId As String = CST_DEFAULT_FORM_ID
         Dim strPatientNo As String = Nothing

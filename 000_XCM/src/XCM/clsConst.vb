@@ -92,10 +92,10 @@ Namespace XCM
             BYOMEI1_CD = 5
         End Enum
 
-        ''' <summary>有無 (getExist のコード)</summary>
+        ''' <summary>有無 (getExist のコード。有無の列 *_CHK に入る XTM_CHK のコード)</summary>
         Public Enum Enum_Chk
             eFalse = 0
-            eTrue = -1
+            eTrue = 1
         End Enum
 
         ''' <summary>チェックボックスの状態 (フラグ列の値: -1/0)</summary>
@@ -360,23 +360,24 @@ Namespace XCM
         ''' 有無のコード表 (CHK_CD, CHK_NM)
         ''' </summary>
         Public Shared Function getExist() As DataTable
-            Return getChkTable("EXIST", "有", "無")
+            Return getChkTable("EXIST", "有", "無", Enum_Chk.eTrue, Enum_Chk.eFalse)
         End Function
 
         ''' <summary>
         ''' チェックボックス表示のコード表 (CHK_CD, CHK_NM)
         ''' </summary>
         Public Shared Function getCheckBox() As DataTable
-            Return getChkTable("CHECKBOX", "○", "")
+            Return getChkTable("CHECKBOX", "○", "", CST_TRUE, CST_FALSE)
         End Function
 
-        ''' <summary>フラグ (-1/0) のコード表 (CHK_CD, CHK_NM)</summary>
-        Private Shared Function getChkTable(ByVal pTableNm As String, ByVal pTrueNm As String, ByVal pFalseNm As String) As DataTable
+        ''' <summary>真偽のコード表 (CHK_CD, CHK_NM)</summary>
+        Private Shared Function getChkTable(ByVal pTableNm As String, ByVal pTrueNm As String, ByVal pFalseNm As String, _
+                                            ByVal pTrueCd As Integer, ByVal pFalseCd As Integer) As DataTable
             Dim dt As New DataTable(pTableNm)
             dt.Columns.Add("CHK_CD", GetType(String))
             dt.Columns.Add("CHK_NM", GetType(String))
-            dt.Rows.Add(CStr(CST_TRUE), pTrueNm)
-            dt.Rows.Add(CStr(CST_FALSE), pFalseNm)
+            dt.Rows.Add(CStr(pTrueCd), pTrueNm)
+            dt.Rows.Add(CStr(pFalseCd), pFalseNm)
             Return dt
         End Function
 

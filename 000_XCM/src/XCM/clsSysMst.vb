@@ -177,6 +177,26 @@ Namespace XCM
         End Sub
         Private Shared _loginId As String = Nothing
 
+        ''' <summary>起動引数の利用者指定</summary>
+        Public Const CST_ARG_USER As String = "/user:"
+
+        ''' <summary>
+        ''' 起動引数の利用者指定 (/user:利用者ID) でサインインし、それ以外の起動引数を返す
+        ''' </summary>
+        ''' <param name="args">起動引数</param>
+        ''' <returns>利用者指定を除いた起動引数 (順はそのまま)</returns>
+        Public Shared Function setLoginArgs(ByVal args As String()) As List(Of String)
+            Dim lstArg As New List(Of String)
+            For Each strArg As String In args
+                If strArg.StartsWith(CST_ARG_USER, StringComparison.OrdinalIgnoreCase) Then
+                    setLoginId(strArg.Substring(CST_ARG_USER.Length))
+                Else
+                    lstArg.Add(strArg)
+                End If
+            Next
+            Return lstArg
+        End Function
+
         ''' <summary>
         ''' サインインしている利用者名を取得する (XTM_USER.USER_NM)
         ''' </summary>
