@@ -6,7 +6,12 @@ Public NotInheritable Class Screens
 
     ''' <summary>MEN をプログラムの入口 (Sub Main) から起動する。プログラムが終わるとスレッドが終わる</summary>
     Public Shared Function Start(ParamArray args() As String) As Thread
-        Dim th As New Thread(Sub() GetType(MEN.MEN000F010).Assembly.EntryPoint.Invoke(Nothing, New Object() {args}))
+        Return StartOf(GetType(MEN.MEN000F010).Assembly, args)
+    End Function
+
+    ''' <summary>プログラム (MEN・MSR の実行ファイル) をその入口 (Sub Main) から起動する</summary>
+    Public Shared Function StartOf(ByVal program As Reflection.Assembly, ByVal args() As String) As Thread
+        Dim th As New Thread(Sub() program.EntryPoint.Invoke(Nothing, New Object() {args}))
         th.SetApartmentState(ApartmentState.STA)
         th.IsBackground = True
         th.Start()
