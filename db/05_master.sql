@@ -72,6 +72,11 @@ INSERT INTO MTM_OTHER_DEPT (OTHER_DEPT_CD, OTHER_DEPT_NM) VALUES ('01', '内科'
 -- 手術医師区分 (FIXED_CD 1 = 既定の区分、clsComboCom.Enum_FixedCdOpeDoc.eDefRow)
 INSERT INTO MTM_OPE_DOCTOR_DIV (OPE_DOCTOR_DIV_CD, OPE_DOCTOR_DIV_NM, OPE_DOCTOR_DIV_RNM, FIXED_CD) VALUES
  ('1', '術者', '術者', '1'), ('2', '助手', '助手', NULL);
+-- 麻酔・手術回数・手術側 (DPC2014 の病名手術 MEN130F051 の手術の欄の名称)
+INSERT INTO MTM_ANESTHESIA (ANESTHESIA_CD, ANESTHESIA_NM, ANESTHESIA_RNM) VALUES
+ ('1', '全身麻酔', '全麻'), ('2', '脊椎麻酔', '脊麻'), ('3', '硬膜外麻酔', '硬膜外'), ('4', '局所麻酔', '局麻'), ('9', 'その他', 'その他');
+INSERT INTO MTM_OPE_CNT (OPE_COUNT_CD, OPE_COUNT) VALUES ('1', 1), ('2', 2), ('3', 3), ('4', 4), ('5', 5);
+INSERT INTO MTM_OPE_PART_CNT (OPE_PART_CD, OPE_PART) VALUES ('1', '右'), ('2', '左'), ('3', '両側'), ('9', '不明');
 -- 医療費項目 (MEN020F030 は名称のある項目の欄だけを出す。TOTAL_OBJECT_FLG -1 = 合計の対象)
 INSERT INTO MTM_MED_COST_ITM (MED_COST_CD, MED_COST_NM, TOTAL_OBJECT_FLG) VALUES
  ('01', '入院料', -1), ('02', '投薬・注射', -1), ('03', '室料差額', 0);
