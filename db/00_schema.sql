@@ -719,7 +719,7 @@ CREATE TABLE MTI_HSP (
   DEPT_CD varchar(3),
   DISEASE_READMISSION_FLG int,
   DOCTOR_CD varchar(10),
-  DPC_NO varchar(10),
+  DPC_NO varchar(20),
   EXCLUDE_STATISTICS_FLG int,
   HOLD_DEPT_CHK varchar(1),
   HSP_AGE int,

@@ -99,8 +99,6 @@ Namespace XCM
             CST_ACCCOMPSERCAL = 33
             ''' <summary>同日入退院の入院期間の表示</summary>
             CST_ACCCOMPSER_SAMEDAY = 34
-            ''' <summary>所要時間の表示種別</summary>
-            CST_DISPKIND_MED_REQURIED_TIME = 35
             ''' <summary>DPC モデル改訂日</summary>
             CST_DPC_CHANGE_DATE_2008 = 36
             CST_DPC_CHANGE_DATE_2010 = 37
@@ -164,8 +162,9 @@ Namespace XCM
             LENDITEM_DPCDT_LOCK = 67
             ''' <summary>貸出物の不実記載</summary>
             LENDITEM_FALSE_STATEMENT = 68
-            ''' <summary>入退院画面の医療費編集</summary>
+            ''' <summary>医療費の入力方式 (1,2:入院単位 3,4:科歴単位。MEN000F010.Enum_EditHspFlag)</summary>
             MEN_EDIT_HOSP_FLAG = 69
+            CST_DISPKIND_MED_REQURIED_TIME = 69
             ''' <summary>手術の表示項目</summary>
             OPE_DSP_ITM = 70
             ''' <summary>患者管理番号の単位</summary>

@@ -781,7 +781,12 @@ Namespace XCM
             Dim dgv As DataGridView = DirectCast(sender, DataGridView)
             If dgv.MultiSelect OrElse (e.StateChanged And DataGridViewElementStates.Selected) = 0 OrElse Not e.Cell.Selected Then Return
             If e.Cell.RowIndex < 0 OrElse e.Cell.ColumnIndex < 0 Then Return
-            If e.Cell.Visible AndAlso dgv.CurrentCellAddress <> New Drawing.Point(e.Cell.ColumnIndex, e.Cell.RowIndex) Then dgv.CurrentCell = e.Cell
+            If e.Cell.Visible AndAlso dgv.CurrentCellAddress <> New Drawing.Point(e.Cell.ColumnIndex, e.Cell.RowIndex) Then
+                dgv.CurrentCell = e.Cell
+                ' 現在のセルを移すと選択が外れる。選び直さないと、Mono の Cell.Selected の続きが (選んだ行の中の選ばれていないセルとして)
+                ' 行の選択を外して隣のセルを選び、ここでまた現在のセルを移して、二つのセルの間で限りなく繰り返す
+                e.Cell.Selected = True
+            End If
             ' 行全体を選ぶ一覧は、その行を選んだ状態にする (Mono は現在のセルを移すときやセルを選ぶとき行の選択を外す)
             If dgv.SelectionMode = DataGridViewSelectionMode.FullRowSelect AndAlso Not dgv.Rows(e.Cell.RowIndex).Selected Then dgv.Rows(e.Cell.RowIndex).Selected = True
         End Sub
