@@ -246,7 +246,7 @@ Partial Public Class MEN010F010
         Dim datHSP As XSP.datMTI_HSP_PLUS_OneRec = Nothing '入退院情報取得用
         Dim datCH As XSP.datMTI_CH_PLUS_OneRec = Nothing '科歴情報取得用
         Dim intEndOutcomeFixedCd As Integer = 0 '転帰コード保存用
-        Dim blnContinueCheck As Boolean = True '基本情報の死亡日時をクリアするかのフラグ
+        Dim blnContinueCheck As Boolean = False '基本情報の死亡日時をクリアするかのフラグ
         Dim alHspList As ArrayList = Nothing '他の入院データ保存用
         Dim alChList As ArrayList = Nothing '他の科歴データ保存用
         Dim dateDeadDt As Date = Nothing '死亡日時保存用
@@ -469,6 +469,7 @@ Partial Public Class MEN010F010
                         End Using
 
                         '死亡退院の科歴が残っている場合は、死亡日時をクリアしない
+                        blnContinueCheck = True
                         For Each carRow As XSP.datMTI_CH_PLUS_OneRec In alChList
                             If Integer.TryParse(carRow.END_OUTCOME_FIXED_CD, intEndOutcomeFixedCd) AndAlso _
                                 intEndOutcomeFixedCd = 3 Then
