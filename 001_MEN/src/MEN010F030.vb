@@ -674,7 +674,7 @@ Public Class MEN010F030
 
                 ''再入院の場合、入退院歴番号と紐付く情報が登録されていない場合、
                 ''古い入退院歴番号のものを複写する
-                If HspHistoryNo <> pHspHistoryNo Then
+                If HspHistoryNo <> pHspHistoryNo AndAlso ltLendDa.getDataFromChKey(db, PatientNo, pHspHistoryNo, 0).Count = 0 Then
                     ltLendCol = ltLendDa.getDataFromChKey(db, PatientNo, HspHistoryNo, 0)
                     For Each ltLendRec In ltLendCol
                         ltLendRec.HSP_HISTORY_NO = pHspHistoryNo
