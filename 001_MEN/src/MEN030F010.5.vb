@@ -175,6 +175,8 @@ Partial Public Class MEN030F010
 
             Select Case DirectCast(sender, System.Windows.Forms.Control).Name
                 Case "cmb003MEN030C013"
+                    '選んだ病棟の重症度区分 (救命救急へで使う) を病棟マスタから
+                    If e.Index >= 0 Then dtWard.Rows(e.Index).Item("SEVERE_DIV") = If(DirectCast(sender, XCM.BT_MultiComboBox).SelectedRowValue?.Item("SEVERE_DIV"), DBNull.Value)
 
                     ' This walks back from the row above and stops at the first row not marked
                     ' Deleted. If that row has no valid end date, the value stays MinValue and the
