@@ -121,6 +121,7 @@ Namespace XCM
                 clsSysMst.log(clsSysMst.logLevel.Fatal, Me.Name, "ErrorProc", ex.ToString)
                 If bDspMsg Then
                     MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    removeClosedMsgBox()
                 End If
             Catch ex2 As Exception
                 ' エラー処理中の例外は握りつぶす
@@ -190,16 +191,27 @@ Namespace XCM
             Dim rec As clsMsg.datMessage = clsMsg.getMessageRec(msgCd)
             Dim text As String = rec.Format(args)
             log(clsSysMst.logLevel.Normal, "dspMsg", msgCd & " " & text)
-            Dim owned() As Form = Me.OwnedForms
             Dim ret As DialogResult = MessageBox.Show(Me, text, rec.Caption(Me.Text), buttons, rec.Icon, defaultButton)
-            ' 閉じたメッセージボックスが所有フォームに残る実行環境 (Mono) では外す (所有フォームは画面だけにする)
-            For Each f As Form In Me.OwnedForms.Except(owned).Where(Function(x) Not x.Visible).ToArray()
-                Me.RemoveOwnedForm(f)
-                f.Dispose()
-            Next
+            removeClosedMsgBox()
             log(clsSysMst.logLevel.Normal, "dspMsg", msgCd & " → " & ret.ToString)
             Return CType(CInt(ret), MsgBoxResult)
         End Function
+
+        ''' <summary>
+        ''' 閉じたメッセージボックスを所有フォームから外す (所有フォームは画面だけにする)
+        ''' </summary>
+        ''' <remarks>
+        ''' 閉じたメッセージボックスが所有フォームに残る実行環境 (Mono) で使う。所有者を指定しないメッセージボックス (ErrorProc) は
+        ''' その時アクティブな画面 (子画面の例外でも親画面のことがある) の所有になるので、このスレッドで開いているすべての画面から外す。
+        ''' </remarks>
+        Private Shared Sub removeClosedMsgBox()
+            For Each owner As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) Not x.InvokeRequired).ToArray()
+                For Each f As Form In owner.OwnedForms.Where(Function(x) Not TypeOf x Is frmBase AndAlso Not x.Visible).ToArray()
+                    owner.RemoveOwnedForm(f)
+                    f.Dispose()
+                Next
+            Next
+        End Sub
 
 #End Region
 
