@@ -66,7 +66,8 @@ Public Class MedCostTests
         Try
             Dim hsp As MEN.MEN020F010 = Nothing, cost As MEN.MEN020F030 = Nothing
             Dim list = OpenList(men, hsp, cost)
-            Screens.Enter(list, "dte003MEN020F050", "2024/09/10")
+            '日付を yyyyMMdd で打ち、欄を離れずに F3
+            list.Invoke(Sub() list.Controls.Find("dte003MEN020F050", True)(0).Text = "20240910")
             EnterDay(list, Keys.F3, "500", "60", 1)
             SaveCosts(list, cost, hsp, "500", "60", "560")
             Assert.Equal("500,60", Row("SELECT MED_COST01, MED_COST02 FROM MTI_MED_COST WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 1 AND CH_NO = 0"))

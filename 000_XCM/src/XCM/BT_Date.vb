@@ -37,9 +37,11 @@ Namespace XCM
             End Set
         End Property
 
-        ''' <summary>表示している文字 (yyyy/MM/dd)</summary>
+        ''' <summary>表示している文字 (yyyy/MM/dd。フォーカスを離す前の yyyyMMdd の入力も整えて返す)</summary>
         Public ReadOnly Property DisplayText As String
             Get
+                Dim dt As Date
+                If parseDate(Text, dt) Then Return dt.ToString(CST_DATE_FORMAT, CultureInfo.InvariantCulture)
                 Return Text
             End Get
         End Property
