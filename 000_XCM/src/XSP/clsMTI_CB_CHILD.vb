@@ -35,9 +35,9 @@ Namespace XSP
         ''' １件追加する
         ''' </summary>
         ''' <param name="pRec">レコード (dat*_OneRec、*_PLUS_OneRec) または DataRow</param>
-        ''' <param name="pUpdFlg">True: 更新者・更新日時を今の利用者・日時にする</param>
+        ''' <param name="pUpdFlg">True (省略時): 更新者・更新日時を今の利用者・日時にする。False: レコードの値のまま</param>
         ''' <returns>追加件数</returns>
-        Public Function execInsCbChildOneRec(ByVal db As XCM.clsDB, ByVal pRec As Object, Optional ByVal pUpdFlg As Boolean = False) As Integer
+        Public Function execInsCbChildOneRec(ByVal db As XCM.clsDB, ByVal pRec As Object, Optional ByVal pUpdFlg As Boolean = True) As Integer
             If pRec Is Nothing Then Return 0
             If pUpdFlg Then clsCom.setUpdInfo(pRec)
             Return clsCom.execInsRec(db, "MTI_CB_CHILD", GetType(datMTI_CB_CHILD_OneRec), pRec)

@@ -100,12 +100,13 @@ Namespace XSP
 
 #Region "追加・件数の更新"
         ''' <summary>
-        ''' 科歴情報を１件追加する
+        ''' 科歴情報を１件追加する (更新者・更新日時は今の利用者・日時にする)
         ''' </summary>
         ''' <param name="pRec">datMTI_CH_OneRec または datMTI_CH_PLUS_OneRec</param>
         ''' <returns>追加件数</returns>
         Public Function execInsChOneRec(ByVal db As XCM.clsDB, ByVal pRec As Object) As Integer
             If pRec Is Nothing Then Return 0
+            clsCom.setUpdInfo(pRec)
             Return clsCom.execInsRec(db, "MTI_CH", GetType(datMTI_CH_OneRec), pRec)
         End Function
 

@@ -31,10 +31,11 @@ Namespace XSP
 #End Region
 
 #Region "更新"
-        ''' <summary>死亡情報を１件追加する (Nothing なら何もしない)</summary>
+        ''' <summary>死亡情報を１件追加する (Nothing なら何もしない。更新者・更新日時は今の利用者・日時にする)</summary>
         ''' <returns>追加件数</returns>
         Public Function execInsDeathOneRec(ByVal db As XCM.clsDB, ByVal pRec As datMTI_DEATH_PLUS_OneRec) As Integer
             If pRec Is Nothing Then Return 0
+            clsCom.setUpdInfo(pRec)
             Return clsCom.execInsRec(db, "MTI_DEATH", GetType(datMTI_DEATH_PLUS_OneRec), pRec, _
                                      "DEATH_LCT_NM", "DEATH_LCT_FIXED_CD", "DEATH_DIV_NM")
         End Function

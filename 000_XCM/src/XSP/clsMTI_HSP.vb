@@ -80,9 +80,9 @@ Namespace XSP
         ''' 入退院歴情報を１件追加する (Nothing なら何もしない)
         ''' </summary>
         ''' <param name="pRec">datMTI_HSP_OneRec または datMTI_HSP_PLUS_OneRec</param>
-        ''' <param name="pUpdFlg">True: 更新者・更新日時を今の利用者・日時にする</param>
+        ''' <param name="pUpdFlg">True (省略時): 更新者・更新日時を今の利用者・日時にする。False: レコードの値のまま</param>
         ''' <returns>追加件数</returns>
-        Public Function execInsHspOneRec(ByVal db As XCM.clsDB, ByVal pRec As Object, Optional ByVal pUpdFlg As Boolean = False) As Integer
+        Public Function execInsHspOneRec(ByVal db As XCM.clsDB, ByVal pRec As Object, Optional ByVal pUpdFlg As Boolean = True) As Integer
             If pRec Is Nothing Then Return 0
             If pUpdFlg Then clsCom.setUpdInfo(pRec)
             Return clsCom.execInsRec(db, "MTI_HSP", GetType(datMTI_HSP_OneRec), pRec)

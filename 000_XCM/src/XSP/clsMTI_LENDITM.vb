@@ -105,10 +105,10 @@ Namespace XSP
         End Function
 
         ''' <summary>貸出品目を１件追加する</summary>
-        ''' <param name="pUpdFlg">True: 更新者・更新日時を今の利用者・日時にする</param>
+        ''' <param name="pUpdFlg">True (省略時): 更新者・更新日時を今の利用者・日時にする。False: レコードの値のまま</param>
         ''' <returns>追加件数</returns>
         Public Function execInsLendItemOneRec(ByVal db As XCM.clsDB, ByVal pRec As datMTI_LENDITM_OneRec, _
-                                              Optional ByVal pUpdFlg As Boolean = False) As Integer
+                                              Optional ByVal pUpdFlg As Boolean = True) As Integer
             If pRec Is Nothing Then Return 0
             If pUpdFlg Then clsCom.setUpdInfo(pRec)
             Return clsCom.execInsRec(db, "MTI_LENDITM", GetType(datMTI_LENDITM_OneRec), pRec)

@@ -32,11 +32,12 @@ Namespace XSP
         End Function
 
         ''' <summary>
-        ''' 医療費情報を１件追加する (Nothing なら何もしない)
+        ''' 医療費情報を１件追加する (Nothing なら何もしない。更新者・更新日時は今の利用者・日時にする)
         ''' </summary>
         ''' <returns>追加件数</returns>
         Public Function execInsMedCostOneRec(ByVal db As XCM.clsDB, ByVal pRec As datMTI_MED_COST_OneRec) As Integer
             If pRec Is Nothing Then Return 0
+            clsCom.setUpdInfo(pRec)
             Return clsCom.execInsRec(db, "MTI_MED_COST", GetType(datMTI_MED_COST_OneRec), pRec)
         End Function
 #End Region
