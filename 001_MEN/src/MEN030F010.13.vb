@@ -208,9 +208,8 @@ Partial Public Class MEN030F010
                                 'EXEC時
                                 If de.Value IsNot Nothing AndAlso TypeOf de.Value Is DataTable Then
                                     Me.dtDoctor = CType(de.Value, DataTable)
-                                    ' The returned rows are marked Unchanged, so their change is
-                                    ' tracked by flgUpdDoctor rather than by row state.
-                                    Me.dtDoctor.AcceptChanges()
+                                    ' 返された行の状態 (追加・変更・削除) はそのまま保存に渡す
+                                    ' (追加・変更した行に更新者・更新日時が付き、削除した行は飛ばす)
                                     Me.mlr125MEN030F010.DataSource = Me.dtDoctor
                                     Me.flgUpdDoctor = True
                                 End If
@@ -220,7 +219,6 @@ Partial Public Class MEN030F010
                                 'EXEC時
                                 If de.Value IsNot Nothing AndAlso TypeOf de.Value Is DataTable Then
                                     Me.dtWard = CType(de.Value, DataTable)
-                                    Me.dtWard.AcceptChanges()
                                     Me.mlr126MEN030F010.DataSource = Me.dtWard
                                     Me.flgUpdWard = True
                                 End If
