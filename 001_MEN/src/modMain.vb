@@ -18,30 +18,7 @@ Module modMain
 
     <STAThread()> _
     Public Sub Main(ByVal args As String())
-        Application.EnableVisualStyles()
-
-        Dim frm As Form = Nothing
-        Try
-            frm = getStartForm(args)
-            If frm Is Nothing Then
-                MessageBox.Show("起動引数が正しくありません。" & vbNewLine & _
-                                "MEN [/user:利用者ID] [MEN010F010|MEN140F010 [患者番号]]", _
-                                "MEN", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Environment.ExitCode = 1
-                Exit Sub
-            End If
-
-            clsSysMst.logEx(clsSysMst.logLevel.Info, "MEN", "modMain", "Main", "診療情報管理", "起動", _
-                            frm.Name & " 起動 利用者:" & clsSysMst.getLoginId())
-            Application.Run(frm)
-
-        Catch ex As Exception
-            clsSysMst.logEx(clsSysMst.logLevel.Fatal, "MEN", "modMain", "Main", "診療情報管理", "起動", ex.ToString)
-            MessageBox.Show(ex.Message, "MEN", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Environment.ExitCode = 1
-        Finally
-            If frm IsNot Nothing Then frm.Dispose()
-        End Try
+        clsSysMst.runStartForm("MEN", "診療情報管理", "MEN [/user:利用者ID] [MEN010F010|MEN140F010 [患者番号]]", args, AddressOf getStartForm)
     End Sub
 
     ''' <summary>

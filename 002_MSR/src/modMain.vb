@@ -13,30 +13,7 @@ Module modMain
 
     <STAThread()> _
     Public Sub Main(ByVal args As String())
-        Application.EnableVisualStyles()
-
-        Dim frm As Form = Nothing
-        Try
-            frm = getStartForm(args)
-            If frm Is Nothing Then
-                MessageBox.Show("起動引数が正しくありません。" & vbNewLine & _
-                                "MSR [/user:利用者ID] MSR100F010|MSR110F010 検索番号", _
-                                "MSR", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Environment.ExitCode = 1
-                Exit Sub
-            End If
-
-            clsSysMst.logEx(clsSysMst.logLevel.Info, "MSR", "modMain", "Main", "検索結果一覧", "起動", _
-                            frm.Name & " 起動 利用者:" & clsSysMst.getLoginId())
-            Application.Run(frm)
-
-        Catch ex As Exception
-            clsSysMst.logEx(clsSysMst.logLevel.Fatal, "MSR", "modMain", "Main", "検索結果一覧", "起動", ex.ToString)
-            MessageBox.Show(ex.Message, "MSR", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Environment.ExitCode = 1
-        Finally
-            If frm IsNot Nothing Then frm.Dispose()
-        End Try
+        clsSysMst.runStartForm("MSR", "検索結果一覧", "MSR [/user:利用者ID] MSR100F010|MSR110F010 検索番号", args, AddressOf getStartForm)
     End Sub
 
     ''' <summary>

@@ -198,6 +198,41 @@ Namespace XCM
         End Function
 
         ''' <summary>
+        ''' プログラムの起動画面を開き、閉じるまで動かす (各プログラムの Sub Main から)
+        ''' </summary>
+        ''' <param name="pAssemblyName">プログラム名 (ログとメッセージの見出し)</param>
+        ''' <param name="pSystemName">システム名 (ログ)</param>
+        ''' <param name="pUsage">起動引数が正しくないときに示す使い方</param>
+        ''' <param name="args">起動引数</param>
+        ''' <param name="getStartForm">起動引数から起動画面を作る (引数が正しくない場合は Nothing)</param>
+        Public Shared Sub runStartForm(ByVal pAssemblyName As String, ByVal pSystemName As String, ByVal pUsage As String, _
+                                       ByVal args As String(), ByVal getStartForm As Func(Of String(), Form))
+            Application.EnableVisualStyles()
+
+            Dim frm As Form = Nothing
+            Try
+                frm = getStartForm(args)
+                If frm Is Nothing Then
+                    MessageBox.Show("起動引数が正しくありません。" & vbNewLine & pUsage, _
+                                    pAssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Environment.ExitCode = 1
+                    Exit Sub
+                End If
+
+                logEx(logLevel.Info, pAssemblyName, "modMain", "Main", pSystemName, "起動", _
+                      frm.Name & " 起動 利用者:" & getLoginId())
+                Application.Run(frm)
+
+            Catch ex As Exception
+                logEx(logLevel.Fatal, pAssemblyName, "modMain", "Main", pSystemName, "起動", ex.ToString)
+                MessageBox.Show(ex.Message, pAssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Environment.ExitCode = 1
+            Finally
+                If frm IsNot Nothing Then frm.Dispose()
+            End Try
+        End Sub
+
+        ''' <summary>
         ''' サインインしている利用者名を取得する (XTM_USER.USER_NM)
         ''' </summary>
         Public Shared Function getLoginName() As String
