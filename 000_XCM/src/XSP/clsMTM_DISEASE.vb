@@ -46,11 +46,12 @@ Namespace XSP
         End Function
 
         ''' <summary>ICD10_CD が同じものを管理記号・管理番号順に取得する</summary>
-        ''' <returns>datMTM_DISEASE_OneRec のリスト</returns>
+        ''' <returns>datMTM_DISEASE_OneRec のリスト (無ければ Nothing。呼び出し側は Nothing でデータ無しとする)</returns>
         Public Function getMTM_DISEASE_SAME_ICD10_CD(ByVal pCd As String) As ArrayList
             Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
-                Return clsCom.getList(db, GetType(datMTM_DISEASE_OneRec), _
+                Dim ret As ArrayList = clsCom.getList(db, GetType(datMTM_DISEASE_OneRec), _
                     "SELECT * FROM MTM_DISEASE WHERE ICD10_CD = @CD ORDER BY MNG_DIV, MNG_NO", "@CD", pCd)
+                Return If(ret.Count = 0, Nothing, ret)
             End Using
         End Function
 #End Region

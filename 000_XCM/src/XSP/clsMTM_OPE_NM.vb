@@ -35,11 +35,12 @@ Namespace XSP
         End Function
 
         ''' <summary>ICD9CM1_CD が同じものを管理記号・管理番号順に取得する</summary>
-        ''' <returns>datMTM_OPE_NM_OneRec のリスト</returns>
+        ''' <returns>datMTM_OPE_NM_OneRec のリスト (無ければ Nothing。呼び出し側は Nothing でデータ無しとする)</returns>
         Public Function getMTM_OPE_NM_SAME_ICD9CM_CD(ByVal pCd As String) As ArrayList
             Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
-                Return clsCom.getList(db, GetType(datMTM_OPE_NM_OneRec), _
+                Dim ret As ArrayList = clsCom.getList(db, GetType(datMTM_OPE_NM_OneRec), _
                     "SELECT * FROM MTM_OPE_NM WHERE ICD9CM1_CD = @CD ORDER BY MNG_DIV, MNG_NO", "@CD", pCd)
+                Return If(ret.Count = 0, Nothing, ret)
             End Using
         End Function
 #End Region
