@@ -278,12 +278,11 @@ Partial Public Class MEN130F050
                                      New String() {"7", "第7版"}}
             cmn.setComboBoxData(Me.cmb058MEN130F050, Master)
 
-            ' This block must run after the shared lists above. In eParent mode it replaces cmb133
-            ' with the ward-transfer wording, and in eChild mode it re-binds cmb127. There is no
-            ' Case Else, so in any other mode cmbR1 to cmbR3 keep whatever they held before.
+            ' This block must run after the shared lists above.
+            ' 再入院調査 (cmb127) は親、再転棟調査 (cmb133) は子の画面のタブ (Load で外すタブと同じ)
             Select Case Me.styleMode
 
-                Case clsMENCOMMON.Enum_StyleMode.eChild
+                Case clsMENCOMMON.Enum_StyleMode.eParent
 
                     Master = New String()() {New String() {"1", "計画的再入院"}, _
                                              New String() {"2", "予期された再入院"}, _
@@ -304,7 +303,7 @@ Partial Public Class MEN130F050
                     Me.cmbR3 = New String()() {New String() {"1", "予期せぬ原疾患の悪化、再発のため"}, New String() {"2", "予期せぬ原疾患の合併症発症のため"}, _
                                                New String() {"3", "予期せぬ併存症の悪化のため"}, New String() {"4", "新たな他疾患発症のため"}, New String() {"5", "その他"}}
 
-                Case clsMENCOMMON.Enum_StyleMode.eParent
+                Case clsMENCOMMON.Enum_StyleMode.eChild
 
                     '①　DCPにおける転棟（再転棟類似入力） 2011/02/26
                     Master = New String()() {New String() {"1", "計画的再転棟"}, _
