@@ -106,6 +106,29 @@ Public NotInheritable Class Screens
                        End Function)
     End Function
 
+    ''' <summary>キーを押し、出るメッセージボックスに順に答える。出たメッセージ (タイトル|本文、改行区切り) を返す (出なければ Nothing)</summary>
+    Public Shared Function PressAnswer(ByVal f As Form, ByVal key As Keys, ParamArray answers() As DialogResult) As String
+        Return OnUi(f, Function()
+                           Dim shown = Dialogs.Answer(answers)
+                           Press(f, key)
+                           Return shown()
+                       End Function)
+    End Function
+
+    ''' <summary>PressAnswer と同じく答え、続けて出たエラーのメッセージは OK で閉じる</summary>
+    Public Shared Function PressAnswerThenOk(ByVal f As Form, ByVal key As Keys, ParamArray answers() As DialogResult) As String
+        Return PressAnswer(f, key, answers.Concat({DialogResult.OK}).ToArray())
+    End Function
+
+    ''' <summary>条件が成り立つまで待つ (30 秒で what の TimeoutException)</summary>
+    Public Shared Sub WaitUntil(ByVal cond As Func(Of Boolean), ByVal what As String)
+        Dim sw = Diagnostics.Stopwatch.StartNew()
+        While Not cond()
+            If sw.ElapsedMilliseconds > 30000 Then Throw New TimeoutException(what)
+            Thread.Sleep(100)
+        End While
+    End Sub
+
     ''' <summary>一覧 (BT_MultiRow) の行数と、行のコントロールの文字</summary>
     Public Shared Function ListRows(ByVal f As Form, ByVal list As String) As Integer
         Return OnUi(f, Function() DirectCast(f.Controls.Find(list, True)(0), XCM.BT_MultiRow).RowCount)

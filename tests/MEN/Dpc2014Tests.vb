@@ -37,15 +37,6 @@ Public Class Dpc2014Tests
                            Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) Convert.ToString(x)))))
     End Function
 
-    ''' <summary>キーを押し、出たメッセージボックスに順に答え、そのメッセージ (タイトル|本文) を返す</summary>
-    Private Shared Function PressAnswer(ByVal f As Form, ByVal key As Keys, ParamArray answers() As DialogResult) As String
-        Return Screens.OnUi(f, Function()
-                                   Dim shown = Dialogs.Answer(answers)
-                                   Screens.Press(f, key)
-                                   Return shown()
-                               End Function)
-    End Function
-
     <Fact>
     Public Sub 入力画面はマスタの項目名とDPC情報の値を出し_F7で行を消して入れ直す()
         ResetData(DPC_ROW, "UPDATE MTM_DPC_ITM SET CONTENT = '身長（cm）' WHERE SQL_NO = 5 AND S_ITM_CD = 4")
@@ -70,7 +61,7 @@ Public Class Dpc2014Tests
         Try
             Dim frm = OpenDpc(th, men)
             Screens.Enter(frm, "cmb005MEN130F050", "2")
-            Assert.Contains("[Q0005]", PressAnswer(frm, Keys.F12, DialogResult.Yes))
+            Assert.Contains("[Q0005]", Screens.PressAnswer(frm, Keys.F12, DialogResult.Yes))
             Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN130F050)().Any())
             Assert.Equal("2014000|2|10", Dpc("DPC_046, DPC_007"))
         Finally
@@ -158,7 +149,7 @@ Public Class Dpc2014Tests
             Screens.Press(ope, Keys.F3)
             Screens.WaitForm(Of MEN.MEN130F051)(Function(f) f.Enabled AndAlso f.Controls.Find("lbl062MEN130F051", True)(0).Text <> "")
             Assert.Equal("虫垂切除術|K718", Screens.TextOf(slots, "lbl062MEN130F051") & "|" & Screens.TextOf(slots, "lbl065MEN130F051"))
-            Assert.Contains("[Q0005]", PressAnswer(slots, Keys.F12, DialogResult.Yes))
+            Assert.Contains("[Q0005]", Screens.PressAnswer(slots, Keys.F12, DialogResult.Yes))
             Screens.WaitForm(Of MEN.MEN130F050)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN130F051)().Any())
             Assert.Equal("2014000X|I10|E119|２型糖尿病|K718|虫垂切除術", Dpc("DPC_003, DPC_005, DPC_006, DPC_026, DPC_030"))
         Finally

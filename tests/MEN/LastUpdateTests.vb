@@ -41,15 +41,6 @@ Public Class LastUpdateTests
         Return Screens.WaitForm(Of MEN.MEN030F010)()
     End Function
 
-    ''' <summary>キーを押し、出るメッセージボックスに順に答える (思わぬものは OK で閉じる)</summary>
-    Private Shared Function PressAnswer(ByVal f As Form, ByVal key As Keys, ParamArray answers() As DialogResult) As String
-        Return Screens.OnUi(f, Function()
-                                   Dim shown = Dialogs.Answer(answers.Concat({DialogResult.OK}).ToArray())
-                                   Screens.Press(f, key)
-                                   Return shown()
-                               End Function)
-    End Function
-
     ''' <summary>一覧 (BT_MultiRow) の見出しのボタンで子画面を開き、最初の行に値を入れて F7・F12 で科歴へ返す</summary>
     Private Shared Sub AddRow(Of T As Form)(ByVal ch As Form, ByVal list As String, ByVal button As String, ByVal grid As String, ByVal fill As Action(Of XCM.BT_MultiRow))
         ch.Invoke(Sub() DirectCast(DirectCast(ch.Controls.Find(list, True)(0), XCM.BT_MultiRow).HeaderControls(button), Button).PerformClick())
@@ -93,14 +84,14 @@ Public Class LastUpdateTests
                                           DirectCast(g.Rows(0).Control("cmb003MEN030C013"), ComboBox).SelectedValue = 2
                                           DirectCast(g.Rows(0).Control("dte005MEN030C013"), XCM.BT_Date).DateValue = #4/5/2024#
                                       End Sub)
-            Assert.Contains("変更を保存", PressAnswer(ch, Keys.F12, DialogResult.Yes))
+            Assert.Contains("変更を保存", Screens.PressAnswerThenOk(ch, Keys.F12, DialogResult.Yes))
             WaitList(2)
             Assert.Equal({"u77|1", "u77|1", "u77|1"}, {Stamp("MTI_CH", 2, t0), Stamp("MTI_DOCTOR", 2, t0), Stamp("MTI_WARD", 2, t0)})
             '修正した科歴も付け直す。貸出品目は付けずに書き戻す (状態が変わった品目は更新者を消したまま)
             ch = OpenCh(men, 1)
             Assert.Equal("2020/01/01", Screens.TextOf(ch, "lbl248MEN030F010"))
             ch.Invoke(Sub() ch.Controls.Find("txt231MEN030F010", True)(0).Text = "転科予定")
-            Assert.Contains("変更を保存", PressAnswer(ch, Keys.F12, DialogResult.Yes))
+            Assert.Contains("変更を保存", Screens.PressAnswerThenOk(ch, Keys.F12, DialogResult.Yes))
             WaitList(2)
             Assert.Equal("u77|1", Stamp("MTI_CH", 1, t0))
             Assert.Equal(0L, Convert.ToInt64(TestDb.Scalar("SELECT COUNT(*) FROM MTI_LENDITM WHERE LASTUPDUSER_CD = 'u77'")))
@@ -155,7 +146,7 @@ Public Class LastUpdateTests
             Screens.Press(death, Keys.F12)
             Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled)
             '退院フラグを付けるかに Yes、保存に Yes
-            Assert.Contains("変更を保存", PressAnswer(ch, Keys.F12, DialogResult.Yes, DialogResult.Yes))
+            Assert.Contains("変更を保存", Screens.PressAnswerThenOk(ch, Keys.F12, DialogResult.Yes, DialogResult.Yes))
             WaitList(1)
             Assert.Equal("u77", CStr(TestDb.Scalar("SELECT LASTUPDUSER_CD FROM MTI_DEATH WHERE PATIENT_NO = @p0", P)))
         Finally

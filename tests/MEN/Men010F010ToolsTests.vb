@@ -41,24 +41,6 @@ Public Class Men010F010ToolsTests
         Return lines.Select(Function(l) l.Split(CChar(vbTab)).Skip(1).ToArray()).ToArray()
     End Function
 
-    ''' <summary>キーを押し、出たメッセージボックスに順に答え、そのメッセージを返す</summary>
-    Private Shared Function PressAnswer(ByVal f As Form, ByVal key As Keys, ParamArray answers() As DialogResult) As String
-        Return Screens.OnUi(f, Function()
-                                   Dim shown = Dialogs.Answer(answers)
-                                   Screens.Press(f, key)
-                                   Return shown()
-                               End Function)
-    End Function
-
-    ''' <summary>条件が成り立つまで待つ (閉じた子画面の戻りは後から画面のスレッドで動く)</summary>
-    Private Shared Sub WaitUntil(ByVal cond As Func(Of Boolean), ByVal what As String)
-        Dim sw = Diagnostics.Stopwatch.StartNew()
-        While Not cond()
-            If sw.ElapsedMilliseconds > 30000 Then Throw New TimeoutException(what)
-            Threading.Thread.Sleep(100)
-        End While
-    End Sub
-
     Private Const ACCESS_LOG As String = "AccessStandIn.log"
 
 #End Region
@@ -149,7 +131,7 @@ Public Class Men010F010ToolsTests
                     Dim mng = Screens.WaitForm(Of XSP.XSP080F010)()
                     mng.Invoke(Sub() DirectCast(mng.Controls.Find("dgv005XSP080F010", True)(0), DataGridView).Rows(1).Cells(1).Value = "受領済")
                     Screens.Press(mng, Keys.F7)
-                    WaitUntil(Function() Screens.ListText(men, "mlr025MEN010F010", 0, "lbl034MEN010C013") = "受領済", "サマリーの管理状況が一覧に出ない")
+                    Screens.WaitUntil(Function() Screens.ListText(men, "mlr025MEN010F010", 0, "lbl034MEN010C013") = "受領済", "サマリーの管理状況が一覧に出ない")
                 End Sub)
         Assert.Equal("03", TestDb.Scalar("SELECT SUMMARY_MNGSTATUS_CD FROM MTI_LENDITM WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 1 AND CH_NO = 0", P))
     End Sub
@@ -162,7 +144,7 @@ Public Class Men010F010ToolsTests
                     Dim bas = Screens.WaitForm(Of XSP.XSP180F010)()
                     bas.Invoke(Sub() bas.Controls.Find("txt006XSP180F010", True)(0).Text = "試験　次郎")
                     Screens.Press(bas, Keys.F7)
-                    WaitUntil(Function() Screens.TextOf(men, "lbl004MEN000F020") = "試験　次郎", "見出しの氏名が変わらない")
+                    Screens.WaitUntil(Function() Screens.TextOf(men, "lbl004MEN000F020") = "試験　次郎", "見出しの氏名が変わらない")
                 End Sub)
         Assert.Equal("試験　次郎", TestDb.Scalar("SELECT PATIENT_NM FROM XTI_BASICINFO WHERE PATIENT_NO = @p0", P))
     End Sub
@@ -175,7 +157,7 @@ Public Class Men010F010ToolsTests
                     Screens.Click(men, "btn006MEN000F010")
                     Dim chk = Screens.WaitForm(Of MEN.MEN010F060)()
                     Screens.Click(chk, "btn006MEN000F010")     '全選択
-                    Assert.Contains("[I0006]", PressAnswer(chk, Keys.F7, DialogResult.OK))
+                    Assert.Contains("[I0006]", Screens.PressAnswer(chk, Keys.F7, DialogResult.OK))
                     Assert.Equal("1", Screens.TextOf(chk, "lbl056MEN010F060"))     '在院日数の誤り
                     Dim total = CInt(Screens.TextOf(chk, "lbl002MEN010F060"))
                     Assert.Equal(total, Enumerable.Range(5, 12).Sum(Function(i) CInt(Screens.TextOf(chk, "lbl" & i.ToString("000") & "MEN010F060"))))
@@ -194,7 +176,7 @@ Public Class Men010F010ToolsTests
                     Screens.Click(men, "btn006MEN000F010")
                     Dim chk = Screens.WaitForm(Of MEN.MEN010F060)()
                     Screens.Click(chk, "btn006MEN000F010")
-                    PressAnswer(chk, Keys.F7, DialogResult.OK)
+                    Screens.PressAnswer(chk, Keys.F7, DialogResult.OK)
                     Dim shown = Screens.OnUi(chk, Function()
                                                       Dim btn = chk.Controls.Find("btn057MEN010F060", True)(0)
                                                       DirectCast(btn.Parent.Parent, TabControl).SelectedTab = DirectCast(btn.Parent, TabPage)   '入退院のタブ

@@ -27,15 +27,6 @@ Public Class Men010To030MoreTests
         Return Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount = rows)
     End Function
 
-    ''' <summary>条件が成り立つまで待つ</summary>
-    Private Shared Sub WaitUntil(ByVal cond As Func(Of Boolean), ByVal what As String)
-        Dim sw = Diagnostics.Stopwatch.StartNew()
-        While Not cond()
-            If sw.ElapsedMilliseconds > 30000 Then Throw New TimeoutException(what)
-            Thread.Sleep(100)
-        End While
-    End Sub
-
     ''' <summary>
     ''' キーを押し、その後で (子画面の戻りなど、後から画面のスレッドで) 出るメッセージボックスに順に答える。
     ''' 答え終わるのを待ち、出たメッセージ (タイトル|本文、改行区切り) を返す
@@ -48,7 +39,7 @@ Public Class Men010To030MoreTests
                                     End Function)
         '後から出るメッセージボックスが開き、答えられて閉じるまで
         Screens.OnUi(f, Function() True)
-        WaitUntil(Function() Screens.OnUi(f, Function() Not Application.OpenForms.Cast(Of Form)().Any(Function(m) m.GetType().Name.Contains("MessageBox"))), "メッセージボックスが閉じない")
+        Screens.WaitUntil(Function() Screens.OnUi(f, Function() Not Application.OpenForms.Cast(Of Form)().Any(Function(m) m.GetType().Name.Contains("MessageBox"))), "メッセージボックスが閉じない")
         Return Screens.OnUi(f, Function() shown())
     End Function
 

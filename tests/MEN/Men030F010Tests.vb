@@ -44,18 +44,6 @@ Public Class Men030F010Tests
                    End Sub)
     End Sub
 
-    ''' <summary>
-    ''' 画面でキーを押し、続けて出るメッセージボックスに順に答える。出たメッセージ (タイトル|本文、改行区切り) を返す。
-    ''' 思わぬメッセージ (エラーなど) がもう一つ出たら OK で閉じる (テストは止まらずに値の確認で失敗する)
-    ''' </summary>
-    Private Shared Function PressAnswer(ByVal f As Form, ByVal key As Keys, ParamArray answers() As DialogResult) As String
-        Return Screens.OnUi(f, Function()
-                                   Dim shown = Dialogs.Answer(answers.Concat({DialogResult.OK}).ToArray())
-                                   Screens.Press(f, key)
-                                   Return shown()
-                               End Function)
-    End Function
-
     ''' <summary>入力欄に値を入れる (コンボはコードを選ぶ、日付は日付、チェックボックス・ラジオボタンは "1" で入れる)</summary>
     Private Shared Sub SetValue(ByVal f As Form, ByVal name As String, ByVal value As String)
         f.Invoke(Sub()
@@ -101,7 +89,7 @@ Public Class Men030F010Tests
 
     ''' <summary>科歴の画面を F12 で離れて保存し (保存の確認だけに Yes)、一覧に戻るのを待つ</summary>
     Private Shared Sub LeaveAndSave(ByVal men As MEN.MEN010F010, ByVal ch As MEN.MEN030F010, ByVal rows As Integer, ParamArray answers() As DialogResult)
-        Dim shown = PressAnswer(ch, Keys.F12, If(answers.Length = 0, {DialogResult.Yes}, answers))
+        Dim shown = Screens.PressAnswerThenOk(ch, Keys.F12, If(answers.Length = 0, {DialogResult.Yes}, answers))
         Assert.Contains("変更を保存", shown)
         OpenPatient(rows)
     End Sub
@@ -341,9 +329,9 @@ Public Class Men030F010Tests
         Dim men = OpenPatient(2)
         Try
             SelectCh(men, 1, 1)
-            Assert.Contains("[E0003]", PressAnswer(men, Keys.F5, DialogResult.OK))
+            Assert.Contains("[E0003]", Screens.PressAnswerThenOk(men, Keys.F5, DialogResult.OK))
             SelectCh(men, 1, 2)
-            Assert.Contains("この科歴のすべてを削除", PressAnswer(men, Keys.F5, DialogResult.Yes))
+            Assert.Contains("この科歴のすべてを削除", Screens.PressAnswerThenOk(men, Keys.F5, DialogResult.Yes))
             Assert.Equal("1", CStr(TestDb.Scalar("SELECT GROUP_CONCAT(CH_NO) FROM MTI_CH WHERE PATIENT_NO = @p0", P)))
             Assert.Equal(0L, Convert.ToInt64(TestDb.Scalar("SELECT (SELECT COUNT(*) FROM MTI_DOCTOR) + (SELECT COUNT(*) FROM MTI_DISEASE)")))
             '転科の科歴が無くなり、入院の転科ありが消える
@@ -363,7 +351,7 @@ Public Class Men030F010Tests
             SelectCh(men, 1, 2)
             Screens.Press(men, Keys.F6)
             Dim copy = Screens.WaitForm(Of MEN.MEN010F030)()
-            Assert.Contains("科歴を複写", PressAnswer(copy, Keys.F7, DialogResult.Yes))
+            Assert.Contains("科歴を複写", Screens.PressAnswerThenOk(copy, Keys.F7, DialogResult.Yes))
             OpenPatient(3)
             Assert.Equal({"002", "D001", "C16"}, {ChValue("DEPT_CD", 1, 3),
                                                  CStr(TestDb.Scalar("SELECT DOCTOR_CD FROM MTI_DOCTOR WHERE CH_NO = 3")),
@@ -374,7 +362,7 @@ Public Class Men030F010Tests
             copy = Screens.WaitForm(Of MEN.MEN010F030)()
             SetValue(copy, "rdo011MEN010F030", "1")
             Assert.Equal("2", Screens.TextOf(copy, "num013MEN010F030"))
-            Assert.Contains("科歴を追加", PressAnswer(copy, Keys.F7, DialogResult.Yes))
+            Assert.Contains("科歴を追加", Screens.PressAnswerThenOk(copy, Keys.F7, DialogResult.Yes))
             OpenPatient(4)
             Assert.Equal({"002", "-1", "-1"}, {ChValue("DEPT_CD", 2, 1), ChValue("HSP_FLG", 2, 1), ChValue("MAIN_DPM_FLG", 2, 1)})
             Assert.Equal("2024/04/05", CDate(TestDb.Scalar("SELECT HSP_DT FROM MTI_HSP WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2", P)).ToString("yyyy/MM/dd"))
@@ -395,7 +383,7 @@ Public Class Men030F010Tests
             Screens.Click(men, "btn024MEN010F010")
             Dim renum = Screens.WaitForm(Of MEN.MEN010F040)()
             SetValue(renum, "num006MEN010F040", "5")
-            Assert.Contains("科歴番号を変更", PressAnswer(renum, Keys.F7, DialogResult.Yes))
+            Assert.Contains("科歴番号を変更", Screens.PressAnswerThenOk(renum, Keys.F7, DialogResult.Yes))
             OpenPatient(2)
             Assert.Equal("1,5", CStr(TestDb.Scalar("SELECT GROUP_CONCAT(CH_NO ORDER BY CH_NO) FROM MTI_CH WHERE PATIENT_NO = @p0", P)))
             Assert.Equal("5|5", CStr(TestDb.Scalar("SELECT CONCAT((SELECT CH_NO FROM MTI_DOCTOR), '|', (SELECT CH_NO FROM MTI_DISEASE))")))

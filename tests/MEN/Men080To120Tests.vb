@@ -34,15 +34,6 @@ Public Class Men080To120Tests
         Return Screens.WaitForm(Of T)(Function(f) f.Enabled)
     End Function
 
-    ''' <summary>キーを押し、出るメッセージボックスに順に答える。出たメッセージ (タイトル|本文) を返す</summary>
-    Private Shared Function PressAnswer(ByVal f As Form, ByVal key As Keys, ParamArray answers() As DialogResult) As String
-        Return Screens.OnUi(f, Function()
-                                   Dim shown = Dialogs.Answer(answers.Concat({DialogResult.OK}).ToArray())
-                                   Screens.Press(f, key)
-                                   Return shown()
-                               End Function)
-    End Function
-
     Private Shared Function Rows(ByVal sql As String) As String()
         Return TestDb.Query(sql, P).Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray.Select(Function(x) If(TypeOf x Is Date, CDate(x).ToString("yyyy/MM/dd"), CStr(x))))).ToArray()
     End Function
@@ -89,7 +80,7 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
         Try
-            Assert.Contains("削除", PressAnswer(frm, Keys.F5, DialogResult.Yes))
+            Assert.Contains("削除", Screens.PressAnswerThenOk(frm, Keys.F5, DialogResult.Yes))
             Assert.Equal("2", Gender(frm))
             Screens.BackToCh(frm)
             Assert.Equal({"1,2"}, Rows("SELECT CB_SERIAL_NO, GENDER_CD FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0 ORDER BY CB_SERIAL_NO"))
@@ -124,7 +115,7 @@ Public Class Men080To120Tests
         Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
         Try
             Screens.Enter(frm, "num071MEN100F010", "3000")
-            Assert.Contains("取消", PressAnswer(frm, Keys.F8, DialogResult.Yes))
+            Assert.Contains("取消", Screens.PressAnswerThenOk(frm, Keys.F8, DialogResult.Yes))
             Assert.Equal("", Screens.TextOf(frm, "num071MEN100F010"))
         Finally
             Screens.EndProgram(men, th)
@@ -154,7 +145,7 @@ Public Class Men080To120Tests
         Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
         Try
             Screens.Enter(frm, "dte014MEN100F010", "2024/03/31")
-            Assert.Contains("分娩日が入院日より１日前です", PressAnswer(frm, Keys.F12, DialogResult.No))
+            Assert.Contains("分娩日が入院日より１日前です", Screens.PressAnswerThenOk(frm, Keys.F12, DialogResult.No))
             Assert.True(Screens.OnUi(frm, Function() frm.Visible))
             Assert.Equal(#4/5/2024#, CDate(TestDb.Scalar("SELECT CB_DT FROM MTI_CB WHERE PATIENT_NO = @p0", P)))
         Finally
@@ -218,7 +209,7 @@ Public Class Men080To120Tests
         Try
             Screens.Enter(frm, "num068MEN100F010", "49.5")
             Screens.Enter(frm, "num071MEN100F010", "3000")
-            Assert.Null(PressAnswer(frm, Keys.F12))
+            Assert.Null(Screens.PressAnswerThenOk(frm, Keys.F12))
             Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN100F010)().Any())
             Assert.Equal({"1,49.5,3000"}, Rows("SELECT CB_SERIAL_NO, NEWBORN_STATURE, NEWBORN_WEIGHT FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0 AND CB_SERIAL_NO = 1"))
         Finally
@@ -280,7 +271,7 @@ Public Class Men080To120Tests
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN110F010)(Keys.F8, th, men)
         Try
-            Assert.Contains("削除", PressAnswer(frm, Keys.F5, DialogResult.Yes))
+            Assert.Contains("削除", Screens.PressAnswerThenOk(frm, Keys.F5, DialogResult.Yes))
             Screens.Click(frm, "btn005MEN000F010")
             Screens.BackToCh(frm)
             Assert.Equal({"1,2024/04/06", "2,2024/04/04"}, Rows("SELECT EMERGENCY_SERIAL_NO, ENTERING_DT FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0 ORDER BY EMERGENCY_SERIAL_NO"))
@@ -300,7 +291,7 @@ Public Class Men080To120Tests
             Screens.Enter(frm, "dte024MEN110F010", "2024/04/04")
             Screens.Enter(frm, "cmb035MEN110F010", "1")
             Screens.Enter(frm, "num038MEN110F010", "5")
-            Assert.Contains("在室日数が変更されています", PressAnswer(frm, Keys.F12, DialogResult.Yes))
+            Assert.Contains("在室日数が変更されています", Screens.PressAnswerThenOk(frm, Keys.F12, DialogResult.Yes))
             Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN110F010)().Any())
             Assert.Equal({"1,3"}, Rows("SELECT EMERGENCY_SERIAL_NO, IN_ROOM_DAYS FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0"))
         Finally
@@ -338,7 +329,7 @@ Public Class Men080To120Tests
             Assert.Equal("2024/04/04", Screens.TextOf(frm, "dte008MEN110F010"))
             Screens.Enter(frm, "dte008MEN110F010", "2024/04/05")
             Assert.Equal("2024/04/05", Screens.TextOf(frm, "dte008MEN110F010"))
-            Assert.Contains("取消", PressAnswer(frm, Keys.F8, DialogResult.Yes))
+            Assert.Contains("取消", Screens.PressAnswerThenOk(frm, Keys.F8, DialogResult.Yes))
             Assert.Equal("2024/04/04", Screens.TextOf(frm, "dte008MEN110F010"))
             Screens.Click(frm, "btn006MEN000F010")
             Assert.Equal("2024/04/02", Screens.TextOf(frm, "dte008MEN110F010"))
@@ -459,7 +450,7 @@ Public Class Men080To120Tests
             Assert.Equal("P03", Screens.TextOf(frm, "cmb003MEN120F010"))
             Screens.Click(frm, "btn006MEN000F010")
             Assert.Equal("P01", Screens.TextOf(frm, "cmb003MEN120F010"))
-            Assert.Contains("削除", PressAnswer(frm, Keys.F5, DialogResult.Yes))
+            Assert.Contains("削除", Screens.PressAnswerThenOk(frm, Keys.F5, DialogResult.Yes))
             Screens.BackToCh(frm)
             Assert.Equal({"1,P03", "2,P02"}, Rows("SELECT PATH_SERIAL_NO, PATH_CD FROM MTI_PATH WHERE PATIENT_NO = @p0 ORDER BY PATH_SERIAL_NO"))
             Assert.Equal(2, CInt(TestDb.Scalar("SELECT PATH_COUNT FROM MTI_CH WHERE PATIENT_NO = @p0", P)))

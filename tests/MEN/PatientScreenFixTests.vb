@@ -20,15 +20,6 @@ Public Class PatientScreenFixTests
         Return String.Join(";", TestDb.Query(sql, P).Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray)))
     End Function
 
-    ''' <summary>キーを押し、出るメッセージボックスに順に答える (続けて出たエラーのメッセージは OK で閉じる)</summary>
-    Private Shared Function PressAnswer(ByVal f As Form, ByVal key As Keys, ParamArray answers() As DialogResult) As String
-        Return Screens.OnUi(f, Function()
-                                   Dim shown = Dialogs.Answer(answers.Concat({DialogResult.OK}).ToArray())
-                                   Screens.Press(f, key)
-                                   Return shown()
-                               End Function)
-    End Function
-
     <Fact>
     Public Sub 入退院の削除は死亡退院でなければ死亡情報を残し_残る唯一の死亡退院を消すと死亡情報を消す()
         '入退院1 が死亡退院 (主科の終了転帰が死亡)
@@ -63,7 +54,7 @@ Public Class PatientScreenFixTests
             Screens.Press(men, Keys.F6)
             Dim copy = Screens.WaitForm(Of MEN.MEN010F030)()
             Assert.Equal("1", Screens.TextOf(copy, "num009MEN010F030"))
-            Assert.Equal("科歴複写 - 確認 [Q0005]|科歴を複写しますか？", PressAnswer(copy, Keys.F7, DialogResult.Yes))
+            Assert.Equal("科歴複写 - 確認 [Q0005]|科歴を複写しますか？", Screens.PressAnswerThenOk(copy, Keys.F7, DialogResult.Yes))
             Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso Screens.ListRows(f, "mlr025MEN010F010") = 3)
             Assert.Equal("1,1,001;1,2,002", Rows("SELECT HSP_HISTORY_NO, CH_NO, DEPT_CD FROM MTI_CH WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 1 ORDER BY CH_NO"))
             Assert.Equal("1,0,1,一;1,2,1,科", Rows("SELECT HSP_HISTORY_NO, CH_NO, LENDSERIAL_NO, BORROWER_NM FROM MTI_LEND WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 1 ORDER BY CH_NO"))
