@@ -265,8 +265,9 @@ Partial Public Class MEN100F010
             intChkFlg = chkDataRow()
             Select Case intChkFlg
                 Case MsgBoxResult.No       ' 入力エラーがあった場合
-
-                    Return True
+                    '入力エラー箇所に移動する
+                    If getErrCount() <> 0 Then nextErrForm()
+                    Return False
                 ' An unchanged row falls through to the final Return True without touching the
                 ' DataRow.
                 Case MsgBoxResult.Cancel           ' データ更新が無い場合

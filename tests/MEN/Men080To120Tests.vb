@@ -217,6 +217,26 @@ Public Class Men080To120Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 分娩_性別の無い児をF7で確定するとエラー一覧が出て入力が残り_性別を入れると保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
+        Try
+            Screens.Enter(frm, "dte014MEN100F010", "2024/04/05")
+            Screens.Enter(frm, "num071MEN100F010", "3000")
+            Screens.Press(frm, Keys.F7)
+            Dim err = Screens.WaitForm(Of XCM.XCM020F010)()
+            Assert.Equal("性別", Screens.OnUi(err, Function() CStr(DirectCast(err.dgv004XCM020F010.DataSource, DataTable).Rows(0)("ITEM_NM"))))
+            Assert.Equal("3000", Screens.TextOf(frm, "num071MEN100F010").Replace(",", ""))
+            Screens.Enter(frm, "cmb052MEN100F010", "2")
+            Screens.BackToCh(frm)
+            Assert.Equal({"1,2,3000"}, Rows("SELECT CB_SERIAL_NO, GENDER_CD, NEWBORN_WEIGHT FROM MTI_CB_CHILD WHERE PATIENT_NO = @p0"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 #Region "救命救急 (MEN110F010)"
