@@ -1,5 +1,5 @@
 ' 科歴 (MEN030F010) から開く手術 (MEN050F010)・治療処置 (MEN060F010)・病名 (MEN040F010) の、ほかのテストで通らない入力:
-' 麻酔１・２ (麻酔マスタの名前、同じ麻酔のチェック) と、マスタに無いコードを入れて次へ移るとき (入力したコードのまま)。
+' 麻酔１・２ (麻酔マスタの名前、同じ麻酔のチェック) と、マスタに無いコードを入れて次へ移るとき (入力したコードのまま、保存した行に前のコードのマスタの管理区分・番号が残らない)。
 ' MEN010F010 の科歴一覧から F4 で科歴を開き、Shift+F1 / F2 / F3 で画面を開く。
 Imports System.Windows.Forms
 
@@ -79,19 +79,41 @@ Public Class SweepMen030To070Tests
     End Sub
 
     <Fact>
-    Public Sub 病名_マスタに無いICD10を入れて行を確定してもエラーにならず_コードはそのまま残る()
+    Public Sub 病名_マスタに無いICD10を入れて行を確定してもエラーにならず_コードはそのまま_前のコードのマスタの管理区分と番号は消えて保存される()
         ResetData()
+        TestDb.Exec("INSERT INTO MTM_DISEASE (ICD10_CD, MNG_DIV, MNG_NO, DISEASE_NM, DISEASE_KNM, NONDSP_FLG) VALUES ('K801', 'S', 5, '胆嚢結石症', 'タンノウケッセキショウ', 0)")
+        TestDb.Exec("INSERT INTO MTI_DISEASE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE_MNG_DIV, DISEASE_MNG_NO, DISEASE, DISEASE_OUTCOME_CD) VALUES ('" & P & "', 1, 1, 1, '1', 'K801', 'S', 5, '胆嚢結石症', '1')")
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
         Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
         Try
+            '日本語名は空欄のみ (上書きするでは、マスタに無いコードで病名が消える)
+            Screens.OnUi(frm, Function()
+                                  DirectCast(frm.Controls.Find("cmb022MEN000F040", True)(0), ComboBox).SelectedValue = CInt(XCM.clsConst.Enum_OverWrite.Complementary)
+                                  Return True
+                              End Function)
             Assert.Null(EnterAnswer(frm, "cmb013MEN040F010", "Z99", "cmb015MEN040F010"))
             '行の確定 (F7) は画面の入力をすべて検証し、フォーカスの無い ICD10 のコードからマスタを引く
-            Assert.Null(Screens.OnUi(frm, Function()
-                                              Dim shown = Dialogs.Answer(DialogResult.OK)
-                                              Screens.Press(frm, Keys.F7)
-                                              Return shown()
-                                          End Function))
+            Assert.Null(Screens.PressAnswer(frm, Keys.F7, DialogResult.OK))
             Assert.Equal("Z99", Screens.TextOf(frm, "cmb013MEN040F010"))
+            Screens.BackToCh(frm)
+            Assert.Equal("Z99|胆嚢結石症", CStr(TestDb.Scalar("SELECT CONCAT_WS('|', ICD10_CD, DISEASE, DISEASE_MNG_DIV, DISEASE_MNG_NO) FROM MTI_DISEASE WHERE PATIENT_NO = @p0", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 手術_マスタに無いICD9CMを入れて次へ移ってもエラーにならず_前のコードのマスタの管理区分と番号は消えて保存される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            Assert.Null(EnterAnswer(frm, "cmb010MEN050F010", "9999", "txt011MEN050F010"))
+            '上書きする (既定) では、マスタに無いコードで手術名も消える
+            Assert.Equal("", Screens.TextOf(frm, "txt011MEN050F010"))
+            Screens.Enter(frm, "txt011MEN050F010", "独自の手術")
+            Screens.BackToCh(frm)
+            Assert.Equal("9999|独自の手術", CStr(TestDb.Scalar("SELECT CONCAT_WS('|', ICD9CM_CD, OPE_NM, MNG_DIV, MNG_NO) FROM MTI_OPE WHERE PATIENT_NO = @p0", P)))
         Finally
             Screens.EndProgram(men, th)
         End Try
