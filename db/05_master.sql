@@ -8,14 +8,14 @@ INSERT INTO MTM_DEPT (DEPT_CD, DEPT_NM, DEPT_RNM, DSPORDER) VALUES
 -- 病棟
 INSERT INTO MTM_WARD (WARD_CD, WARD_NM, WARD_RNM, DSPORDER, SEVERE_DIV) VALUES
  (1, '東病棟', '東', 1, NULL), (2, '西病棟', '西', 2, NULL);
--- 入院経路・退院経路・転帰 (経路の FIXED_CD 1 = 転科、入院経路の 9 = 兼科、退院経路と転帰の 3 = 死亡)
+-- 入院経路・退院経路・転帰 (経路と転帰の FIXED_CD 1 = 転科、入院経路と転帰の 9 = 兼科、退院経路と転帰の 3 = 死亡、転帰の 2 = 退院)
 INSERT INTO MTM_HSP_CNL (HSP_CNL_CD, HSP_CNL_NM, HSP_CNL_RNM, FIXED_CD, FIXED_CD2, FIXED_CD3) VALUES
  ('01', '外来から入院', '外来', '2', NULL, NULL), ('02', '救急外来から入院', '救急', '3', NULL, NULL), ('03', '転科', '転科', '1', NULL, NULL),
  ('09', '兼科', '兼科', '9', NULL, NULL);
 INSERT INTO MTM_OUT_HSP_CNL (OUT_HSP_CNL_CD, OUT_HSP_CNL_NM, OUT_HSP_CNL_RNM, FIXED_CD, FIXED_CD3) VALUES
  ('01', '自宅へ退院', '自宅', '2', NULL), ('02', '他院へ転院', '転院', '4', NULL), ('03', '転科', '転科', '1', NULL), ('04', '死亡', '死亡', '3', NULL);
 INSERT INTO MTM_OUT_HSP_OUTCOME (OUT_HSP_OUTCOME_CD, OUT_HSP_OUTCOME_NM, OUT_HSP_OUTCOME_RNM, FIXED_CD) VALUES
- ('01', '治癒', '治癒', '1'), ('02', '軽快', '軽快', '2'), ('03', '死亡', '死亡', '3');
+ ('01', '治癒', '治癒', '2'), ('02', '軽快', '軽快', '2'), ('03', '死亡', '死亡', '3'), ('04', '転科', '転科', '1'), ('09', '兼科', '兼科', '9');
 -- 予定・緊急
 INSERT INTO MTM_PLAN_EMERGENCY (PLAN_EMERGENCY_CD, PLAN_EMERGENCY_NM) VALUES ('1', '予定'), ('2', '緊急');
 INSERT INTO MTM_OPE_PLAN_EMERGENCY (PLAN_EMERGENCY_CD, PLAN_EMERGENCY_NM) VALUES ('1', '予定'), ('2', '緊急');

@@ -854,8 +854,8 @@ Partial Public NotInheritable Class clsMEN010F060 : Implements IDisposable
                     End If
                     If (rDm.OUTCOME_FIXED_CD = CStr(1)) Then
                         '⑩転科有無
-                        If rDm.CHANGE_DEPT_CHK <> CStr(-1) Then
-                            ' A record with outcome code "1" must have CHANGE_DEPT_CHK "-1". This
+                        If rDm.CHANGE_DEPT_CHK <> CStr(1) Then
+                            ' A record with outcome code "1" must have CHANGE_DEPT_CHK "1". This
                             ' runs on every record, whatever its admission, discharge or
                             ' main-department flags.
                             AddErrMsgTable(rErrAllCnt _
@@ -876,8 +876,8 @@ Partial Public NotInheritable Class clsMEN010F060 : Implements IDisposable
 
                     If (rDm.OUTCOME_FIXED_CD = CStr(9)) Then
                         '⑪兼科有無
-                        If rDm.HOLD_DEPT_CHK <> CStr(-1) Then
-                            ' A record with outcome code "9" must have HOLD_DEPT_CHK "-1", again
+                        If rDm.HOLD_DEPT_CHK <> CStr(1) Then
+                            ' A record with outcome code "9" must have HOLD_DEPT_CHK "1", again
                             ' on every record.
                             AddErrMsgTable(rErrAllCnt _
                                          , rDm.HSP_HISTORY_NO _

@@ -43,6 +43,26 @@ Public Class Men010F010ToolsTests
 
     Private Const ACCESS_LOG As String = "AccessStandIn.log"
 
+    ''' <summary>チェック処理を開き、全選択で実行する</summary>
+    Private Shared Function RunCheck(ByVal men As MEN.MEN010F010) As MEN.MEN010F060
+        Screens.Click(men, "btn006MEN000F010")
+        Dim chk = Screens.WaitForm(Of MEN.MEN010F060)()
+        Screens.Click(chk, "btn006MEN000F010")     '全選択
+        Assert.Contains("[I0006]", Screens.PressAnswer(chk, Keys.F7, DialogResult.OK))
+        Return chk
+    End Function
+
+    ''' <summary>自動修正のボタンをそのタブで押し、確認に「はい」と答えて、出たメッセージを返す</summary>
+    Private Shared Function AutoFix(ByVal chk As Form, ByVal button As String) As String
+        Return Screens.OnUi(chk, Function()
+                                     Dim btn = chk.Controls.Find(button, True)(0)
+                                     DirectCast(btn.Parent.Parent, TabControl).SelectedTab = DirectCast(btn.Parent, TabPage)
+                                     Dim got = Dialogs.Answer(DialogResult.Yes, DialogResult.OK)
+                                     DirectCast(btn, Button).PerformClick()
+                                     Return got()
+                                 End Function)
+    End Function
+
 #End Region
 
     <Fact>
@@ -154,10 +174,7 @@ Public Class Men010F010ToolsTests
         ResetData()
         StandIn(ACCESS_LOG)
         WithMen(Sub(men)
-                    Screens.Click(men, "btn006MEN000F010")
-                    Dim chk = Screens.WaitForm(Of MEN.MEN010F060)()
-                    Screens.Click(chk, "btn006MEN000F010")     '全選択
-                    Assert.Contains("[I0006]", Screens.PressAnswer(chk, Keys.F7, DialogResult.OK))
+                    Dim chk = RunCheck(men)
                     Assert.Equal("1", Screens.TextOf(chk, "lbl056MEN010F060"))     '在院日数の誤り
                     Dim total = CInt(Screens.TextOf(chk, "lbl002MEN010F060"))
                     Assert.Equal(total, Enumerable.Range(5, 12).Sum(Function(i) CInt(Screens.TextOf(chk, "lbl" & i.ToString("000") & "MEN010F060"))))
@@ -173,21 +190,42 @@ Public Class Men010F010ToolsTests
     Public Sub チェックの自動修正で入退院の在院日数を直す()
         ResetData()
         WithMen(Sub(men)
-                    Screens.Click(men, "btn006MEN000F010")
-                    Dim chk = Screens.WaitForm(Of MEN.MEN010F060)()
-                    Screens.Click(chk, "btn006MEN000F010")
-                    Screens.PressAnswer(chk, Keys.F7, DialogResult.OK)
-                    Dim shown = Screens.OnUi(chk, Function()
-                                                      Dim btn = chk.Controls.Find("btn057MEN010F060", True)(0)
-                                                      DirectCast(btn.Parent.Parent, TabControl).SelectedTab = DirectCast(btn.Parent, TabPage)   '入退院のタブ
-                                                      Dim got = Dialogs.Answer(DialogResult.Yes, DialogResult.OK)
-                                                      DirectCast(btn, Button).PerformClick()
-                                                      Return got()
-                                                  End Function)
-                    Assert.Contains("[I0006]", shown)
+                    Dim chk = RunCheck(men)
+                    Assert.Contains("[I0006]", AutoFix(chk, "btn057MEN010F060"))
                     Assert.Equal("0", Screens.TextOf(chk, "lbl056MEN010F060"))
                 End Sub)
         Assert.Equal(10, CInt(TestDb.Scalar("SELECT HSP_DAYS FROM MTI_HSP WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 1", P)))
+    End Sub
+
+    Private Const BASIC As String = "INSERT INTO XTI_BASICINFO (PATIENT_NO, PATIENT_NM, PATIENT_KNM, GENDER_CD, BIRTH_DT, LASTLEFTHSP_DT) VALUES ('" & P & "', '試験　花子', 'シケン　ハナコ', '2', '1980-04-01', '2024-04-10')"
+
+    <Fact>
+    Public Sub 治癒で退院し転科の無い入退院はチェックのどれにもかからない()
+        TestDb.Reset(BASIC,
+            "INSERT INTO MTI_HSP (PATIENT_NO, HSP_HISTORY_NO, BYOREKI_NO, DEPT_CD, WARD_CD, HSP_CNL_CD, HSP_DT, OUT_HSP_DT, HSP_DAYS, OUT_HSP_CNL_CD, OUT_HSP_OUTCOME_CD, CHANGE_DEPT_CHK, HOLD_DEPT_CHK) VALUES ('" & P & "', 1, 'B0001', '001', 1, '01', '2024-04-01', '2024-04-10', 10, '01', '01', '0', '0')",
+            "INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, BYOREKI_NO, DEPT_CD, WARD_CD, START_DT, END_DT, HSP_DAYS, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, REG_STATUS_CD," &
+            " START_AGE, START_MONTH_AGE, START_DAY_AGE, END_AGE, END_MONTH_AGE, END_DAY_AGE, START_CNL_CD, END_CNL_CD, END_OUTCOME_CD)" &
+            " VALUES ('" & P & "', 1, 1, 'B0001', '001', 1, '2024-04-01', '2024-04-10', 10, -1, -1, -1, '2', 44, 0, 0, 44, 0, 9, '01', '01', '01')",
+            "INSERT INTO MTI_WARD (PATIENT_NO, HSP_HISTORY_NO, CH_NO, WARD_SERIAL_NO, MAIN_WARD_FLG, WARD_CD, WARD_DAYS, WARD_START_DT, WARD_END_DT) VALUES ('" & P & "', 1, 1, 1, -1, 1, 10, '2024-04-01', '2024-04-10')")
+        WithMen(Sub(men) Assert.Equal("0", Screens.TextOf(RunCheck(men), "lbl002MEN010F060")))
+    End Sub
+
+    <Fact>
+    Public Sub 転帰が転科で転科有無の無い入退院はE0032になり_自動修正で次のチェックから消える()
+        TestDb.Reset(BASIC,
+            "INSERT INTO MTI_HSP (PATIENT_NO, HSP_HISTORY_NO, DEPT_CD, WARD_CD, HSP_CNL_CD, HSP_DT, OUT_HSP_DT, OUT_HSP_OUTCOME_CD, CHANGE_DEPT_CHK) VALUES ('" & P & "', 1, '001', 1, '01', '2024-04-01', '2024-04-20', '04', '0')",
+            "INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DEPT_CD, WARD_CD, START_DT, END_DT, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, START_CNL_CD, END_OUTCOME_CD) VALUES" &
+            " ('" & P & "', 1, 1, '001', 1, '2024-04-01', '2024-04-10', -1, -1, 0, '01', '04'), ('" & P & "', 1, 2, '002', 1, '2024-04-10', '2024-04-20', 0, 0, -1, '03', '04')")
+        WithMen(Sub(men)
+                    Dim chk = RunCheck(men)
+                    Assert.Equal("2", Screens.TextOf(chk, "lbl049MEN010F060"))     '科歴ごとに転科有無の不一致
+                    Assert.Null(Screens.Click(chk, "btn003MEN010F060"))
+                    Assert.Equal(2, CInt(TestDb.Scalar("SELECT COUNT(*) FROM MTW_INPUT_CHK WHERE ERROR_KBN = 'E0032' AND ERROR_MESSAGE LIKE '転科有無フラグが一致しません%'")))
+                    Assert.Contains("[I0006]", AutoFix(chk, "btn050MEN010F060"))
+                    Screens.PressAnswer(chk, Keys.F7, DialogResult.OK)
+                    Assert.Equal("0", Screens.TextOf(chk, "lbl049MEN010F060"))
+                End Sub)
+        Assert.Equal("1", TestDb.Scalar("SELECT CHANGE_DEPT_CHK FROM MTI_HSP WHERE PATIENT_NO = @p0", P))
     End Sub
 
     <Fact>
