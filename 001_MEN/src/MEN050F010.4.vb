@@ -376,7 +376,7 @@ Partial Public Class MEN050F010
 
                 '手術区分取得
                 cliMENCOMMON.selectCodeKbnDefIndex(CType(cmb003MEN050F010.DataSource, DataTable), _
-                                                   aSerialNo, aOpeKbn, aOpeKbnRnm, aOpeKbnName, aOpeKbnFixedCd, aOpeKbnDspOrder, clsMENCOMMON.Enum_ScrKind.eOpe)
+                                                   aSerialNo, aOpeKbn, aOpeKbnName, aOpeKbnRnm, aOpeKbnFixedCd, aOpeKbnDspOrder, clsMENCOMMON.Enum_ScrKind.eOpe)
 
                 aDataRow.Item("OPE_DIV") = aOpeKbn
                 aDataRow.Item("OPE_DIV_RNM") = aOpeKbnRnm

@@ -111,6 +111,28 @@ Public Class Men050Men070Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 手術_マスタよりで選んだ手術が行になり_区分は略称で表示される()
+        ResetData()
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Try
+            Screens.Click(frm, "btn008MEN000F010")
+            Dim xsp = Screens.WaitForm(Of XSP.XSP140F010)(Function(f) f.Enabled)
+            xsp.Invoke(Sub()
+                           For Each r As DataGridViewRow In DirectCast(xsp.Controls.Find("dgv008XSP140F010", True)(0), DataGridView).Rows
+                               r.Selected = True
+                           Next
+                       End Sub)
+            Screens.Press(xsp, Keys.F7)
+            Back(Of MEN.MEN050F010, XSP.XSP140F010)()
+            '1行目は主手術、2行目からは副手術 (一覧の区分の列は略称)
+            Assert.Equal({"主", "副", "副"}, Screens.OnUi(frm, Function() DirectCast(frm.Controls.Find("dgv001MEN050F010", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("c02001MEN050F010").Value)).ToArray()))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
     ''' <summary>手術の行を入れる (区分・ICD9CM・実施日)</summary>
     Private Shared Sub EnterOpe(ByVal frm As Form, ByVal icd9 As String, ByVal dt As String)
         Screens.Enter(frm, "cmb003MEN050F010", "1")
