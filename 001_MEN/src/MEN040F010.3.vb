@@ -325,7 +325,7 @@ Partial Public Class MEN040F010
             neRow.Item("ICD10_CD") = aOneRec.ICD10_CD
             neRow.Item("PLURAL_GRP_CD") = aOneRec.PLURAL_GRP_CD
             neRow.Item("REMARKS1") = aOneRec.REMARKS1
-            neRow.Item("REMARKS2") = aOneRec.REMARKS2
+            neRow.Item("REMARKS2") = If(aOneRec.REMARKS2.HasValue, CObj(aOneRec.REMARKS2.Value), DBNull.Value)
             neRow.Item("HSP_DISEASE_CD") = aOneRec.HSP_DISEASE_CD
             neRow.Item("ICD9_CD") = aOneRec.ICD9_CD
             neRow.Item("CAUSE_GRP_CD") = aOneRec.CAUSE_GRP_CD

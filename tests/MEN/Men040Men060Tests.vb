@@ -49,7 +49,8 @@ Public Class Men040Men060Tests
             Screens.Press(past, Keys.F12)
             Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN040F020)().Any())
             Screens.BackToCh(frm)
-            Assert.Equal({"1|E119|２型糖尿病"}, Rows("SELECT DISEASE_SERIAL_NO, ICD10_CD, DISEASE FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+            '過去の病名に備考2 が無ければ空のまま
+            Assert.Equal({"1|E119|２型糖尿病|"}, Rows("SELECT DISEASE_SERIAL_NO, ICD10_CD, DISEASE, REMARKS2 FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
         Finally
             Screens.EndProgram(men, th)
         End Try

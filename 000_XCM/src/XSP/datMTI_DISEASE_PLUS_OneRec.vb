@@ -63,7 +63,7 @@ Namespace XSP
         Public ONSET_DT As Date = Nothing
         Public PLURAL_GRP_CD As String = Nothing
         Public REMARKS1 As String = Nothing
-        Public REMARKS2 As Double = 0
+        Public REMARKS2 As Double? = Nothing
         Public SPECIMEN_NO As String = Nothing
         Public S_GRP_CD As String = Nothing
 #End Region
