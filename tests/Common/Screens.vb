@@ -31,6 +31,12 @@ Public NotInheritable Class Screens
         Return WaitForm(Of MEN.MEN030F010)()
     End Function
 
+    ''' <summary>患者の科歴を開き、Shift+key で科歴から開く画面 T (病名・手術など) を開く</summary>
+    Public Shared Function OpenFromCh(Of T As Form)(ByVal patient As String, ByVal key As Keys, ByRef th As Thread, ByRef men As MEN.MEN010F010) As T
+        Press(OpenCh(patient, th, men), Keys.Shift Or key)
+        Return WaitForm(Of T)(Function(f) f.Enabled)
+    End Function
+
     ''' <summary>F12 で画面を閉じ、科歴へ戻るのを待つ</summary>
     Public Shared Sub BackToCh(Of T As Form)(ByVal frm As T)
         Press(frm, Keys.F12)

@@ -1,4 +1,4 @@
-' ＤＰＣ登録: 入退院 (MEN020F010) の DPC 登録ボタンの処理、ＤＰＣ選択 (MEN020F070)、登録画面 MEN130F010～F040。
+' ＤＰＣ登録: 入退院 (MEN020F010) の DPC 登録ボタンの処理、ＤＰＣ選択 (MEN020F070)、登録画面 MEN130F010～F050。
 ' ライセンスの確認 (XSP.clsXTM_PRODUCT.chkDPCLicense) は生きていてボタンが出ないので、確認の後で動く処理 (Func1Proc など) を呼ぶ。
 Imports System.Threading
 Imports System.Windows.Forms
@@ -53,7 +53,10 @@ Public Class DpcTests
                           End Function)
     End Sub
 
-    ''' <summary>キーを押し、その後に出るメッセージボックス (子画面が閉じた後のものも) に順に答えて、画面 T が条件になるまで待つ</summary>
+    ''' <summary>最後の PressWait で出たメッセージ (タイトル|本文、改行区切り)</summary>
+    Private Shared lastShown As String
+
+    ''' <summary>キーを押し、その後に出るメッセージボックス (子画面が閉じた後のものも) に順に答えて、画面 T が条件になるまで待つ。出たメッセージは lastShown に残す</summary>
     Private Shared Function PressWait(Of T As Form)(ByVal f As Form, ByVal key As Keys, ByVal cond As Func(Of T, Boolean), ParamArray answers() As DialogResult) As T
         Dim shown = Screens.OnUi(f, Function()
                                         Dim a = Dialogs.Answer(answers)
@@ -63,22 +66,18 @@ Public Class DpcTests
         Try
             Return Screens.WaitForm(Of T)(cond)
         Finally
-            shown()
+            lastShown = shown()
         End Try
-    End Function
-
-    ''' <summary>キーを押し、出たメッセージ (タイトル|本文) を返す</summary>
-    Private Shared Function PressMsg(ByVal f As Form, ByVal key As Keys) As String
-        Return Screens.OnUi(f, Function()
-                                   Dim shown = Dialogs.Answer(DialogResult.OK)
-                                   Screens.Press(f, key)
-                                   Return shown()
-                               End Function)
     End Function
 
     ''' <summary>登録画面が閉じ、選択も閉じて入退院へ戻るのを待つ</summary>
     Private Shared Function BackToHsp(ByVal f As Form, ByVal key As Keys, ParamArray answers() As DialogResult) As MEN.MEN020F010
         Return PressWait(Of MEN.MEN020F010)(f, key, Function(h) h.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN020F070)().Any(), answers)
+    End Function
+
+    ''' <summary>コンボの選択肢の名称 (/ 区切り)</summary>
+    Private Shared Function Items(ByVal f As Form, ByVal cmb As String) As String
+        Return Screens.OnUi(f, Function() String.Join("/", DirectCast(DirectCast(f.Controls.Find(cmb, True)(0), ComboBox).DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(1)))))
     End Function
 
     <Fact>
@@ -137,7 +136,7 @@ Public Class DpcTests
         Try
             Dim sel = OpenSel(hsp, 1)
             For Each key In {Keys.F4, Keys.F5, Keys.F6}
-                Assert.Contains("[E0014]", PressMsg(sel, key))
+                Assert.Contains("[E0014]", Screens.PressAnswer(sel, key, DialogResult.OK))
             Next
             Assert.False(Application.OpenForms.OfType(Of MEN.MEN130F020)().Any())
         Finally
@@ -222,6 +221,39 @@ Public Class DpcTests
         Finally
             Screens.EndProgram(men, th)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub DPC2014_親の再入院調査は再入院の事由_登録Bの子の再転棟調査は再転棟の種別と事由を選び_閉じると枝番002に登録して入退院へ戻る()
+        ' 2014 年度、同一疾患の前回退院から4日の再入院
+        ResetData("2015-06-10", "UPDATE MTI_HSP SET SAME_DISEASE_LAST_HSP_DT = '2015-05-28'")
+        For Each n In {1, 3}
+            Dim th As Thread = Nothing, men As MEN.MEN010F010 = Nothing
+            Try
+                Dim ent = PressWait(Of MEN.MEN130F050)(OpenSel(OpenHsp(th, men), n), Keys.F3, Function(f) f.Enabled, DialogResult.Yes)
+                '調査のタブは最後のタブ (F10 で移る)
+                Screens.OnUi(ent, Function()
+                                      Dim tab = DirectCast(ent.Controls.Find("tab001MEN130F040", True)(0), TabControl)
+                                      tab.SelectedIndex = tab.TabCount - 1
+                                      Return True
+                                  End Function)
+                If n = 1 Then
+                    Screens.Enter(ent, "cmb127MEN130F050", "2")
+                    Assert.Contains("患者のQOL向上のため一時帰宅したため", Items(ent, "cmb130MEN130F050"))
+                Else
+                    Assert.Equal("計画的再転棟/予期された再転棟/予期せぬ再転棟", Items(ent, "cmb133MEN130F050"))
+                    Screens.Enter(ent, "cmb133MEN130F050", "2")
+                    Assert.Contains("患者のQOL向上のため一時転棟したため", Items(ent, "cmb136MEN130F050"))
+                    Screens.Enter(ent, "cmb136MEN130F050", "4")
+                    '閉じる: 必須の欠けはエラー一覧へ → このまま登録する
+                    BackToHsp(ent, Keys.F12, DialogResult.Yes)
+                    Assert.Contains("このまま登録", lastShown)
+                    Assert.Equal("2014002,2,4", String.Join(",", TestDb.Query("SELECT MODEL_YEAR, DPC_043, DPC_044 FROM MTI_DPC WHERE PATIENT_NO = @p0", P).Rows(0).ItemArray))
+                End If
+            Finally
+                Screens.EndProgram(men, th)
+            End Try
+        Next
     End Sub
 
 End Class

@@ -28,13 +28,6 @@ Public Class Men050Men070Tests
         TestDb.Reset(rows.ToArray())
     End Sub
 
-    ''' <summary>MEN をこの患者で起動し、科歴 (2回目の入院) を F4 で開き、Shift+Fn で手術・検査の画面を開く</summary>
-    Private Shared Function Open(Of T As Form)(ByVal key As Keys, ByRef th As Threading.Thread, ByRef men As MEN.MEN010F010) As T
-        Dim ch = Screens.OpenCh(P, th, men)
-        Screens.Press(ch, Keys.Shift Or key)
-        Return Screens.WaitForm(Of T)(Function(f) f.Enabled)
-    End Function
-
     ''' <summary>子の画面が閉じて親の画面に戻るのを待つ</summary>
     Private Shared Function Back(Of T As Form, C As Form)() As T
         Return Screens.WaitForm(Of T)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of C)().Any())
@@ -51,7 +44,7 @@ Public Class Men050Men070Tests
     Public Sub 手術_過去よりで前の入院の手術を選ぶと医師の行とともに複写され保存される()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             Screens.Click(frm, "btn009MEN000F010")
             Dim past = Screens.WaitForm(Of MEN.MEN050F020)(Function(f) f.Enabled)
@@ -72,7 +65,7 @@ Public Class Men050Men070Tests
     Public Sub 検査_過去よりで前の入院の検査を選ぶと複写され保存される()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN070F010)(P, Keys.F4, th, men)
         Try
             Screens.Click(frm, "btn009MEN000F010")
             Dim past = Screens.WaitForm(Of MEN.MEN050F020)(Function(f) f.Enabled)
@@ -92,7 +85,7 @@ Public Class Men050Men070Tests
     Public Sub 検査_マスタよりで手術名マスタから選んだ検査が行になり保存される()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN070F010)(P, Keys.F4, th, men)
         Try
             Screens.Click(frm, "btn008MEN000F010")
             Dim xsp = Screens.WaitForm(Of XSP.XSP140F010)(Function(f) f.Enabled)
@@ -115,7 +108,7 @@ Public Class Men050Men070Tests
     Public Sub 手術_マスタよりで選んだ手術が行になり_区分は略称で表示される()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             Screens.Click(frm, "btn008MEN000F010")
             Dim xsp = Screens.WaitForm(Of XSP.XSP140F010)(Function(f) f.Enabled)
@@ -144,7 +137,7 @@ Public Class Men050Men070Tests
     Public Sub 手術医師_行の職員検索で選んだ医師が既定の区分で保存される()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             EnterOpe(frm, "5123", "2024/04/02")
             '職員検索はモーダルで開く
@@ -181,7 +174,7 @@ Public Class Men050Men070Tests
     Public Sub 手術医師情報複写_同じ科歴の別の手術の医師を全件追加すると閉じて今の手術の医師として保存される()
         ResetData(TwoOpes)
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             Assert.Equal("腹腔鏡下胆嚢摘出術", Screens.TextOf(frm, "txt011MEN050F010"))
             Screens.Click(frm, "btn073MEN050F010")
@@ -198,7 +191,7 @@ Public Class Men050Men070Tests
     Public Sub 手術_名称検索で名前から探した手術が行になり保存される()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             Screens.Click(frm, "btn012MEN050F010")
             Dim xsp = Screens.WaitForm(Of XSP.XSP140F010)(Function(f) f.Enabled)
@@ -220,7 +213,7 @@ Public Class Men050Men070Tests
     Public Sub 手術_削除で選んだ手術とその医師が消え_残りが通番を詰めて保存される()
         ResetData(TwoOpes)
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             Assert.Equal("5123", Screens.TextOf(frm, "cmb010MEN050F010"))
             Screens.Click(frm, "btn013MEN000F010", DialogResult.Yes)
@@ -234,7 +227,7 @@ Public Class Men050Men070Tests
     Public Sub 手術_複写で選んだ手術が医師とともに新しい行になり保存される()
         ResetData(TwoOpes)
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             Screens.Click(frm, "btn014MEN000F010", DialogResult.Yes)
             Assert.Equal({"5123", "4701", "5123", "1:D001", "2:D002", "3:D001"}, SavedOpes(frm))
@@ -247,7 +240,7 @@ Public Class Men050Men070Tests
     Public Sub 手術_下へで表示順が入れ替わり医師とともに保存される()
         ResetData(TwoOpes)
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             Screens.Click(frm, "btn005MEN000F010")
             Assert.Equal({"4701", "5123", "1:D002", "2:D001"}, SavedOpes(frm))
@@ -262,7 +255,7 @@ Public Class Men050Men070Tests
                   "INSERT INTO MTI_OPE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, MNG_DIV, MNG_NO, OPE_NM, OPE_DT, PRE_OPE_DAYS, AFTER_OPE_DAYS) VALUES" &
                   " ('" & P & "', 2, 1, 1, '1', '5123', 'F', 9, '胆摘（院内）', '2024/04/02', 1, 8)")
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             Screens.Click(frm, "btn010MEN000F010")
             Dim mst = Screens.WaitForm(Of MEN.MEN050F030)(Function(f) f.Enabled)
@@ -292,7 +285,7 @@ Public Class Men050Men070Tests
     Public Sub 検査_名称検索で名前から探した検査が行になり保存される()
         ResetData(TwoTests)
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN070F010)(P, Keys.F4, th, men)
         Try
             Screens.Press(frm, Keys.F3)
             Screens.Click(frm, "btn008MEN070F010")
@@ -313,7 +306,7 @@ Public Class Men050Men070Tests
     Public Sub 検査_削除で選んだ検査が消えて保存される()
         ResetData(TwoTests)
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN070F010)(P, Keys.F4, th, men)
         Try
             Assert.Equal("8703", Screens.TextOf(frm, "cmb006MEN070F010"))
             Screens.Click(frm, "btn013MEN000F010", DialogResult.Yes)
@@ -327,7 +320,7 @@ Public Class Men050Men070Tests
     Public Sub 検査_複写で選んだ検査が新しい行になり保存される()
         ResetData(TwoTests)
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN070F010)(P, Keys.F4, th, men)
         Try
             Screens.Click(frm, "btn014MEN000F010", DialogResult.Yes)
             Assert.Equal({"8703", "8744", "8703"}, SavedTests(frm))
@@ -340,7 +333,7 @@ Public Class Men050Men070Tests
     Public Sub 検査_下へで表示順が入れ替わり保存される()
         ResetData(TwoTests)
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN070F010)(P, Keys.F4, th, men)
         Try
             Screens.Click(frm, "btn005MEN000F010")
             Assert.Equal({"8744", "8703"}, SavedTests(frm))
@@ -355,7 +348,7 @@ Public Class Men050Men070Tests
                   "INSERT INTO MTI_TEST (PATIENT_NO, HSP_HISTORY_NO, CH_NO, TEST_SERIAL_NO, TEST_DIV, ICD9CM_CD, MNG_DIV, MNG_NO, TEST_NM, TEST_DT) VALUES" &
                   " ('" & P & "', 2, 1, 1, '1', '8703', 'F', 7, '造影ＣＴ（院内）', '2024/04/02')")
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN070F010)(P, Keys.F4, th, men)
         Try
             Screens.Click(frm, "btn010MEN000F010")
             Dim mst = Screens.WaitForm(Of MEN.MEN050F030)(Function(f) f.Enabled)
@@ -372,7 +365,7 @@ Public Class Men050Men070Tests
     Public Sub 手術_所要時間のボタンで実施の開始から終了までの時間が入り保存される()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             EnterOpe(frm, "5123", "2024/04/02")
             Screens.Enter(frm, "msk018MEN050F010", "09:00")
@@ -390,7 +383,7 @@ Public Class Men050Men070Tests
     Public Sub 手術医師_登録医から選択で科歴の医師だけが選択肢になる()
         ResetData("INSERT INTO MTI_DOCTOR (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DOCTOR_SERIAL_NO, DOCTOR_CD, DOCTOR_DIV) VALUES ('" & P & "', 2, 1, 1, 'D002', '1')")
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             Dim doctors = Function() Screens.OnUi(frm, Function()
                                                             Dim m = DirectCast(frm.Controls.Find("mlr072MEN050F010", True)(0), XCM.BT_MultiRow)
@@ -409,7 +402,7 @@ Public Class Men050Men070Tests
     Public Sub 手術医師_行の削除ボタンで医師の行が消えて保存される()
         ResetData(TwoOpes)
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             Assert.Equal("D001", Screens.ListText(frm, "mlr072MEN050F010", 0, "cmb004MEN050C011"))
             Screens.OnUi(frm, Function()
@@ -427,7 +420,7 @@ Public Class Men050Men070Tests
     Public Sub 手術_過去よりの全件追加で前の入院の手術がすべて複写され_閉じて保存される()
         ResetData("INSERT INTO MTI_OPE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, MNG_DIV, MNG_NO, OPE_NM, OPE_DT) VALUES ('" & P & "', 1, 1, 2, '2', '5123', 'S', 2, '腹腔鏡下胆嚢摘出術', '2023-04-03')")
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             Screens.Click(frm, "btn009MEN000F010")
             Dim past = Screens.WaitForm(Of MEN.MEN050F020)(Function(f) f.Enabled)
@@ -448,7 +441,7 @@ Public Class Men050Men070Tests
     Public Sub 手術_ICD9CMのボタンで入れかけたコードから探した手術が行になり保存される()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             frm.Invoke(Sub() frm.Controls.Find("cmb010MEN050F010", True)(0).Text = "512")
             Screens.Click(frm, "btn009MEN050F010")
@@ -468,7 +461,7 @@ Public Class Men050Men070Tests
     Public Sub 手術_対応病名に科歴の病名を選ぶと病名が手術とともに保存される()
         ResetData("INSERT INTO MTI_DISEASE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE_MNG_DIV, DISEASE_MNG_NO, DISEASE, DISEASE_OUTCOME_CD) VALUES ('" & P & "', 2, 1, 1, '1', 'K801', 'S', 5, '胆嚢結石症', '1')")
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             EnterOpe(frm, "5123", "2024/04/02")
             Screens.Enter(frm, "cmb057MEN050F010", "K801")
@@ -483,7 +476,7 @@ Public Class Men050Men070Tests
     Public Sub 手術_取消で入れかけた修正が元に戻り_元のまま保存される()
         ResetData(TwoOpes)
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             Screens.Enter(frm, "cmb003MEN050F010", "2")
             Screens.Click(frm, "btn016MEN000F010", DialogResult.Yes)
@@ -498,7 +491,7 @@ Public Class Men050Men070Tests
     Public Sub 検査_取消で入れかけた修正が元に戻り_元のまま保存される()
         ResetData(TwoTests)
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN070F010)(P, Keys.F4, th, men)
         Try
             Screens.Enter(frm, "cmb003MEN070F010", "2")
             Screens.Click(frm, "btn016MEN000F010", DialogResult.Yes)
@@ -513,7 +506,7 @@ Public Class Men050Men070Tests
     Public Sub 検査_ICD9CMのボタンで入れかけたコードから探した検査が行になり保存される()
         ResetData(TwoTests)
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN070F010)(Keys.F4, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN070F010)(P, Keys.F4, th, men)
         Try
             Screens.Press(frm, Keys.F3)
             frm.Invoke(Sub() frm.Controls.Find("cmb006MEN070F010", True)(0).Text = "874")
@@ -534,7 +527,7 @@ Public Class Men050Men070Tests
     Public Sub 手術_過去よりの全情報表示で今の科歴と前の入院の手術が並び_選んだ手術が複写される()
         ResetData(TwoOpes(0))
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             Screens.Click(frm, "btn009MEN000F010")
             Dim past = Screens.WaitForm(Of MEN.MEN050F020)(Function(f) f.Enabled)

@@ -20,13 +20,6 @@ Public Class SweepMen030To070Tests
             "INSERT INTO MTM_OPE_NM (MNG_DIV, MNG_NO, ICD9CM1_CD, OPE_KANJI, OPE_KNM, NONDSP_FLG) VALUES ('S', 1, '4701', '腹腔鏡下虫垂切除術', 'フククウキョウカチュウスイセツジョジュツ', 0), ('S', 2, '9904', '輸血', 'ユケツ', 0)")
     End Sub
 
-    ''' <summary>MEN をこの患者で起動し、科歴を F4 で開き、Shift+key で画面を開く</summary>
-    Private Shared Function Open(Of T As Form)(ByVal key As Keys, ByRef th As Threading.Thread, ByRef men As MEN.MEN010F010) As T
-        Dim ch = Screens.OpenCh(P, th, men)
-        Screens.Press(ch, Keys.Shift Or key)
-        Return Screens.WaitForm(Of T)(Function(f) f.Enabled)
-    End Function
-
     ''' <summary>入力欄に入って値を入れ、次の欄へ移り (離れるときの Validated が動く)、出たメッセージ (タイトル|本文) を返す (出なければ Nothing)</summary>
     Private Shared Function EnterAnswer(ByVal f As Form, ByVal name As String, ByVal value As String, ByVal nextName As String) As String
         Return Screens.OnUi(f, Function()
@@ -44,7 +37,7 @@ Public Class SweepMen030To070Tests
     Public Sub 手術_麻酔１と２に同じ麻酔はエラー一覧で断り_違う麻酔なら麻酔マスタの名前が出て保存される()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             Screens.Enter(frm, "cmb036MEN050F010", "1")
             Screens.Enter(frm, "cmb039MEN050F010", "1")
@@ -65,7 +58,7 @@ Public Class SweepMen030To070Tests
     Public Sub 治療処置_マスタに無いICD9CMを入れて次へ移ってもエラーにならず_ICD9CMのボタンでそのコードから探した処置が行になる()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN060F010)(Keys.F3, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN060F010)(P, Keys.F3, th, men)
         Try
             Assert.Null(EnterAnswer(frm, "cmb006MEN060F010", "99", "txt010MEN060F010"))
             Screens.Click(frm, "btn005MEN060F010")
@@ -84,7 +77,7 @@ Public Class SweepMen030To070Tests
         TestDb.Exec("INSERT INTO MTM_DISEASE (ICD10_CD, MNG_DIV, MNG_NO, DISEASE_NM, DISEASE_KNM, NONDSP_FLG) VALUES ('K801', 'S', 5, '胆嚢結石症', 'タンノウケッセキショウ', 0)")
         TestDb.Exec("INSERT INTO MTI_DISEASE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE_MNG_DIV, DISEASE_MNG_NO, DISEASE, DISEASE_OUTCOME_CD) VALUES ('" & P & "', 1, 1, 1, '1', 'K801', 'S', 5, '胆嚢結石症', '1')")
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN040F010)(P, Keys.F1, th, men)
         Try
             '日本語名は空欄のみ (上書きするでは、マスタに無いコードで病名が消える)
             Screens.OnUi(frm, Function()
@@ -106,7 +99,7 @@ Public Class SweepMen030To070Tests
     Public Sub 手術_マスタに無いICD9CMを入れて次へ移ってもエラーにならず_前のコードのマスタの管理区分と番号は消えて保存される()
         ResetData()
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
-        Dim frm = Open(Of MEN.MEN050F010)(Keys.F2, th, men)
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
         Try
             Assert.Null(EnterAnswer(frm, "cmb010MEN050F010", "9999", "txt011MEN050F010"))
             '上書きする (既定) では、マスタに無いコードで手術名も消える
