@@ -11,6 +11,7 @@ scripts/db.sh || exit 1
 cd 002_MSR/src/bin/Debug
 export MONO_IOMAP=all
 export FONTCONFIG_FILE="$ROOT/scripts/fonts.conf"
+export LANG=ja_JP.UTF-8  # 日本語 Windows と同じ文化 (短い日付 yyyy/MM/dd)
 if [ -n "$DISPLAY" ]; then
   exec mono MSR.exe "$@"
 else

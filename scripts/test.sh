@@ -22,6 +22,7 @@ trap '[ -n "$XVFB_PID" ] && kill $XVFB_PID' EXIT
 
 export MONO_IOMAP=all
 export FONTCONFIG_FILE="$ROOT/scripts/fonts.conf"
+export LANG=ja_JP.UTF-8 DOTNET_CLI_UI_LANGUAGE=en  # プログラムは日本語 Windows と同じ文化 (短い日付 yyyy/MM/dd)、dotnet の出力は英語のまま
 OUT=$(mktemp)
 timeout 1800 dotnet test tests/Tests.vbproj --no-build -nologo 2>&1 | tee "$OUT"
 SUMMARY=$(grep -E "^(Passed|Failed)!" "$OUT" | tail -1)

@@ -104,6 +104,21 @@ Public Class MedCostTests
         End Try
     End Sub
 
+    ''' <summary>scripts/test.sh が動かす文化 (LANG=ja_JP.UTF-8) では、一覧の最終更新日は yyyy/MM/dd で出る</summary>
+    <Fact>
+    Public Sub 医療費明細の一覧の最終更新日は年月日の順に出る()
+        ResetData("INSERT INTO MTI_MED_COST_DETAILS (PATIENT_NO, MED_COST_DATE, SERIAL_NO, MED_COST01, LASTUPD_DT) VALUES ('" & P & "', '2024-09-03', 1, 100, '2024-10-05 12:34:00')")
+        Dim th As Thread = Nothing
+        Dim men = Screens.OpenPatient(P, th)
+        Try
+            Dim hsp As MEN.MEN020F010 = Nothing, cost As MEN.MEN020F030 = Nothing
+            Dim list = OpenList(men, hsp, cost)
+            Assert.Equal("2024/10/05", Screens.OnUi(list, Function() Grid(list).Rows(0).Cells("c05008MEN020F050").FormattedValue))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
     ''' <summary>医療費の方式 2 (入院で明細) は入退院の医療費合計を残し、3 (科歴で合計) は科歴の医療費 (合計の対象は入院料・投薬) から作り直す</summary>
     <Theory>
     <InlineData("2", "1160,1", "1000,160,0")>
