@@ -415,7 +415,7 @@ Partial Public Class MEN030F010
                                 ' severity become emergency records. Other rows are passed over
                                 ' without a message.
                                 If Not DateTime.TryParse(.Item("WARD_START_DT").ToString, dteEntering) Then Continue For
-                                If Not DateTime.TryParse(.Item("WARD_END_DT").ToString, dteLeaving) Then Continue For
+                                If Not DateTime.TryParse(.Item("WARD_END_DT").ToString, dteLeaving) OrElse dteLeaving = Date.MinValue Then Continue For
                                 If String.IsNullOrEmpty(.Item("SEVERE_DIV").ToString) Then Continue For
                                 ' Ward rows that already have an emergency record with the same
                                 ' entry date, leaving date and severity are skipped, so pressing

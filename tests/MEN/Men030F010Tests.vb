@@ -233,6 +233,27 @@ Public Class Men030F010Tests
     End Sub
 
     <Fact>
+    Public Sub 救命救急へは病棟の一覧で選んだ終了日の無い病棟を飛ばし_終了日を入れると登録する()
+        ResetData("INSERT INTO MTM_WARD (WARD_CD, DSPORDER, SEVERE_DIV, WARD_NM, WARD_RNM) VALUES (3, 3, '1', 'ICU', 'ICU')")
+        Dim th = Screens.Start("MEN010F010", P)
+        Dim men = OpenPatient(1)
+        Try
+            Dim ch = OpenCh(men, 1, 1)
+            '入院中の科歴: 病棟の一覧の空の行で ICU を選ぶ (終了日は空の退院日)
+            Dim row = Screens.OnUi(ch, Function() DirectCast(ch.Controls.Find("mlr126MEN030F010", True)(0), XCM.BT_MultiRow).Rows(0))
+            ch.Invoke(Sub() row.Control("cmb003MEN030C013").Text = "3")
+            Assert.Contains("[I0001]", Screens.Click(ch, "btn127MEN030F010"))
+            Assert.Equal({"0", ""}, {CStr(TestDb.Scalar("SELECT COUNT(*) FROM MTI_EMERGENCY")), ChValue("EMERGENCY_COUNT")})
+            '終了日を入れると登録される
+            ch.Invoke(Sub() DirectCast(row.Control("dte007MEN030C013"), XCM.BT_Date).DateValue = #4/3/2024#)
+            Assert.Contains("[I0014]", Screens.Click(ch, "btn127MEN030F010"))
+            Assert.Equal("2024-04-01|2024-04-03|1", CStr(TestDb.Scalar("SELECT CONCAT(DATE(ENTERING_DT), '|', DATE(LEAVING_DT), '|', SEVERE_CD) FROM MTI_EMERGENCY WHERE PATIENT_NO = @p0", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub 再入院の前回退院日を前回退院日選択で選んだ入院の退院日にする()
         '入院1 (4/10 退院)、入院2 (4/20 退院)、入院3 (5/1 入院中)
         ResetData("UPDATE MTI_HSP SET OUT_HSP_DT = '2024-04-10'", "UPDATE MTI_CH SET END_DT = '2024-04-10', END_CNL_CD = '01', OUT_HSP_FLG = -1",
