@@ -224,6 +224,31 @@ Public Class DpcTests
     End Sub
 
     <Fact>
+    Public Sub DPC2014_病名手術を保存した後もＤＰＣ選択は調査の行だけを並べ_F6複写とF4上書はそのまま動く()
+        ' 2014 年度の入退院 (2015/06/01～06/10 内科、入院契機病名あり) と、前の入退院 (外科) の DPC2014 の行
+        ResetData("2015-06-10", Ins("2015-03-01", "002", "2014000", "DPC_004", "160"),
+                  "INSERT INTO MTI_DISEASE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE, HSP_CHANCE_DISEASE_FLG) VALUES ('" & P & "', 1, 1, 1, '1', 'I10', '本態性高血圧症', -1)")
+        Dim th As Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim hsp = OpenHsp(th, men)
+        Try
+            'F6 で前の行を複写し、病名・手術 (MEN130F051) を閉じて保存する (様式年の後に X)
+            Dim ent = PressWait(Of MEN.MEN130F050)(OpenSel(hsp, 1), Keys.F6, Function(f) f.Enabled, DialogResult.Yes)
+            Screens.Click(ent, "btn166MEN130F050")
+            Screens.PressAnswer(Screens.WaitForm(Of MEN.MEN130F051)(Function(f) f.Enabled), Keys.F12, DialogResult.Yes)
+            hsp = BackToHsp(Screens.WaitForm(Of MEN.MEN130F050)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN130F051)().Any()), Keys.F12, DialogResult.Yes, DialogResult.Yes)
+            Assert.Equal({"2015/03/01,002,2014000,160", "2015/06/01,001,2014000,160.0", "2015/06/01,001,2014000X,本態性高血圧症"}, Dpc("DPC_004"))
+            '選択は前の入退院と今回の調査の行だけ。今回の行の F4 は上書して登録画面を開く
+            Dim sel = OpenSel(hsp, 1)
+            Assert.Equal({"2015/03/01,外科,0", "2015/06/01,内科,0"}, SelRows(sel))
+            SelectRow(sel, 1)
+            ent = PressWait(Of MEN.MEN130F050)(sel, Keys.F4, Function(f) f.Enabled, DialogResult.Yes)
+            Assert.Equal("160.0", Screens.TextOf(ent, "num011MEN130F050"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DPC2014_親の再入院調査は再入院の事由_登録Bの子の再転棟調査は再転棟の種別と事由を選び_閉じると枝番002に登録して入退院へ戻る()
         ' 2014 年度、同一疾患の前回退院から4日の再入院
         ResetData("2015-06-10", "UPDATE MTI_HSP SET SAME_DISEASE_LAST_HSP_DT = '2015-05-28'")

@@ -54,14 +54,14 @@ Namespace XSP
         End Function
 
         ''' <summary>
-        ''' 患者の、様式年が指定の文字列で始まるＤＰＣ情報 (診療科の名称付き) を入院日順に取得する
+        ''' 患者の、様式年が指定の様式年と一致するＤＰＣ情報 (診療科の名称付き) を入院日順に取得する
         ''' </summary>
-        ''' <param name="pModelYear">様式年 (年だけなら枝番付きも含む)</param>
+        ''' <param name="pModelYear">様式年 (年と枝番)</param>
         ''' <returns>datMTI_DPC_DPCINFO_PLUS のリスト</returns>
         Public Function getDPCInfoPlus(ByVal pPatientNo As String, ByVal pModelYear As String) As ArrayList
             Using db As New XCM.clsDB(XCM.clsSysMst.ctlConfigData, False)
                 Return clsCom.getList(db, GetType(datMTI_DPC_DPCINFO_PLUS), sqlMTI_DPC.sqlSelDpcPlus, _
-                    "@PATIENT_NO", pPatientNo, "@MODEL_YEAR", pModelYear & "%")
+                    "@PATIENT_NO", pPatientNo, "@MODEL_YEAR", pModelYear)
             End Using
         End Function
 #End Region

@@ -27,10 +27,10 @@ Namespace XSP
         Public Const sqlWhereKey As String = _
             " WHERE PATIENT_NO = @PATIENT_NO AND HSP_DT = @HSP_DT AND DEPT_CD = @DEPT_CD AND MODEL_YEAR = @MODEL_YEAR"
 
-        ''' <summary>患者の様式年 (前方一致) の一覧と診療科の名称</summary>
+        ''' <summary>患者の様式年の一覧と診療科の名称</summary>
         Public Const sqlSelDpcPlus As String = _
             "SELECT A.*, B.DEPT_RNM FROM MTI_DPC AS A LEFT JOIN MTM_DEPT AS B ON A.DEPT_CD = B.DEPT_CD" & _
-            " WHERE A.PATIENT_NO = @PATIENT_NO AND A.MODEL_YEAR LIKE @MODEL_YEAR" & _
+            " WHERE A.PATIENT_NO = @PATIENT_NO AND A.MODEL_YEAR = @MODEL_YEAR" & _
             " ORDER BY A.HSP_DT, A.DEPT_CD, A.MODEL_YEAR"
 
         ''' <summary>入退院と様式年 (キー) を付け替える (ＤＰＣの値はそのまま)</summary>
