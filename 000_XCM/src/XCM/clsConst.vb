@@ -213,8 +213,8 @@ Namespace XCM
             ePCodeInput = 1
             eInput1and2 = 2
             eCostListInput = 2
-            eNyugaku = 3
-            eNyugakuJa = 4
+            eNyugaku = 1
+            eNyugakuJa = 2
         End Enum
 
         ''' <summary>退院経路 (直接)</summary>
