@@ -62,7 +62,7 @@ INSERT INTO XTM_ENV (ENV_NO, ENV_KEY, ENV_NM, ENV_VALUE) VALUES
  (11, 'ENV_JGS', '事業所区分 (3,4:医療費チェックを行わない)', '1'),
  (12, 'eCHANGE_DEPT_STR_AND_END_RELASHIP', '転科時の開始日 (0:前科終了日 1:翌日)', '0'),
  (13, 'eATTEND_DATE_KUBUN', '診療開始日・診療終了日の利用 (1:利用する)', '1'),
- (14, 'eMED_COST_INPUT', '医療費の入力方法', '1'),
+ (14, 'eMED_COST_INPUT', '医療費の入力方法', '0'),
  (15, 'eREGIST_PERSON_SET', '登録者の設定方式', '0'),
  (16, 'eSORT_DISEASE', '病名の並び順', '0'),
  (17, 'eSORT_OPE', '手術の並び順', '0'),

@@ -302,8 +302,8 @@ Public Class Men010To030MoreTests
 
     <Fact>
     Public Sub 医療費合計で入れた医療費を科歴を離れるとき科歴の医療費として保存する()
-        '医療費の編集 3 (科歴：医療費合計を直接入力)
-        ResetData("UPDATE XTM_ENV SET ENV_VALUE = '3' WHERE ENV_KEY = 'MEN_EDIT_HOSP_FLAG'")
+        '医療費の編集 3 (科歴：医療費合計を直接入力)、科歴の医療費の入力方法 1 (合計)
+        ResetData("UPDATE XTM_ENV SET ENV_VALUE = CASE ENV_NO WHEN 14 THEN '1' ELSE '3' END WHERE ENV_NO IN (14, 69)")
         Dim th As Thread = Nothing
         Dim men = OpenPatient(th, 1)
         Try
