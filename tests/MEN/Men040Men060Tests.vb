@@ -491,4 +491,25 @@ Public Class Men040Men060Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 病名_マスタに無いコードで保存した病名は次に開くとコードが出て_F3で空の行を足せ_そのまま保存される()
+        ResetData("INSERT INTO MTI_DISEASE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE) VALUES ('" & P & "', 2, 1, 1, '1', 'I159', '二次性高血圧症')")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            '保存したときの日本語名は空欄のみ (上書きするでは、マスタに無いコードで病名が消える)
+            Screens.OnUi(frm, Function()
+                                  DirectCast(frm.Controls.Find("cmb022MEN000F040", True)(0), ComboBox).SelectedValue = CInt(XCM.clsConst.Enum_OverWrite.Complementary)
+                                  Return True
+                              End Function)
+            Assert.Equal("I159", Screens.TextOf(frm, "cmb013MEN040F010"))
+            Assert.Null(Screens.Click(frm, "btn011MEN000F010"))
+            Assert.Equal("", Screens.TextOf(frm, "cmb013MEN040F010"))
+            Screens.BackToCh(frm)
+            Assert.Equal({"1|I159|二次性高血圧症"}, Rows("SELECT DISEASE_SERIAL_NO, ICD10_CD, DISEASE FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class

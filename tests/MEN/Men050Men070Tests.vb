@@ -545,4 +545,19 @@ Public Class Men050Men070Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 手術_マスタに無いコードで保存した手術は次に開くとコードが出て_F3で空の行を足せ_そのまま保存される()
+        ResetData("INSERT INTO MTI_OPE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DIV, ICD9CM_CD, OPE_NM, OPE_DT, PRE_OPE_DAYS, AFTER_OPE_DAYS) VALUES ('" & P & "', 2, 1, 1, '1', '9999', '独自の手術', '2024-04-02', 1, 8)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Screens.OpenFromCh(Of MEN.MEN050F010)(P, Keys.F2, th, men)
+        Try
+            Assert.Equal("9999", Screens.TextOf(frm, "cmb010MEN050F010"))
+            Assert.Null(Screens.Click(frm, "btn011MEN000F010"))
+            Assert.Equal("", Screens.TextOf(frm, "cmb010MEN050F010"))
+            Assert.Equal({"1|9999|独自の手術"}, SaveAndQuery(frm, "SELECT OPE_SERIAL_NO, ICD9CM_CD, OPE_NM FROM MTI_OPE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 End Class

@@ -100,7 +100,7 @@ Namespace XSP
         End Function
 
         ''' <summary>
-        ''' コンボボックスで値 (ValueMember、無ければ先頭の列) が一致する項目を選ぶ (無ければ表示の列 (コードを表示するコンボ) で探し、それも無ければ未選択)
+        ''' コンボボックスで値 (ValueMember、無ければ先頭の列) が一致する項目を選ぶ (無ければ表示の列 (コードを表示するコンボ) で探し、それも無ければ未選択。入力できるコンボは値を入力欄に入れる)
         ''' </summary>
         ''' <param name="pCmb">コンボボックス</param>
         ''' <param name="pValue">値 (Nothing は未選択)</param>
@@ -108,14 +108,16 @@ Namespace XSP
             Dim idx As Integer = findComboIndex(pCmb, New Object() {pValue}, New String() {pCmb.ValueMember})
             If idx < 0 AndAlso pCmb.DisplayMember <> pCmb.ValueMember Then idx = findComboIndex(pCmb, New Object() {pValue}, New String() {pCmb.DisplayMember})
             pCmb.SelectedIndex = idx
+            If idx < 0 AndAlso pCmb.DropDownStyle <> ComboBoxStyle.DropDownList Then pCmb.Text = Convert.ToString(pValue)
         End Sub
 
         ''' <summary>
-        ''' コンボボックスでコード (表示の列 DisplayMember)・管理記号 (MNG_DIV)・管理番号 (MNG_NO) がすべて一致する項目を選ぶ
+        ''' コンボボックスでコード (表示の列 DisplayMember)・管理記号 (MNG_DIV)・管理番号 (MNG_NO) がすべて一致する項目を選ぶ (無ければ未選択。入力できるコンボはコードを入力欄に入れる)
         ''' </summary>
         Public Sub setManyValueComboValue(ByVal pCmb As ComboBox, ByVal pValue1 As String, ByVal pValue2 As String, _
                                           ByVal pValue3 As String)
             pCmb.SelectedIndex = findComboIndex(pCmb, New Object() {pValue1, pValue2, pValue3}, New String() {pCmb.DisplayMember, "MNG_DIV", "MNG_NO"})
+            If pCmb.SelectedIndex < 0 AndAlso pCmb.DropDownStyle <> ComboBoxStyle.DropDownList Then pCmb.Text = pValue1
         End Sub
 
         ''' <summary>値の並びが列の並びと一致する項目の位置 (比較は文字列で、列名が空なら先頭の列。無ければ -1)</summary>
