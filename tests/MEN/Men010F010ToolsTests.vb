@@ -210,12 +210,15 @@ Public Class Men010F010ToolsTests
         WithMen(Sub(men) Assert.Equal("0", Screens.TextOf(RunCheck(men), "lbl002MEN010F060")))
     End Sub
 
-    <Fact>
-    Public Sub 転帰が転科で転科有無の無い入退院はE0032になり_自動修正で次のチェックから消える()
+    ''' <summary>主科の科歴に病棟が無い (NULL) 入退院も自動修正で直り、入退院の病棟は NULL のまま</summary>
+    <Theory>
+    <InlineData("1")>
+    <InlineData("NULL")>
+    Public Sub 転帰が転科で転科有無の無い入退院はE0032になり_自動修正で次のチェックから消える(ByVal ward As String)
         TestDb.Reset(BASIC,
-            "INSERT INTO MTI_HSP (PATIENT_NO, HSP_HISTORY_NO, DEPT_CD, WARD_CD, HSP_CNL_CD, HSP_DT, OUT_HSP_DT, OUT_HSP_OUTCOME_CD, CHANGE_DEPT_CHK) VALUES ('" & P & "', 1, '001', 1, '01', '2024-04-01', '2024-04-20', '04', '0')",
+            "INSERT INTO MTI_HSP (PATIENT_NO, HSP_HISTORY_NO, DEPT_CD, WARD_CD, HSP_CNL_CD, HSP_DT, OUT_HSP_DT, OUT_HSP_OUTCOME_CD, CHANGE_DEPT_CHK) VALUES ('" & P & "', 1, '001', " & ward & ", '01', '2024-04-01', '2024-04-20', '04', '0')",
             "INSERT INTO MTI_CH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DEPT_CD, WARD_CD, START_DT, END_DT, HSP_FLG, MAIN_DPM_FLG, OUT_HSP_FLG, START_CNL_CD, END_OUTCOME_CD) VALUES" &
-            " ('" & P & "', 1, 1, '001', 1, '2024-04-01', '2024-04-10', -1, -1, 0, '01', '04'), ('" & P & "', 1, 2, '002', 1, '2024-04-10', '2024-04-20', 0, 0, -1, '03', '04')")
+            " ('" & P & "', 1, 1, '001', " & ward & ", '2024-04-01', '2024-04-10', -1, -1, 0, '01', '04'), ('" & P & "', 1, 2, '002', 1, '2024-04-10', '2024-04-20', 0, 0, -1, '03', '04')")
         WithMen(Sub(men)
                     Dim chk = RunCheck(men)
                     Assert.Equal("2", Screens.TextOf(chk, "lbl049MEN010F060"))     '科歴ごとに転科有無の不一致
@@ -226,6 +229,7 @@ Public Class Men010F010ToolsTests
                     Assert.Equal("0", Screens.TextOf(chk, "lbl049MEN010F060"))
                 End Sub)
         Assert.Equal("1", TestDb.Scalar("SELECT CHANGE_DEPT_CHK FROM MTI_HSP WHERE PATIENT_NO = @p0", P))
+        Assert.Equal(ward.Replace("NULL", ""), Convert.ToString(TestDb.Scalar("SELECT WARD_CD FROM MTI_HSP WHERE PATIENT_NO = @p0", P)))
     End Sub
 
     <Fact>
