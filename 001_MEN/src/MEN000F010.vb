@@ -477,9 +477,9 @@ Partial Public Class MEN000F010
                 Case Not LastValueSkip
                 Case ((LastValueCtls IsNot Nothing) AndAlso (LastValueCtls.Length > 0)) OrElse (SpecialItems IsNot Nothing AndAlso SpecialItems.Count > 0)
                 Case Else
-                    ' LastValueCtls wins whenever it is not Nothing, even when it is empty.
-                    ' SpecialItems is saved only after LastValueCtls has been set to Nothing.
-                    If LastValueCtls IsNot Nothing Then
+                    ' LastValueCtls wins whenever it holds at least one name.
+                    ' SpecialItems is saved only when LastValueCtls is Nothing or empty.
+                    If LastValueCtls IsNot Nothing AndAlso LastValueCtls.Length > 0 Then
                         SaveLastValue(LastValueCtls, Nothing) '最終更新者設定が可能な項目が存在する場合
                     Else
                         SaveLastValue(SpecialItems, Nothing, False) '特殊項目の最終更新者設定
