@@ -84,7 +84,7 @@ Partial Public Class MEN010F010
                 Else
                     clsDB.setSQLDa("SELECT コンピュータ名,起動日時,起動ＰＧ,ログインユーザ,患者番号 FROM BTGDB.dbo.TH_排他情報 WHERE 起動ＰＧ = 'BTGTOUROK.MDE' AND コンピュータ名 = @ComputerName", False)
                 End If
-                clsDB.setParamDa("@ComputerName", SqlDbType.Decimal)
+                clsDB.setParamDa("@ComputerName", SqlDbType.NVarChar)
                 clsDB.setValDa("@ComputerName", XCM.clsConst.CST_HOST_NM)
 
                 Dim dt As DataTable
