@@ -155,7 +155,7 @@ Public Class MEN010F040
 
             Using datCH As New XSP.clsMTI_CH
                 Using grdDt = datCH.getChPlusHspDa(PatientNo, HspHistoryNo)
-                    If Not grdDt Is Nothing OrElse grdDt.Rows.Count > 0 Then
+                    If Not grdDt Is Nothing AndAlso grdDt.Rows.Count > 0 Then
                         'DataTable.DefaultViewを使ってソート・select後にgrdDt.AcceptChanges()で行が表示されなくなるという不具合が発生したので
                         '自動ソート(clsMTISelect)を休止して手動で対応している
                         'ヘッダの病歴番号は”入院”を表す」ので退院歴（HSP_FLG≠0）は削除
@@ -246,6 +246,7 @@ Public Class MEN010F040
             '----------------------------------------------------------------------------------------------------
             ' メディアステーション_仮入力_診療行為_科テーブル
             '----------------------------------------------------------------------------------------------------
+            If dgv008MEN010F040.CurrentCell Is Nothing Then Exit Try
             lbl004MEN010F040.Text = dgv008MEN010F040.Rows(dgv008MEN010F040.CurrentCell.RowIndex).Cells(c01008MEN010F040.Name).Value.ToString '科歴番号
 
 
