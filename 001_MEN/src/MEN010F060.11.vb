@@ -166,23 +166,23 @@ Partial Public Class MEN010F060
                             db.setVal("@HSP_HISTORY_NO", opeInfo.HSP_HISTORY_NO.Value, False)
                             db.setVal("@CH_NO", opeInfo.CH_NO.Value, False)
                             db.setVal("@OPE_SERIAL_NO", opeInfo.OPE_SERIAL_NO.Value, False)
-                            ' Null fields are sent as 0. When a row is written because any other
-                            ' field changed, its null age and day fields are stored as 0 rather
-                            ' than staying null.
+                            ' Null ages (age, month age, day age) are sent with no value and
+                            ' stay null, since 0 is a real age. Null pre-op and post-op day
+                            ' counts are sent as 0, which the checks treat the same as null.
                             If opeInfo.OPE_AGE IsNot Nothing Then
                                 db.setVal("@OPE_AGE", opeInfo.OPE_AGE.Value, False)
                             Else
-                                db.setVal("@OPE_AGE", 0, False)
+                                db.setVal("@OPE_AGE")
                             End If
                             If opeInfo.OPE_MONTH_AGE IsNot Nothing Then
                                 db.setVal("@OPE_MONTH_AGE", opeInfo.OPE_MONTH_AGE.Value, False)
                             Else
-                                db.setVal("@OPE_MONTH_AGE", 0, False)
+                                db.setVal("@OPE_MONTH_AGE")
                             End If
                             If opeInfo.OPE_DAY_AGE IsNot Nothing Then
                                 db.setVal("@OPE_DAY_AGE", opeInfo.OPE_DAY_AGE.Value, False)
                             Else
-                                db.setVal("@OPE_DAY_AGE", 0, False)
+                                db.setVal("@OPE_DAY_AGE")
                             End If
                             If opeInfo.AFTER_OPE_DAYS IsNot Nothing Then
                                 db.setVal("@AFTER_OPE_DAYS", opeInfo.AFTER_OPE_DAYS.Value, False)
