@@ -605,6 +605,8 @@ Public Class MEN010F070
                     sql += "FROM ("
 
                     '【診療録】
+                    Dim lrecLendItem As datMTM_LENDITEM = cliMTM_LendItem.getLendItem_Rec(parLendItem, Enum_Lenditem.Record)
+                    If Not String.IsNullOrEmpty(lrecLendItem.LENDITEM_NM) Then
                     sql += "SELECT "
                     sql += " LIS.PATIENT_NO, "
                     sql += " LIS.HSP_HISTORY_NO, "
@@ -633,11 +635,13 @@ Public Class MEN010F070
                     sql += " TR.DOCTOR_CD "
                     sql += "FROM MTI_LENDITM LIS"
                     sql += getSQLHspCh(Enum_Lenditem.Record)
-                    ' Unlike getLendItm, all five branches are always added, whether or not the
-                    ' master defines the item. So every branch after the first is joined with
-                    ' UNION ALL.
+                    ' As in getLendItm, a branch is added only when the master defines the item,
+                    ' and every branch after the first is joined with UNION ALL.
                     bIsFirst = False
+                    End If
                     '【サマリ】
+                    lrecLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, Enum_Lenditem.Summary)
+                    If Not String.IsNullOrEmpty(lrecLendItem.LENDITEM_NM) Then
                     If Not bIsFirst Then
                         sql += " UNION ALL "
                     End If
@@ -673,7 +677,10 @@ Public Class MEN010F070
                     sql += " FROM MTI_LENDITM LIS"
                     sql += getSQLHspCh(Enum_Lenditem.Summary)
                     bIsFirst = False
+                    End If
                     '【その他１】
+                    lrecLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, Enum_Lenditem.Other1)
+                    If Not String.IsNullOrEmpty(lrecLendItem.LENDITEM_NM) Then
                     If Not bIsFirst Then
                         sql += " UNION ALL "
                     End If
@@ -706,7 +713,10 @@ Public Class MEN010F070
                     sql += "FROM MTI_LENDITM LIS"
                     sql += getSQLHspCh(Enum_Lenditem.Other1)
                     bIsFirst = False
+                    End If
                     '【その他２】
+                    lrecLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, Enum_Lenditem.Other2)
+                    If Not String.IsNullOrEmpty(lrecLendItem.LENDITEM_NM) Then
                     If Not bIsFirst Then
                         sql += " UNION ALL "
                     End If
@@ -739,7 +749,10 @@ Public Class MEN010F070
                     sql += "FROM MTI_LENDITM LIS"
                     sql += getSQLHspCh(Enum_Lenditem.Other2)
                     bIsFirst = False
+                    End If
                     '【その他３】
+                    lrecLendItem = cliMTM_LendItem.getLendItem_Rec(parLendItem, Enum_Lenditem.Other3)
+                    If Not String.IsNullOrEmpty(lrecLendItem.LENDITEM_NM) Then
                     If Not bIsFirst Then
                         sql += " UNION ALL "
                     End If
@@ -772,6 +785,7 @@ Public Class MEN010F070
                     sql += "FROM MTI_LENDITM LIS"
                     sql += getSQLHspCh(Enum_Lenditem.Other3)
                     bIsFirst = False
+                    End If
 
                     sql += " ) LI"
 
