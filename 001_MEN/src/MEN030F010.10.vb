@@ -661,8 +661,6 @@ NEXT_CHECK:
             '登録者を更新するか判定する
             Select Case eEnvRegPersonSet
 
-                Case eEnvRegPersonSet
-
                 Case XCM.clsConst.Enum_RegPersonSet.Short
 
                     Select Case True
