@@ -455,16 +455,16 @@ Partial Public Class MEN030F010
 
                         Next
 
-                        ' The new count is stored on ChRec and written to the CH row inside the
-                        ' same transaction as the inserts.
+                        ' The new count is written to the CH row inside the same transaction as
+                        ' the inserts, and stored on ChRec once the commit succeeds.
                         If intCnt > 0 Then
-                            ChRec.EMERGENCY_COUNT += intCnt
                             Using objSPtblCH As New XSP.clsMTI_CH
-                                objSPtblCH.execUpdChEmergencyCount(dbBase, Me.PatientNo, Me.HspHistoryNo, Me.ChNo, ChRec.EMERGENCY_COUNT)
+                                objSPtblCH.execUpdChEmergencyCount(dbBase, Me.PatientNo, Me.HspHistoryNo, Me.ChNo, ChRec.EMERGENCY_COUNT + intCnt)
                             End Using
                         End If
 
                         dbBase.ctlTran(1, False)
+                        ChRec.EMERGENCY_COUNT += intCnt
 
                     Catch ex As Exception
                         ' On any failure, ctlTran(2) runs before the error is rethrown to the
