@@ -667,6 +667,11 @@ Public Class MEN030F020
                 End If
             End If
 
+            ' 入力がある場合は削除区分を解除する
+            If updFlg = Enum_UpdFlg.eDelete Then
+                updFlg = Enum_UpdFlg.eUpdate
+            End If
+
 
             '死亡日
             If String.IsNullOrEmpty(dte006MEN030F020.Text) Then
