@@ -427,7 +427,7 @@ Public Class MEN030F050
             dr = dtDoctor.Rows(e.Index)
             'デフォルト値設定
             '医師通番
-            dr.Item("DOCTOR_SERIAL_NO") = dtDoctor.Rows.Count
+            dr.Item("DOCTOR_SERIAL_NO") = getNextSerialNo(dr)
             With CType(sender, BT_MultiRowDetail)
                 ' Only the first grid row is pre-marked as main doctor. A default is skipped for
                 ' whichever control the user is currently typing in, so the user's input is not
@@ -550,6 +550,27 @@ Public Class MEN030F050
     End Sub
 
     ''' <summary>
+    ''' 次の医師通番を取得（既存の最大通番＋１）
+    ''' </summary>
+    ''' <param name="drNew">追加行</param>
+    ''' <returns>医師通番</returns>
+    ''' <remarks></remarks>
+    Private Function getNextSerialNo(ByVal drNew As DataRow) As Integer
+        Dim maxNo As Integer = 0
+        Dim val As Object = Nothing
+        For Each row As DataRow In dtDoctor.Rows
+            If row Is drNew Then Continue For
+            If row.RowState = DataRowState.Deleted Then
+                val = row.Item("DOCTOR_SERIAL_NO", DataRowVersion.Original)
+            Else
+                val = row.Item("DOCTOR_SERIAL_NO")
+            End If
+            If Not IsDBNull(val) Then maxNo = Math.Max(maxNo, CType(val, Integer))
+        Next
+        Return maxNo + 1
+    End Function
+
+    ''' <summary>
     ''' マルチロウ上下入替え処理
     ''' </summary>
     ''' <param name="bDownWard">下移動ならTrue</param>
@@ -570,15 +591,21 @@ Public Class MEN030F050
             Dim preSerialNo As Integer = 0   '入れ替え前通番
             Dim aftSerialNo As Integer = 0   '入れ替え後通番
 
+            '選択行の表示上の位置（SelectedIndex はテーブルの添字なので、前にある削除行を除く）
+            Dim SelIdx As Integer = mlr001MEN030F050.SelectedIndex
+            For i As Integer = 0 To mlr001MEN030F050.SelectedIndex - 1
+                If dtDoctor.Rows(i).RowState = DataRowState.Deleted Then SelIdx -= 1
+            Next
+
             '移動通番の前後インデックスの取得
             If Not bDownWard Then
                 '上へ
-                PreIdx = CType(mlr001MEN030F050.SelectedIndex - 1, Integer)
-                AftIdx = mlr001MEN030F050.SelectedIndex
+                PreIdx = CType(SelIdx - 1, Integer)
+                AftIdx = SelIdx
             Else
                 '下へ
-                PreIdx = mlr001MEN030F050.SelectedIndex
-                AftIdx = CType(mlr001MEN030F050.SelectedIndex + 1, Integer)
+                PreIdx = SelIdx
+                AftIdx = CType(SelIdx + 1, Integer)
             End If
 
             '入れ替える前後行の通番を取得
@@ -657,6 +684,7 @@ Public Class MEN030F050
 
                 ' The flag is set only when a swap actually happened.
                 flgUpdDoctor = True
+                Return True
 
             End If
         Catch ex As Exception
