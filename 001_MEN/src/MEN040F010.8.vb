@@ -247,8 +247,8 @@ Partial Public Class MEN040F010
             If String.IsNullOrEmpty(cmb003MEN040F010.Text) = True Then
                 cmb003MEN040F010.Focus()
             ElseIf dgv001MEN040F010.Rows Is Nothing = False AndAlso
-                   dgv001MEN040F010.SelectedRows Is Nothing = False AndAlso
-                   String.IsNullOrEmpty(dgv001MEN040F010.SelectedRows(0).Cells(CONTROL_C02001MEN040F010).Value.ToString()) = True Then
+                   dgv001MEN040F010.SelectedRows.Count > 0 AndAlso
+                   String.IsNullOrEmpty(Convert.ToString(dgv001MEN040F010.SelectedRows(0).Cells(CONTROL_C02001MEN040F010).Value)) = True Then
 
                 cmb003MEN040F010.Focus()
 
