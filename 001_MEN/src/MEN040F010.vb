@@ -502,10 +502,11 @@ Partial Public Class MEN040F010 : Inherits MEN000F040
             If cmb013MEN040F010.SelectedRowValue Is Nothing Then Exit Sub
 
             ' This only re-derives the classification codes when the index differs from the one
-            ' saved at Enter or DropDown. Without this check, reselecting the same item, or
+            ' saved at Enter or DropDown, or after the last change handled here. Without this check, reselecting the same item, or
             ' raising the event again for the same item, would overwrite the derived fields.
             If pNowICD10_Index <> cmb013MEN040F010.SelectedIndex Then
                 setBunruiCode()
+                pNowICD10_Index = cmb013MEN040F010.SelectedIndex
             End If
 
         Catch ex As Exception

@@ -97,6 +97,23 @@ Public Class Men040Men060Tests
     End Sub
 
     <Fact>
+    Public Sub 病名_ICD10を別の病名へ替えて元の病名へ戻すと分類コードも元の病名のものになる()
+        ResetData("UPDATE MTM_DISEASE SET L_GRP_CD = CASE ICD10_CD WHEN 'I10' THEN '09' ELSE '04' END",
+                  "INSERT INTO MTI_DISEASE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE, DISEASE_MNG_DIV, DISEASE_MNG_NO, L_GRP_CD) VALUES ('" & P & "', 2, 1, 1, '1', 'I10', '本態性高血圧症', 'S', 1, '09')",
+                  "UPDATE MTI_CH SET DISEASE_COUNT = 1 WHERE HSP_HISTORY_NO = 2")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            Screens.Enter(frm, "cmb013MEN040F010", "E119")
+            Assert.Equal("04", Screens.TextOf(frm, "lbl057MEN040F010"))
+            Screens.Enter(frm, "cmb013MEN040F010", "I10")
+            Assert.Equal("09", Screens.TextOf(frm, "lbl057MEN040F010"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub 病名_修飾語で修飾語マスタから選んだ修飾語が病名に付き保存される()
         ResetData("INSERT INTO MTM_DISEASE_MDFR (CONNECT_POSITION_DIV, MDFR_NM) VALUES ('0', '左'), ('1', '疑い')")
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
