@@ -718,6 +718,21 @@ Public Class MEN040F020
     End Function
 
     ''' <summary>
+    ''' 戻り値データテーブルに同じ病名（入退院№・科番・連番）が既にあるか
+    ''' </summary>
+    ''' <remarks></remarks>
+    Private Function isInRetDisease(ByVal src As DataRow) As Boolean
+        For Each dr As DataRow In pRetDisease.Rows
+            If dr.Item("HSP_HISTORY_NO").ToString = src.Item("HSP_HISTORY_NO").ToString AndAlso _
+               dr.Item("CH_NO").ToString = src.Item("CH_NO").ToString AndAlso _
+               dr.Item("DISEASE_SERIAL_NO").ToString = src.Item("DISEASE_SERIAL_NO").ToString Then
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
     ''' 戻り値(病名集合)作成処理
     ''' </summary>
     ''' <remarks></remarks>
@@ -935,8 +950,10 @@ Public Class MEN040F020
                 For ix As Integer = 0 To dt.Rows.Count - 1
                     ' Every row now shown is taken, so the result depends on whether the full list
                     ' or a single CH is displayed. Rows already added one by one stay in
-                    ' pRetDisease and are returned twice.
-                    pRetDisease.ImportRow(dt.Rows(ix))
+                    ' pRetDisease and are not imported again.
+                    If Not isInRetDisease(dt.Rows(ix)) Then
+                        pRetDisease.ImportRow(dt.Rows(ix))
+                    End If
                 Next
                 dt = Nothing
 

@@ -350,6 +350,24 @@ Public Class Men040Men060Tests
     End Sub
 
     <Fact>
+    Public Sub 病名_過去よりでF3で追加した後に全件追加しても同じ病名は一行だけ保存される()
+        ResetData("INSERT INTO MTI_DISEASE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DISEASE_SERIAL_NO, DISEASE_DIV, ICD10_CD, DISEASE, DISEASE_MNG_DIV, DISEASE_MNG_NO) VALUES ('" & P & "', 1, 1, 2, '2', 'I10', '本態性高血圧症', 'S', 1)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN040F010)(Keys.F1, th, men)
+        Try
+            Screens.Click(frm, "btn009MEN000F010")
+            Dim past = Screens.WaitForm(Of MEN.MEN040F020)(Function(f) DirectCast(f.Controls.Find("dgv007MEN040F020", True)(0), DataGridView).Rows.Count = 2)
+            Screens.Press(past, Keys.F3)
+            Assert.Contains("全件追加", Screens.Click(past, "btn007MEN000F010", DialogResult.Yes))
+            Screens.WaitForm(Of MEN.MEN040F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN040F020)().Any())
+            Screens.BackToCh(frm)
+            Assert.Equal({"E119", "I10"}, Rows("SELECT ICD10_CD FROM MTI_DISEASE WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 2 ORDER BY ICD10_CD"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub 病名_外因分類のボタンで外因分類マスタから選んだ外因が入り保存される()
         ResetData("INSERT INTO MTM_CAUSE_GRP (CAUSE_GRP_CD, CAUSE_4GRP_PTN, CAUSE_GRP_NM, CAUSE_L_GRP_CD) VALUES ('W01', '1', '滑って転倒', 'W')")
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
