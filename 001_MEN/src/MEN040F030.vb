@@ -427,6 +427,8 @@ Public Class MEN040F030
             Using pick As New XSP.clsMTM_DISEASE
                 '新規追加する際の初期病名オブジェクト取得
                 datNewDisRec = pick.getMTM_DISEASE_OneRec(_MNG_DIV, _MNG_NO)
+                '病名の最大管理番号を追加直前に再取得
+                MAX_MNG_NO = pick.getMTM_DISEASE_MAX_MNG_NO("U")
             End Using
 
             '管理記号
@@ -528,6 +530,7 @@ Public Class MEN040F030
             ReturnValue = datNewDisRec                  '変更画面に渡すデータを入れる
 
             EndProc()
+            Return True
         Catch ex As Exception
             Throw
         End Try
