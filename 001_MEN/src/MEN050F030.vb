@@ -64,7 +64,7 @@ Public Class MEN050F030
             'ICD9CM情報の取得と最大管理番号の取得
             Using OpeBtu As New clsMTM_OPE_NM
                 datGetOpeRec = OpeBtu.getMTM_OPE_NM_PLUS_OneRec(Me._MNG_DIV, Me._MNG_NO)
-                ' Read once when the screen opens, and only for management symbol "U". That is the
+                ' Read when the screen opens and again before the insert, only for management symbol "U". That is the
                 ' only symbol new entries are given (see 1069).
                 MAX_MNG_NO = OpeBtu.getMTM_OPE_NM_MAX_MNG_NO("U")
             End Using
@@ -368,13 +368,13 @@ Public Class MEN050F030
                 ' classification and receipt codes. This replaces the empty instance made just
                 ' before setAdd is called.
                 datNewOpeRec = OpeBtu.getMTM_OPE_NM_OneRec(Me._MNG_DIV, Me._MNG_NO)
+                MAX_MNG_NO = OpeBtu.getMTM_OPE_NM_MAX_MNG_NO("U")
             End Using
 
             '手術名マスタ更新用データの作成
             datNewOpeRec.MNG_DIV = "U"
-            ' The new entry takes this number exactly as it was read at load time. It is not
-            ' re-read before the insert, and the same value is used at 1144 to fetch the row back,
-            ' so both uses must stay in step.
+            ' The new entry takes the next free number (maximum + 1) as re-read above, and the same
+            ' value is used at 1144 to fetch the row back, so both uses must stay in step.
             datNewOpeRec.MNG_NO = MAX_MNG_NO            '現在の手術名マスタの最大の管理番号
             datNewOpeRec.OPE_KANJI = txt039MEN050F030.Text
             datNewOpeRec.OPE_KNM = txt041MEN050F030.Text
@@ -470,6 +470,7 @@ Public Class MEN050F030
             ' when the screen closes.
             ReturnValue = datNewOpeRec
             EndProc()
+            Return True
 
         Catch ex As Exception
 
