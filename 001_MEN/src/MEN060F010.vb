@@ -727,11 +727,11 @@ Public Class MEN060F010
 
                 'これいれとかないと一行目の処置区分コンボだけ（頭の一行目が存在して２行目が表示されたとき）
                 cliMENCOMMON.selectCodeKbnDefIndex(CType(cmb003MEN060F010.DataSource, DataTable), 1, _
-                                                    stCareDivCd, stCareDivRnm, stCareDivNm, stCareDivFixedCd, intCareDivDspOrder, clsMENCOMMON.Enum_ScrKind.eCare)
+                                                    stCareDivCd, stCareDivNm, stCareDivRnm, stCareDivFixedCd, intCareDivDspOrder, clsMENCOMMON.Enum_ScrKind.eCare)
 
                 dr("CARE_DIV") = stCareDivCd                              '処置区分
                 dr("CARE_DIV_NM") = stCareDivNm                           '処置区分_名称
-                dr("CARE_DIV_RNM") = stCareDivNm                          '処置区分_略名称
+                dr("CARE_DIV_RNM") = stCareDivRnm                         '処置区分_略名称
                 dr("CARE_DIV_FIXED_CD") = stCareDivFixedCd                '処置区分_固定コード
                 dr("CARE_DIV_DSPORDER") = If(intCareDivDspOrder.HasValue, intCareDivDspOrder.Value, DBNull.Value)           '処置区分_表示順序
 
