@@ -832,9 +832,9 @@ Partial Public Class MEN080F010
       '各項目のチェックボックスに値を設定
       For i As Integer = 1 To CST_MAX_ASST_ITM
         Dim chk As BT_CheckBox = GetAsst1ItmCheckBox(i)
-        itm = DirectCast(Me.slAsst1Itm(i), datMTM_ASST1_ITM)
 
-        If chk.Visible Then
+        If chk.Visible AndAlso Me.slAsst1Itm.ContainsKey(i) Then
+          itm = DirectCast(Me.slAsst1Itm(i), datMTM_ASST1_ITM)
           ' -1 is the value for a ticked item, the same value UpdProc writes for a checked box.
           If Me(itm.ITEM_CD) = -1 Then
             '固定値の場合
@@ -868,7 +868,7 @@ Partial Public Class MEN080F010
   ''' <returns></returns>
   ''' <remarks></remarks>
   Public Overrides Function UpdProc() As Boolean
-    ' Copies every position's checkbox through the form's default indexer: ticked is written as
+    ' Copies the checkbox of every position in the item list through the form's default indexer: ticked is written as
     ' -1, anything else as 0. Hidden positions are written too, from whatever their checkbox
     ' holds. Nothing reaches the database until DBProc runs.
     log(clsSysMst.logLevel.All_FineST, "UpdProc" _
@@ -884,6 +884,7 @@ Partial Public Class MEN080F010
 
         Dim chk As BT_CheckBox = GetAsst1ItmCheckBox(i)
 
+        If Not Me.slAsst1Itm.ContainsKey(i) Then Continue For
         itm = DirectCast(Me.slAsst1Itm(i), datMTM_ASST1_ITM)
 
         If chk.Checked Then

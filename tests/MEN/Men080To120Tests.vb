@@ -521,6 +521,23 @@ Public Class Men080To120Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 補足項目1_項目マスタに無い位置があっても項目にチェックすると保存される()
+        ResetData("DELETE FROM MTM_ASST1_ITM WHERE ITEM_CD = '132'")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN080F010)(Keys.F5, th, men)
+        Try
+            Screens.Press(frm, Keys.F10)
+            frm.Invoke(Sub() DirectCast(frm.Controls.Find("chk163MEN080F010", True)(0), CheckBox).Checked = True)
+            '保存でエラーのメッセージが出ない
+            Assert.Null(Screens.PressAnswer(frm, Keys.F12, DialogResult.OK))
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN080F010)().Any())
+            Assert.Equal({"0,-1"}, Rows("SELECT ASST_ITM001, ASST_ITM073 FROM MTI_ASST1 WHERE PATIENT_NO = @p0"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 End Class
