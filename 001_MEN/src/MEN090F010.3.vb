@@ -461,14 +461,10 @@ Partial Public Class MEN090F010
                 Case "012"
                     _asst2.TEXT12 = value
                 Case "013"
-                    ' IsNumeric accepts text with a fractional part, and CInt then rounds it to
-                    ' the nearest whole number, with halves going to the even neighbour. For
-                    ' example, "2.5" stores 2, "3.5" stores 4 and "7.4" stores 7, so reading the
-                    ' item back need not give the text that was written. Numeric text outside the
-                    ' Int32 range passes IsNumeric but makes CInt throw an OverflowException
-                    ' instead of clearing the field.
+                    ' IsNumeric accepts text with a fractional part, and CDbl keeps the fraction,
+                    ' so "2.5" stores 2.5 and "7.4" stores 7.4, as in the other number items.
                     If IsNumeric(value) Then
-                        _asst2.NUMBER1 = CInt(value)
+                        _asst2.NUMBER1 = CDbl(value)
                     Else
                         ' Empty or non-numeric text, and Nothing, set the field to Nothing rather
                         ' than keeping the old value. The getter then returns String.Empty for
@@ -477,31 +473,31 @@ Partial Public Class MEN090F010
                     End If
                 Case "014"
                     If IsNumeric(value) Then
-                        _asst2.NUMBER2 = CInt(value)
+                        _asst2.NUMBER2 = CDbl(value)
                     Else
                         _asst2.NUMBER2 = Nothing
                     End If
                 Case "015"
                     If IsNumeric(value) Then
-                        _asst2.NUMBER3 = CInt(value)
+                        _asst2.NUMBER3 = CDbl(value)
                     Else
                         _asst2.NUMBER3 = Nothing
                     End If
                 Case "016"
                     If IsNumeric(value) Then
-                        _asst2.NUMBER4 = CInt(value)
+                        _asst2.NUMBER4 = CDbl(value)
                     Else
                         _asst2.NUMBER4 = Nothing
                     End If
                 Case "017"
                     If IsNumeric(value) Then
-                        _asst2.NUMBER5 = CInt(value)
+                        _asst2.NUMBER5 = CDbl(value)
                     Else
                         _asst2.NUMBER5 = Nothing
                     End If
                 Case "018"
                     If IsNumeric(value) Then
-                        _asst2.NUMBER6 = CInt(value)
+                        _asst2.NUMBER6 = CDbl(value)
                     Else
                         _asst2.NUMBER6 = Nothing
                     End If
@@ -509,8 +505,8 @@ Partial Public Class MEN090F010
                     If IsNumeric(value) Then
                         ' From this item through "024" the text goes through CDbl, so fractions
                         ' are kept: "36.8" stays 36.8. Items "013" to "018" and "067" to "075"
-                        ' round to whole numbers through CInt. Moving an item code from one group
-                        ' to the other changes what is stored for the same input.
+                        ' also go through CDbl, so every number item stores the same value for
+                        ' the same input.
                         _asst2.NUMBER7 = CDbl(value)
                     Else
                         _asst2.NUMBER7 = Nothing
@@ -683,58 +679,58 @@ Partial Public Class MEN090F010
                 Case "066"
                     _asst2.TEXT30 = value
                 Case "067"
-                    ' Items "067" to "075" round through CInt like "013" to "018", so "98.6"
-                    ' stores 99.
+                    ' Items "067" to "075" go through CDbl like "013" to "018", so "98.6"
+                    ' stores 98.6.
                     If IsNumeric(value) Then
-                        _asst2.NUMBER13 = CInt(value)
+                        _asst2.NUMBER13 = CDbl(value)
                     Else
                         _asst2.NUMBER13 = Nothing
                     End If
                 Case "068"
                     If IsNumeric(value) Then
-                        _asst2.NUMBER14 = CInt(value)
+                        _asst2.NUMBER14 = CDbl(value)
                     Else
                         _asst2.NUMBER14 = Nothing
                     End If
                 Case "069"
                     If IsNumeric(value) Then
-                        _asst2.NUMBER15 = CInt(value)
+                        _asst2.NUMBER15 = CDbl(value)
                     Else
                         _asst2.NUMBER15 = Nothing
                     End If
                 Case "070"
                     If IsNumeric(value) Then
-                        _asst2.NUMBER16 = CInt(value)
+                        _asst2.NUMBER16 = CDbl(value)
                     Else
                         _asst2.NUMBER16 = Nothing
                     End If
                 Case "071"
                     If IsNumeric(value) Then
-                        _asst2.NUMBER17 = CInt(value)
+                        _asst2.NUMBER17 = CDbl(value)
                     Else
                         _asst2.NUMBER17 = Nothing
                     End If
                 Case "072"
                     If IsNumeric(value) Then
-                        _asst2.NUMBER18 = CInt(value)
+                        _asst2.NUMBER18 = CDbl(value)
                     Else
                         _asst2.NUMBER18 = Nothing
                     End If
                 Case "073"
                     If IsNumeric(value) Then
-                        _asst2.NUMBER19 = CInt(value)
+                        _asst2.NUMBER19 = CDbl(value)
                     Else
                         _asst2.NUMBER19 = Nothing
                     End If
                 Case "074"
                     If IsNumeric(value) Then
-                        _asst2.NUMBER20 = CInt(value)
+                        _asst2.NUMBER20 = CDbl(value)
                     Else
                         _asst2.NUMBER20 = Nothing
                     End If
                 Case "075"
                     If IsNumeric(value) Then
-                        _asst2.NUMBER21 = CInt(value)
+                        _asst2.NUMBER21 = CDbl(value)
                     Else
                         _asst2.NUMBER21 = Nothing
                     End If

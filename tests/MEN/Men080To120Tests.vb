@@ -538,6 +538,20 @@ Public Class Men080To120Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 補足項目2_小数の数値の項目に小数を入れると小数のまま保存される()
+        ResetData("UPDATE MTM_ASST2_ITM SET ITEM_TYPE = '3' WHERE ITEM_CD = '013'")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN090F010)(Keys.F6, th, men)
+        Try
+            Screens.Enter(frm, "ctl030MEN090F010", "2.5")
+            Screens.BackToCh(frm)
+            Assert.Equal({"2.5"}, Rows("SELECT NUMBER1 FROM MTI_ASST2 WHERE PATIENT_NO = @p0"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 End Class
