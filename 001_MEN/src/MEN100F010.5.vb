@@ -422,7 +422,7 @@ Partial Public Class MEN100F010
                         blnEditFlg = True
                     End If
                     If cliMENCOMMON.setDtTableField_BTMultiCombo(datRow("CB_PTN1"), cmb089MEN100F010) Then
-                        datRow("CB_PTN_NM1") = lbl075MEN100F010.Text
+                        datRow("CB_PTN_NM1") = lbl090MEN100F010.Text
                         blnEditFlg = True
                     End If
                     If cliMENCOMMON.setDtTableField_BTMultiCombo(datRow("CB_PTN2"), cmb092MEN100F010) Then
