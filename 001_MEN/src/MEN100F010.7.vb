@@ -297,6 +297,8 @@ NextStep:
                 datCb.Rows.InsertAt(rowSua, 0)
             End If
 
+            Return True
+
         Catch ex As Exception
             Throw
 
