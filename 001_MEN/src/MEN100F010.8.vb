@@ -284,7 +284,7 @@ Partial Public Class MEN100F010
                                 End Select
 
                                 If dtrChild("STILLBIRTH") = clsConst.Enum_CheckBox_Flg.eOn Then
-                                    dtrSb = datCbSb.Select(CONST_SELECT_M_CbSb_KEY & dtrChild("CB_SERIAL_NO"))
+                                    dtrSb = datCbSb.Copy.Select(CONST_SELECT_M_CbSb_KEY & dtrChild("CB_SERIAL_NO"))
                                 Else
                                     dtrSb = Nothing
                                 End If
@@ -302,8 +302,8 @@ Partial Public Class MEN100F010
                                 ' Only the first stillbirth row found for a child is inserted.
                                 If Not dtrSb Is Nothing AndAlso 0 < dtrSb.Length Then
 
-                                    ' These rows belong to datCbSb itself, so they keep the new
-                                    ' keys and serial after the save.
+                                    ' These rows belong to a copy of datCbSb, so like the child
+                                    ' rows they do not keep the new keys and serial after the save.
                                     dtrSb(0)("PATIENT_NO") = PatientNo                           'Key
                                     dtrSb(0)("HSP_HISTORY_NO") = HspHistoryNo                    'Key
                                     dtrSb(0)("CH_NO") = ChNo                                     'Key
@@ -781,6 +781,8 @@ Partial Public Class MEN100F010
             dspDataRow()
 
             setInitialFocusChildren()
+
+            Return True
 
         Catch ex As Exception
             Throw
