@@ -65,6 +65,7 @@ Partial Public Class MEN100F010
                 End If
             End If
             setInitialFocusChildren()
+            Return dr IsNot Nothing
         Catch ex As Exception
             Throw
         Finally
@@ -128,7 +129,6 @@ Partial Public Class MEN100F010
                 End If
             ElseIf key = CST_SHOW_XSP080F010_ID Then
                 cmb002MEN100F010.Focus()
-                MyBase.rcvData(ret, de)
             End If
             MyBase.rcvData(ret, de)
         Catch ex As Exception
