@@ -575,6 +575,8 @@ Partial Public Class MEN100F020
                 ' This is the only place that marks a delete. UpdProc and AfterUpdProc act on this
                 ' flag.
                 updFlg = clsMENCOMMON.Enum_UpdFlg.eDelete
+            ElseIf updFlg = clsMENCOMMON.Enum_UpdFlg.eDelete Then
+                updFlg = clsMENCOMMON.Enum_UpdFlg.eUpdate
             End If
 
             Return True

@@ -181,6 +181,31 @@ Public Class Men080To120Tests
     End Sub
 
     <Fact>
+    Public Sub 分娩_死産情報を空にしてF7で保存した後に入れ直すと入れ直した死産情報が保存される()
+        ResetData(Cb)
+        TestDb.Exec("UPDATE MTI_CB_CHILD SET STILLBIRTH = -1 WHERE CB_SERIAL_NO = 1")
+        TestDb.Exec("INSERT INTO MTI_CB_SB (PATIENT_NO, HSP_HISTORY_NO, CH_NO, CB_SERIAL_NO, SB_NO, SB_LCT, WEEK_COUNT) VALUES ('" & P & "', 1, 1, 1, 'S001', '1', 30)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
+        Try
+            Screens.Click(frm, "btn082MEN100F010")
+            Dim sb = Screens.WaitForm(Of MEN.MEN100F020)()
+            Screens.Enter(sb, "txt034MEN100F020", "")
+            Screens.Enter(sb, "num040MEN100F020", "")
+            Screens.Enter(sb, "cmb042MEN100F020", "")
+            Screens.Press(sb, Keys.F7)
+            Screens.Enter(sb, "txt034MEN100F020", "S002")
+            Screens.Enter(sb, "cmb042MEN100F020", "1")
+            Screens.PressAnswer(sb, Keys.F12, DialogResult.Yes)
+            Screens.WaitForm(Of MEN.MEN100F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN100F020)().Any())
+            Screens.BackToCh(frm)
+            Assert.Equal({"1,S002,1"}, Rows("SELECT CB_SERIAL_NO, SB_NO, SB_LCT FROM MTI_CB_SB WHERE PATIENT_NO = @p0"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub 分娩_一覧で行を選びEnterで移ると前の行の入力が確定しその行が出る()
         ResetData(Cb)
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
