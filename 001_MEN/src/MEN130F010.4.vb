@@ -338,7 +338,7 @@ Partial Public Class MEN130F010
             End If
 
             ' 【現在の妊娠の有無】
-            If cmb006MEN130F010.Enabled AndAlso cmb006MEN130F010.Text = "1" Then
+            If cmb091MEN130F010.Enabled AndAlso cmb091MEN130F010.Text = "1" Then
                 If num094MEN130F010.Enabled = True AndAlso _
                    String.IsNullOrEmpty(num094MEN130F010.Text) = True Then
                     addErrList("E0016", num094MEN130F010.Name, lbl093MEN130F010.Text, New String() {"現在の妊娠の有無が「有」になっているのに入院時の妊娠週数", Nothing})
