@@ -476,9 +476,9 @@ Partial Public Class MEN130F010
             ' Nothing is written while getErrCount is nonzero.
             If Me.getErrCount = 0 Then
                 Select Case Me.updFlg
-                    ' Only insert and update write through updDPCInfo here. eDelete and every
-                    ' other flag return True without calling it.
-                    Case clsMENCOMMON.Enum_UpdFlg.eInsert, clsMENCOMMON.Enum_UpdFlg.eUpdate
+                    ' Only insert, update and delete write through updDPCInfo here. Every other
+                    ' flag returns True without calling it.
+                    Case clsMENCOMMON.Enum_UpdFlg.eInsert, clsMENCOMMON.Enum_UpdFlg.eUpdate, clsMENCOMMON.Enum_UpdFlg.eDelete
                         Return updDPCInfo()
                 End Select
             End If

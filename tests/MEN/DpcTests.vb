@@ -201,6 +201,21 @@ Public Class DpcTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DPC2006登録は項目を全部消してF7で保存するとDPC情報の行を消す()
+        ResetData("2007-06-10", Ins("2007-06-01", "001", "2006", "DPC_005", "2"))
+        Dim th As Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim hsp = OpenHsp(th, men)
+        Try
+            Dim ent = PressWait(Of MEN.MEN130F010)(OpenSel(hsp, 1), Keys.F4, Function(f) f.Enabled, DialogResult.Yes)
+            Screens.Enter(ent, "txt016MEN130F010", "")
+            Screens.Press(ent, Keys.F7)
+            Assert.Empty(Dpc("DPC_005"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
     <Theory>
     <InlineData("MEN130F020", "2009-06-10", "2008000", "DPC_005", "txt030", "lbl029", "既往歴")>
     <InlineData("MEN130F030", "2011-06-10", "2010000", "DPC_007", "txt038", "lbl037", "入院時意識障害ある場合のＪＣＳ")>
