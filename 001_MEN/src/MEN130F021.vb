@@ -584,9 +584,12 @@ Public Class MEN130F021
                 If Me.updFlg <> clsMENCOMMON.Enum_UpdFlg.eEmpty Then
                     ' All ten boxes are blank but values were loaded, so the entry is marked
                     ' eDelete and DBProc returns Nothing. When nothing was loaded it stays eEmpty.
-                    ' In both cases this returns True without calling chkInput, so no
-                    ' required-field errors are raised.
+                    ' In both cases chkInput runs only in mandatory mode, where it raises the
+                    ' required-field errors.
                     Me.updFlg = clsMENCOMMON.Enum_UpdFlg.eDelete
+                End If
+                If Me.pIndispensableFlg = True Then
+                    Return Me.chkInput
                 End If
                 Return True
             End If
@@ -594,8 +597,8 @@ Public Class MEN130F021
             'チェック制御に入ったら、更新確定とする。
             Me.updFlg = clsMENCOMMON.Enum_UpdFlg.eUpdate
 
-            ' Reached only when at least one box is filled, so inside chkInput cnt is always above
-            ' zero.
+            ' Reached only when at least one box is filled, so for this call cnt inside chkInput is
+            ' always above zero.
             Return Me.chkInput
 
         Catch ex As Exception
