@@ -137,7 +137,7 @@ Partial Public Class MEN130F030
     '   子画面データ受信処理
     '=========================================================================================
     Public Overrides Sub rcvData(ByVal ret As XCM.frmBase.Enum_FormReturn, ByVal de As System.Collections.DictionaryEntry)
-        log(XCM.clsSysMst.logLevel.Fatal, "rcvData", "子画面データ受信処理 Start")
+        log(XCM.clsSysMst.logLevel.Debug, "rcvData", "子画面データ受信処理 Start")
         Try
             ' Keys "1" and "2" fill txt042 and txt044. A value is taken only on eReturn, so a
             ' cancelled dialog leaves the field unchanged.
