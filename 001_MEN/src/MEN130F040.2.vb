@@ -608,7 +608,7 @@ Partial Public Class MEN130F040
             ' This keeps the remembered index in step with keyboard changes, so DropDownClosed
             ' compares against the latest selection and does not check again for a change already
             ' seen.
-            intHospitalReadmissionIndex = cmb123MEN130F040.SelectedIndex
+            If Not cmb123MEN130F040.DroppedDown Then intHospitalReadmissionIndex = cmb123MEN130F040.SelectedIndex
 
         Catch ex As Exception
             ErrorProc(ex, True)
