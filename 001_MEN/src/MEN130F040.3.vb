@@ -32,8 +32,11 @@ Partial Public Class MEN130F040
         End If
         log(clsSysMst.logLevel.DEBUG, "cmb133MEN130F040_SelectedIndexChanged", "再転棟種別コンボインデックス変更時 Start")
         Try
-            ' Updates the stored index on every change while the reason arrays exist.
-            intHospitalWardChangeIndex = Me.cmb133MEN130F040.SelectedIndex
+            ' Updates the stored index on every change while the reason arrays exist and the list
+            ' is closed; a pick made in the open list is left for DropDownClosed to compare.
+            If Not Me.cmb133MEN130F040.DroppedDown Then
+                intHospitalWardChangeIndex = Me.cmb133MEN130F040.SelectedIndex
+            End If
         Catch ex As Exception
             ' Errors are reported and swallowed, so a failing handler never propagates into the
             ' control's event loop.
@@ -51,6 +54,7 @@ Partial Public Class MEN130F040
             If intHospitalWardChangeIndex <> cmb133MEN130F040.SelectedIndex Then
                 chkHospitalWardChange()
             End If
+            intHospitalWardChangeIndex = cmb133MEN130F040.SelectedIndex
         Catch ex As Exception
             ErrorProc(ex, True)
             Exit Sub
