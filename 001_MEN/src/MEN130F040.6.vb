@@ -632,9 +632,9 @@ Partial Public Class MEN130F040
         Try
             'エラー件数が0件の場合
             If getErrCount() = 0 Then
-                '「フラグ．更新区分」が登録または追加の場合
+                '「フラグ．更新区分」が登録、追加または削除の場合
                 Select Case updFlg
-                    Case clsMENCOMMON.Enum_UpdFlg.eInsert, clsMENCOMMON.Enum_UpdFlg.eUpdate
+                    Case clsMENCOMMON.Enum_UpdFlg.eInsert, clsMENCOMMON.Enum_UpdFlg.eUpdate, clsMENCOMMON.Enum_UpdFlg.eDelete
                         Return updDPCInfo()
 
                 End Select
