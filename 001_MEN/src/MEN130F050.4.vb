@@ -56,7 +56,7 @@ Partial Public Class MEN130F050
                             Case 4
                                 Me.lbl010MEN130F050.Visible = True
                                 Me.num011MEN130F050.Visible = True
-                                Me.lbl051MEN130F050.Visible = True
+                                Me.lbl012MEN130F050.Visible = True
                                 Me.btn013MEN130F050.Visible = True
                                 Me.lbl010MEN130F050.Text = itemInfo.CONTENT
                             Case 5
