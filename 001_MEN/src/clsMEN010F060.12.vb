@@ -263,8 +263,8 @@ Partial Public NotInheritable Class clsMEN010F060 : Implements IDisposable
                 '----------------------------------------------------------------------------------------------------
                 '   コードマスタとの整合性チェック
                 '----------------------------------------------------------------------------------------------------
-                If rChkBOX IsNot Nothing AndAlso rChkBOX(1).Checked = True Then
-                    ' Both groups in this method read box 1. The master group runs only when
+                If rChkBOX IsNot Nothing AndAlso rChkBOX(0).Checked = True Then
+                    ' The master group reads box 0 and the date group box 1. The master group runs only when
                     ' rChkBOX is supplied, so with no boxes slot 0 comes back Nothing while the
                     ' date group still runs.
                     cntCol = CInt(aryErrCnt(0))
