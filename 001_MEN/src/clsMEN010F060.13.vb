@@ -550,7 +550,7 @@ Partial Public NotInheritable Class clsMEN010F060
                                                         , Nothing _
                                                         )
                             End If
-                        ElseIf blnExVal = (Not IsDateEx(data.PATH_START_DT)) Then
+                        ElseIf blnExVal = (Not IsDateEx(data.PATH_START_DT) AndAlso IsDateEx(data.PATH_END_DT)) Then
                             ' With no start date, only the upper bound is tested: a variance day
                             ' after the end date is reported.
                             If data.VARIANCE_DAY.Value > data.PATH_END_DT.Value Then
@@ -570,7 +570,7 @@ Partial Public NotInheritable Class clsMEN010F060
                                                         , Nothing _
                                                         )
                             End If
-                        ElseIf blnExVal = (Not IsDateEx(data.PATH_END_DT)) Then
+                        ElseIf blnExVal = (IsDateEx(data.PATH_START_DT) AndAlso Not IsDateEx(data.PATH_END_DT)) Then
                             ' This branch is reached only when a start date exists and no end date
                             ' does, so only the lower bound is tested.
                             If data.VARIANCE_DAY.Value < data.PATH_START_DT.Value Then
