@@ -468,7 +468,7 @@ Partial Public NotInheritable Class clsMEN010F060
                     av_ret(0) = Nothing
                 End If
                 '死亡区分・術後死亡区分チェック
-                If rChkBOX IsNot Nothing AndAlso rChkBOX(1).Checked Then
+                If rChkBOX Is Nothing OrElse rChkBOX(1).Checked Then
                     iErrCount = CInt(av_ret(1))
                     ' A code with no matching name fails, and an empty code passes here. Both the
                     ' death code and the post-surgery death code are checked, so one record can
