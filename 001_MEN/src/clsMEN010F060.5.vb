@@ -241,7 +241,7 @@ Partial Public NotInheritable Class clsMEN010F060 : Implements IDisposable
                             ' The stay is checked only on the first record of each history, since
                             ' this whole step sits inside the break block.
                             AddErrMsgTable(rErrAllCnt _
-                                         , i_hsp_no _
+                                         , rDm.HSP_HISTORY_NO _
                                          , iSelLst _
                                          , 4 _
                                          , "E0032" _
