@@ -259,7 +259,7 @@ Partial Public NotInheritable Class clsMEN010F060
                        String.IsNullOrEmpty(datInfo.HSP_CNL_NM) Then
 
                         Call AddErrMsgTable2(rErrAllCnt, datInfo.HSP_HISTORY_NO, datInfo.CH_NO, Nothing, lineNo, line, fbase,
-                                             5, Enum_Control_ID.END_CNL_CD, "開始経路コード", "E0015",
+                                             5, Enum_Control_ID.START_CNL_CD, "開始経路コード", "E0015",
                                              New String() {"マスタに開始経路コード", Nothing})
                     End If
 
