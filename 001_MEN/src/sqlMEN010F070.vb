@@ -400,14 +400,16 @@ Public NotInheritable Class sqlMEN010F070
                       & "   '' AS END_DT, " _
                       & "   '' AS DOCTOR_CD, " _
                       & "   HSP_HISTORY_NO, " _
-                      & "   0 AS CH_NO " _
-                      & " FROM MTI_HSP" _
+                      & "   CH_NO " _
+                      & " FROM MTI_LENDITM" _
                       & " ) TR " _
                       & " ON " _
                       & " LIS.PATIENT_NO = TR.PATIENT_NO " _
+                      & " AND LIS.HSP_HISTORY_NO = TR.HSP_HISTORY_NO " _
+                      & " AND LIS.CH_NO = TR.CH_NO " _
                       & "WHERE LIS.HSP_HISTORY_NO = 0 " _
                       & "  AND LIS.CH_NO = 0 " _
-                      & "  AND TR.HSP_HISTORY_NO > 0 " _
+                      & "  AND TR.HSP_HISTORY_NO = 0 " _
                       & "  AND TR.CH_NO = 0"
 
     ''' <summary>
