@@ -36,6 +36,8 @@ Public NotInheritable Class sqlMSR070F010
         "    ON s.PATIENT_NO     = i.PATIENT_NO" & _
         "   AND s.HSP_HISTORY_NO = i.HSP_HISTORY_NO" & _
         "   AND s.CH_NO          = i.CH_NO" & _
+        "  LEFT JOIN MTM_OPE_DIV" & _
+        "    ON i.OPE_DIV        = MTM_OPE_DIV.OPE_DIV_CD" & _
         sqlTblOpeDoc & _
         " {1}" & _
         sqlGrpOpeDoc & _
