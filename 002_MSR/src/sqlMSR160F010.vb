@@ -182,8 +182,6 @@ Public NotInheritable Class sqlMSR160F010
     ''' matching NULL alias here.
     ''' </summary>
     Private Const sqlColModelC As String = _
-                ",NULL AS WARD_RNM" & _
-                ",NULL AS C_STAFF_NM" & _
                 ",NULL AS START_DT" & _
                 ",NULL AS HSP_CNL_RNM" & _
                 ",NULL AS END_DT" & _
