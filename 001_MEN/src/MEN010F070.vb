@@ -950,9 +950,9 @@ Public Class MEN010F070
                         & "   AND TR.HSP_HISTORY_NO > 0" _
                         & "   AND TR.CH_NO = 0"
                 Case CStr(clsConst.Enum_Unit.Patient)
-                    ' Per patient: the item record has admission and chart number 0, so it is
-                    ' joined on patient only and meets every MTI_HSP row of that patient. Its
-                    ' period columns are blank. A patient with no MTI_HSP row gets no row here.
+                    ' Per patient: the item record has admission and chart number 0 and is
+                    ' joined to itself, so it comes back once, whether or not the patient has
+                    ' an MTI_HSP row. Its period columns are blank.
                     strSQL = " LEFT JOIN ( " _
                          & " SELECT" _
                          & "    PATIENT_NO," _
@@ -962,14 +962,16 @@ Public Class MEN010F070
                          & "    '' AS END_DT," _
                          & "    '' AS DOCTOR_CD," _
                          & "    HSP_HISTORY_NO," _
-                         & "    0 AS CH_NO" _
-                         & "  FROM MTI_HSP" _
+                         & "    CH_NO" _
+                         & "  FROM MTI_LENDITM" _
                          & " ) TR" _
                          & "  ON " _
                          & " LIS.PATIENT_NO = TR.PATIENT_NO" _
+                         & "  AND LIS.HSP_HISTORY_NO = TR.HSP_HISTORY_NO" _
+                         & "  AND LIS.CH_NO = TR.CH_NO" _
                          & " WHERE LIS.HSP_HISTORY_NO = 0" _
                          & "   AND LIS.CH_NO = 0" _
-                         & "   AND TR.HSP_HISTORY_NO > 0" _
+                         & "   AND TR.HSP_HISTORY_NO = 0" _
                          & "   AND TR.CH_NO = 0"
             End Select
 
@@ -1006,11 +1008,8 @@ Public Class MEN010F070
                 End If
             Next
 
-            ' Items kept per patient need exactly one row. The patient-level join pairs the single
-            ' item record (admission 0, chart 0) with every admission row of the patient, so the
-            ' item comes back once per admission. The first row found for each code is kept and
-            ' the rest are deleted. For example, three admissions give three rows, and two of them
-            ' are removed.
+            ' Items kept per patient need exactly one row. The first row found for each code is
+            ' kept and the rest are deleted.
             For Each c As String In cola
                 Dim caveFlg As Boolean = True
                 ' dt.Select returns an array, so deleting rows inside this loop does not change
