@@ -230,6 +230,25 @@ Public Class Men010To030MoreTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 管理状況すべては名前も単位も無い空きの貸出物があっても開き_患者単位の貸出物と貸出は入退院が無くても出す()
+        ResetData("DELETE FROM MTI_CH WHERE PATIENT_NO = '" & P & "'", "DELETE FROM MTI_HSP WHERE PATIENT_NO = '" & P & "'",
+                  "UPDATE MTM_LENDITEM SET UNIT_CD = NULL WHERE LENDITEM_CD = '5'",
+                  "UPDATE MTM_LENDITEM SET UNIT_CD = '2' WHERE LENDITEM_CD = '3'",
+                  "INSERT INTO MTI_LENDITM (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OTHER1_MNGSTATUS_CD) VALUES ('" & P & "', 0, 0, '01')",
+                  "INSERT INTO MTI_LEND (PATIENT_NO, HSP_HISTORY_NO, CH_NO, LENDSERIAL_NO, LENDITEM_CD, SLIP_CD, LENDAIM_CD, LCT_CD, ISSUE_DT, BORROWER_DIV, BORROWER_NM) VALUES ('" & P & "', 0, 0, 1, '3', 'S001', '01', '02', '2024-05-01', '01', '山田')")
+        Dim th As Thread = Nothing
+        Dim men = OpenPatient(th, 0)
+        Try
+            Assert.Null(Screens.Click(men, "btn007MEN000F010"))
+            Dim all = Screens.WaitForm(Of MEN.MEN010F070)()
+            Assert.Equal({"科独自"}, Screens.OnUi(all, Function() LookupOwner.Column(all, "dgv001MEN010F070", "LENDITEM_RNM").ToArray()))
+            Assert.Equal({"科独自|山田"}, Screens.OnUi(all, Function() LookupOwner.Column(all, "dgv002MEN010F070", "LENDITEM_RNM").Zip(LookupOwner.Column(all, "dgv002MEN010F070", "BORROWER_NM"), Function(a, b) a & "|" & b).ToArray()))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 
