@@ -180,8 +180,9 @@ Public Class Men010F010ToolsTests
                     Assert.Equal(total, Enumerable.Range(5, 12).Sum(Function(i) CInt(Screens.TextOf(chk, "lbl" & i.ToString("000") & "MEN010F060"))))
                     Assert.Null(Screens.Click(chk, "btn003MEN010F060"))
                     Assert.Equal(total, CInt(TestDb.Scalar("SELECT COUNT(*) FROM MTW_INPUT_CHK WHERE HOST_NM = @p0", XCM.clsConst.CST_HOST_NM)))
-                    '基本情報のエラー (最終退院日) は入退院歴・科歴の無い行
+                    '基本情報のエラー (最終退院日) は入退院歴・科歴の無い行、在院日数のエラーはその入退院歴の行
                     Assert.Equal("基本情報", TestDb.Scalar("SELECT INFO_NM FROM MTW_INPUT_CHK WHERE HSP_HISTORY_NO IS NULL AND ERROR_KBN = 'E0032'"))
+                    Assert.Equal(1, CInt(TestDb.Scalar("SELECT HSP_HISTORY_NO FROM MTW_INPUT_CHK WHERE ERROR_MESSAGE LIKE '在院日数%'")))
                 End Sub)
         Assert.Contains(StandIn(ACCESS_LOG), Function(r) r(0) = "OpenReport" AndAlso r(2) = "rptMEN010R060" AndAlso r(3) = "2")
     End Sub
@@ -195,6 +196,21 @@ Public Class Men010F010ToolsTests
                     Assert.Equal("0", Screens.TextOf(chk, "lbl056MEN010F060"))
                 End Sub)
         Assert.Equal(10, CInt(TestDb.Scalar("SELECT HSP_DAYS FROM MTI_HSP WHERE PATIENT_NO = @p0 AND HSP_HISTORY_NO = 1", P)))
+    End Sub
+
+    <Fact>
+    Public Sub チェックの自動修正で手術の術前日数を直し_空の手術時年齢は空のまま残す()
+        ResetData("INSERT INTO MTI_OPE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DT, PRE_OPE_DAYS) VALUES ('" & P & "', 1, 1, 1, '2024-04-03', 99)")
+        WithMen(Sub(men) Assert.Contains("[I0006]", AutoFix(RunCheck(men), "btn120MEN010F060")))
+        Dim ope = TestDb.Query("SELECT OPE_AGE, OPE_MONTH_AGE, OPE_DAY_AGE, PRE_OPE_DAYS FROM MTI_OPE WHERE PATIENT_NO = @p0", P).Rows(0)
+        Assert.Equal({DBNull.Value, DBNull.Value, DBNull.Value}, {ope(0), ope(1), ope(2)})
+        Assert.NotEqual(99, CInt(ope(3)))
+    End Sub
+
+    <Fact>
+    Public Sub 適用日の無いパスにバリアンス日があってもチェックは最後まで動く()
+        ResetData("INSERT INTO MTI_PATH (PATIENT_NO, HSP_HISTORY_NO, CH_NO, PATH_SERIAL_NO, PATH_CD, VARIANCE_DAY) VALUES ('" & P & "', 1, 1, 1, 'P01', '2024-04-05')")
+        WithMen(Sub(men) Assert.Equal("0", Screens.TextOf(RunCheck(men), "lbl197MEN010F060")))
     End Sub
 
     Private Const BASIC As String = "INSERT INTO XTI_BASICINFO (PATIENT_NO, PATIENT_NM, PATIENT_KNM, GENDER_CD, BIRTH_DT, LASTLEFTHSP_DT) VALUES ('" & P & "', '試験　花子', 'シケン　ハナコ', '2', '1980-04-01', '2024-04-10')"
