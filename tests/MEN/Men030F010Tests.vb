@@ -233,6 +233,39 @@ Public Class Men030F010Tests
     End Sub
 
     <Fact>
+    Public Sub 医師の画面で読んだ行を消した後も_主治医と上への入れ替えは選んだ行に効く()
+        ResetData(Ch2.Concat({"INSERT INTO XTM_STAFF (STAFF_CD, STAFF_NM, STAFF_KNM, STAFFDIV_CD, DSPORDER, NONDSP_FLG, NONPRINT_FLG) VALUES ('D003', '高橋　次郎', 'タカハシ　ジロウ', '01', 4, 0, 0)",
+                              "INSERT INTO MTI_DOCTOR (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DOCTOR_SERIAL_NO, DOCTOR_DIV, DOCTOR_CD, MAIN_DOCTOR_FLG) VALUES ('" & P & "', 1, 2, 2, '1', 'D002', 0), ('" & P & "', 1, 2, 3, '1', 'D003', 0)"}).ToArray())
+        Dim th = Screens.Start("MEN010F010", P)
+        Dim men = OpenPatient(2)
+        Try
+            Dim ch = OpenCh(men, 1, 2)
+            ch.Invoke(Sub() DirectCast(DirectCast(ch.Controls.Find("mlr125MEN030F010", True)(0), XCM.BT_MultiRow).HeaderControls("btn004MEN030C010"), Button).PerformClick())
+            Dim doc = Screens.WaitForm(Of MEN.MEN030F050)()
+            Dim mlr = Screens.OnUi(doc, Function() DirectCast(doc.Controls.Find("mlr001MEN030F050", True)(0), XCM.BT_MultiRow))
+            'D001 を消す (読んだ行なので削除の印を付けて表に残る)
+            doc.Invoke(Sub()
+                           Dim shown = Dialogs.Answer(DialogResult.Yes)
+                           DirectCast(mlr.Rows(0).Control("btn008MEN030C011"), Button).PerformClick()
+                           shown()
+                       End Sub)
+            Assert.Equal("D002", Screens.ListText(doc, "mlr001MEN030F050", 0, "cmb005MEN030C011"))
+            'D003 を主治医にし、上へで D002 の前にする
+            doc.Invoke(Sub() DirectCast(mlr.Rows(1).Control("chk002MEN030C011"), CheckBox).Checked = True)
+            doc.Invoke(Sub() mlr.SelectedIndex = mlr.Rows(1).Index)
+            Screens.Click(doc, "btn004MEN000F010")
+            Assert.Equal("D003", Screens.ListText(doc, "mlr001MEN030F050", 0, "cmb005MEN030C011"))
+            Screens.Press(doc, Keys.F7)
+            Screens.Press(doc, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled)
+            LeaveAndSave(men, ch, 2)
+            Assert.Equal("D003:-1,D002:0", CStr(TestDb.Scalar("SELECT GROUP_CONCAT(CONCAT(DOCTOR_CD, ':', MAIN_DOCTOR_FLG) ORDER BY DOCTOR_SERIAL_NO) FROM MTI_DOCTOR WHERE PATIENT_NO = @p0 AND CH_NO = 2", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub 救命救急へは病棟の一覧で選んだ終了日の無い病棟を飛ばし_終了日を入れると登録する()
         ResetData("INSERT INTO MTM_WARD (WARD_CD, DSPORDER, SEVERE_DIV, WARD_NM, WARD_RNM) VALUES (3, 3, '1', 'ICU', 'ICU')")
         Dim th = Screens.Start("MEN010F010", P)
