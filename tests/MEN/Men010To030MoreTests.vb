@@ -505,6 +505,25 @@ Public Class Men010To030MoreTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 登録者の設定方式が1なら_登録状況を変えて保存すると空の登録者にサインインしている職員が入る()
+        ResetData(Hsp2, Hsp2Ch1, "UPDATE XTM_ENV SET ENV_VALUE = '1' WHERE ENV_KEY = 'eREGIST_PERSON_SET'",
+                  "INSERT INTO XTM_USER (USER_ID, USER_NM, STAFF_CD) VALUES ('C001', '鈴木　一郎', 'C001')",
+                  "INSERT INTO XTM_USER_AUTHORITY (USER_ID, AUTHORITY_CD) SELECT 'C001', AUTHORITY_CD FROM XTM_USER_AUTHORITY WHERE USER_ID = 'admin'")
+        Dim th = Screens.Start("/user:C001", "MEN010F010", P)
+        Dim men = Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount = 2)
+        Try
+            Dim ch = OpenCh(men, 2, 1)
+            Enter(ch, "cmb240MEN030F010", "9", "txt231MEN030F010")
+            Assert.Equal("", ValueOf(ch, "cmb245MEN030F010"))
+            Assert.Contains("変更を保存", LeaveAndSave(men, ch, 2))
+            Assert.Equal({"9", "C001"}, {ChValue("REG_STATUS_CD", 2, 1), ChValue("REG_PERSON_CD", 2, 1)})
+        Finally
+            Screens.EndProgram(men, th)
+            XCM.clsSysMst.setLoginId(Nothing)
+        End Try
+    End Sub
+
 
     <Fact>
     Public Sub 同一疾病の再入院の前回退院日を前回退院日選択で選んだ科歴の終了日にして保存する()
