@@ -169,6 +169,30 @@ Public Class Men030F010Tests
     End Sub
 
     <Fact>
+    Public Sub 死亡情報を空にして実行した後に死亡日を入れ直すと死亡が登録される()
+        ResetData(Ch2)
+        Dim th = Screens.Start("MEN010F010", P)
+        Dim men = OpenPatient(2)
+        Try
+            Dim ch = OpenCh(men, 1, 2)
+            Enter(ch, "dte052MEN030F010", "2024/04/10", "cmb064MEN030F010")
+            SetValue(ch, "cmb064MEN030F010", "04")
+            Enter(ch, "cmb068MEN030F010", "03", "txt231MEN030F010")
+            Dim death = Screens.WaitForm(Of MEN.MEN030F020)()
+            death.Invoke(Sub() death.Controls.Find("dte006MEN030F020", True)(0).Text = "")
+            Screens.Press(death, Keys.F7)
+            SetValue(death, "dte006MEN030F020", "2024/04/10")
+            Screens.Press(death, Keys.F7)
+            Screens.Press(death, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled)
+            LeaveAndSave(men, ch, 2, DialogResult.Yes, DialogResult.Yes)
+            Assert.Equal("2024/04/10", CDate(TestDb.Scalar("SELECT DEATH_DT FROM MTI_DEATH WHERE PATIENT_NO = @p0", P)).ToString("yyyy/MM/dd"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub 対診の画面で科を選ぶと科歴に対診ありと出て保存される()
         ResetData()
         Dim th = Screens.Start("MEN010F010", P)
