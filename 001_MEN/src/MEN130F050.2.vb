@@ -183,7 +183,7 @@ Partial Public Class MEN130F050
         If cmbR1 Is Nothing OrElse cmbR2 Is Nothing OrElse cmbR3 Is Nothing Then Exit Sub
         log(logLevel.eTRACE, "cmb127MEN130F050_SelectedIndexChanged", "再入院種別コンボインデックス変更時 Start")
         Try
-            intHospitalReadmissionIndex = cmb127MEN130F050.SelectedIndex
+            If Not cmb127MEN130F050.DroppedDown Then intHospitalReadmissionIndex = cmb127MEN130F050.SelectedIndex
         Catch ex As Exception
             ErrorProc(ex, True)
         End Try
@@ -296,7 +296,7 @@ Partial Public Class MEN130F050
         If cmbR1 Is Nothing OrElse cmbR2 Is Nothing OrElse cmbR3 Is Nothing Then Exit Sub
         log(logLevel.eTRACE, "cmb133MEN130F050_SelectedIndexChanged", "再転棟種別コンボインデックス変更時 Start")
         Try
-            intHospitalWardChangeIndex = cmb133MEN130F050.SelectedIndex
+            If Not cmb133MEN130F050.DroppedDown Then intHospitalWardChangeIndex = cmb133MEN130F050.SelectedIndex
         Catch ex As Exception
             ErrorProc(ex, True)
         End Try
