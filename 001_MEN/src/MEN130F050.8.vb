@@ -133,7 +133,7 @@ Partial Public Class MEN130F050
 
                 ' 更新処理
                 Select Case updFlg
-                    ' Only insert and update call updDPCInfo.
+                    ' Insert, update and delete all call updDPCInfo, which skips the add on eDelete.
                     Case clsMENCOMMON.Enum_UpdFlg.eInsert, clsMENCOMMON.Enum_UpdFlg.eUpdate
 
                         'DPC情報を登録する
@@ -141,6 +141,7 @@ Partial Public Class MEN130F050
 
                         ' 削除処理
                     Case clsMENCOMMON.Enum_UpdFlg.eDelete
+                        If Not updDPCInfo() Then Return False
 
                 End Select
 
