@@ -23,19 +23,6 @@ Partial Public Class MEN030F010
 #Region "マルチロウ(医師情報)イベント"
 
     ''' <summary>
-    ''' 次の通番を取得（削除行を含む既存の最大通番＋１）
-    ''' </summary>
-    Private Function getNextSerialNo(ByVal dt As DataTable, ByVal strColumn As String, ByVal drNew As DataRow) As Integer
-        Dim intMax As Integer = 0
-        Dim intVal As Integer = 0
-        For Each dr As DataRow In dt.Rows
-            If dr Is drNew Then Continue For
-            If Integer.TryParse(If(dr.RowState = DataRowState.Deleted, dr(strColumn, DataRowVersion.Original), dr(strColumn)).ToString, intVal) Then intMax = Math.Max(intMax, intVal)
-        Next
-        Return intMax + 1
-    End Function
-
-    ''' <summary>
     ''' 医師情報マルチロウ行追加時
     ''' </summary>
     Private Sub mlr125MEN030F010_Row_Added(sender As System.Object, e As XCM.BT_MultiRow.MultiRowEventArgs) Handles mlr125MEN030F010.Row_Added
@@ -46,7 +33,7 @@ Partial Public Class MEN030F010
             dRow = dtDoctor.Rows(e.Index)
             ' The serial number is one above the highest serial in the table (deleted rows
             ' included), so the third row gets 3 and the serial of a removed row is not reused.
-            dRow.Item("DOCTOR_SERIAL_NO") = getNextSerialNo(dtDoctor, "DOCTOR_SERIAL_NO", dRow)
+            dRow.Item("DOCTOR_SERIAL_NO") = clsMENCOMMON.getNextSerialNo(dtDoctor, "DOCTOR_SERIAL_NO", dRow)
 
             Dim dtlRow As XCM.BT_MultiRowDetail = DirectCast(sender, XCM.BT_MultiRowDetail)
 
@@ -307,7 +294,7 @@ Partial Public Class MEN030F010
             dRow = dtWard.Rows(e.Index)
             ' The serial number is one above the highest serial in the table (deleted rows
             ' included), so the third row gets 3 and the serial of a removed row is not reused.
-            dRow.Item("WARD_SERIAL_NO") = getNextSerialNo(dtWard, "WARD_SERIAL_NO", dRow)
+            dRow.Item("WARD_SERIAL_NO") = clsMENCOMMON.getNextSerialNo(dtWard, "WARD_SERIAL_NO", dRow)
 
             '最終行の病棟退院日をチェック
             For i As Integer = e.Index - 1 To 0 Step -1

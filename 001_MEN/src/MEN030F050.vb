@@ -427,7 +427,7 @@ Public Class MEN030F050
             dr = dtDoctor.Rows(e.Index)
             'デフォルト値設定
             '医師通番
-            dr.Item("DOCTOR_SERIAL_NO") = getNextSerialNo(dr)
+            dr.Item("DOCTOR_SERIAL_NO") = clsMENCOMMON.getNextSerialNo(dtDoctor, "DOCTOR_SERIAL_NO", dr)
             With CType(sender, BT_MultiRowDetail)
                 ' Only the first grid row is pre-marked as main doctor. A default is skipped for
                 ' whichever control the user is currently typing in, so the user's input is not
@@ -548,27 +548,6 @@ Public Class MEN030F050
             Throw
         End Try
     End Sub
-
-    ''' <summary>
-    ''' 次の医師通番を取得（既存の最大通番＋１）
-    ''' </summary>
-    ''' <param name="drNew">追加行</param>
-    ''' <returns>医師通番</returns>
-    ''' <remarks></remarks>
-    Private Function getNextSerialNo(ByVal drNew As DataRow) As Integer
-        Dim maxNo As Integer = 0
-        Dim val As Object = Nothing
-        For Each row As DataRow In dtDoctor.Rows
-            If row Is drNew Then Continue For
-            If row.RowState = DataRowState.Deleted Then
-                val = row.Item("DOCTOR_SERIAL_NO", DataRowVersion.Original)
-            Else
-                val = row.Item("DOCTOR_SERIAL_NO")
-            End If
-            If Not IsDBNull(val) Then maxNo = Math.Max(maxNo, CType(val, Integer))
-        Next
-        Return maxNo + 1
-    End Function
 
     ''' <summary>
     ''' マルチロウ上下入替え処理

@@ -391,17 +391,9 @@ Public Class MEN030F060
 
         Try
             row = dtWard.Rows(e.Index)
-            ' Rows.Count includes rows marked Deleted. For example, with 3 loaded rows and one of
-            ' them deleted, the new row gets serial 4. A row added here and then deleted is removed,
-            ' so the serial is also kept above the highest serial still in the table.
-            Dim intMaxSerialNo As Integer = 0
-            For Each drSerial As DataRow In dtWard.Rows
-                If drSerial Is row Then Continue For
-                Dim objSerial As Object = If(drSerial.RowState = DataRowState.Deleted, drSerial("WARD_SERIAL_NO", DataRowVersion.Original), drSerial("WARD_SERIAL_NO"))
-                Dim intSerial As Integer = 0
-                If Integer.TryParse(objSerial.ToString, intSerial) AndAlso intSerial > intMaxSerialNo Then intMaxSerialNo = intSerial
-            Next
-            row.Item("WARD_SERIAL_NO") = Math.Max(dtWard.Rows.Count, intMaxSerialNo + 1)
+            ' One above the highest serial in the table, rows marked Deleted included. For example,
+            ' with 3 loaded rows and one of them deleted, the new row gets serial 4.
+            row.Item("WARD_SERIAL_NO") = clsMENCOMMON.getNextSerialNo(dtWard, "WARD_SERIAL_NO", row)
             '-----------------------------------------------------------------------------------------
             '前の明細（現時点で新しく作った明細の前に追加した明細）の終了日時を取得する
             '-----------------------------------------------------------------------------------------

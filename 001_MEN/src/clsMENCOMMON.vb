@@ -3,7 +3,7 @@ Imports XCM
 
 ''' <summary>
 ''' Stateless helpers for the medical-records screens. No instance fields are declared, so one
-''' instance can serve any number of calls; setAllItemCanInput and setAllItemVisible are Shared.
+''' instance can serve any number of calls; setAllItemCanInput, setAllItemVisible and getNextSerialNo are Shared.
 ''' getICD10ToByomeiBunruCode, getICD9CMToBunruCode and getWardGrpMst open their own connection,
 ''' while the other database methods work on the caller's db.
 ''' </summary>
@@ -834,6 +834,19 @@ Public Class clsMENCOMMON
             drRow = Nothing
         End Try
     End Sub
+
+    ''' <summary>
+    ''' 次の通番を取得（削除行を含む既存の最大通番＋１）
+    ''' </summary>
+    Public Shared Function getNextSerialNo(ByVal dt As DataTable, ByVal strColumn As String, ByVal drNew As DataRow) As Integer
+        Dim intMax As Integer = 0
+        Dim intVal As Integer = 0
+        For Each dr As DataRow In dt.Rows
+            If dr Is drNew Then Continue For
+            If Integer.TryParse(If(dr.RowState = DataRowState.Deleted, dr(strColumn, DataRowVersion.Original), dr(strColumn)).ToString, intVal) Then intMax = Math.Max(intMax, intVal)
+        Next
+        Return intMax + 1
+    End Function
 
     ''' <summary>
     ''' データグリッドビュー、フォームの必須すべての項目の入力可設定を行う
