@@ -326,7 +326,8 @@ Partial Public Class MEN030F030
         Try
 
             ' Inverted Select: the constant eOn is compared with each of the 52 flag fields in
-            ' turn. A match on any field runs the empty first case and leaves updFlg as it was.
+            ' turn. A match on any field runs the first case, which turns a delete left by an earlier
+            ' save back into an update.
             ' Only when no field equals eOn does Case Else mark the record for deletion. The test
             ' reads OtherDeptRec, not the checkboxes, so ticks count only once they have been
             ' copied into the record.
@@ -344,6 +345,7 @@ Partial Public Class MEN030F030
                      OtherDeptRec.OTHER_DEPT41, OtherDeptRec.OTHER_DEPT42, OtherDeptRec.OTHER_DEPT43, OtherDeptRec.OTHER_DEPT44,
                      OtherDeptRec.OTHER_DEPT45, OtherDeptRec.OTHER_DEPT46, OtherDeptRec.OTHER_DEPT47, OtherDeptRec.OTHER_DEPT48,
                      OtherDeptRec.OTHER_DEPT49, OtherDeptRec.OTHER_DEPT50, OtherDeptRec.OTHER_DEPT51, OtherDeptRec.OTHER_DEPT52
+                    If updFlg = clsMENCOMMON.Enum_UpdFlg.eDelete Then updFlg = clsMENCOMMON.Enum_UpdFlg.eUpdate
                 Case Else
                     'チェックボックスが全てFalseの場合は削除
                     updFlg = clsMENCOMMON.Enum_UpdFlg.eDelete

@@ -216,6 +216,27 @@ Public Class Men030F010Tests
     End Sub
 
     <Fact>
+    Public Sub 対診の科を外して保存した後に科を選び直して保存すると対診ありで保存される()
+        ResetData()
+        Dim th = Screens.Start("MEN010F010", P)
+        Dim men = OpenPatient(1)
+        Try
+            Dim ch = OpenCh(men, 1, 1)
+            Screens.Click(ch, "btn116MEN030F010")
+            Dim other = Screens.WaitForm(Of MEN.MEN030F030)()
+            For Each v In {"1", "0", "1"}
+                SetValue(other, "chk006MEN030F030", v)
+                Screens.Press(other, Keys.F7)
+            Next
+            Screens.Press(other, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled)
+            Assert.Equal("1", Screens.TextOf(ch, "cmb117MEN030F010"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub 医師と病棟の画面で行を足すと科歴に出て保存される()
         ResetData(Ch2)
         Dim th = Screens.Start("MEN010F010", P)
