@@ -31,9 +31,9 @@ Partial Public Class MEN030F010
         Try
             '取得したインデックスを元に、明細行の空データを取得
             dRow = dtDoctor.Rows(e.Index)
-            ' The serial number is the table's row count right after the add, so the third row
-            ' gets 3.
-            dRow.Item("DOCTOR_SERIAL_NO") = dtDoctor.Rows.Count
+            ' The serial number is one above the highest serial in the table (deleted rows
+            ' included), so the third row gets 3 and the serial of a removed row is not reused.
+            dRow.Item("DOCTOR_SERIAL_NO") = clsMENCOMMON.getNextSerialNo(dtDoctor, "DOCTOR_SERIAL_NO", dRow)
 
             Dim dtlRow As XCM.BT_MultiRowDetail = DirectCast(sender, XCM.BT_MultiRowDetail)
 
@@ -292,9 +292,9 @@ Partial Public Class MEN030F010
 
         Try
             dRow = dtWard.Rows(e.Index)
-            ' The serial number is the table's row count right after the add, so the third row
-            ' gets 3.
-            dRow.Item("WARD_SERIAL_NO") = dtWard.Rows.Count
+            ' The serial number is one above the highest serial in the table (deleted rows
+            ' included), so the third row gets 3 and the serial of a removed row is not reused.
+            dRow.Item("WARD_SERIAL_NO") = clsMENCOMMON.getNextSerialNo(dtWard, "WARD_SERIAL_NO", dRow)
 
             '最終行の病棟退院日をチェック
             For i As Integer = e.Index - 1 To 0 Step -1
@@ -455,16 +455,16 @@ Partial Public Class MEN030F010
 
                         Next
 
-                        ' The new count is stored on ChRec and written to the CH row inside the
-                        ' same transaction as the inserts.
+                        ' The new count is written to the CH row inside the same transaction as
+                        ' the inserts, and stored on ChRec once the commit succeeds.
                         If intCnt > 0 Then
-                            ChRec.EMERGENCY_COUNT += intCnt
                             Using objSPtblCH As New XSP.clsMTI_CH
-                                objSPtblCH.execUpdChEmergencyCount(dbBase, Me.PatientNo, Me.HspHistoryNo, Me.ChNo, ChRec.EMERGENCY_COUNT)
+                                objSPtblCH.execUpdChEmergencyCount(dbBase, Me.PatientNo, Me.HspHistoryNo, Me.ChNo, ChRec.EMERGENCY_COUNT + intCnt)
                             End Using
                         End If
 
                         dbBase.ctlTran(1, False)
+                        ChRec.EMERGENCY_COUNT += intCnt
 
                     Catch ex As Exception
                         ' On any failure, ctlTran(2) runs before the error is rethrown to the

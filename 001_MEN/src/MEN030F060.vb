@@ -391,9 +391,9 @@ Public Class MEN030F060
 
         Try
             row = dtWard.Rows(e.Index)
-            ' Rows.Count includes rows marked Deleted. For example, with 3 loaded rows and one of
-            ' them deleted, the new row gets serial 4.
-            row.Item("WARD_SERIAL_NO") = dtWard.Rows.Count
+            ' One above the highest serial in the table, rows marked Deleted included. For example,
+            ' with 3 loaded rows and one of them deleted, the new row gets serial 4.
+            row.Item("WARD_SERIAL_NO") = clsMENCOMMON.getNextSerialNo(dtWard, "WARD_SERIAL_NO", row)
             '-----------------------------------------------------------------------------------------
             '前の明細（現時点で新しく作った明細の前に追加した明細）の終了日時を取得する
             '-----------------------------------------------------------------------------------------

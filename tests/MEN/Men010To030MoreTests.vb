@@ -230,6 +230,25 @@ Public Class Men010To030MoreTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub 管理状況すべては名前も単位も無い空きの貸出物があっても開き_患者単位の貸出物と貸出は入退院が無くても出す()
+        ResetData("DELETE FROM MTI_CH WHERE PATIENT_NO = '" & P & "'", "DELETE FROM MTI_HSP WHERE PATIENT_NO = '" & P & "'",
+                  "UPDATE MTM_LENDITEM SET UNIT_CD = NULL WHERE LENDITEM_CD = '5'",
+                  "UPDATE MTM_LENDITEM SET UNIT_CD = '2' WHERE LENDITEM_CD = '3'",
+                  "INSERT INTO MTI_LENDITM (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OTHER1_MNGSTATUS_CD) VALUES ('" & P & "', 0, 0, '01')",
+                  "INSERT INTO MTI_LEND (PATIENT_NO, HSP_HISTORY_NO, CH_NO, LENDSERIAL_NO, LENDITEM_CD, SLIP_CD, LENDAIM_CD, LCT_CD, ISSUE_DT, BORROWER_DIV, BORROWER_NM) VALUES ('" & P & "', 0, 0, 1, '3', 'S001', '01', '02', '2024-05-01', '01', '山田')")
+        Dim th As Thread = Nothing
+        Dim men = OpenPatient(th, 0)
+        Try
+            Assert.Null(Screens.Click(men, "btn007MEN000F010"))
+            Dim all = Screens.WaitForm(Of MEN.MEN010F070)()
+            Assert.Equal({"科独自"}, Screens.OnUi(all, Function() LookupOwner.Column(all, "dgv001MEN010F070", "LENDITEM_RNM").ToArray()))
+            Assert.Equal({"科独自|山田"}, Screens.OnUi(all, Function() LookupOwner.Column(all, "dgv002MEN010F070", "LENDITEM_RNM").Zip(LookupOwner.Column(all, "dgv002MEN010F070", "BORROWER_NM"), Function(a, b) a & "|" & b).ToArray()))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
 #End Region
 
 
@@ -480,6 +499,25 @@ Public Class Men010To030MoreTests
             Assert.Equal({Today.ToString("yyyy/MM/dd"), "C001"}, {ValueOf(ch, "dte243MEN030F010"), ValueOf(ch, "cmb245MEN030F010")})
             Assert.Contains("変更を保存", LeaveAndSave(men, ch, 2))
             Assert.Equal({"9", "C001", Today.ToString("yyyy/MM/dd")}, {ChValue("REG_STATUS_CD", 2, 1), ChValue("REG_PERSON_CD", 2, 1), CDate(ChValue("REG_FINISHED_DT", 2, 1)).ToString("yyyy/MM/dd")})
+        Finally
+            Screens.EndProgram(men, th)
+            XCM.clsSysMst.setLoginId(Nothing)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 登録者の設定方式が1なら_登録状況を変えて保存すると空の登録者にサインインしている職員が入る()
+        ResetData(Hsp2, Hsp2Ch1, "UPDATE XTM_ENV SET ENV_VALUE = '1' WHERE ENV_KEY = 'eREGIST_PERSON_SET'",
+                  "INSERT INTO XTM_USER (USER_ID, USER_NM, STAFF_CD) VALUES ('C001', '鈴木　一郎', 'C001')",
+                  "INSERT INTO XTM_USER_AUTHORITY (USER_ID, AUTHORITY_CD) SELECT 'C001', AUTHORITY_CD FROM XTM_USER_AUTHORITY WHERE USER_ID = 'admin'")
+        Dim th = Screens.Start("/user:C001", "MEN010F010", P)
+        Dim men = Screens.WaitForm(Of MEN.MEN010F010)(Function(f) f.Enabled AndAlso DirectCast(f.Controls.Find("mlr025MEN010F010", True)(0), XCM.BT_MultiRow).RowCount = 2)
+        Try
+            Dim ch = OpenCh(men, 2, 1)
+            Enter(ch, "cmb240MEN030F010", "9", "txt231MEN030F010")
+            Assert.Equal("", ValueOf(ch, "cmb245MEN030F010"))
+            Assert.Contains("変更を保存", LeaveAndSave(men, ch, 2))
+            Assert.Equal({"9", "C001"}, {ChValue("REG_STATUS_CD", 2, 1), ChValue("REG_PERSON_CD", 2, 1)})
         Finally
             Screens.EndProgram(men, th)
             XCM.clsSysMst.setLoginId(Nothing)

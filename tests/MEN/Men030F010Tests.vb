@@ -169,6 +169,30 @@ Public Class Men030F010Tests
     End Sub
 
     <Fact>
+    Public Sub 死亡情報を空にして実行した後に死亡日を入れ直すと死亡が登録される()
+        ResetData(Ch2)
+        Dim th = Screens.Start("MEN010F010", P)
+        Dim men = OpenPatient(2)
+        Try
+            Dim ch = OpenCh(men, 1, 2)
+            Enter(ch, "dte052MEN030F010", "2024/04/10", "cmb064MEN030F010")
+            SetValue(ch, "cmb064MEN030F010", "04")
+            Enter(ch, "cmb068MEN030F010", "03", "txt231MEN030F010")
+            Dim death = Screens.WaitForm(Of MEN.MEN030F020)()
+            death.Invoke(Sub() death.Controls.Find("dte006MEN030F020", True)(0).Text = "")
+            Screens.Press(death, Keys.F7)
+            SetValue(death, "dte006MEN030F020", "2024/04/10")
+            Screens.Press(death, Keys.F7)
+            Screens.Press(death, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled)
+            LeaveAndSave(men, ch, 2, DialogResult.Yes, DialogResult.Yes)
+            Assert.Equal("2024/04/10", CDate(TestDb.Scalar("SELECT DEATH_DT FROM MTI_DEATH WHERE PATIENT_NO = @p0", P)).ToString("yyyy/MM/dd"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub 対診の画面で科を選ぶと科歴に対診ありと出て保存される()
         ResetData()
         Dim th = Screens.Start("MEN010F010", P)
@@ -186,6 +210,27 @@ Public Class Men030F010Tests
             LeaveAndSave(men, ch, 1)
             Assert.Equal("1", ChValue("OTHER_DEPT_CHK"))
             Assert.Equal("-1", Convert.ToString(TestDb.Scalar("SELECT OTHER_DEPT02 FROM MTI_OTHER_DEPT WHERE PATIENT_NO = @p0", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 対診の科を外して保存した後に科を選び直して保存すると対診ありで保存される()
+        ResetData()
+        Dim th = Screens.Start("MEN010F010", P)
+        Dim men = OpenPatient(1)
+        Try
+            Dim ch = OpenCh(men, 1, 1)
+            Screens.Click(ch, "btn116MEN030F010")
+            Dim other = Screens.WaitForm(Of MEN.MEN030F030)()
+            For Each v In {"1", "0", "1"}
+                SetValue(other, "chk006MEN030F030", v)
+                Screens.Press(other, Keys.F7)
+            Next
+            Screens.Press(other, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled)
+            Assert.Equal("1", Screens.TextOf(ch, "cmb117MEN030F010"))
         Finally
             Screens.EndProgram(men, th)
         End Try
@@ -227,6 +272,39 @@ Public Class Men030F010Tests
             LeaveAndSave(men, ch, 2)
             Assert.Equal("2|-1", CStr(TestDb.Scalar("SELECT CONCAT(WARD_CD, '|', MAIN_WARD_FLG) FROM MTI_WARD WHERE PATIENT_NO = @p0 AND CH_NO = 2", P)))
             Assert.Equal("D001,D002", CStr(TestDb.Scalar("SELECT GROUP_CONCAT(DOCTOR_CD ORDER BY DOCTOR_SERIAL_NO) FROM MTI_DOCTOR WHERE PATIENT_NO = @p0 AND CH_NO = 2", P)))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 医師の画面で読んだ行を消した後も_主治医と上への入れ替えは選んだ行に効く()
+        ResetData(Ch2.Concat({"INSERT INTO XTM_STAFF (STAFF_CD, STAFF_NM, STAFF_KNM, STAFFDIV_CD, DSPORDER, NONDSP_FLG, NONPRINT_FLG) VALUES ('D003', '高橋　次郎', 'タカハシ　ジロウ', '01', 4, 0, 0)",
+                              "INSERT INTO MTI_DOCTOR (PATIENT_NO, HSP_HISTORY_NO, CH_NO, DOCTOR_SERIAL_NO, DOCTOR_DIV, DOCTOR_CD, MAIN_DOCTOR_FLG) VALUES ('" & P & "', 1, 2, 2, '1', 'D002', 0), ('" & P & "', 1, 2, 3, '1', 'D003', 0)"}).ToArray())
+        Dim th = Screens.Start("MEN010F010", P)
+        Dim men = OpenPatient(2)
+        Try
+            Dim ch = OpenCh(men, 1, 2)
+            ch.Invoke(Sub() DirectCast(DirectCast(ch.Controls.Find("mlr125MEN030F010", True)(0), XCM.BT_MultiRow).HeaderControls("btn004MEN030C010"), Button).PerformClick())
+            Dim doc = Screens.WaitForm(Of MEN.MEN030F050)()
+            Dim mlr = Screens.OnUi(doc, Function() DirectCast(doc.Controls.Find("mlr001MEN030F050", True)(0), XCM.BT_MultiRow))
+            'D001 を消す (読んだ行なので削除の印を付けて表に残る)
+            doc.Invoke(Sub()
+                           Dim shown = Dialogs.Answer(DialogResult.Yes)
+                           DirectCast(mlr.Rows(0).Control("btn008MEN030C011"), Button).PerformClick()
+                           shown()
+                       End Sub)
+            Assert.Equal("D002", Screens.ListText(doc, "mlr001MEN030F050", 0, "cmb005MEN030C011"))
+            'D003 を主治医にし、上へで D002 の前にする
+            doc.Invoke(Sub() DirectCast(mlr.Rows(1).Control("chk002MEN030C011"), CheckBox).Checked = True)
+            doc.Invoke(Sub() mlr.SelectedIndex = mlr.Rows(1).Index)
+            Screens.Click(doc, "btn004MEN000F010")
+            Assert.Equal("D003", Screens.ListText(doc, "mlr001MEN030F050", 0, "cmb005MEN030C011"))
+            Screens.Press(doc, Keys.F7)
+            Screens.Press(doc, Keys.F12)
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled)
+            LeaveAndSave(men, ch, 2)
+            Assert.Equal("D003:-1,D002:0", CStr(TestDb.Scalar("SELECT GROUP_CONCAT(CONCAT(DOCTOR_CD, ':', MAIN_DOCTOR_FLG) ORDER BY DOCTOR_SERIAL_NO) FROM MTI_DOCTOR WHERE PATIENT_NO = @p0 AND CH_NO = 2", P)))
         Finally
             Screens.EndProgram(men, th)
         End Try

@@ -181,6 +181,31 @@ Public Class Men080To120Tests
     End Sub
 
     <Fact>
+    Public Sub 分娩_死産情報を空にしてF7で保存した後に入れ直すと入れ直した死産情報が保存される()
+        ResetData(Cb)
+        TestDb.Exec("UPDATE MTI_CB_CHILD SET STILLBIRTH = -1 WHERE CB_SERIAL_NO = 1")
+        TestDb.Exec("INSERT INTO MTI_CB_SB (PATIENT_NO, HSP_HISTORY_NO, CH_NO, CB_SERIAL_NO, SB_NO, SB_LCT, WEEK_COUNT) VALUES ('" & P & "', 1, 1, 1, 'S001', '1', 30)")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN100F010)(Keys.F7, th, men)
+        Try
+            Screens.Click(frm, "btn082MEN100F010")
+            Dim sb = Screens.WaitForm(Of MEN.MEN100F020)()
+            Screens.Enter(sb, "txt034MEN100F020", "")
+            Screens.Enter(sb, "num040MEN100F020", "")
+            Screens.Enter(sb, "cmb042MEN100F020", "")
+            Screens.Press(sb, Keys.F7)
+            Screens.Enter(sb, "txt034MEN100F020", "S002")
+            Screens.Enter(sb, "cmb042MEN100F020", "1")
+            Screens.PressAnswer(sb, Keys.F12, DialogResult.Yes)
+            Screens.WaitForm(Of MEN.MEN100F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN100F020)().Any())
+            Screens.BackToCh(frm)
+            Assert.Equal({"1,S002,1"}, Rows("SELECT CB_SERIAL_NO, SB_NO, SB_LCT FROM MTI_CB_SB WHERE PATIENT_NO = @p0"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub 分娩_一覧で行を選びEnterで移ると前の行の入力が確定しその行が出る()
         ResetData(Cb)
         Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
@@ -516,6 +541,37 @@ Public Class Men080To120Tests
             Screens.Enter(frm, "ctl081MEN090F010", "2")
             Screens.BackToCh(frm)
             Assert.Equal({"2024/04/03,2"}, Rows("SELECT DATE1, COMBO1 FROM MTI_ASST2 WHERE PATIENT_NO = @p0"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 補足項目1_項目マスタに無い位置があっても項目にチェックすると保存される()
+        ResetData("DELETE FROM MTM_ASST1_ITM WHERE ITEM_CD = '132'")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN080F010)(Keys.F5, th, men)
+        Try
+            Screens.Press(frm, Keys.F10)
+            frm.Invoke(Sub() DirectCast(frm.Controls.Find("chk163MEN080F010", True)(0), CheckBox).Checked = True)
+            '保存でエラーのメッセージが出ない
+            Assert.Null(Screens.PressAnswer(frm, Keys.F12, DialogResult.OK))
+            Screens.WaitForm(Of MEN.MEN030F010)(Function(f) f.Enabled AndAlso Not Application.OpenForms.OfType(Of MEN.MEN080F010)().Any())
+            Assert.Equal({"0,-1"}, Rows("SELECT ASST_ITM001, ASST_ITM073 FROM MTI_ASST1 WHERE PATIENT_NO = @p0"))
+        Finally
+            Screens.EndProgram(men, th)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 補足項目2_小数の数値の項目に小数を入れると小数のまま保存される()
+        ResetData("UPDATE MTM_ASST2_ITM SET ITEM_TYPE = '3' WHERE ITEM_CD = '013'")
+        Dim th As Threading.Thread = Nothing, men As MEN.MEN010F010 = Nothing
+        Dim frm = Open(Of MEN.MEN090F010)(Keys.F6, th, men)
+        Try
+            Screens.Enter(frm, "ctl030MEN090F010", "2.5")
+            Screens.BackToCh(frm)
+            Assert.Equal({"2.5"}, Rows("SELECT NUMBER1 FROM MTI_ASST2 WHERE PATIENT_NO = @p0"))
         Finally
             Screens.EndProgram(men, th)
         End Try
