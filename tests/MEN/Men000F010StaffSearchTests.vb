@@ -1,8 +1,8 @@
-' MEN000～MEN020 の仕事の見回りで、テストの無かった仕事: 基底画面 (MEN000F010) の職員コンボでの F1 (職員検索)。
+' 基底画面 (MEN000F010) の職員コンボでの F1 (職員検索)。
 ' プログラムの入口から患者番号で起動し、科歴 (MEN030F010) の登録者のコンボで F1 を押す。
 Imports System.Windows.Forms
 
-Public Class SweepMen000To020Tests
+Public Class Men000F010StaffSearchTests
 
     Private Const P As String = "0000001234"
 

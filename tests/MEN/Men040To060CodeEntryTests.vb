@@ -3,7 +3,7 @@
 ' MEN010F010 の科歴一覧から F4 で科歴を開き、Shift+F1 / F2 / F3 で画面を開く。
 Imports System.Windows.Forms
 
-Public Class SweepMen030To070Tests
+Public Class Men040To060CodeEntryTests
 
     Private Const P As String = "0000003070"
 

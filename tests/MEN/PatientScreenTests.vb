@@ -3,7 +3,7 @@
 Imports System.Threading
 Imports System.Windows.Forms
 
-Public Class PatientScreenFixTests
+Public Class PatientScreenTests
 
     Private Const P As String = "0000004004"
 
