@@ -579,12 +579,12 @@ Public Class MEN030F050
             '移動通番の前後インデックスの取得
             If Not bDownWard Then
                 '上へ
-                PreIdx = CType(SelIdx - 1, Integer)
+                PreIdx = SelIdx - 1
                 AftIdx = SelIdx
             Else
                 '下へ
                 PreIdx = SelIdx
-                AftIdx = CType(SelIdx + 1, Integer)
+                AftIdx = SelIdx + 1
             End If
 
             '入れ替える前後行の通番を取得
