@@ -75,8 +75,6 @@ Public Class MEN040F030
             Using dbSel As New XSP.clsMTM_DISEASE
                 '取得対象の病名データ情報の取得
                 datGetDisRec = dbSel.getMTM_DISEASE_PLUS_OneRec(_MNG_DIV, _MNG_NO)
-                '病名の最大管理番号を取得
-                MAX_MNG_NO = dbSel.getMTM_DISEASE_MAX_MNG_NO("U")
             End Using
             ' There is no source record for the given division and number, so the screen shows the
             ' error and ends loading instead of showing empty fields.
@@ -427,7 +425,7 @@ Public Class MEN040F030
             Using pick As New XSP.clsMTM_DISEASE
                 '新規追加する際の初期病名オブジェクト取得
                 datNewDisRec = pick.getMTM_DISEASE_OneRec(_MNG_DIV, _MNG_NO)
-                '病名の最大管理番号を追加直前に再取得
+                '病名の最大管理番号を追加直前に取得
                 MAX_MNG_NO = pick.getMTM_DISEASE_MAX_MNG_NO("U")
             End Using
 

@@ -61,12 +61,9 @@ Public Class MEN050F030
             'ICD9CM情報設定項目マスタの取得
             DataMTM_OPE_NM_DIV_DSP_ITM = getDataMTM_OPE_NM_DIV_DSP_ITM()
 
-            'ICD9CM情報の取得と最大管理番号の取得
+            'ICD9CM情報の取得
             Using OpeBtu As New clsMTM_OPE_NM
                 datGetOpeRec = OpeBtu.getMTM_OPE_NM_PLUS_OneRec(Me._MNG_DIV, Me._MNG_NO)
-                ' Read when the screen opens and again before the insert, only for management symbol "U". That is the
-                ' only symbol new entries are given (see 1069).
-                MAX_MNG_NO = OpeBtu.getMTM_OPE_NM_MAX_MNG_NO("U")
             End Using
 
             'ICD9CM情報の有無チェック
@@ -368,12 +365,14 @@ Public Class MEN050F030
                 ' classification and receipt codes. This replaces the empty instance made just
                 ' before setAdd is called.
                 datNewOpeRec = OpeBtu.getMTM_OPE_NM_OneRec(Me._MNG_DIV, Me._MNG_NO)
+                ' Read just before the insert, and only for management symbol "U", the only symbol
+                ' new entries are given (see 1069).
                 MAX_MNG_NO = OpeBtu.getMTM_OPE_NM_MAX_MNG_NO("U")
             End Using
 
             '手術名マスタ更新用データの作成
             datNewOpeRec.MNG_DIV = "U"
-            ' The new entry takes the next free number (maximum + 1) as re-read above, and the same
+            ' The new entry takes the next free number (maximum + 1) as read above, and the same
             ' value is used at 1144 to fetch the row back, so both uses must stay in step.
             datNewOpeRec.MNG_NO = MAX_MNG_NO            '現在の手術名マスタの最大の管理番号
             datNewOpeRec.OPE_KANJI = txt039MEN050F030.Text
