@@ -55,19 +55,18 @@ Partial Public Class MEN010F060
                             ' Fills the three outputs with the elapsed years, months and days from
                             ' BIRTH_DT to START_DT.
                             cliCom.setCalcNenGetuNiti(objChInfo.BIRTH_DT, objChInfo.START_DT, START_AGE_YYYY, START_AGE_MM, START_AGE_DD)
-                            ' START_AGE is nullable, as the HasValue checks below show. When the
-                            ' stored value is null, the comparison yields Nothing, which If treats
-                            ' as False. So a null stored age on its own never sets blnUpdate, and
-                            ' the same holds for the other five checks.
-                            If objChInfo.START_AGE <> START_AGE_YYYY Then
+                            ' START_AGE is nullable, as the HasValue checks below show. A null
+                            ' stored age compared with <> yields Nothing, so HasValue is tested
+                            ' first and a missing age is filled in, as in the other five checks.
+                            If objChInfo.START_AGE.HasValue = False OrElse objChInfo.START_AGE <> START_AGE_YYYY Then
                                 objChInfo.START_AGE = START_AGE_YYYY
                                 blnUpdate = True
                             End If
-                            If objChInfo.START_MONTH_AGE <> START_AGE_MM Then
+                            If objChInfo.START_MONTH_AGE.HasValue = False OrElse objChInfo.START_MONTH_AGE <> START_AGE_MM Then
                                 objChInfo.START_MONTH_AGE = START_AGE_MM
                                 blnUpdate = True
                             End If
-                            If objChInfo.START_DAY_AGE <> START_AGE_DD Then
+                            If objChInfo.START_DAY_AGE.HasValue = False OrElse objChInfo.START_DAY_AGE <> START_AGE_DD Then
                                 objChInfo.START_DAY_AGE = START_AGE_DD
                                 blnUpdate = True
                             End If
@@ -82,15 +81,15 @@ Partial Public Class MEN010F060
                             Dim END_AGE_DD As Integer
                             ' Same calculation as the start age, measured to END_DT.
                             cliCom.setCalcNenGetuNiti(objChInfo.BIRTH_DT, objChInfo.END_DT, END_AGE_YYYY, END_AGE_MM, END_AGE_DD)
-                            If objChInfo.END_AGE <> END_AGE_YYYY Then
+                            If objChInfo.END_AGE.HasValue = False OrElse objChInfo.END_AGE <> END_AGE_YYYY Then
                                 objChInfo.END_AGE = END_AGE_YYYY
                                 blnUpdate = True
                             End If
-                            If objChInfo.END_MONTH_AGE <> END_AGE_MM Then
+                            If objChInfo.END_MONTH_AGE.HasValue = False OrElse objChInfo.END_MONTH_AGE <> END_AGE_MM Then
                                 objChInfo.END_MONTH_AGE = END_AGE_MM
                                 blnUpdate = True
                             End If
-                            If objChInfo.END_DAY_AGE <> END_AGE_DD Then
+                            If objChInfo.END_DAY_AGE.HasValue = False OrElse objChInfo.END_DAY_AGE <> END_AGE_DD Then
                                 objChInfo.END_DAY_AGE = END_AGE_DD
                                 blnUpdate = True
                             End If

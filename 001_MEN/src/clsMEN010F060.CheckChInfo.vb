@@ -1172,19 +1172,19 @@ Partial Public NotInheritable Class clsMEN010F060
 
                         ' Each part is compared on its own, so a record can report one, two or all
                         ' three mismatches.
-                        If datInfo.START_AGE <> age Then
+                        If datInfo.START_AGE.HasValue = False OrElse datInfo.START_AGE <> age Then
                             Call AddErrMsgTable2(rErrAllCnt, datInfo.HSP_HISTORY_NO, datInfo.CH_NO, Nothing, lineNo, line, fbase,
                                                  5, Enum_Control_ID.START_DT, "開始年齢", "E0032",
                                                  New String() {"開始年齢と計算値が", Nothing})
                         End If
 
-                        If datInfo.START_MONTH_AGE <> mon Then
+                        If datInfo.START_MONTH_AGE.HasValue = False OrElse datInfo.START_MONTH_AGE <> mon Then
                             Call AddErrMsgTable2(rErrAllCnt, datInfo.HSP_HISTORY_NO, datInfo.CH_NO, Nothing, lineNo, line, fbase,
                                                  5, Enum_Control_ID.START_DT, "開始月齢", "E0032",
                                                  New String() {"開始月齢と計算値が", Nothing})
                         End If
 
-                        If datInfo.START_DAY_AGE <> day Then
+                        If datInfo.START_DAY_AGE.HasValue = False OrElse datInfo.START_DAY_AGE <> day Then
                             Call AddErrMsgTable2(rErrAllCnt, datInfo.HSP_HISTORY_NO, datInfo.CH_NO, Nothing, lineNo, line, fbase,
                                                  5, Enum_Control_ID.START_DT, "開始日齢", "E0032",
                                                  New String() {"開始日齢と計算値が", Nothing})
@@ -1195,19 +1195,19 @@ Partial Public NotInheritable Class clsMEN010F060
 
                         com.setCalcNenGetuNiti(CType(datInfo.BIRTH_DT, Date), CType(datInfo.END_DT, Date), age, mon, day)
 
-                        If datInfo.END_AGE <> age Then
+                        If datInfo.END_AGE.HasValue = False OrElse datInfo.END_AGE <> age Then
                             Call AddErrMsgTable2(rErrAllCnt, datInfo.HSP_HISTORY_NO, datInfo.CH_NO, Nothing, lineNo, line, fbase,
                                                  5, Enum_Control_ID.END_DT, "終了年齢", "E0032",
                                                  New String() {"終了年齢と計算値が", Nothing})
                         End If
 
-                        If datInfo.END_MONTH_AGE <> mon Then
+                        If datInfo.END_MONTH_AGE.HasValue = False OrElse datInfo.END_MONTH_AGE <> mon Then
                             Call AddErrMsgTable2(rErrAllCnt, datInfo.HSP_HISTORY_NO, datInfo.CH_NO, Nothing, lineNo, line, fbase,
                                                  5, Enum_Control_ID.END_DT, "終了月齢", "E0032",
                                                  New String() {"終了月齢と計算値が", Nothing})
                         End If
 
-                        If datInfo.END_DAY_AGE <> day Then
+                        If datInfo.END_DAY_AGE.HasValue = False OrElse datInfo.END_DAY_AGE <> day Then
                             Call AddErrMsgTable2(rErrAllCnt, datInfo.HSP_HISTORY_NO, datInfo.CH_NO, Nothing, lineNo, line, fbase,
                                                  5, Enum_Control_ID.END_DT, "終了日齢", "E0032",
                                                  New String() {"終了日齢と計算値が", Nothing})

@@ -199,6 +199,18 @@ Public Class Men010F010ToolsTests
     End Sub
 
     <Fact>
+    Public Sub 科歴の空の開始時年齢_終了時年齢はチェックにかかり_自動修正で計算値が入る()
+        ResetData()
+        WithMen(Sub(men)
+                    Dim chk = RunCheck(men)
+                    Assert.Equal("6", Screens.TextOf(chk, "lbl085MEN010F060"))
+                    Assert.Contains("[I0006]", AutoFix(chk, "btn086MEN010F060"))
+                End Sub)
+        Dim ch = TestDb.Query("SELECT START_AGE, START_MONTH_AGE, START_DAY_AGE, END_AGE, END_MONTH_AGE, END_DAY_AGE FROM MTI_CH WHERE PATIENT_NO = @p0", P).Rows(0)
+        Assert.Equal({74, 0, 0, 74, 0, 9}, ch.ItemArray.Select(Function(v) CInt(v)).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub チェックの自動修正で手術の術前日数を直し_空の手術時年齢は空のまま残す()
         ResetData("INSERT INTO MTI_OPE (PATIENT_NO, HSP_HISTORY_NO, CH_NO, OPE_SERIAL_NO, OPE_DT, PRE_OPE_DAYS) VALUES ('" & P & "', 1, 1, 1, '2024-04-03', 99)")
         WithMen(Sub(men) Assert.Contains("[I0006]", AutoFix(RunCheck(men), "btn120MEN010F060")))
